@@ -1,0 +1,56 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents OptionToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents HahenenToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SpeedUpToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MutekiModeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ItemToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PlayerToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu0ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu1ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu2ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu3ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu4ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu5ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu6ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu7ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu8ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu9ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu10ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu20ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu50ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JIkiSuu100ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu500ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents JikiSuu1000ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents VersionNoToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PicStart_Text_0_0 As PictureBox
+    Friend WithEvents PicStart_Text_0_1 As PictureBox
+    Friend WithEvents PicPlay_Text_0_0 As PictureBox
+    Friend WithEvents PicPlay_Text_0_1 As PictureBox
+    Friend WithEvents PicSt2_Hou0_0 As PictureBox
+    Friend WithEvents PicSt2_Hou0_1 As PictureBox
+    Friend WithEvents PicSt2_Hou0_2 As PictureBox
+    Friend WithEvents PicSt2_Hou0_3 As PictureBox
+    Friend WithEvents PicSt2_Hou0_3_Bkf00 As PictureBox
+    Friend WithEvents PicSt2_Hou0_0_Val00 As PictureBox
+    Friend WithEvents PicSt2_Hou0_1_Val00 As PictureBox
+    Friend WithEvents PicSt2_Hou0_3_Val00 As PictureBox
+    Friend WithEvents PicSt2_HouDai0_1 As PictureBox
+    Friend WithEvents PicSt2_HouDai0_2 As PictureBox
+    Friend WithEvents PicSt2_HouDai0_3 As PictureBox
+    Friend WithEvents PicSt2_HouDai0_0_Bkf00 As PictureBox
+    Friend WithEvents PicSt2_HouDai0_0_Val00 As PictureBox
+    Friend WithEvents PicSt2_HouDai0_1_Val00 As PictureBox
+    Friend WithEvents PicSt2_HouDai0_2_Val00 As PictureBox
+    Friend WithEvents PicSt2_HouDai0_0_Val01 As PictureBox
+    Friend WithEvents PicSt2_HouDai1_2 As PictureBox
+    Friend WithEvents PicSt2_HouDai1_3 As PictureBox
+    Friend WithEvents PicSt2_HouDai1_4 As PictureBox
+    Friend WithEvents PicSt2_HouDai1_5 As PictureBox
+    Friend WithEvents PicSt2_HouDai1_0_Val00 As PictureBox
+    Friend WithEvents PicSt2_HouDai1_5_Val00 As PictureBox
+    Friend WithEvents PicSt2_Sfs0_2 As PictureBox
+    Friend WithEvents PicSt2_Sfs0_3 As PictureBox
+End Class
