@@ -220,24 +220,24 @@ Partial Public Class Form1
                         ' 25). Its lower edge stays at Py - 30 while its height grows by 12 per
                         ' BkfCnt1_1 step, so 3 steps give 36 pixels starting at Py - 66. The
                         ' barrel drawn next starts at Py - 46 and hides the bottom 16 pixels.
-                        gg_4.DrawImage(PicSt2_HouDai0_0_Bkf00.Image, ch_Teki1_1_Px(Teki_No) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 16, ch_Teki1_1_Py(Teki_No) - 15 - 31 + 16 - 12 * ch_Teki1_1_BkfCnt1_1(Teki_No), 18, 12 * ch_Teki1_1_BkfCnt1_1(Teki_No))
+                        gg_4.DrawImage(PicSt2_HouDai0_0_Bkf00.Image, CInt(ch_Teki1_1_Px(Teki_No) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 16), ch_Teki1_1_Py(Teki_No) - 15 - 31 + 16 - 12 * ch_Teki1_1_BkfCnt1_1(Teki_No), 18, 12 * ch_Teki1_1_BkfCnt1_1(Teki_No))
 
                         '画像をキャンバスに描画 「砲身」
                         Dim gg_5 As Graphics = Graphics.FromImage(CanvasWork)
                         ' The side barrels sit 25 + 0.4 * Rt1_2 pixels either side of the body's
                         ' x, so Rt1_2 = 10 moves each one 4 pixels outward. Their centres, Px - 10
                         ' - 0.4 * Rt1_2 and Px + 40 + 0.4 * Rt1_2, stay mirrored about Px + 15.
-                        gg_5.DrawImage(PicSt2_Hou0_0.Image, ch_Teki1_1_Px(Teki_No) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 31, 50, 60)
+                        gg_5.DrawImage(PicSt2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Teki_No) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 31, 50, 60)
 
                         'バックファイヤー1_4'バックファイヤー（一段目）三塊'右
                         Dim gg_6 As Graphics = Graphics.FromImage(CanvasWork)
                         ' Mirror of the left flame, centred on the right barrel, with the same
                         ' fixed lower edge at Py - 30.
-                        gg_6.DrawImage(PicSt2_HouDai0_0_Bkf00.Image, ch_Teki1_1_Px(Teki_No) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 16, ch_Teki1_1_Py(Teki_No) - 15 - 31 + 16 - 12 * ch_Teki1_1_BkfCnt1_1(Teki_No), 18, 12 * ch_Teki1_1_BkfCnt1_1(Teki_No))
+                        gg_6.DrawImage(PicSt2_HouDai0_0_Bkf00.Image, CInt(ch_Teki1_1_Px(Teki_No) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 16), ch_Teki1_1_Py(Teki_No) - 15 - 31 + 16 - 12 * ch_Teki1_1_BkfCnt1_1(Teki_No), 18, 12 * ch_Teki1_1_BkfCnt1_1(Teki_No))
 
                         '画像をキャンバスに描画 「砲身」
                         Dim gg_7 As Graphics = Graphics.FromImage(CanvasWork)
-                        gg_7.DrawImage(PicSt2_Hou0_0.Image, ch_Teki1_1_Px(Teki_No) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 31, 50, 60)
+                        gg_7.DrawImage(PicSt2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Teki_No) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 31, 50, 60)
 
                         '画像をキャンバスに描画 「羽」
                         Dim gg_8 As Graphics = Graphics.FromImage(CanvasWork)
@@ -245,11 +245,11 @@ Partial Public Class Form1
                         ' minus that and the right one at Px + 15 plus it are both 60 wide, so
                         ' they are mirrored about Px + 15. Their tops are at Py - 4. Drawn last,
                         ' they cover the barrels where they overlap.
-                        gg_8.DrawImage(PicSt2_HouDai0_2.Image, ch_Teki1_1_Px(Teki_No) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) - 2.7 * ch_Teki1_1_Rt1_3(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 31 + 42, 60, 50)
+                        gg_8.DrawImage(PicSt2_HouDai0_2.Image, CInt(ch_Teki1_1_Px(Teki_No) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) - 2.7 * ch_Teki1_1_Rt1_3(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 31 + 42, 60, 50)
 
                         '画像をキャンバスに描画 「羽」
                         Dim gg_9 As Graphics = Graphics.FromImage(CanvasWork)
-                        gg_9.DrawImage(PicSt2_HouDai0_3.Image, ch_Teki1_1_Px(Teki_No) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 2.7 * ch_Teki1_1_Rt1_3(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 31 + 42, 60, 50)
+                        gg_9.DrawImage(PicSt2_HouDai0_3.Image, CInt(ch_Teki1_1_Px(Teki_No) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 2.7 * ch_Teki1_1_Rt1_3(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 31 + 42, 60, 50)
 
                     End If
 
@@ -266,21 +266,21 @@ Partial Public Class Form1
                         ' Drawn first and unrotated, so these sit behind everything else in this
                         ' slot. The 40-wide pair has centres Px - 5 - 0.3 * Rt1_2 and Px + 35 +
                         ' 0.3 * Rt1_2, mirrored about Px + 15.
-                        g8_1.DrawImage(PicSt2_HouDai1_2.Image, ch_Teki1_1_Px(Teki_No) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 + 46, 40, 60)
+                        g8_1.DrawImage(PicSt2_HouDai1_2.Image, CInt(ch_Teki1_1_Px(Teki_No) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 + 46, 40, 60)
 
                         '一番背面
                         Dim g8_2 As Graphics = Graphics.FromImage(CanvasWork)
-                        g8_2.DrawImage(PicSt2_HouDai1_2.Image, ch_Teki1_1_Px(Teki_No) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 + 46, 40, 60)
+                        g8_2.DrawImage(PicSt2_HouDai1_2.Image, CInt(ch_Teki1_1_Px(Teki_No) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 + 46, 40, 60)
 
                         '二番目背面
                         Dim g7_1 As Graphics = Graphics.FromImage(CanvasWork)
                         ' Second layer: 50 x 112 starting at Py - 91, spreading by 0.4 * Rt1_2
                         ' each side.
-                        g7_1.DrawImage(PicSt2_HouDai1_3.Image, ch_Teki1_1_Px(Teki_No) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 76, 50, 112)
+                        g7_1.DrawImage(PicSt2_HouDai1_3.Image, CInt(ch_Teki1_1_Px(Teki_No) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 76, 50, 112)
 
                         '二番目背面
                         Dim g7_2 As Graphics = Graphics.FromImage(CanvasWork)
-                        g7_2.DrawImage(PicSt2_HouDai1_3.Image, ch_Teki1_1_Px(Teki_No) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 76, 50, 112)
+                        g7_2.DrawImage(PicSt2_HouDai1_3.Image, CInt(ch_Teki1_1_Px(Teki_No) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 76, 50, 112)
 
                         'グラフィックオブジェクトの作成
 
@@ -309,7 +309,7 @@ Partial Public Class Form1
 
                         '画像をキャンバスに描画 四番目背面
                         g0_1.DrawImage(PicSt2_HouDai1_4.Image, _
-                                       ch_Teki1_1_Px(Teki_No) - 25 - 40 - 1.1 * ch_Teki1_1_Rt1_3(Teki_No), _
+                                       CInt(ch_Teki1_1_Px(Teki_No) - 25 - 40 - 1.1 * ch_Teki1_1_Rt1_3(Teki_No)), _
                                        ch_Teki1_1_Py(Teki_No) - 15 - 10, _
                                        80, 50)
 
@@ -320,19 +320,19 @@ Partial Public Class Form1
                             ' 80-wide pod (31 + 9 = 40). The pods' centres, Px - 25 - 1.1 * Rt1_3
                             ' and Px + 55 + 1.1 * Rt1_3, are mirrored about Px + 15.
                             g0_1.DrawImage(PicSt2_HouDai1_5.Image, _
-                                           ch_Teki1_1_Px(Teki_No) - 25 - 40 - 1.1 * ch_Teki1_1_Rt1_3(Teki_No) + 31, _
+                                           CInt(ch_Teki1_1_Px(Teki_No) - 25 - 40 - 1.1 * ch_Teki1_1_Rt1_3(Teki_No) + 31), _
                                            ch_Teki1_1_Py(Teki_No) - 15 - 10 + 28 - Rnd.Next(12), _
                                            18, 56)
                         Else
                             g0_1.DrawImage(PicSt2_HouDai1_5.Image, _
-                                           ch_Teki1_1_Px(Teki_No) - 25 - 40 - 1.1 * ch_Teki1_1_Rt1_3(Teki_No) + 31, _
+                                           CInt(ch_Teki1_1_Px(Teki_No) - 25 - 40 - 1.1 * ch_Teki1_1_Rt1_3(Teki_No) + 31), _
                                            ch_Teki1_1_Py(Teki_No) - 15 - 10 + 28, _
                                            18, 56)
                         End If
 
                         '画像をキャンバスに描画 六番目背面
                         g0_1.DrawImage(PicSt2_HouDai1_4.Image, _
-                                       ch_Teki1_1_Px(Teki_No) - 25 + 40 + 1.1 * ch_Teki1_1_Rt1_3(Teki_No), _
+                                       CInt(ch_Teki1_1_Px(Teki_No) - 25 + 40 + 1.1 * ch_Teki1_1_Rt1_3(Teki_No)), _
                                        ch_Teki1_1_Py(Teki_No) - 15 - 10, _
                                        80, 50)
 
@@ -340,12 +340,12 @@ Partial Public Class Form1
                         '画像をキャンバスに描画 「一部一部解読必要、下にとび出すため誤動作する可能性有り」
                         If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B480 - 100 Then
                             g0_1.DrawImage(PicSt2_HouDai1_5.Image, _
-                                           ch_Teki1_1_Px(Teki_No) - 25 + 40 + 1.1 * ch_Teki1_1_Rt1_3(Teki_No) + 31, _
+                                           CInt(ch_Teki1_1_Px(Teki_No) - 25 + 40 + 1.1 * ch_Teki1_1_Rt1_3(Teki_No) + 31), _
                                            ch_Teki1_1_Py(Teki_No) - 15 - 10 + 28 - Rnd.Next(12), _
                                            18, 56)
                         Else
                             g0_1.DrawImage(PicSt2_HouDai1_5.Image, _
-                                           ch_Teki1_1_Px(Teki_No) - 25 + 40 + 1.1 * ch_Teki1_1_Rt1_3(Teki_No) + 31, _
+                                           CInt(ch_Teki1_1_Px(Teki_No) - 25 + 40 + 1.1 * ch_Teki1_1_Rt1_3(Teki_No) + 31), _
                                            ch_Teki1_1_Py(Teki_No) - 15 - 10 + 28, _
                                            18, 56)
                         End If
@@ -383,38 +383,38 @@ Partial Public Class Form1
 
                         'バックファイヤー1_4'バックファイヤー（一段目）三塊'左
                         Dim gg_4 As Graphics = Graphics.FromImage(CanvasWork)
-                        gg_4.DrawImage(PicSt2_HouDai0_0_Bkf00.Image, ch_Teki1_1_Px(Teki_No) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 16, ch_Teki1_1_Py(Teki_No) - 15 - 31 + 16 - 12 * ch_Teki1_1_BkfCnt1_1(Teki_No), 18, 12 * ch_Teki1_1_BkfCnt1_1(Teki_No))
+                        gg_4.DrawImage(PicSt2_HouDai0_0_Bkf00.Image, CInt(ch_Teki1_1_Px(Teki_No) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 16), ch_Teki1_1_Py(Teki_No) - 15 - 31 + 16 - 12 * ch_Teki1_1_BkfCnt1_1(Teki_No), 18, 12 * ch_Teki1_1_BkfCnt1_1(Teki_No))
 
                         '画像をキャンバスに描画 「砲身」
                         Dim gg_5 As Graphics = Graphics.FromImage(CanvasWork)
-                        gg_5.DrawImage(PicSt2_Hou0_0.Image, ch_Teki1_1_Px(Teki_No) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 31, 50, 60)
+                        gg_5.DrawImage(PicSt2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Teki_No) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 31, 50, 60)
 
                         'バックファイヤー1_4'バックファイヤー（一段目）三塊'右
                         Dim gg_6 As Graphics = Graphics.FromImage(CanvasWork)
-                        gg_6.DrawImage(PicSt2_HouDai0_0_Bkf00.Image, ch_Teki1_1_Px(Teki_No) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 16, ch_Teki1_1_Py(Teki_No) - 15 - 31 + 16 - 12 * ch_Teki1_1_BkfCnt1_1(Teki_No), 18, 12 * ch_Teki1_1_BkfCnt1_1(Teki_No))
+                        gg_6.DrawImage(PicSt2_HouDai0_0_Bkf00.Image, CInt(ch_Teki1_1_Px(Teki_No) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 16), ch_Teki1_1_Py(Teki_No) - 15 - 31 + 16 - 12 * ch_Teki1_1_BkfCnt1_1(Teki_No), 18, 12 * ch_Teki1_1_BkfCnt1_1(Teki_No))
 
                         '画像をキャンバスに描画 「砲身」
                         Dim gg_7 As Graphics = Graphics.FromImage(CanvasWork)
-                        gg_7.DrawImage(PicSt2_Hou0_0.Image, ch_Teki1_1_Px(Teki_No) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 31, 50, 60)
+                        gg_7.DrawImage(PicSt2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Teki_No) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 31, 50, 60)
 
                         '画像をキャンバスに描画
                         Dim gg_9 As Graphics = Graphics.FromImage(CanvasWork)
                         ' The Sfs0_2 pair moves out by 0.4 * Rt1_2 + 3.3 * Rt1_3, and the Sfs0_3
                         ' pair by a further 4.6 * Rt1_4. Parts further out therefore spread
                         ' further as each counter grows.
-                        gg_9.DrawImage(PicSt2_Sfs0_2.Image, ch_Teki1_1_Px(Teki_No) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) - 3.3 * ch_Teki1_1_Rt1_3(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47, 60, 120)
+                        gg_9.DrawImage(PicSt2_Sfs0_2.Image, CInt(ch_Teki1_1_Px(Teki_No) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) - 3.3 * ch_Teki1_1_Rt1_3(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47, 60, 120)
 
                         '画像をキャンバスに描画
                         Dim gg_10 As Graphics = Graphics.FromImage(CanvasWork)
-                        gg_10.DrawImage(PicSt2_Sfs0_2.Image, ch_Teki1_1_Px(Teki_No) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 3.3 * ch_Teki1_1_Rt1_3(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47, 60, 120)
+                        gg_10.DrawImage(PicSt2_Sfs0_2.Image, CInt(ch_Teki1_1_Px(Teki_No) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 3.3 * ch_Teki1_1_Rt1_3(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47, 60, 120)
 
                         '画像をキャンバスに描画
                         Dim gg_11 As Graphics = Graphics.FromImage(CanvasWork)
-                        gg_11.DrawImage(PicSt2_Sfs0_3.Image, ch_Teki1_1_Px(Teki_No) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) - 3.3 * ch_Teki1_1_Rt1_3(Teki_No) - 4.6 * ch_Teki1_1_Rt1_4(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47 + 29, 60, 240)
+                        gg_11.DrawImage(PicSt2_Sfs0_3.Image, CInt(ch_Teki1_1_Px(Teki_No) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) - 3.3 * ch_Teki1_1_Rt1_3(Teki_No) - 4.6 * ch_Teki1_1_Rt1_4(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47 + 29, 60, 240)
 
                         '画像をキャンバスに描画
                         Dim gg_12 As Graphics = Graphics.FromImage(CanvasWork)
-                        gg_12.DrawImage(PicSt2_Sfs0_3.Image, ch_Teki1_1_Px(Teki_No) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 3.3 * ch_Teki1_1_Rt1_3(Teki_No) + 4.6 * ch_Teki1_1_Rt1_4(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47 + 29, 60, 240)
+                        gg_12.DrawImage(PicSt2_Sfs0_3.Image, CInt(ch_Teki1_1_Px(Teki_No) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 3.3 * ch_Teki1_1_Rt1_3(Teki_No) + 4.6 * ch_Teki1_1_Rt1_4(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47 + 29, 60, 240)
 
                         '画像をキャンバスに描画
                         Dim gg_13 As Graphics = Graphics.FromImage(CanvasWork)
@@ -422,7 +422,7 @@ Partial Public Class Form1
                         ' at Px - 183 - a and the right Sfs0_5 at Px + 53 + a have centres Px -
                         ' 103 - a and Px + 133 + a, mirrored about Px + 15. They are different
                         ' images.
-                        gg_13.DrawImage(PicSt2_Sfs0_4.Image, ch_Teki1_1_Px(Teki_No) - 65 - 80 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) - 3.3 * ch_Teki1_1_Rt1_3(Teki_No) - 4.6 * ch_Teki1_1_Rt1_4(Teki_No) - 38, ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47 + 29 + 39, 160, 80)
+                        gg_13.DrawImage(PicSt2_Sfs0_4.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 - 80 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) - 3.3 * ch_Teki1_1_Rt1_3(Teki_No) - 4.6 * ch_Teki1_1_Rt1_4(Teki_No) - 38), ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47 + 29 + 39, 160, 80)
 
                         '回転移動
 
@@ -442,22 +442,22 @@ Partial Public Class Form1
                         g7_1.Transform = gm7_1 '回転・移動情報をセット
 
                         '画像をキャンバスに描画
-                        g7_1.DrawImage(PicSt2_Sfs0_6.Image, ch_Teki1_1_Px(Teki_No) - 65 - 80 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) - 3.3 * ch_Teki1_1_Rt1_3(Teki_No) - 4.6 * ch_Teki1_1_Rt1_4(Teki_No) - 38 + 40, ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47 + 29 + 39 + 32, 80, 60)
+                        g7_1.DrawImage(PicSt2_Sfs0_6.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 - 80 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) - 3.3 * ch_Teki1_1_Rt1_3(Teki_No) - 4.6 * ch_Teki1_1_Rt1_4(Teki_No) - 38 + 40), ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47 + 29 + 39 + 32, 80, 60)
 
                         '画像をキャンバスに描画
                         '画像をキャンバスに描画 「一部一部解読必要、下にとび出すため誤動作する可能性有り」
                         If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B480 - 100 Then
                             ' Sfs0_7 is 46 wide at the Sfs0_6 x plus 17, centred on it (17 + 23 =
                             ' 40), and flickers under the same Py band.
-                            g7_1.DrawImage(PicSt2_Sfs0_7.Image, ch_Teki1_1_Px(Teki_No) - 65 - 80 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) - 3.3 * ch_Teki1_1_Rt1_3(Teki_No) - 4.6 * ch_Teki1_1_Rt1_4(Teki_No) - 38 + 40 + 17, ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47 + 29 + 39 + 32 + 35 - Rnd.Next(12), 46, 78)
+                            g7_1.DrawImage(PicSt2_Sfs0_7.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 - 80 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) - 3.3 * ch_Teki1_1_Rt1_3(Teki_No) - 4.6 * ch_Teki1_1_Rt1_4(Teki_No) - 38 + 40 + 17), ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47 + 29 + 39 + 32 + 35 - Rnd.Next(12), 46, 78)
                         Else
-                            g7_1.DrawImage(PicSt2_Sfs0_7.Image, ch_Teki1_1_Px(Teki_No) - 65 - 80 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) - 3.3 * ch_Teki1_1_Rt1_3(Teki_No) - 4.6 * ch_Teki1_1_Rt1_4(Teki_No) - 38 + 40 + 17, ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47 + 29 + 39 + 32 + 35, 46, 78)
+                            g7_1.DrawImage(PicSt2_Sfs0_7.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 - 80 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) - 3.3 * ch_Teki1_1_Rt1_3(Teki_No) - 4.6 * ch_Teki1_1_Rt1_4(Teki_No) - 38 + 40 + 17), ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47 + 29 + 39 + 32 + 35, 46, 78)
                         End If
 
                         '画像をキャンバスに描画
                         Dim gg_16 As Graphics = Graphics.FromImage(CanvasWork)
                         ' Drawn after the left rotating parts and before the right ones.
-                        gg_16.DrawImage(PicSt2_Sfs0_5.Image, ch_Teki1_1_Px(Teki_No) - 65 + 80 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 3.3 * ch_Teki1_1_Rt1_3(Teki_No) + 4.6 * ch_Teki1_1_Rt1_4(Teki_No) + 38, ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47 + 29 + 39, 160, 80)
+                        gg_16.DrawImage(PicSt2_Sfs0_5.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 + 80 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 3.3 * ch_Teki1_1_Rt1_3(Teki_No) + 4.6 * ch_Teki1_1_Rt1_4(Teki_No) + 38), ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47 + 29 + 39, 160, 80)
 
                         '回転移動
 
@@ -474,14 +474,14 @@ Partial Public Class Form1
                         g8_1.Transform = gm8_1 '回転・移動情報をセット
 
                         '画像をキャンバスに描画
-                        g8_1.DrawImage(PicSt2_Sfs0_6.Image, ch_Teki1_1_Px(Teki_No) - 65 + 80 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 3.3 * ch_Teki1_1_Rt1_3(Teki_No) + 4.6 * ch_Teki1_1_Rt1_4(Teki_No) + 38 + 40, ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47 + 29 + 39 + 32, 80, 60)
+                        g8_1.DrawImage(PicSt2_Sfs0_6.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 + 80 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 3.3 * ch_Teki1_1_Rt1_3(Teki_No) + 4.6 * ch_Teki1_1_Rt1_4(Teki_No) + 38 + 40), ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47 + 29 + 39 + 32, 80, 60)
 
                         '画像をキャンバスに描画
                         '画像をキャンバスに描画 「一部一部解読必要、下にとび出すため誤動作する可能性有り」
                         If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B480 - 100 Then
-                            g8_1.DrawImage(PicSt2_Sfs0_7.Image, ch_Teki1_1_Px(Teki_No) - 65 + 80 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 3.3 * ch_Teki1_1_Rt1_3(Teki_No) + 4.6 * ch_Teki1_1_Rt1_4(Teki_No) + 38 + 40 + 17, ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47 + 29 + 39 + 32 + 35 - Rnd.Next(12), 46, 78)
+                            g8_1.DrawImage(PicSt2_Sfs0_7.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 + 80 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 3.3 * ch_Teki1_1_Rt1_3(Teki_No) + 4.6 * ch_Teki1_1_Rt1_4(Teki_No) + 38 + 40 + 17), ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47 + 29 + 39 + 32 + 35 - Rnd.Next(12), 46, 78)
                         Else
-                            g8_1.DrawImage(PicSt2_Sfs0_7.Image, ch_Teki1_1_Px(Teki_No) - 65 + 80 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 3.3 * ch_Teki1_1_Rt1_3(Teki_No) + 4.6 * ch_Teki1_1_Rt1_4(Teki_No) + 38 + 40 + 17, ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47 + 29 + 39 + 32 + 35, 46, 78)
+                            g8_1.DrawImage(PicSt2_Sfs0_7.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 + 80 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 3.3 * ch_Teki1_1_Rt1_3(Teki_No) + 4.6 * ch_Teki1_1_Rt1_4(Teki_No) + 38 + 40 + 17), ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47 + 29 + 39 + 32 + 35, 46, 78)
                         End If
 
                     End If
@@ -554,19 +554,19 @@ Partial Public Class Form1
                         ' the barrel's x plus 25 - 1.5 * BkfCnt1_1, so it stays centred on the
                         ' 50-wide barrel at every count. Its lower edge stays at Py - 30; a count
                         ' of 4 gives 12 x 48.
-                        gg_4.DrawImage(PicSt2_Hou1_0_Bkf00.Image, ch_Teki1_1_Px(Teki_No) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 10 + 15 - 1.5 * ch_Teki1_1_BkfCnt1_1(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 31 + 16 - 12 * ch_Teki1_1_BkfCnt1_1(Teki_No), 3 * ch_Teki1_1_BkfCnt1_1(Teki_No), 12 * ch_Teki1_1_BkfCnt1_1(Teki_No))
+                        gg_4.DrawImage(PicSt2_Hou1_0_Bkf00.Image, CInt(ch_Teki1_1_Px(Teki_No) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 10 + 15 - 1.5 * ch_Teki1_1_BkfCnt1_1(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 31 + 16 - 12 * ch_Teki1_1_BkfCnt1_1(Teki_No), 3 * ch_Teki1_1_BkfCnt1_1(Teki_No), 12 * ch_Teki1_1_BkfCnt1_1(Teki_No))
 
                         '画像をキャンバスに描画 「砲身」
                         Dim gg_5 As Graphics = Graphics.FromImage(CanvasWork)
-                        gg_5.DrawImage(PicSt2_Hou0_0.Image, ch_Teki1_1_Px(Teki_No) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 31, 50, 60)
+                        gg_5.DrawImage(PicSt2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Teki_No) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 31, 50, 60)
 
                         'バックファイヤー「口10」
                         Dim gg_6 As Graphics = Graphics.FromImage(CanvasWork)
-                        gg_6.DrawImage(PicSt2_Hou1_0_Bkf00.Image, ch_Teki1_1_Px(Teki_No) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 10 + 15 - 1.5 * ch_Teki1_1_BkfCnt1_1(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 31 + 16 - 12 * ch_Teki1_1_BkfCnt1_1(Teki_No), 3 * ch_Teki1_1_BkfCnt1_1(Teki_No), 12 * ch_Teki1_1_BkfCnt1_1(Teki_No))
+                        gg_6.DrawImage(PicSt2_Hou1_0_Bkf00.Image, CInt(ch_Teki1_1_Px(Teki_No) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 10 + 15 - 1.5 * ch_Teki1_1_BkfCnt1_1(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 31 + 16 - 12 * ch_Teki1_1_BkfCnt1_1(Teki_No), 3 * ch_Teki1_1_BkfCnt1_1(Teki_No), 12 * ch_Teki1_1_BkfCnt1_1(Teki_No))
 
                         '画像をキャンバスに描画 「砲身」
                         Dim gg_7 As Graphics = Graphics.FromImage(CanvasWork)
-                        gg_7.DrawImage(PicSt2_Hou0_0.Image, ch_Teki1_1_Px(Teki_No) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 31, 50, 60)
+                        gg_7.DrawImage(PicSt2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Teki_No) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 31, 50, 60)
 
                         '画像をキャンバスに描画
                         Dim gg_10 As Graphics = Graphics.FromImage(CanvasWork)
@@ -685,11 +685,11 @@ Partial Public Class Form1
                         '画像をキャンバスに描画 「本体ボルテックス」
                         Dim gg_10 As Graphics = Graphics.FromImage(CanvasWork)
                         ' The pair spreads by 0.3 * Rt1_2 each side, mirrored about Px + 15.
-                        gg_10.DrawImage(PicSt2_Sfs1_1.Image, ch_Teki1_1_Px(Teki_No) - 10 - 25 - 0.3 * ch_Teki1_1_Rt1_2(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 + 16, 50, 60)
+                        gg_10.DrawImage(PicSt2_Sfs1_1.Image, CInt(ch_Teki1_1_Px(Teki_No) - 10 - 25 - 0.3 * ch_Teki1_1_Rt1_2(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 + 16, 50, 60)
 
                         '画像をキャンバスに描画 「本体ボルテックス」
                         Dim gg_11 As Graphics = Graphics.FromImage(CanvasWork)
-                        gg_11.DrawImage(PicSt2_Sfs1_1.Image, ch_Teki1_1_Px(Teki_No) - 10 + 25 + 0.3 * ch_Teki1_1_Rt1_2(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 + 16, 50, 60)
+                        gg_11.DrawImage(PicSt2_Sfs1_1.Image, CInt(ch_Teki1_1_Px(Teki_No) - 10 + 25 + 0.3 * ch_Teki1_1_Rt1_2(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 + 16, 50, 60)
 
                         '画像をキャンバスに描画 「砲身」
                         Dim gg_7 As Graphics = Graphics.FromImage(CanvasWork)
@@ -712,25 +712,25 @@ Partial Public Class Form1
                         ' x is the pod's x plus 50 - 2.6 * count, so they stay centred on the
                         ' 100-wide Sfs1_4. Their lower edge is fixed at Py - 129, 24 pixels below
                         ' the pod's top; a count of 2 gives 10.4 x 40.
-                        gg_14.DrawImage(PicSt2_Sfs1_4_Bkf00.Image, ch_Teki1_1_Px(Teki_No) - 35 - 50 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 24 + 26 - 2.6 * ch_Teki1_1_BkfCnt1_1(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 55 - 83 + 24 - 20 * ch_Teki1_1_BkfCnt1_1(Teki_No), 5.2 * ch_Teki1_1_BkfCnt1_1(Teki_No), 20 * ch_Teki1_1_BkfCnt1_1(Teki_No))
+                        gg_14.DrawImage(PicSt2_Sfs1_4_Bkf00.Image, CInt(ch_Teki1_1_Px(Teki_No) - 35 - 50 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 24 + 26 - 2.6 * ch_Teki1_1_BkfCnt1_1(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 55 - 83 + 24 - 20 * ch_Teki1_1_BkfCnt1_1(Teki_No), CInt(5.2 * ch_Teki1_1_BkfCnt1_1(Teki_No)), 20 * ch_Teki1_1_BkfCnt1_1(Teki_No))
 
                         '画像をキャンバスに描画 左
                         Dim gg_15 As Graphics = Graphics.FromImage(CanvasWork)
-                        gg_15.DrawImage(PicSt2_Sfs1_4.Image, ch_Teki1_1_Px(Teki_No) - 35 - 50 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 55 - 83, 100, 172)
+                        gg_15.DrawImage(PicSt2_Sfs1_4.Image, CInt(ch_Teki1_1_Px(Teki_No) - 35 - 50 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 55 - 83, 100, 172)
 
                         'バックファイヤー 右
                         Dim gg_16 As Graphics = Graphics.FromImage(CanvasWork)
-                        gg_16.DrawImage(PicSt2_Sfs1_4_Bkf00.Image, ch_Teki1_1_Px(Teki_No) - 35 + 50 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 24 + 26 - 2.6 * ch_Teki1_1_BkfCnt1_1(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 55 - 83 + 24 - 20 * ch_Teki1_1_BkfCnt1_1(Teki_No), 5.2 * ch_Teki1_1_BkfCnt1_1(Teki_No), 20 * ch_Teki1_1_BkfCnt1_1(Teki_No))
+                        gg_16.DrawImage(PicSt2_Sfs1_4_Bkf00.Image, CInt(ch_Teki1_1_Px(Teki_No) - 35 + 50 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 24 + 26 - 2.6 * ch_Teki1_1_BkfCnt1_1(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 55 - 83 + 24 - 20 * ch_Teki1_1_BkfCnt1_1(Teki_No), CInt(5.2 * ch_Teki1_1_BkfCnt1_1(Teki_No)), 20 * ch_Teki1_1_BkfCnt1_1(Teki_No))
 
                         '画像をキャンバスに描画 右
                         Dim gg_17 As Graphics = Graphics.FromImage(CanvasWork)
-                        gg_17.DrawImage(PicSt2_Sfs1_4.Image, ch_Teki1_1_Px(Teki_No) - 35 + 50 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 55 - 83, 100, 172)
+                        gg_17.DrawImage(PicSt2_Sfs1_4.Image, CInt(ch_Teki1_1_Px(Teki_No) - 35 + 50 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 55 - 83, 100, 172)
 
                         '画像をキャンバスに描画 「本体ボルテックス」
                         Dim gg_12 As Graphics = Graphics.FromImage(CanvasWork)
                         ' Take a = 1.5 * Rt1_2 + 5.7 * Rt1_3. The Sfs1_5 pods (80 x 300) then have
                         ' centres Px - 25 - a and Px + 55 + a, mirrored about Px + 15.
-                        gg_12.DrawImage(PicSt2_Sfs1_5.Image, ch_Teki1_1_Px(Teki_No) - 25 - 40 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No) - 5.7 * ch_Teki1_1_Rt1_3(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 55 - 83 + 63, 80, 300)
+                        gg_12.DrawImage(PicSt2_Sfs1_5.Image, CInt(ch_Teki1_1_Px(Teki_No) - 25 - 40 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No) - 5.7 * ch_Teki1_1_Rt1_3(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 55 - 83 + 63, 80, 300)
 
                         '回転・移動情報生成用
                         Dim gn0_1 As Drawing2D.Matrix = New Drawing2D.Matrix
@@ -751,26 +751,26 @@ Partial Public Class Form1
                         gb_2.Transform = gn0_1 '回転・移動情報をセット
 
                         gb_2.DrawImage(PicSt2_Sfs1_6.Image, _
-                                       ch_Teki1_1_Px(Teki_No) - 25 - 40 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No) - 5.7 * ch_Teki1_1_Rt1_3(Teki_No) + 15, _
+                                       CInt(ch_Teki1_1_Px(Teki_No) - 25 - 40 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No) - 5.7 * ch_Teki1_1_Rt1_3(Teki_No) + 15), _
                                        ch_Teki1_1_Py(Teki_No) - 15 - 55 - 83 + 63 + 71, _
                                        50, 60)
 
                         '画像をキャンバスに描画 「一部一部解読必要、下にとび出すため誤動作する可能性有り」
                         If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B480 - 100 Then
                             gb_2.DrawImage(PicSt2_Sfs1_7.Image, _
-                                           ch_Teki1_1_Px(Teki_No) - 25 - 40 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No) - 5.7 * ch_Teki1_1_Rt1_3(Teki_No) + 15 + 10, _
+                                           CInt(ch_Teki1_1_Px(Teki_No) - 25 - 40 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No) - 5.7 * ch_Teki1_1_Rt1_3(Teki_No) + 15 + 10), _
                                            ch_Teki1_1_Py(Teki_No) - 15 - 55 - 83 + 63 + 71 + 38 - Rnd.Next(12), _
                                            30, 76)
                         Else
                             gb_2.DrawImage(PicSt2_Sfs1_7.Image, _
-                                           ch_Teki1_1_Px(Teki_No) - 25 - 40 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No) - 5.7 * ch_Teki1_1_Rt1_3(Teki_No) + 15 + 10, _
+                                           CInt(ch_Teki1_1_Px(Teki_No) - 25 - 40 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No) - 5.7 * ch_Teki1_1_Rt1_3(Teki_No) + 15 + 10), _
                                            ch_Teki1_1_Py(Teki_No) - 15 - 55 - 83 + 63 + 71 + 38, _
                                            30, 76)
                         End If
 
                         '画像をキャンバスに描画 「本体ボルテックス」
                         Dim gg_13 As Graphics = Graphics.FromImage(CanvasWork)
-                        gg_13.DrawImage(PicSt2_Sfs1_5.Image, ch_Teki1_1_Px(Teki_No) - 25 + 40 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 5.7 * ch_Teki1_1_Rt1_3(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 55 - 83 + 63, 80, 300)
+                        gg_13.DrawImage(PicSt2_Sfs1_5.Image, CInt(ch_Teki1_1_Px(Teki_No) - 25 + 40 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 5.7 * ch_Teki1_1_Rt1_3(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 55 - 83 + 63, 80, 300)
 
                         '回転移動
 
@@ -790,19 +790,19 @@ Partial Public Class Form1
                         gb_4.Transform = gn1_1 '回転・移動情報をセット
 
                         gb_4.DrawImage(PicSt2_Sfs1_6.Image, _
-                                       ch_Teki1_1_Px(Teki_No) - 25 + 40 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 5.7 * ch_Teki1_1_Rt1_3(Teki_No) + 15, _
+                                       CInt(ch_Teki1_1_Px(Teki_No) - 25 + 40 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 5.7 * ch_Teki1_1_Rt1_3(Teki_No) + 15), _
                                        ch_Teki1_1_Py(Teki_No) - 15 - 55 - 83 + 63 + 71, _
                                        50, 60)
 
                         '画像をキャンバスに描画 「一部一部解読必要、下にとび出すため誤動作する可能性有り」
                         If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B480 - 100 Then
                             gb_4.DrawImage(PicSt2_Sfs1_7.Image, _
-                                           ch_Teki1_1_Px(Teki_No) - 25 + 40 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 5.7 * ch_Teki1_1_Rt1_3(Teki_No) + 15 + 10, _
+                                           CInt(ch_Teki1_1_Px(Teki_No) - 25 + 40 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 5.7 * ch_Teki1_1_Rt1_3(Teki_No) + 15 + 10), _
                                            ch_Teki1_1_Py(Teki_No) - 15 - 55 - 83 + 63 + 71 + 38 - Rnd.Next(12), _
                                            30, 76)
                         Else
                             gb_4.DrawImage(PicSt2_Sfs1_7.Image, _
-                                           ch_Teki1_1_Px(Teki_No) - 25 + 40 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 5.7 * ch_Teki1_1_Rt1_3(Teki_No) + 15 + 10, _
+                                           CInt(ch_Teki1_1_Px(Teki_No) - 25 + 40 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 5.7 * ch_Teki1_1_Rt1_3(Teki_No) + 15 + 10), _
                                            ch_Teki1_1_Py(Teki_No) - 15 - 55 - 83 + 63 + 71 + 38, _
                                            30, 76)
                         End If
@@ -830,7 +830,7 @@ Partial Public Class Form1
                         g7_4.Transform = gm7_4 '回転・移動情報をセット
 
                         '画像をキャンバスに描画 左
-                        g7_4.DrawImage(PicSt2_Sfs2_2.Image, ch_Teki1_1_Px(Teki_No) - 21 - 36 - 0.7 * ch_Teki1_1_Rt1_2(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 + 24 + 25, 72, 108)
+                        g7_4.DrawImage(PicSt2_Sfs2_2.Image, CInt(ch_Teki1_1_Px(Teki_No) - 21 - 36 - 0.7 * ch_Teki1_1_Rt1_2(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 + 24 + 25, 72, 108)
 
                         'グラフィックオブジェクトの作成
 
@@ -847,7 +847,7 @@ Partial Public Class Form1
                         g7_5.Transform = gm7_5 '回転・移動情報をセット
 
                         '画像をキャンバスに描画 右
-                        g7_5.DrawImage(PicSt2_Sfs2_3.Image, ch_Teki1_1_Px(Teki_No) - 21 + 36 + 0.7 * ch_Teki1_1_Rt1_2(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 + 24 + 25, 72, 108)
+                        g7_5.DrawImage(PicSt2_Sfs2_3.Image, CInt(ch_Teki1_1_Px(Teki_No) - 21 + 36 + 0.7 * ch_Teki1_1_Rt1_2(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 + 24 + 25, 72, 108)
 
                         '画像をキャンバスに描画 メイン砲身左
 
@@ -865,7 +865,7 @@ Partial Public Class Form1
                         g7_6.Transform = gm7_6 '回転・移動情報をセット
 
                         '画像をキャンバスに描画 左
-                        g7_6.DrawImage(PicSt2_Sfs1_1.Image, ch_Teki1_1_Px(Teki_No) - 10 - 25 - 0.2 * ch_Teki1_1_Rt1_2(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 + 24, 50, 60)
+                        g7_6.DrawImage(PicSt2_Sfs1_1.Image, CInt(ch_Teki1_1_Px(Teki_No) - 10 - 25 - 0.2 * ch_Teki1_1_Rt1_2(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 + 24, 50, 60)
 
                         '画像をキャンバスに描画 メイン砲身右
 
@@ -882,7 +882,7 @@ Partial Public Class Form1
                         g7_7.Transform = gm7_7 '回転・移動情報をセット
 
                         '画像をキャンバスに描画 右
-                        g7_7.DrawImage(PicSt2_Sfs1_1.Image, ch_Teki1_1_Px(Teki_No) - 10 + 25 + 0.2 * ch_Teki1_1_Rt1_2(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 + 24, 50, 60)
+                        g7_7.DrawImage(PicSt2_Sfs1_1.Image, CInt(ch_Teki1_1_Px(Teki_No) - 10 + 25 + 0.2 * ch_Teki1_1_Rt1_2(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 + 24, 50, 60)
 
                         '画像をキャンバスに描画 「本体の砲身」
                         Dim gg_1 As Graphics = Graphics.FromImage(CanvasWork)
@@ -890,29 +890,29 @@ Partial Public Class Form1
                         ' ones start 32 pixels higher at Py - 47 and spread by 0.4 * Rt1_2.
                         gg_1.DrawImage(PicSt2_Hou0_0.Image, ch_Teki1_1_Px(Teki_No) - 10, ch_Teki1_1_Py(Teki_No) - 15, 50, 60)
                         Dim gg_2 As Graphics = Graphics.FromImage(CanvasWork)
-                        gg_2.DrawImage(PicSt2_Hou0_0.Image, ch_Teki1_1_Px(Teki_No) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 32, 50, 60)
+                        gg_2.DrawImage(PicSt2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Teki_No) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 32, 50, 60)
                         Dim gg_3 As Graphics = Graphics.FromImage(CanvasWork)
-                        gg_3.DrawImage(PicSt2_Hou0_0.Image, ch_Teki1_1_Px(Teki_No) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 32, 50, 60)
+                        gg_3.DrawImage(PicSt2_Hou0_0.Image, CInt(ch_Teki1_1_Px(Teki_No) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 32, 50, 60)
 
                         '画像をキャンバスに描画 羽？左
                         Dim gg_4 As Graphics = Graphics.FromImage(CanvasWork)
                         ' Sfs2_4 shares the side bodies' x, is pushed out by 3.1 * Rt1_3 and
                         ' starts 34 pixels higher.
-                        gg_4.DrawImage(PicSt2_Sfs2_4.Image, ch_Teki1_1_Px(Teki_No) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) - 3.1 * ch_Teki1_1_Rt1_3(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34, 50, 120)
+                        gg_4.DrawImage(PicSt2_Sfs2_4.Image, CInt(ch_Teki1_1_Px(Teki_No) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) - 3.1 * ch_Teki1_1_Rt1_3(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34, 50, 120)
 
                         '画像をキャンバスに描画 羽？右
                         Dim gg_5 As Graphics = Graphics.FromImage(CanvasWork)
-                        gg_5.DrawImage(PicSt2_Sfs2_4.Image, ch_Teki1_1_Px(Teki_No) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 3.1 * ch_Teki1_1_Rt1_3(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34, 50, 120)
+                        gg_5.DrawImage(PicSt2_Sfs2_4.Image, CInt(ch_Teki1_1_Px(Teki_No) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 3.1 * ch_Teki1_1_Rt1_3(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34, 50, 120)
 
                         '画像をキャンバスに描画
                         Dim gg_6 As Graphics = Graphics.FromImage(CanvasWork)
                         ' Take a = 0.4 * Rt1_2 + 3.1 * Rt1_3 + 2.3 * Rt1_4. Sfs2_9 and Sfs2_10
                         ' then have centres Px - 48 - a and Px + 78 + a, mirrored about Px + 15.
-                        gg_6.DrawImage(PicSt2_Sfs2_9.Image, ch_Teki1_1_Px(Teki_No) - 22 - 37 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) - 3.1 * ch_Teki1_1_Rt1_3(Teki_No) - 2.3 * ch_Teki1_1_Rt1_4(Teki_No) - 26, ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 + 32, 74, 156)
+                        gg_6.DrawImage(PicSt2_Sfs2_9.Image, CInt(ch_Teki1_1_Px(Teki_No) - 22 - 37 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) - 3.1 * ch_Teki1_1_Rt1_3(Teki_No) - 2.3 * ch_Teki1_1_Rt1_4(Teki_No) - 26), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 + 32, 74, 156)
 
                         '画像をキャンバスに描画
                         Dim gg_7 As Graphics = Graphics.FromImage(CanvasWork)
-                        gg_7.DrawImage(PicSt2_Sfs2_10.Image, ch_Teki1_1_Px(Teki_No) - 22 + 37 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 3.1 * ch_Teki1_1_Rt1_3(Teki_No) + 2.3 * ch_Teki1_1_Rt1_4(Teki_No) + 26, ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 + 32, 74, 156)
+                        gg_7.DrawImage(PicSt2_Sfs2_10.Image, CInt(ch_Teki1_1_Px(Teki_No) - 22 + 37 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 3.1 * ch_Teki1_1_Rt1_3(Teki_No) + 2.3 * ch_Teki1_1_Rt1_4(Teki_No) + 26), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 + 32, 74, 156)
 
                         '回転移動
 
@@ -931,7 +931,7 @@ Partial Public Class Form1
                         g7_1.Transform = gm7_1 '回転・移動情報をセット
 
                         '画像をキャンバスに描画 左
-                        g7_1.DrawImage(PicSt2_Sfs2_11.Image, ch_Teki1_1_Px(Teki_No) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) - 3.1 * ch_Teki1_1_Rt1_3(Teki_No) - 2.3 * ch_Teki1_1_Rt1_4(Teki_No) - 26 - 32, ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 + 32 + 98, 60, 180)
+                        g7_1.DrawImage(PicSt2_Sfs2_11.Image, CInt(ch_Teki1_1_Px(Teki_No) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) - 3.1 * ch_Teki1_1_Rt1_3(Teki_No) - 2.3 * ch_Teki1_1_Rt1_4(Teki_No) - 26 - 32), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 + 32 + 98, 60, 180)
 
                         '回転移動
 
@@ -949,7 +949,7 @@ Partial Public Class Form1
                         g7_2.Transform = gm7_2 '回転・移動情報をセット
 
                         '画像をキャンバスに描画 右
-                        g7_2.DrawImage(PicSt2_Sfs2_11.Image, ch_Teki1_1_Px(Teki_No) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 3.1 * ch_Teki1_1_Rt1_3(Teki_No) + 2.3 * ch_Teki1_1_Rt1_4(Teki_No) + 26 + 32, ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 + 32 + 98, 60, 180)
+                        g7_2.DrawImage(PicSt2_Sfs2_11.Image, CInt(ch_Teki1_1_Px(Teki_No) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 3.1 * ch_Teki1_1_Rt1_3(Teki_No) + 2.3 * ch_Teki1_1_Rt1_4(Teki_No) + 26 + 32), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 + 32 + 98, 60, 180)
 
                         '回転移動
 
@@ -969,7 +969,7 @@ Partial Public Class Form1
                         g7_3.Transform = gm7_3 '回転・移動情報をセット
 
                         '画像をキャンバスに描画 左
-                        g7_3.DrawImage(PicSt2_Sfs2_5.Image, ch_Teki1_1_Px(Teki_No) - 85 - 100 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) - 3.1 * ch_Teki1_1_Rt1_3(Teki_No) - 2.3 * ch_Teki1_1_Rt1_4(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27, 200, 80)
+                        g7_3.DrawImage(PicSt2_Sfs2_5.Image, CInt(ch_Teki1_1_Px(Teki_No) - 85 - 100 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) - 3.1 * ch_Teki1_1_Rt1_3(Teki_No) - 2.3 * ch_Teki1_1_Rt1_4(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27, 200, 80)
 
                         '回転・移動情報生成用
                         Dim gm7_12 As Drawing2D.Matrix = New Drawing2D.Matrix
@@ -982,7 +982,7 @@ Partial Public Class Form1
                         g7_12.Transform = gm7_12 '回転・移動情報をセット
 
                         '画像をキャンバスに描画 右
-                        g7_12.DrawImage(PicSt2_Sfs2_6.Image, ch_Teki1_1_Px(Teki_No) - 85 + 100 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 3.1 * ch_Teki1_1_Rt1_3(Teki_No) + 2.3 * ch_Teki1_1_Rt1_4(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27, 200, 80)
+                        g7_12.DrawImage(PicSt2_Sfs2_6.Image, CInt(ch_Teki1_1_Px(Teki_No) - 85 + 100 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 3.1 * ch_Teki1_1_Rt1_3(Teki_No) + 2.3 * ch_Teki1_1_Rt1_4(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27, 200, 80)
 
                         '回転・移動情報生成用
                         Dim gm7_13 As Drawing2D.Matrix = New Drawing2D.Matrix
@@ -1025,9 +1025,9 @@ Partial Public Class Form1
                         g7_8.Transform = gm7_8 '回転・移動情報をセット
 
                         '画像をキャンバスに描画
-                        g7_8.DrawImage(PicSt2_Sfs2_8_Bkf00.Image, ch_Teki1_1_Px(Teki_No) - 65 - 80 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 31 + 49 - 4.9 * ch_Teki1_1_BkfCnt1_1(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121 + 41 - ch_Teki1_1_C_V1_Val0_0_0_MAX * ch_Teki1_1_BkfCnt1_1(Teki_No), 9.8 * ch_Teki1_1_BkfCnt1_1(Teki_No), ch_Teki1_1_C_V1_Val0_0_0_MAX * ch_Teki1_1_BkfCnt1_1(Teki_No))
+                        g7_8.DrawImage(PicSt2_Sfs2_8_Bkf00.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 - 80 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 31 + 49 - 4.9 * ch_Teki1_1_BkfCnt1_1(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121 + 41 - ch_Teki1_1_C_V1_Val0_0_0_MAX * ch_Teki1_1_BkfCnt1_1(Teki_No), CInt(9.8 * ch_Teki1_1_BkfCnt1_1(Teki_No)), ch_Teki1_1_C_V1_Val0_0_0_MAX * ch_Teki1_1_BkfCnt1_1(Teki_No))
                         ' Sfs2_8 spreads by 1.5 * Rt1_2 only; Rt1_3 and Rt1_4 do not move it.
-                        g7_8.DrawImage(PicSt2_Sfs2_8.Image, ch_Teki1_1_Px(Teki_No) - 65 - 80 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121, 160, 324)
+                        g7_8.DrawImage(PicSt2_Sfs2_8.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 - 80 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121, 160, 324)
 
                         '画像をキャンバスに描画 「砲身横から生えるもの」
                         '回転移動
@@ -1047,17 +1047,17 @@ Partial Public Class Form1
 
                         ' Sfs2_12 (x + 55, 50 wide) and Sfs2_13 (x + 65, 30 wide) both centre on x
                         ' + 80, the pivot's x. Sfs2_12's centre is 5 pixels below the pivot.
-                        g7_9.DrawImage(PicSt2_Sfs2_12.Image, ch_Teki1_1_Px(Teki_No) - 65 - 80 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 55, ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121 + 137, 50, 60)
+                        g7_9.DrawImage(PicSt2_Sfs2_12.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 - 80 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 55), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121 + 137, 50, 60)
 
                         '画像をキャンバスに描画 「一部一部解読必要、下にとび出すため誤動作する可能性有り」
                         If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B480 - 100 Then
                             g7_9.DrawImage(PicSt2_Sfs2_13.Image, _
-                                           ch_Teki1_1_Px(Teki_No) - 65 - 80 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 55 + 10, _
+                                           CInt(ch_Teki1_1_Px(Teki_No) - 65 - 80 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 55 + 10), _
                                            ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121 + 137 + 27 - Rnd.Next(12), _
                                            30, 54)
                         Else
                             g7_9.DrawImage(PicSt2_Sfs2_13.Image, _
-                                           ch_Teki1_1_Px(Teki_No) - 65 - 80 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 55 + 10, _
+                                           CInt(ch_Teki1_1_Px(Teki_No) - 65 - 80 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 55 + 10), _
                                            ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121 + 137 + 27, _
                                            30, 54)
                         End If
@@ -1079,8 +1079,8 @@ Partial Public Class Form1
                         g7_10.Transform = gm7_10 '回転・移動情報をセット
 
                         '画像をキャンバスに描画
-                        g7_10.DrawImage(PicSt2_Sfs2_8_Bkf00.Image, ch_Teki1_1_Px(Teki_No) - 65 + 80 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 31 + 49 - 4.9 * ch_Teki1_1_BkfCnt1_1(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121 + 41 - ch_Teki1_1_C_V1_Val0_0_0_MAX * ch_Teki1_1_BkfCnt1_1(Teki_No), 9.8 * ch_Teki1_1_BkfCnt1_1(Teki_No), ch_Teki1_1_C_V1_Val0_0_0_MAX * ch_Teki1_1_BkfCnt1_1(Teki_No))
-                        g7_10.DrawImage(PicSt2_Sfs2_8.Image, ch_Teki1_1_Px(Teki_No) - 65 + 80 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121, 160, 324)
+                        g7_10.DrawImage(PicSt2_Sfs2_8_Bkf00.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 + 80 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 31 + 49 - 4.9 * ch_Teki1_1_BkfCnt1_1(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121 + 41 - ch_Teki1_1_C_V1_Val0_0_0_MAX * ch_Teki1_1_BkfCnt1_1(Teki_No), CInt(9.8 * ch_Teki1_1_BkfCnt1_1(Teki_No)), ch_Teki1_1_C_V1_Val0_0_0_MAX * ch_Teki1_1_BkfCnt1_1(Teki_No))
+                        g7_10.DrawImage(PicSt2_Sfs2_8.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 + 80 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121, 160, 324)
 
                         '画像をキャンバスに描画 「砲身横から生えるもの」
                         '回転移動
@@ -1097,17 +1097,17 @@ Partial Public Class Form1
                         Dim g7_11 As Graphics = Graphics.FromImage(CanvasWork)
                         g7_11.Transform = gm7_11 '回転・移動情報をセット
 
-                        g7_11.DrawImage(PicSt2_Sfs2_12.Image, ch_Teki1_1_Px(Teki_No) - 65 + 80 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 55, ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121 + 137, 50, 60)
+                        g7_11.DrawImage(PicSt2_Sfs2_12.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 + 80 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 55), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121 + 137, 50, 60)
 
                         '画像をキャンバスに描画 「一部一部解読必要、下にとび出すため誤動作する可能性有り」
                         If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B480 - 100 Then
                             g7_11.DrawImage(PicSt2_Sfs2_13.Image, _
-                                            ch_Teki1_1_Px(Teki_No) - 65 + 80 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 55 + 10, _
+                                            CInt(ch_Teki1_1_Px(Teki_No) - 65 + 80 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 55 + 10), _
                                             ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121 + 137 + 27 - Rnd.Next(12), _
                                             30, 54)
                         Else
                             g7_11.DrawImage(PicSt2_Sfs2_13.Image, _
-                                            ch_Teki1_1_Px(Teki_No) - 65 + 80 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 55 + 10, _
+                                            CInt(ch_Teki1_1_Px(Teki_No) - 65 + 80 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 55 + 10), _
                                             ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121 + 137 + 27, _
                                             30, 54)
                         End If

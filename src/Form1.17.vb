@@ -211,9 +211,9 @@ Partial Public Class Form1
                 'ミサイル左　本体　基本部分
                 Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Huch_0_3.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15 - 0, 50, 60)
                 'ミサイル左本体　ベース　アーム
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Huch_0_3.Image, ch_Teki1_1_Px(I) - 10 - 25 - 1.1 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 15 - 31, 50, 60)
+                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Huch_0_3.Image, CInt(ch_Teki1_1_Px(I) - 10 - 25 - 1.1 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 - 31, 50, 60)
                 'ミサイル右本体　ベース　アーム
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Huch_0_3.Image, ch_Teki1_1_Px(I) - 10 + 25 + 1.1 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 15 - 31, 50, 60)
+                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Huch_0_3.Image, CInt(ch_Teki1_1_Px(I) - 10 + 25 + 1.1 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 - 31, 50, 60)
                 '頂点ベース
                 Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou2_3.Image, ch_Teki1_1_Px(I) + 12, ch_Teki1_1_Py(I) - 15 - 32, 6, 38)
 
@@ -254,9 +254,9 @@ Partial Public Class Form1
                 'ミサイル発射台そのもの左
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★★★
 
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou2_4_Bkf00.Image, ch_Teki1_1_Px(I) - 43 + 58 - 33 - 1.8 * ch_Teki1_1_BkfCnt1_1(I), ch_Teki1_1_Py(I) - 15 - 89 + 10 - 13 * ch_Teki1_1_BkfCnt1_1(I), 3.6 * ch_Teki1_1_BkfCnt1_1(I), 13 * ch_Teki1_1_BkfCnt1_1(I))
+                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou2_4_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 43 + 58 - 33 - 1.8 * ch_Teki1_1_BkfCnt1_1(I)), ch_Teki1_1_Py(I) - 15 - 89 + 10 - 13 * ch_Teki1_1_BkfCnt1_1(I), CInt(3.6 * ch_Teki1_1_BkfCnt1_1(I)), 13 * ch_Teki1_1_BkfCnt1_1(I))
                 'ミサイル発射台そのもの右
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou2_4_Bkf00.Image, ch_Teki1_1_Px(I) - 43 + 58 + 33 - 1.8 * ch_Teki1_1_BkfCnt1_1(I), ch_Teki1_1_Py(I) - 15 - 89 + 10 - 13 * ch_Teki1_1_BkfCnt1_1(I), 3.6 * ch_Teki1_1_BkfCnt1_1(I), 13 * ch_Teki1_1_BkfCnt1_1(I))
+                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou2_4_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 43 + 58 + 33 - 1.8 * ch_Teki1_1_BkfCnt1_1(I)), ch_Teki1_1_Py(I) - 15 - 89 + 10 - 13 * ch_Teki1_1_BkfCnt1_1(I), CInt(3.6 * ch_Teki1_1_BkfCnt1_1(I)), 13 * ch_Teki1_1_BkfCnt1_1(I))
                 'ミサイル発射台
                 Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou2_4.Image, ch_Teki1_1_Px(I) - 43, ch_Teki1_1_Py(I) - 15 - 89, 116, 68)
 
@@ -346,13 +346,13 @@ Partial Public Class Form1
 
                 '自走式発射台　後ろ部分　フロント
                 '****************★★★★★★★★★★★★★★★★★★★★★★★
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_0.Image, ch_Teki1_1_Px(I) - 10 - 25 - 0.2 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 37, 50, 104)
+                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_0.Image, CInt(ch_Teki1_1_Px(I) - 10 - 25 - 0.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 37, 50, 104)
                 ' The two rear pieces start 50 px apart, at Px-35 and Px+15, and each moves 0.2 px
                 ' outward per Rt1_2 step.
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_0.Image, ch_Teki1_1_Px(I) - 10 + 25 + 0.2 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 37, 50, 104)
+                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_0.Image, CInt(ch_Teki1_1_Px(I) - 10 + 25 + 0.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 37, 50, 104)
 
                 '中央　縦になる
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_3.Image, ch_Teki1_1_Px(I) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 65, 80, 160)
+                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_3.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 65, 80, 160)
                 'モリモリキャラの追加
                 '****************★★★★★★★★★★★★★★★★
                 Dim imageAttributesE As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
@@ -365,18 +365,18 @@ Partial Public Class Form1
                 gEha.Transform = imageAttributesE 'Matrix
                 ' The PicSt3_HouDai0_7 flame is drawn on this same rotated graphics, so it turns
                 ' with the piece.
-                gEha.DrawImage(PicSt3_HouDai0_6.Image, ch_Teki1_1_Px(I) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(I) + 30 + 0 - 5, ch_Teki1_1_Py(I) - 5, 30, 40)
+                gEha.DrawImage(PicSt3_HouDai0_6.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(I) + 30 + 0 - 5), ch_Teki1_1_Py(I) - 5, 30, 40)
                 '大砲　オート展開
                 'Xア右
                 'ミサイル同調ON
                 If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
-                    gEha.DrawImage(PicSt3_HouDai0_7.Image, ch_Teki1_1_Px(I) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(I) + 30 + 0 - 5 + 7, ch_Teki1_1_Py(I) - 5 + 26 - Rnd.Next(12), 16, 40)
+                    gEha.DrawImage(PicSt3_HouDai0_7.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(I) + 30 + 0 - 5 + 7), ch_Teki1_1_Py(I) - 5 + 26 - Rnd.Next(12), 16, 40)
                 Else
-                    gEha.DrawImage(PicSt3_HouDai0_7.Image, ch_Teki1_1_Px(I) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(I) + 30 + 0 - 5 + 7, ch_Teki1_1_Py(I) - 5 + 26, 16, 40)
+                    gEha.DrawImage(PicSt3_HouDai0_7.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(I) + 30 + 0 - 5 + 7), ch_Teki1_1_Py(I) - 5 + 26, 16, 40)
                 End If
 
                 '中央　縦になる　右
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_4.Image, ch_Teki1_1_Px(I) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 65, 80, 160)
+                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_4.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 65, 80, 160)
 
                 '****************★★★★★★★★★★★★★★★★
                 Dim imageAttributesE_R As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
@@ -386,12 +386,12 @@ Partial Public Class Form1
                 'Xア
                 Dim gEha_R As Graphics = Graphics.FromImage(CanvasWork)
                 gEha_R.Transform = imageAttributesE_R 'Matrix
-                gEha_R.DrawImage(PicSt3_HouDai0_6.Image, ch_Teki1_1_Px(I) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(I) + 30 + 0 - 5, ch_Teki1_1_Py(I) - 5, 30, 40)
+                gEha_R.DrawImage(PicSt3_HouDai0_6.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(I) + 30 + 0 - 5), ch_Teki1_1_Py(I) - 5, 30, 40)
                 'Xア右
                 If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
-                    gEha_R.DrawImage(PicSt3_HouDai0_7.Image, ch_Teki1_1_Px(I) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(I) + 30 + 0 - 5 + 7, ch_Teki1_1_Py(I) - 5 + 26 - Rnd.Next(12), 16, 40)
+                    gEha_R.DrawImage(PicSt3_HouDai0_7.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(I) + 30 + 0 - 5 + 7), ch_Teki1_1_Py(I) - 5 + 26 - Rnd.Next(12), 16, 40)
                 Else
-                    gEha_R.DrawImage(PicSt3_HouDai0_7.Image, ch_Teki1_1_Px(I) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(I) + 30 + 0 - 5 + 7, ch_Teki1_1_Py(I) - 5 + 26, 16, 40)
+                    gEha_R.DrawImage(PicSt3_HouDai0_7.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(I) + 30 + 0 - 5 + 7), ch_Teki1_1_Py(I) - 5 + 26, 16, 40)
                 End If
 
                 '自走式発射台　キャタピラ回転
@@ -428,14 +428,14 @@ Partial Public Class Form1
 
                 '自走式発射台　後ろ部分　フロント
                 '****************★★★★★★★★★★★★★★★★★★★★★★★
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_0.Image, ch_Teki1_1_Px(I) - 10 - 25 - 0.2 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 37, 50, 104)
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_0.Image, ch_Teki1_1_Px(I) - 10 + 25 + 0.2 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 37, 50, 104)
+                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_0.Image, CInt(ch_Teki1_1_Px(I) - 10 - 25 - 0.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 37, 50, 104)
+                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_0.Image, CInt(ch_Teki1_1_Px(I) - 10 + 25 + 0.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 37, 50, 104)
 
                 '横のプレート
                 Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_5.Image, ch_Teki1_1_Px(I) - 65, ch_Teki1_1_Py(I) - 15 + 54, 160, 80)
 
                 '中央　縦になる
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_3.Image, ch_Teki1_1_Px(I) - 25 - 40 - 2.2 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 65 - 50, 80, 160)
+                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_3.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 2.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 65 - 50, 80, 160)
                 '****************★★★★★★★★★★★★★★★★
                 Dim imageAttributesE As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' The pivot is the centre of the 30x40 piece at (Px-40-2.2*Rt1_2, Py-55), that is
@@ -443,28 +443,28 @@ Partial Public Class Form1
                 imageAttributesE.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 25 - 40 - 2.2 * ch_Teki1_1_Rt1_2(I) + 25 + 15, ch_Teki1_1_Py(I) - 65 - 50 + 60 + 20))
                 Dim gEha As Graphics = Graphics.FromImage(CanvasWork)
                 gEha.Transform = imageAttributesE 'Matrix
-                gEha.DrawImage(PicSt3_HouDai0_6.Image, ch_Teki1_1_Px(I) - 25 - 40 - 2.2 * ch_Teki1_1_Rt1_2(I) + 25, ch_Teki1_1_Py(I) - 65 - 50 + 60, 30, 40)
+                gEha.DrawImage(PicSt3_HouDai0_6.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 2.2 * ch_Teki1_1_Rt1_2(I) + 25), ch_Teki1_1_Py(I) - 65 - 50 + 60, 30, 40)
                 '大砲　オート展開
                 'ミサイル同調ON
                 If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
-                    gEha.DrawImage(PicSt3_HouDai0_7.Image, ch_Teki1_1_Px(I) - 25 - 40 - 2.2 * ch_Teki1_1_Rt1_2(I) + 25 + 7, ch_Teki1_1_Py(I) - 65 - 50 + 60 + 26 - Rnd.Next(12), 16, 40)
+                    gEha.DrawImage(PicSt3_HouDai0_7.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 2.2 * ch_Teki1_1_Rt1_2(I) + 25 + 7), ch_Teki1_1_Py(I) - 65 - 50 + 60 + 26 - Rnd.Next(12), 16, 40)
                 Else
-                    gEha.DrawImage(PicSt3_HouDai0_7.Image, ch_Teki1_1_Px(I) - 25 - 40 - 2.2 * ch_Teki1_1_Rt1_2(I) + 25 + 7, ch_Teki1_1_Py(I) - 65 - 50 + 60 + 26, 16, 40)
+                    gEha.DrawImage(PicSt3_HouDai0_7.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 2.2 * ch_Teki1_1_Rt1_2(I) + 25 + 7), ch_Teki1_1_Py(I) - 65 - 50 + 60 + 26, 16, 40)
                 End If
 
                 '中央　縦になる　右
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_4.Image, ch_Teki1_1_Px(I) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 65 - 50, 80, 160)
+                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_4.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 65 - 50, 80, 160)
 
                 '****************★★★★★★★★★★★★★★★★
                 Dim imageAttributesE_R As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 imageAttributesE_R.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(I) + 25 + 15, ch_Teki1_1_Py(I) - 65 - 50 + 60 + 20))
                 Dim gEha_R As Graphics = Graphics.FromImage(CanvasWork)
                 gEha_R.Transform = imageAttributesE_R 'Matrix
-                gEha_R.DrawImage(PicSt3_HouDai0_6.Image, ch_Teki1_1_Px(I) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(I) + 25, ch_Teki1_1_Py(I) - 65 - 50 + 60, 30, 40)
+                gEha_R.DrawImage(PicSt3_HouDai0_6.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(I) + 25), ch_Teki1_1_Py(I) - 65 - 50 + 60, 30, 40)
                 If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
-                    gEha_R.DrawImage(PicSt3_HouDai0_7.Image, ch_Teki1_1_Px(I) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(I) + 25 + 7, ch_Teki1_1_Py(I) - 65 - 50 + 60 + 26 - Rnd.Next(12), 16, 40)
+                    gEha_R.DrawImage(PicSt3_HouDai0_7.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(I) + 25 + 7), ch_Teki1_1_Py(I) - 65 - 50 + 60 + 26 - Rnd.Next(12), 16, 40)
                 Else
-                    gEha_R.DrawImage(PicSt3_HouDai0_7.Image, ch_Teki1_1_Px(I) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(I) + 25 + 7, ch_Teki1_1_Py(I) - 65 - 50 + 60 + 26, 16, 40)
+                    gEha_R.DrawImage(PicSt3_HouDai0_7.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(I) + 25 + 7), ch_Teki1_1_Py(I) - 65 - 50 + 60 + 26, 16, 40)
                 End If
 
                 '自走式発射台　キャタピラ回転
@@ -506,14 +506,14 @@ Partial Public Class Form1
                 Dim gLeg As Graphics = Graphics.FromImage(CanvasWork)
                 gLeg.Transform = imageAttributesLeg 'Matrix
                 ''マシン本体　脚
-                gLeg.DrawImage(PicSt3_Robo0_2.Image, ch_Teki1_1_Px(I) - 11 - 26 - 0.6 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 15 + 32 + 29, 26 + 26, 37 + 37)
+                gLeg.DrawImage(PicSt3_Robo0_2.Image, CInt(ch_Teki1_1_Px(I) - 11 - 26 - 0.6 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 32 + 29, 26 + 26, 37 + 37)
 
                 Dim imageAttributesLegR As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 imageAttributesLegR.RotateAt(-0.8 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 11 + 26 + 0.6 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 15 + 32 + 29))
                 Dim gLegR As Graphics = Graphics.FromImage(CanvasWork)
                 gLegR.Transform = imageAttributesLegR 'Matrix
                 ''マシン本体　脚
-                gLegR.DrawImage(PicSt3_Robo0_3.Image, ch_Teki1_1_Px(I) - 11 + 26 + 0.6 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 15 + 32 + 29, 26 + 26, 37 + 37)
+                gLegR.DrawImage(PicSt3_Robo0_3.Image, CInt(ch_Teki1_1_Px(I) - 11 + 26 + 0.6 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 32 + 29, 26 + 26, 37 + 37)
 
 
                 'マシン　脚　上下
@@ -524,14 +524,14 @@ Partial Public Class Form1
                 Dim gUE As Graphics = Graphics.FromImage(CanvasWork)
                 gUE.Transform = imageAttributesUE 'Matrix
                 ''マシン本体　脚
-                gUE.DrawImage(PicSt3_Robo0_1.Image, ch_Teki1_1_Px(I) - 10 - 20 - 0.3 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 15 + 32, 20 + 20, 25 + 25)
+                gUE.DrawImage(PicSt3_Robo0_1.Image, CInt(ch_Teki1_1_Px(I) - 10 - 20 - 0.3 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 32, 20 + 20, 25 + 25)
 
                 Dim imageAttributesUE_R As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 imageAttributesUE_R.RotateAt(-0.6 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 10 + 20 + 0.3 * ch_Teki1_1_Rt1_2(I) + 20, ch_Teki1_1_Py(I) - 15 + 32))
                 Dim gUE_R As Graphics = Graphics.FromImage(CanvasWork)
                 gUE_R.Transform = imageAttributesUE_R 'Matrix
                 ''マシン本体　脚
-                gUE_R.DrawImage(PicSt3_Robo0_1.Image, ch_Teki1_1_Px(I) - 10 + 20 + 0.3 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 15 + 32, 20 + 20, 25 + 25)
+                gUE_R.DrawImage(PicSt3_Robo0_1.Image, CInt(ch_Teki1_1_Px(I) - 10 + 20 + 0.3 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 32, 20 + 20, 25 + 25)
 
 
                 Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Robo0_0.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15, 50, 60)
@@ -539,11 +539,11 @@ Partial Public Class Form1
                 ' The vertical position is offset by ch_Teki1_1_C_V1_Val0_0_0_MAX, as are the side
                 ' pieces, effects, arms and sensors below. Changing that value moves the upper
                 ' body against the legs and head.
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Robo0_4.Image, ch_Teki1_1_Px(I) - 15 - 30 - 0.5 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 60, 60)
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Robo0_4.Image, ch_Teki1_1_Px(I) - 15 + 30 + 0.5 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 60, 60)
+                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Robo0_4.Image, CInt(ch_Teki1_1_Px(I) - 15 - 30 - 0.5 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 60, 60)
+                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Robo0_4.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.5 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 60, 60)
 
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Robo0_9.Image, ch_Teki1_1_Px(I) - 22 - 37 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 39, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20, 74, 156)
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Robo0_10.Image, ch_Teki1_1_Px(I) - 22 + 37 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 39, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20, 74, 156)
+                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Robo0_9.Image, CInt(ch_Teki1_1_Px(I) - 22 - 37 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 39), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20, 74, 156)
+                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Robo0_10.Image, CInt(ch_Teki1_1_Px(I) - 22 + 37 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 39), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20, 74, 156)
 
 
                 '回転エフェクト
@@ -554,13 +554,13 @@ Partial Public Class Form1
                 imageAttributesGouLeft.RotateAt(-1.1 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 17 - 32 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 39 - 17 + 32, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20 + 95))
                 Dim gGouLeft As Graphics = Graphics.FromImage(CanvasWork)
                 gGouLeft.Transform = imageAttributesGouLeft 'Matrix
-                gGouLeft.DrawImage(PicSt3_Robo0_11.Image, ch_Teki1_1_Px(I) - 17 - 32 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 39 - 17, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20 + 95, 64, 180)
+                gGouLeft.DrawImage(PicSt3_Robo0_11.Image, CInt(ch_Teki1_1_Px(I) - 17 - 32 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 39 - 17), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20 + 95, 64, 180)
                 '回転エフェクト
                 Dim imageAttributesGouRight As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 imageAttributesGouRight.RotateAt(-1.1 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 17 + 32 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 39 + 17 + 32, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20 + 95))
                 Dim gGouRight As Graphics = Graphics.FromImage(CanvasWork)
                 gGouRight.Transform = imageAttributesGouRight 'Matrix
-                gGouRight.DrawImage(PicSt3_Robo0_11.Image, ch_Teki1_1_Px(I) - 17 + 32 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 39 + 17, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20 + 95, 64, 180)
+                gGouRight.DrawImage(PicSt3_Robo0_11.Image, CInt(ch_Teki1_1_Px(I) - 17 + 32 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 39 + 17), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20 + 95, 64, 180)
 
                 '腕左右  Robo0_5  Robo0_6
                 Dim imageAttributesUdeLeft As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
@@ -570,14 +570,14 @@ Partial Public Class Form1
                 imageAttributesUdeLeft.RotateAt(1.1 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 85 - 100 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) + 200, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 35))
                 Dim gUdeLeft As Graphics = Graphics.FromImage(CanvasWork)
                 gUdeLeft.Transform = imageAttributesUdeLeft 'Matrix
-                gUdeLeft.DrawImage(PicSt3_Robo0_5.Image, ch_Teki1_1_Px(I) - 85 - 100 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45, 50 + 50 + 50 + 50, 25 + 25 + 20)
+                gUdeLeft.DrawImage(PicSt3_Robo0_5.Image, CInt(ch_Teki1_1_Px(I) - 85 - 100 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I)), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45, 50 + 50 + 50 + 50, 25 + 25 + 20)
 
                 '腕左右  Robo0_5  Robo0_6
                 Dim imageAttributesUdeRight As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 imageAttributesUdeRight.RotateAt(1.1 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 85 + 100 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 35))
                 Dim gUdeRight As Graphics = Graphics.FromImage(CanvasWork)
                 gUdeRight.Transform = imageAttributesUdeRight 'Matrix
-                gUdeRight.DrawImage(PicSt3_Robo0_6.Image, ch_Teki1_1_Px(I) - 85 + 100 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45, 50 + 50 + 50 + 50, 25 + 25 + 20)
+                gUdeRight.DrawImage(PicSt3_Robo0_6.Image, CInt(ch_Teki1_1_Px(I) - 85 + 100 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I)), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45, 50 + 50 + 50 + 50, 25 + 25 + 20)
 
                 '頭側面
                 Dim imageAttributesAzama As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
@@ -603,8 +603,8 @@ Partial Public Class Form1
                 g_Sens_Bullet.Transform = imageAttributesSens_Bullet 'Matrix
                 'センサーピーム　0_0
                 '****************★★★★★★★★★★★★★
-                g_Sens_Bullet.DrawImage(PicSt3_Robo0_8_Bkf00.Image, ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 18 + 27 - ch_Teki1_1_BkfCnt1_1(I) * 2.7, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX * (ch_Teki1_1_BkfCnt1_1(I)), 2.7 * 2 * (ch_Teki1_1_BkfCnt1_1(I)), ch_Teki1_1_C_V1_Val0_0_0_MAX * (ch_Teki1_1_BkfCnt1_1(I)))
-                g_Sens_Bullet.DrawImage(PicSt3_Robo0_8.Image, ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59, 30 + 30 + 30, 50 + 50 + 50 + 50)
+                g_Sens_Bullet.DrawImage(PicSt3_Robo0_8_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 18 + 27 - ch_Teki1_1_BkfCnt1_1(I) * 2.7), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX * (ch_Teki1_1_BkfCnt1_1(I)), CInt(2.7 * 2 * (ch_Teki1_1_BkfCnt1_1(I))), ch_Teki1_1_C_V1_Val0_0_0_MAX * (ch_Teki1_1_BkfCnt1_1(I)))
+                g_Sens_Bullet.DrawImage(PicSt3_Robo0_8.Image, CInt(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I)), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59, 30 + 30 + 30, 50 + 50 + 50 + 50)
 
                 '脚　上下   タワー先端左右に稼働
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★★★
@@ -616,14 +616,14 @@ Partial Public Class Form1
                 Dim g_L As Graphics = Graphics.FromImage(CanvasWork)
                 g_L.Transform = imageAttributes_L 'Matrix
 
-                g_L.DrawImage(PicSt3_Robo0_12.Image, ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 20, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 72, 25 + 25, 30 + 30)
+                g_L.DrawImage(PicSt3_Robo0_12.Image, CInt(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 20), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 72, 25 + 25, 30 + 30)
 
                 'センサー３D
                 'ミサイル同調ON
                 If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
-                    g_L.DrawImage(PicSt3_Robo0_13.Image, ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 20 + 13, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 72 + 25 - Rnd.Next(12), 12 + 12, 35 + 35)
+                    g_L.DrawImage(PicSt3_Robo0_13.Image, CInt(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 20 + 13), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 72 + 25 - Rnd.Next(12), 12 + 12, 35 + 35)
                 Else
-                    g_L.DrawImage(PicSt3_Robo0_13.Image, ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 20 + 13, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 72 + 25, 12 + 12, 35 + 35)
+                    g_L.DrawImage(PicSt3_Robo0_13.Image, CInt(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 20 + 13), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 72 + 25, 12 + 12, 35 + 35)
                 End If
 
                 'センサー3D　右
@@ -634,8 +634,8 @@ Partial Public Class Form1
                 Dim g_Sens_BulletR As Graphics = Graphics.FromImage(CanvasWork)
                 g_Sens_BulletR.Transform = imageAttributesSens_BulletR 'Matrix
                 'センサーピーム　0_0
-                g_Sens_BulletR.DrawImage(PicSt3_Robo0_8_Bkf00.Image, ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 18 + 27 - ch_Teki1_1_BkfCnt1_1(I) * 2.7, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX * (ch_Teki1_1_BkfCnt1_1(I)), 2.7 * 2 * (ch_Teki1_1_BkfCnt1_1(I)), ch_Teki1_1_C_V1_Val0_0_0_MAX * (ch_Teki1_1_BkfCnt1_1(I)))
-                g_Sens_BulletR.DrawImage(PicSt3_Robo0_8.Image, ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59, 30 + 30 + 30, 50 + 50 + 50 + 50)
+                g_Sens_BulletR.DrawImage(PicSt3_Robo0_8_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 18 + 27 - ch_Teki1_1_BkfCnt1_1(I) * 2.7), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX * (ch_Teki1_1_BkfCnt1_1(I)), CInt(2.7 * 2 * (ch_Teki1_1_BkfCnt1_1(I))), ch_Teki1_1_C_V1_Val0_0_0_MAX * (ch_Teki1_1_BkfCnt1_1(I)))
+                g_Sens_BulletR.DrawImage(PicSt3_Robo0_8.Image, CInt(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I)), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59, 30 + 30 + 30, 50 + 50 + 50 + 50)
 
                 '脚　上下   タワー先端左右に稼働
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★★★
@@ -645,14 +645,14 @@ Partial Public Class Form1
                 Dim gR As Graphics = Graphics.FromImage(CanvasWork)
                 gR.Transform = imageAttributes_R 'Matrix
 
-                gR.DrawImage(PicSt3_Robo0_12.Image, ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 20, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 72, 25 + 25, 30 + 30)
+                gR.DrawImage(PicSt3_Robo0_12.Image, CInt(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 20), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 72, 25 + 25, 30 + 30)
 
                 'センサー３D
                 'ミサイル同調ON
                 If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
-                    gR.DrawImage(PicSt3_Robo0_13.Image, ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 20 + 13, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 72 + 25 - Rnd.Next(12), 12 + 12, 35 + 35)
+                    gR.DrawImage(PicSt3_Robo0_13.Image, CInt(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 20 + 13), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 72 + 25 - Rnd.Next(12), 12 + 12, 35 + 35)
                 Else
-                    gR.DrawImage(PicSt3_Robo0_13.Image, ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 20 + 13, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 72 + 25, 12 + 12, 35 + 35)
+                    gR.DrawImage(PicSt3_Robo0_13.Image, CInt(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 20 + 13), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 72 + 25, 12 + 12, 35 + 35)
                 End If
 
             End If
@@ -683,7 +683,7 @@ Partial Public Class Form1
                     Dim gLTris As Graphics = Graphics.FromImage(CanvasWork)
                     gLTris.Transform = imageAttributesLTris 'Matrix
                     'フットパック　カラダと同じ色のトライアングル　左右から　15なり組み合わせ
-                    gLTris.DrawImage(PicSt3_Sfs2_15.Image, ch_Teki1_1_Px(I) - 8 - 23 - 0.4 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 15 + 38 + 24, 23 + 23, 36 + 36)
+                    gLTris.DrawImage(PicSt3_Sfs2_15.Image, CInt(ch_Teki1_1_Px(I) - 8 - 23 - 0.4 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 38 + 24, 23 + 23, 36 + 36)
 
                     '右
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★
@@ -692,7 +692,7 @@ Partial Public Class Form1
                     Dim gTris As Graphics = Graphics.FromImage(CanvasWork)
                     gTris.Transform = imageAttributesTris 'Matrix
                     'フットパック　カラダと同じ色のトライアングル　左右から 16なり組み合わせ
-                    gTris.DrawImage(PicSt3_Sfs2_16.Image, ch_Teki1_1_Px(I) - 8 + 23 + 0.4 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 15 + 38 + 24, 23 + 23, 36 + 36)
+                    gTris.DrawImage(PicSt3_Sfs2_16.Image, CInt(ch_Teki1_1_Px(I) - 8 + 23 + 0.4 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 38 + 24, 23 + 23, 36 + 36)
 
                     '****************★★★★★★★★★★★★★★★★★★★★
                     Dim imageAttributesTL As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
@@ -700,23 +700,23 @@ Partial Public Class Form1
                     imageAttributesTL.RotateAt(-0.7 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 5 - 20 - 0.2 * ch_Teki1_1_Rt1_2(I) + 10 + 10, ch_Teki1_1_Py(I) - 15 + 38))
                     Dim gTL As Graphics = Graphics.FromImage(CanvasWork)
                     gTL.Transform = imageAttributesTL 'Matrix
-                    gTL.DrawImage(PicSt3_Sfs0_1.Image, ch_Teki1_1_Px(I) - 5 - 20 - 0.2 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 15 + 38, 20 + 20, 24 + 24)
+                    gTL.DrawImage(PicSt3_Sfs0_1.Image, CInt(ch_Teki1_1_Px(I) - 5 - 20 - 0.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 38, 20 + 20, 24 + 24)
 
                     '****************★★★★★★★★★★★★★★★★★★★★
                     Dim imageAttributesTR As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                     imageAttributesTR.RotateAt(-0.7 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 5 + 20 + 0.2 * ch_Teki1_1_Rt1_2(I) + 10 + 10, ch_Teki1_1_Py(I) - 15 + 38))
                     Dim gTR As Graphics = Graphics.FromImage(CanvasWork)
                     gTR.Transform = imageAttributesTR 'Matrix
-                    gTR.DrawImage(PicSt3_Sfs0_1.Image, ch_Teki1_1_Px(I) - 5 + 20 + 0.2 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 15 + 38, 20 + 20, 24 + 24)
+                    gTR.DrawImage(PicSt3_Sfs0_1.Image, CInt(ch_Teki1_1_Px(I) - 5 + 20 + 0.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 38, 20 + 20, 24 + 24)
                 End If
 
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
                 If I >= 41 And I <= 44 Then
                     'フットパック　逆三角　左右　分離後
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_1.Image, ch_Teki1_1_Px(I) - 5 - 20 - 0.2 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 15 + 38, 20 + 20, 24 + 24)
+                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_1.Image, CInt(ch_Teki1_1_Px(I) - 5 - 20 - 0.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 38, 20 + 20, 24 + 24)
                     ' Unrotated copy of the slot-45 pair drawn at 595 and 602.
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_1.Image, ch_Teki1_1_Px(I) - 5 + 20 + 0.2 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 15 + 38, 20 + 20, 24 + 24)
+                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_1.Image, CInt(ch_Teki1_1_Px(I) - 5 + 20 + 0.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 38, 20 + 20, 24 + 24)
 
                 End If
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
@@ -730,22 +730,22 @@ Partial Public Class Form1
                 Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15, 50, 60)
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
                 'チェーンキャノン外左
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0_Bkf01.Image, ch_Teki1_1_Px(I) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(I) + 18, ch_Teki1_1_Py(I) - 15 - 14 + 11 - 9 * ch_Teki1_1_BkfCnt1_1(I), 14, 9 * ch_Teki1_1_BkfCnt1_1(I))
+                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(I) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(I) + 18), ch_Teki1_1_Py(I) - 15 - 14 + 11 - 9 * ch_Teki1_1_BkfCnt1_1(I), 14, 9 * ch_Teki1_1_BkfCnt1_1(I))
                 ' The outer cannons move out 0.8 px per Rt1_2 step. Each exhaust strip is 14 px
                 ' wide, 18 px in from its cannon's left edge, with its bottom at Py-18.
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0.Image, ch_Teki1_1_Px(I) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 15 - 14, 50, 60)
+                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0.Image, CInt(ch_Teki1_1_Px(I) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 - 14, 50, 60)
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
                 'チェーンキャノン外右
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0_Bkf01.Image, ch_Teki1_1_Px(I) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(I) + 18, ch_Teki1_1_Py(I) - 15 - 14 + 11 - 9 * ch_Teki1_1_BkfCnt1_1(I), 14, 9 * ch_Teki1_1_BkfCnt1_1(I))
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0.Image, ch_Teki1_1_Px(I) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 15 - 14, 50, 60)
+                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(I) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(I) + 18), ch_Teki1_1_Py(I) - 15 - 14 + 11 - 9 * ch_Teki1_1_BkfCnt1_1(I), 14, 9 * ch_Teki1_1_BkfCnt1_1(I))
+                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0.Image, CInt(ch_Teki1_1_Px(I) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 - 14, 50, 60)
 
                 'フットパック上の正三角形左右
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
                 If I = 45 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_12.Image, ch_Teki1_1_Px(I) - 12 - 27 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 12, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44, 27 + 27, 48 + 48)
+                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_12.Image, CInt(ch_Teki1_1_Px(I) - 12 - 27 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 12), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44, 27 + 27, 48 + 48)
                     'フットパック外サイドの正三角形
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_13.Image, ch_Teki1_1_Px(I) - 12 + 27 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 12, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44, 27 + 27, 48 + 48)
+                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_13.Image, CInt(ch_Teki1_1_Px(I) - 12 + 27 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 12), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44, 27 + 27, 48 + 48)
                     'フットパック外サイドの正三角形左
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
                     Dim imageAttributesReng As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
@@ -754,14 +754,14 @@ Partial Public Class Form1
                     imageAttributesReng.RotateAt(0.9 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 12 - 27 + 30, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44 + 66))
                     Dim gReng As Graphics = Graphics.FromImage(CanvasWork)
                     gReng.Transform = imageAttributesReng 'Matrix
-                    gReng.DrawImage(PicSt3_Sfs2_14.Image, ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 12 - 27, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44 + 66, 30 + 30, 90 + 90)
+                    gReng.DrawImage(PicSt3_Sfs2_14.Image, CInt(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 12 - 27), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44 + 66, 30 + 30, 90 + 90)
                     'フットパック外サイドの正三角形右
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
                     Dim imageAttributesRRS As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                     imageAttributesRRS.RotateAt(0.9 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 12 + 27 + 30, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44 + 66))
                     Dim gRRS As Graphics = Graphics.FromImage(CanvasWork)
                     gRRS.Transform = imageAttributesRRS 'Matrix
-                    gRRS.DrawImage(PicSt3_Sfs2_14.Image, ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 12 + 27, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44 + 66, 30 + 30, 90 + 90)
+                    gRRS.DrawImage(PicSt3_Sfs2_14.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 12 + 27), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44 + 66, 30 + 30, 90 + 90)
 
                 End If
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
@@ -787,9 +787,9 @@ Partial Public Class Form1
                 If I >= 41 And I <= 43 Then
                     'フットパック上の三角左右　小　スモークガス吹き部分 左右
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2_Bkf00.Image, ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) + 7 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(I), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 15 - 12 * ch_Teki1_1_BkfCnt1_1(I), 4.6 * ch_Teki1_1_BkfCnt1_1(I), 12 * ch_Teki1_1_BkfCnt1_1(I))
+                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) + 7 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 15 - 12 * ch_Teki1_1_BkfCnt1_1(I), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(I)), 12 * ch_Teki1_1_BkfCnt1_1(I))
                 End If
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2.Image, ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I), ch_Teki1_1_Py(I) - 15 - 14 - 37, 60, 120)
+                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2.Image, CInt(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37, 60, 120)
 
                 '三角内部黒　スモークガス吹き部分
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
@@ -801,20 +801,20 @@ Partial Public Class Form1
                 imageAttributesUTris.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) + 15 + 15, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48 + 18))
                 Dim gUTris As Graphics = Graphics.FromImage(CanvasWork)
                 gUTris.Transform = imageAttributesUTris 'Matrix
-                gUTris.DrawImage(PicSt3_Sfs0_3.Image, ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) + 15, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48, 15 + 15, 18 + 18)
+                gUTris.DrawImage(PicSt3_Sfs0_3.Image, CInt(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) + 15), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48, 15 + 15, 18 + 18)
                 'Xh回転
                 If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
-                    gUTris.DrawImage(PicSt3_Sfs0_4.Image, ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) + 15 + 1, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48 + 22 - Rnd.Next(12), 14 + 14, 19 + 19)
+                    gUTris.DrawImage(PicSt3_Sfs0_4.Image, CInt(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) + 15 + 1), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48 + 22 - Rnd.Next(12), 14 + 14, 19 + 19)
                 Else
-                    gUTris.DrawImage(PicSt3_Sfs0_4.Image, ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) + 15 + 1, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48 + 22, 14 + 14, 19 + 19)
+                    gUTris.DrawImage(PicSt3_Sfs0_4.Image, CInt(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) + 15 + 1), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48 + 22, 14 + 14, 19 + 19)
 
                 End If
 
                 If I >= 41 And I <= 43 Then
                     'フットパック上の三角左右内部黒　大　スモークガス吹き部分 左右
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2_Bkf00.Image, ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 7 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(I), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 15 - 12 * ch_Teki1_1_BkfCnt1_1(I), 4.6 * ch_Teki1_1_BkfCnt1_1(I), 12 * ch_Teki1_1_BkfCnt1_1(I))
+                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 7 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 15 - 12 * ch_Teki1_1_BkfCnt1_1(I), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(I)), 12 * ch_Teki1_1_BkfCnt1_1(I))
                 End If
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2.Image, ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I), ch_Teki1_1_Py(I) - 15 - 14 - 37, 60, 120)
+                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37, 60, 120)
 
                 '三角内部黒　スモークガス吹き部分
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
@@ -823,11 +823,11 @@ Partial Public Class Form1
                 imageAttributesDTris.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 15 + 15, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48 + 18))
                 Dim gDTris As Graphics = Graphics.FromImage(CanvasWork)
                 gDTris.Transform = imageAttributesDTris 'Matrix
-                gDTris.DrawImage(PicSt3_Sfs0_3.Image, ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 15, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48, 15 + 15, 18 + 18)
+                gDTris.DrawImage(PicSt3_Sfs0_3.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 15), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48, 15 + 15, 18 + 18)
                 If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
-                    gDTris.DrawImage(PicSt3_Sfs0_4.Image, ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 15 + 1, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48 + 22 - Rnd.Next(12), 14 + 14, 19 + 19)
+                    gDTris.DrawImage(PicSt3_Sfs0_4.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 15 + 1), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48 + 22 - Rnd.Next(12), 14 + 14, 19 + 19)
                 Else
-                    gDTris.DrawImage(PicSt3_Sfs0_4.Image, ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 15 + 1, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48 + 22, 14 + 14, 19 + 19)
+                    gDTris.DrawImage(PicSt3_Sfs0_4.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 15 + 1), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48 + 22, 14 + 14, 19 + 19)
 
                 End If
 
@@ -836,15 +836,15 @@ Partial Public Class Form1
                 If I = 44 Or I = 45 Then
                     'UエフT
                     '主翼大前後
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_7.Image, ch_Teki1_1_Px(I) - 41 - 56 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) - 70, ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 - 60, 56 + 56, 65 + 65) 'TW←
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_8.Image, ch_Teki1_1_Px(I) - 41 + 56 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 70, ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 - 60, 56 + 56, 65 + 65) 'TW→
+                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_7.Image, CInt(ch_Teki1_1_Px(I) - 41 - 56 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) - 70), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 - 60, 56 + 56, 65 + 65) 'TW←
+                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_8.Image, CInt(ch_Teki1_1_Px(I) - 41 + 56 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 70), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 - 60, 56 + 56, 65 + 65) 'TW→
 
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2_Bkf00.Image, ch_Teki1_1_Px(I) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) + 27 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(I), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 15 - 12 * ch_Teki1_1_BkfCnt1_1(I), 4.6 * ch_Teki1_1_BkfCnt1_1(I), 12 * ch_Teki1_1_BkfCnt1_1(I))
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_5.Image, ch_Teki1_1_Px(I) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60, 50 + 50, 70 + 70)
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2_Bkf00.Image, ch_Teki1_1_Px(I) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 27 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(I), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 15 - 12 * ch_Teki1_1_BkfCnt1_1(I), 4.6 * ch_Teki1_1_BkfCnt1_1(I), 12 * ch_Teki1_1_BkfCnt1_1(I))
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_5.Image, ch_Teki1_1_Px(I) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60, 50 + 50, 70 + 70)
+                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) + 27 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 15 - 12 * ch_Teki1_1_BkfCnt1_1(I), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(I)), 12 * ch_Teki1_1_BkfCnt1_1(I))
+                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_5.Image, CInt(ch_Teki1_1_Px(I) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60, 50 + 50, 70 + 70)
+                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 27 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 15 - 12 * ch_Teki1_1_BkfCnt1_1(I), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(I)), 12 * ch_Teki1_1_BkfCnt1_1(I))
+                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_5.Image, CInt(ch_Teki1_1_Px(I) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60, 50 + 50, 70 + 70)
 
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_6.Image, ch_Teki1_1_Px(I) - 75 - 90 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) - 4.9 * ch_Teki1_1_Rt1_5(I), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51, 90 + 90, 60 + 60)
+                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_6.Image, CInt(ch_Teki1_1_Px(I) - 75 - 90 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) - 4.9 * ch_Teki1_1_Rt1_5(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51, 90 + 90, 60 + 60)
 
 
                     'フットパック外サイドの正三角形左
@@ -856,22 +856,22 @@ Partial Public Class Form1
                     imageAttributesUDSL.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 75 - 90 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) - 4.9 * ch_Teki1_1_Rt1_5(I) + 65 + 25, ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50 + 30))
                     Dim gUDSL As Graphics = Graphics.FromImage(CanvasWork)
                     gUDSL.Transform = imageAttributesUDSL 'Matrix
-                    gUDSL.DrawImage(PicSt3_Sfs1_9.Image, ch_Teki1_1_Px(I) - 75 - 90 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) - 4.9 * ch_Teki1_1_Rt1_5(I) + 65, ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50, 25 + 25, 30 + 30)
+                    gUDSL.DrawImage(PicSt3_Sfs1_9.Image, CInt(ch_Teki1_1_Px(I) - 75 - 90 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) - 4.9 * ch_Teki1_1_Rt1_5(I) + 65), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50, 25 + 25, 30 + 30)
 
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
                     'フットパック外サイドの正三角形左黒
                     'ミサイル同調ON
                     If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
-                        gUDSL.DrawImage(PicSt3_Sfs1_10.Image, ch_Teki1_1_Px(I) - 75 - 90 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) - 4.9 * ch_Teki1_1_Rt1_5(I) + 65 + 4, ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50 + 39 - Rnd.Next(12), 21 + 21, 29 + 29)
+                        gUDSL.DrawImage(PicSt3_Sfs1_10.Image, CInt(ch_Teki1_1_Px(I) - 75 - 90 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) - 4.9 * ch_Teki1_1_Rt1_5(I) + 65 + 4), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50 + 39 - Rnd.Next(12), 21 + 21, 29 + 29)
                     Else
-                        gUDSL.DrawImage(PicSt3_Sfs1_10.Image, ch_Teki1_1_Px(I) - 75 - 90 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) - 4.9 * ch_Teki1_1_Rt1_5(I) + 65 + 4, ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50 + 39, 21 + 21, 29 + 29)
+                        gUDSL.DrawImage(PicSt3_Sfs1_10.Image, CInt(ch_Teki1_1_Px(I) - 75 - 90 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) - 4.9 * ch_Teki1_1_Rt1_5(I) + 65 + 4), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50 + 39, 21 + 21, 29 + 29)
 
                     End If
 
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
                     'UエフT
                     '主翼大前後
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_6.Image, ch_Teki1_1_Px(I) - 75 + 90 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 4.9 * ch_Teki1_1_Rt1_5(I), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51, 90 + 90, 60 + 60)
+                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_6.Image, CInt(ch_Teki1_1_Px(I) - 75 + 90 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 4.9 * ch_Teki1_1_Rt1_5(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51, 90 + 90, 60 + 60)
 
                     'フットパック外サイドの正三角形右
                     '主翼小前後
@@ -879,15 +879,15 @@ Partial Public Class Form1
                     imageAttributesUDSR.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 75 + 90 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 4.9 * ch_Teki1_1_Rt1_5(I) + 65 + 25, ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50 + 30))
                     Dim gUDSR As Graphics = Graphics.FromImage(CanvasWork)
                     gUDSR.Transform = imageAttributesUDSR 'Matrix
-                    gUDSR.DrawImage(PicSt3_Sfs1_9.Image, ch_Teki1_1_Px(I) - 75 + 90 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 4.9 * ch_Teki1_1_Rt1_5(I) + 65, ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50, 25 + 25, 30 + 30)
+                    gUDSR.DrawImage(PicSt3_Sfs1_9.Image, CInt(ch_Teki1_1_Px(I) - 75 + 90 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 4.9 * ch_Teki1_1_Rt1_5(I) + 65), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50, 25 + 25, 30 + 30)
 
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
                     'フットパック外サイドの正三角形右黒
                     'ミサイル同調ON
                     If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
-                        gUDSR.DrawImage(PicSt3_Sfs1_10.Image, ch_Teki1_1_Px(I) - 75 + 90 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 4.9 * ch_Teki1_1_Rt1_5(I) + 65 + 4, ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50 + 39 - Rnd.Next(12), 21 + 21, 29 + 29)
+                        gUDSR.DrawImage(PicSt3_Sfs1_10.Image, CInt(ch_Teki1_1_Px(I) - 75 + 90 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 4.9 * ch_Teki1_1_Rt1_5(I) + 65 + 4), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50 + 39 - Rnd.Next(12), 21 + 21, 29 + 29)
                     Else
-                        gUDSR.DrawImage(PicSt3_Sfs1_10.Image, ch_Teki1_1_Px(I) - 75 + 90 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 4.9 * ch_Teki1_1_Rt1_5(I) + 65 + 4, ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50 + 39, 21 + 21, 29 + 29)
+                        gUDSR.DrawImage(PicSt3_Sfs1_10.Image, CInt(ch_Teki1_1_Px(I) - 75 + 90 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 4.9 * ch_Teki1_1_Rt1_5(I) + 65 + 4), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50 + 39, 21 + 21, 29 + 29)
                     End If
                 End If
 

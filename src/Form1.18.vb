@@ -2,10 +2,6 @@ Imports System.Data.OleDb
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' 19 serves both as a slot number and as the top of a slot range.
-    ''' </summary>
-    Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
 
     ''' <summary>
     ''' Resets every particle of every enemy slot to inactive and parked.

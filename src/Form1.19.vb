@@ -363,11 +363,6 @@ Partial Public Class Form1
 		End If
 	End Sub
 	
-	''' <summary>
-	''' This also serves as a literal slot index, 19, in the stage scripts. It sets the last column
-	''' that InitTeki1_1_C_V1_Val0_0_0 clears.
-	''' </summary>
-	Private Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
 	
 	''攻撃するタイミングカウンタ
 	''生存

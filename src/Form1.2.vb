@@ -81,6 +81,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Er5550 As Integer = -5550
     Public Er6550 As Integer = -6550
+    Public pai As Double = Math.PI
 
 
     Public On_Cnt As Integer = 0

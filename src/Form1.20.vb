@@ -20,7 +20,6 @@ Partial Public Class Form1
 
     'グループ Vigor V1 通常１
     'Values Val0 0 方向のみ
-    Private Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
 
     'Values Val0 0 方向のみ
 

@@ -7,7 +7,6 @@ Partial Public Class Form1
 	
 	'----enemy1
 	
-	Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
 	Private Sub PutTeki1_1_C_V2_Val0_0_0(ByVal Kazu0 As Integer, ByVal Kazu1 As Integer)
 		' A slot that is still active is left untouched, so a pair still on screen from the
 		' previous wave is not relaunched.

@@ -3,12 +3,6 @@ Option Explicit On
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Number of the last slot in one arm of a spread. Each spread uses slots i, 20 + i and 40 + i
-    ''' for i = 0..19, which gives 60 slots per group. Stage 3 also uses this constant as the upper
-    ''' group bound at the 13..MAX block. Changing it moves that range as well.
-    ''' </summary>
-    Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
 
     ''' <summary>
     ''' Advances this group's volley counter and fires every spread whose turn has come. The counter

@@ -9,7 +9,6 @@ Partial Public Class Form1
 
     '2.1. 敵機1-1-V1-Val0-0-0
     '2.2. Common
-    Private Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
     '2.3. V3
 
     '2.4. L_V3

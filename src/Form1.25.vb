@@ -5,7 +5,6 @@ Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 
 	'キャラクターのタイプ敵1_1のバリエータ0のVey1=C_L_V3_Val0_0_0
-	Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
 
 	'---------------------------------------------------------------------------
 	'ch_Teki1_1_C_L_V3_Val0_0_0

@@ -5,11 +5,6 @@ Imports System.Drawing.Drawing2D
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Highest volley index. Indices 0-19 each own slots i, 20 + i and 40 + i, so each enemy has 60
-    ''' slots.
-    ''' </summary>
-    Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
 
     Private Sub SetTeki1_1_C_L_V3_Val1_0_0(ByVal Kazu0 As Integer)
         ' The counter advances for any enemy number, but only the enemies listed under the current

@@ -4,10 +4,6 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Last slot of the first fan arm; the arms are slots 0-19, 20-39 and 40-59.
-    ''' </summary>
-    Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
-    ''' <summary>
     ''' Arms bullet slot Kazu1 of enemy Kazu0. The start point comes from the enemy's position and
     ''' animation counters for the current stage, the heading from its fan arm, and the speed is 13.
     ''' All per-bullet counters are cleared.

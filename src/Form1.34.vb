@@ -7,7 +7,6 @@ Partial Public Class Form1
 	
 	
 	'C_L_V5_Val0_0_0
-	Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
 
 
 	'PutTeki1_1_C_L_V5_Val0_0_0

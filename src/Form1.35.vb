@@ -3,10 +3,6 @@ Imports System.Drawing.Drawing2D
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Highest slot index inside one direction group. Five groups of 20 fill slots 0 to 99.
-    ''' </summary>
-    Private Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
 
     Private Sub PutTeki1_1_C_R_V5_Val0_0_0(ByVal Kazu0 As Integer, ByVal Kazu1 As Integer)
 

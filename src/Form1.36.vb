@@ -3,11 +3,6 @@ Imports System.Math
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 	
-	''' <summary>
-	''' Shots per band minus one. Each enemy's 100 shot slots form five bands of 20 (0-19, 20-39,
-	''' ... 80-99), and every band fires at its own angle offset.
-	''' </summary>
-	Private Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
 	
 	''' <summary>
 	''' Fires one shot from enemy Kazu0 into slot Kazu1. A slot still in flight is left alone, so a

@@ -3,10 +3,6 @@ Option Explicit On
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 	
-    ''' <summary>
-    ''' This is the last index within each 20-slot fan group of the 100 slots per pattern.
-    ''' </summary>
-    Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
 
 	'==============================================
 	Private Sub DrawTeki1_1_Arm_L_V5_Val0_0_0(ByVal CanvasWork As Bitmap)

@@ -4,12 +4,6 @@ Option Explicit On
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Highest index of the first shot group. Shots 0..19, 20..39, 40..59, 60..79 and 80..99 form
-    ''' five groups, so the second array dimension must reach 99. Stage 3 also subtracts this value
-    ''' from the spawn y, so changing it moves those shots.
-    ''' </summary>
-    Private Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
 
 	''' <summary>
 	''' Starts shot Kazu1 of enemy Kazu0 only when that slot is free, so a live shot is never

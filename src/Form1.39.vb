@@ -1,10 +1,6 @@
 Partial Public Class Form1
     Inherits Form
 
-    ''' <summary>
-    ''' Last slot index of the first band. Five bands of 20 fill slots 0 to 99.
-    ''' </summary>
-    Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
 
     Private Sub DrawTeki1_1_Arm_R_V5_Val0_0_0(ByVal CanvasWork As Bitmap)
 

@@ -6,10 +6,6 @@ Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 	
 	
-	''' <summary>
-	''' The last column of the left shot in a pair; right shots use columns 20 to 39.
-	''' </summary>
-	Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
 
 	
 	''' <summary>

@@ -13,11 +13,6 @@ Partial Public Class Form1
 
     'ch_Teki1_1
 
-    ''' <summary>
-    ''' The second half is hard-coded from 20 to 39, so changing this value alone breaks the even
-    ''' split.
-    ''' </summary>
-    Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
 
     Private Sub MoveTeki1_1_YW_BW_V2_Val0_0_0()
 

@@ -3,10 +3,6 @@ Partial Public Class Form1
 
     'ワーク用イメージ
 
-    ''' <summary>
-    ''' Upper slot of the stage 3 range drawn with PicSt2_Hou0_0_Val00 at 18 by 36.
-    ''' </summary>
-    Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
 
     ''' <summary>
     ''' Draws every active turret of the C tables for the stage in m_Back_No. A stage other than 1,

@@ -4,7 +4,6 @@ Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 	
 	'\ Teki1_V18_1_108_V1:108code\Val0_0_0\v1.BAS
-	Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
 	
 	''' <summary>
 	''' Spawns one bullet for enemy Kazu0 in slot Kazu1. A slot that is still active is left

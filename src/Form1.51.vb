@@ -5,7 +5,6 @@ Partial Public Class Form1
 	'
 	'
 	'
-	Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
 	'
 	'
 	'

@@ -4,24 +4,6 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 #Region "Form1で宣言している変数の定義"
-    Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
-    ''' <summary>
-    ''' Bullet arrays are indexed as (enemy, bullet). x and y are Double so fractional steps
-    ''' accumulate.
-    ''' </summary>
-    Dim ch_Teki1_1_V36_Val0_0_1_x (,) As Double            '敵の弾の位置
-    Dim ch_Teki1_1_V36_Val0_0_1_y (,) As Double            '敵の弾の位置
-    Dim ch_Teki1_1_V36_Val0_0_1_dx (,) As Integer          '敵の弾の位置
-    Dim ch_Teki1_1_V36_Val0_0_1_dy (,) As Integer          '敵の弾の位置
-    ''' <summary>
-    ''' The heading in radians, read through Cos for x and Sin for y.
-    ''' </summary>
-    Dim ch_Teki1_1_V36_Val0_0_1_dr (,) As Double           '敵の弾の位置
-    Dim ch_Teki1_1_V36_Val0_0_1_drt (,) As Integer         '敵の弾の位置
-    Dim ch_Teki1_1_V36_Val0_0_1_acnt (,) As Integer        '敵の弾の位置
-    Dim ch_Teki1_1_V36_Val0_0_1_bonbon (,) As Integer      '敵の弾のBonBON
-    Dim ch_Teki1_1_V36_Val0_0_1_bonbon_cnt (,) As Integer  '敵の弾のBonBONカウンタ
-    Dim ch_Teki1_1_V36_Val0_0_1_active (,) As Integer      '敵の弾の存在
 #End Region
 
 #Region "敵の弾の初期化"

@@ -4,7 +4,6 @@ Option Explicit On
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 #Region "変数定義"
-    Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
 #End Region
 #Region "ステージ1 レベル1Val ==========================================================="
 #Region "炎上気球"

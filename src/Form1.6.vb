@@ -7,10 +7,6 @@ Partial Public Class Form1
 	
     '-- ショット配列の要素数(に"-1"した数) --
 
-    ''' <summary>
-    ''' Here 19 is used as the last slot of a stream, giving 20 slots per stream.
-    ''' </summary>
-    Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
 	
     '自機１ショット１-----------
     Private Sub PutJiki1_1Shot1_1(ByVal m_Suu As Integer)

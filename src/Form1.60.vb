@@ -4,7 +4,6 @@ Option Explicit On
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
 
     Private Sub MoveTeki1_1_BW_Setuno_V2_Val3_0_0()
         Dim i As Integer

@@ -6,10 +6,6 @@ Partial Public Class Form1
 
     '敵1
 
-    ''' <summary>
-    ''' Upper slot index of the left half. The right half runs from MAX + 1 to 39.
-    ''' </summary>
-    Private Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
 
     '敵1_1_BW_V2_Val0_0_0 ﾊﾟﾀｰﾝ
     Private Sub PutTeki1_1_BW_V2_Val0_0_0(ByVal Kazu0 As Integer, ByVal Kazu1 As Integer)

@@ -6,10 +6,6 @@ Partial Public Class Form1
 	'機体の要素(Elements of aircraft)
 	'******************************************************************
 	
-	''' <summary>
-	''' Last slot index of the first group; each of the seven groups holds 20 slots.
-	''' </summary>
-	Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19 '固定数
 	
 	'================================
 	'一度に6,7個立て続けで出撃(L)

@@ -4,11 +4,6 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 #Region "Item1_1"
-    ''' <summary>
-    ''' This also caps the V36 loop in Put_Teki1_1_Tama_No3, so changing it changes which enemies
-    ''' fire that pattern.
-    ''' </summary>
-    Private Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
 
 #End Region
 

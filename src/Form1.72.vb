@@ -2,10 +2,6 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 
-    ''' <summary>
-    ''' Upper enemy index of the groups starting at 15 (stage 2) and 10 (stage 3).
-    ''' </summary>
-    Const ch_Teki1_1_C_V1_Val0_0_0_MAX As Integer = 19
 
     Private Sub MoveItem1_1()
 
