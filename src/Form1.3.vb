@@ -544,6 +544,9 @@ Partial Public Class Form1
         ' without this right-click menu.
         Me.ContextMenuStrip = ContextMenuStrip1
 
+        ' The title starts from a reset game, as the Enter key does, so no item lies at (0, 0).
+        InitData1_1()
+
         ' As the last step, this starts the timer only after every picture above is assigned. If
         ' any load throws, this handler never starts it.
         Timer1.Enabled = True

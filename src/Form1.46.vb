@@ -109,7 +109,7 @@ Partial Public Class Form1
 	''' counter wraps at 200, so the pattern repeats every 200 calls.
 	''' </summary>
 	Private Sub SetTeki1_1_V18_108_En_L_Val0_0_0(ByVal Kazu0 As Integer)
-		If ((m_Back_No = 1) And (((Kazu0 >= 31) And (Kazu0 <= 43)) Or (Kazu0 = 56))) Or ((m_Back_No = 2) And ((Kazu0 = 15) Or ((Kazu0 >= 37) And (Kazu0 <= 48)) Or (Kazu0 = 56))) Or ((m_Back_No = 3) And (((Kazu0 >= 36) And (Kazu0 <= 40)) Or (Kazu0 = 45) Or (Kazu0 = 56))) Then
+		If ((m_Back_No = 1) And (((Kazu0 >= 31) And (Kazu0 <= 43)) Or (Kazu0 = 56))) Or ((m_Back_No = 2) And ((Kazu0 = 15) Or ((Kazu0 >= 37) And (Kazu0 <= 48)) Or (Kazu0 = 56))) Or ((m_Back_No = 3) And (((Kazu0 >= 36) And (Kazu0 <= 40)) Or (Kazu0 = 44) Or (Kazu0 = 45) Or (Kazu0 = 56))) Then
 			ch_Teki1_1_V18_108_En_L_Val0_0_0_cnt(Kazu0) += 1
 			If ch_Teki1_1_V18_108_En_L_Val0_0_0_cnt(Kazu0) = 10 Then
 				For Kazu1 As Integer = 0 To 17

@@ -664,7 +664,7 @@ Partial Public Class Form1
             Case Keys.T
                 m_Laser_On = 0
             Case Keys.Y
-                m_Laser_On = 0
+                m_Laser_On = 1
 
 
             Case Keys.U

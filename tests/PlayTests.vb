@@ -1,0 +1,127 @@
+Imports VulcanFighterVB01
+
+Public Class PlayTests
+
+    Private Shared Function ActiveShots(f As Form1) As Integer
+        Return f.ch_Jiki1_1_Shot1_1_Active.Count(Function(a) a = 1)
+    End Function
+
+    <Fact>
+    Sub ArrowKeysMoveTheShipAndSpaceShootsEnemiesForScore()
+        Dim f = Game.Start()
+        Try
+            f.Stage1ToolStripMenuItem.PerformClick()
+            Game.Tick(f, 300)
+            Dim x0 = CInt(Game.Field(f, "ch_Jiki1_1_Px"))
+            Game.KeyDown(f, Keys.Right)
+            Game.Tick(f, 5)
+            Dim x1 = CInt(Game.Field(f, "ch_Jiki1_1_Px"))
+            Assert.True(x1 > x0)
+            Game.KeyUp(f, Keys.Right)
+            Game.Tick(f, 5)
+            Assert.Equal(x1, CInt(Game.Field(f, "ch_Jiki1_1_Px")))
+
+            Assert.Equal(0, ActiveShots(f))
+            Game.KeyDown(f, Keys.Space)
+            Game.Tick(f, 3)
+            Assert.True(ActiveShots(f) > 0)
+            Dim y = f.ch_Jiki1_1_Shot1_1_Py(0)
+            Game.Tick(f)
+            Assert.True(f.ch_Jiki1_1_Shot1_1_Py(0) < y)
+
+            Dim t = 0
+            Do While f.m_Score_p1 = 0 And t < 600
+                Game.Tick(f, 10)
+                t += 10
+            Loop
+            Assert.True(f.m_Score_p1 > 0)
+            Assert.True(f.m_Gekituisuu > 0)
+            Assert.Equal(0, f.m_Score_p2)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub LosingTheLastLifeRunsTheGameOverAndTheHiScoreStays()
+        Dim f = Game.Start()
+        Try
+            f.Stage1ToolStripMenuItem.PerformClick()
+            f.JikiSuu1ToolStripMenuItem.PerformClick()
+            Game.KeyDown(f, Keys.Space)
+            Dim t = 0
+            Do While f.m_Jiki_Suu > 0 And t < 1200
+                Game.Tick(f, 5)
+                t += 5
+            Loop
+            Assert.Equal(0, f.m_Jiki_Suu)
+            Assert.Equal(2, CInt(Game.Field(f, "ch_Jiki1_1_Active")))
+            Game.Tick(f, 185)
+            Assert.Equal(5, f.m_Jiki_Suu)
+            Assert.Equal(1, CInt(Game.Field(f, "ch_Jiki1_1_Active")))
+            t = 0
+            Do While f.m_Score_p1 = 0 And t < 600
+                Game.Tick(f, 10)
+                t += 10
+            Loop
+            Dim best = f.m_HiScore_p1
+            Assert.True(best > 0)
+            Assert.Equal(f.m_Score_p1, best)
+
+            f.Stage1ToolStripMenuItem.PerformClick()
+            f.Stage1ToolStripMenuItem.PerformClick()
+            Game.KeyUp(f, Keys.Space)
+            Game.Tick(f, 205)
+            Assert.Equal(0, f.m_Score_p1)
+            Assert.Equal(best, f.m_HiScore_p1)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub MousePlaySteersTheShipAndAClickChangesIt()
+        Dim f = Game.Start()
+        Try
+            f.Stage1ToolStripMenuItem.PerformClick()
+            Game.Tick(f, 300)
+            f.MousePlayOnToolStripMenuItem.PerformClick()
+            Game.Raise(f, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 500, 400, 0))
+            Dim x = CInt(Game.Field(f, "ch_Jiki1_1_Px"))
+            Assert.Equal(CInt(500 - 15 + (1280 - f.Width) / 2), x)
+
+            f.MousePlayOffToolStripMenuItem.PerformClick()
+            Assert.Equal(0, f.m_Mouse_On)
+            Game.Raise(f, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 700, 400, 0))
+            Game.Raise(f, "OnClick", EventArgs.Empty)
+            Assert.Equal(x, CInt(Game.Field(f, "ch_Jiki1_1_Px")))
+            Assert.Equal(1, f.m_Jiki_No)
+
+            f.MousePlayOnToolStripMenuItem.PerformClick()
+            Game.Raise(f, "OnClick", EventArgs.Empty)
+            Game.Raise(f, "OnClick", EventArgs.Empty)
+            Assert.Equal(2, f.m_Jiki_No)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub Stage3Enemy44FiresBothRings()
+        Dim f = Game.Start()
+        Try
+            f.Stage3ToolStripMenuItem.PerformClick()
+            Game.Tick(f, 300)
+            f.m_GameTime = 500
+            CType(Game.Field(f, "ch_Teki1_1_Px"), Integer())(44) = 600
+            CType(Game.Field(f, "ch_Teki1_1_Py"), Integer())(44) = 300
+            Game.Tick(f, 12)
+            Dim left = CType(Game.Field(f, "ch_Teki1_1_V18_108_En_L_Val0_0_0_active"), Integer(,))
+            Dim right = CType(Game.Field(f, "ch_Teki1_1_V18_108_En_R_Val0_0_0_active"), Integer(,))
+            Assert.Equal(1, right(44, 0))
+            Assert.Equal(1, left(44, 0))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+End Class
