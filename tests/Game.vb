@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports VulcanFighterVB01
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>

@@ -1,5 +1,3 @@
-Imports VulcanFighterVB01
-
 Public Class KeyTests
 
     <Fact>

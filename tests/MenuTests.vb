@@ -1,5 +1,3 @@
-Imports VulcanFighterVB01
-
 Public Class MenuTests
 
     Private Shared Function Items(menu As ToolStripMenuItem) As IEnumerable(Of ToolStripMenuItem)

@@ -1,5 +1,3 @@
-Imports VulcanFighterVB01
-
 Public Class PlayTests
 
     Private Shared Function ActiveShots(f As Form1) As Integer
