@@ -21,6 +21,16 @@ Module Game
         Next
     End Sub
 
+    ''' <summary>
+    ''' Drives frames, five at a time, until done() holds or at most limit frames have run.
+    ''' </summary>
+    Sub TickUntil(f As Form1, done As Func(Of Boolean), limit As Integer)
+        For t = 0 To limit - 1 Step 5
+            If done() Then Return
+            Tick(f, 5)
+        Next
+    End Sub
+
     Function Field(f As Form1, name As String) As Object
         Return GetType(Form1).GetField(name, Flags).GetValue(f)
     End Function

@@ -27,11 +27,7 @@ Public Class PlayTests
             Game.Tick(f)
             Assert.True(f.ch_Jiki1_1_Shot1_1_Py(0) < y)
 
-            Dim t = 0
-            Do While f.m_Score_p1 = 0 And t < 600
-                Game.Tick(f, 10)
-                t += 10
-            Loop
+            Game.TickUntil(f, Function() f.m_Score_p1 > 0, 600)
             Assert.True(f.m_Score_p1 > 0)
             Assert.True(f.m_Gekituisuu > 0)
             Assert.Equal(0, f.m_Score_p2)
@@ -47,21 +43,13 @@ Public Class PlayTests
             f.Stage1ToolStripMenuItem.PerformClick()
             f.JikiSuu1ToolStripMenuItem.PerformClick()
             Game.KeyDown(f, Keys.Space)
-            Dim t = 0
-            Do While f.m_Jiki_Suu > 0 And t < 1200
-                Game.Tick(f, 5)
-                t += 5
-            Loop
+            Game.TickUntil(f, Function() f.m_Jiki_Suu = 0, 1200)
             Assert.Equal(0, f.m_Jiki_Suu)
             Assert.Equal(2, CInt(Game.Field(f, "ch_Jiki1_1_Active")))
             Game.Tick(f, 185)
             Assert.Equal(5, f.m_Jiki_Suu)
             Assert.Equal(1, CInt(Game.Field(f, "ch_Jiki1_1_Active")))
-            t = 0
-            Do While f.m_Score_p1 = 0 And t < 600
-                Game.Tick(f, 10)
-                t += 10
-            Loop
+            Game.TickUntil(f, Function() f.m_Score_p1 > 0, 600)
             Dim best = f.m_HiScore_p1
             Assert.True(best > 0)
             Assert.Equal(f.m_Score_p1, best)
