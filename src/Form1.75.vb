@@ -14,9 +14,10 @@ Partial Public Class Form1
         Dim i As Integer
         Dim DY1 As Integer
 
-        ' DY1 moves the dial and the middle row down 30 px. The dial centre is (70 + S_WG, 110),
-        ' which matches the centres of both outer circles.
-        DY1 = 30
+        ' DY1 moves the dial and the middle row down 30 px plus m_Gage_Y, which F3/F4 set to 0 or
+        ' 450. At 0 the dial centre is (70 + S_WG, 110), which matches the centres of both outer
+        ' circles.
+        DY1 = 30 + m_Gage_Y
         Dim GPen1 As New Pen(Cl1, 2)
         '円
         System.Drawing.Graphics.FromImage(CanvasWork).DrawEllipse(GPen1, 15 + S_WG, 25 + DY1, 110, 110)

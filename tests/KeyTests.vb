@@ -57,4 +57,22 @@ Public Class KeyTests
             f.Close()
         End Try
     End Sub
+
+    <Fact>
+    Sub F4DrawsTheCircleGaugeLower()
+        Dim f = Game.Start()
+        Try
+            f.Stage1ToolStripMenuItem.PerformClick()
+            Game.TickUntil(f, Function() f.m_GameTime >= 201, 400)
+            Game.KeyDown(f, Keys.F2)
+            Game.Tick(f)
+            Dim ringTop = Function() CType(f.BackgroundImage, Bitmap).GetPixel(70 + f.S_WG, 25 + 30 + 450).ToArgb()
+            Assert.NotEqual(Color.Yellow.ToArgb(), ringTop())
+            Game.KeyDown(f, Keys.F4)
+            Game.Tick(f)
+            Assert.Equal(Color.Yellow.ToArgb(), ringTop())
+        Finally
+            f.Close()
+        End Try
+    End Sub
 End Class
