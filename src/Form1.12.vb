@@ -10,33 +10,34 @@ Partial Public Class Form1
     ''' partner to match, or the craft loses symmetry.
     ''' </summary>
     Private Sub DisplayTeki_0_56_St1_Fbs_No1(ByVal CanvasWork As Bitmap, ByVal ti1_1 As Integer)
+        Dim Gr As Graphics = Graphics.FromImage(CanvasWork)
         ' Side pieces spread by 0.4 px per Rt1_2 unit and drop 3 px per Rt1_3 unit. The centre
         ' piece drops only 1 px per unit.
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs1_1.Image, CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 + 31 + 27 - 30 + 3 * ch_Teki1_1_Rt1_3(ti1_1), 50, 60)
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs1_1.Image, CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 + 31 + 27 - 30 + 3 * ch_Teki1_1_Rt1_3(ti1_1), 50, 60)
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs1_1.Image, ch_Teki1_1_Px(ti1_1) - 10, ch_Teki1_1_Py(ti1_1) - 15 + 31 - 10 + ch_Teki1_1_Rt1_3(ti1_1), 50, 60)
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs1_0.Image, ch_Teki1_1_Px(ti1_1) - 35, ch_Teki1_1_Py(ti1_1) - 15, 100, 60)
+        Gr.DrawImage(PicSt1_Fbs1_1.Image, CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 + 31 + 27 - 30 + 3 * ch_Teki1_1_Rt1_3(ti1_1), 50, 60)
+        Gr.DrawImage(PicSt1_Fbs1_1.Image, CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 + 31 + 27 - 30 + 3 * ch_Teki1_1_Rt1_3(ti1_1), 50, 60)
+        Gr.DrawImage(PicSt1_Fbs1_1.Image, ch_Teki1_1_Px(ti1_1) - 10, ch_Teki1_1_Py(ti1_1) - 15 + 31 - 10 + ch_Teki1_1_Rt1_3(ti1_1), 50, 60)
+        Gr.DrawImage(PicSt1_Fbs1_0.Image, ch_Teki1_1_Px(ti1_1) - 35, ch_Teki1_1_Py(ti1_1) - 15, 100, 60)
         ' The hatch is 12 px tall per BkfCnt step, and its top rises by the same amount, so its
         ' bottom edge stays at Py - 84. With BkfCnt = 3 it is 36 px tall, spanning Py - 120 to Py
         ' - 84. With BkfCnt = 0 its height is zero.
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs1_2_Bkf00.Image, ch_Teki1_1_Px(ti1_1) - 3, ch_Teki1_1_Py(ti1_1) - 15 - 84 + 15 - 12 * ch_Teki1_1_BkfCnt1_1(ti1_1), 36, 12 * ch_Teki1_1_BkfCnt1_1(ti1_1))
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs1_2.Image, ch_Teki1_1_Px(ti1_1) - 10, ch_Teki1_1_Py(ti1_1) - 15 - 84, 50, 120)
+        Gr.DrawImage(PicSt1_Fbs1_2_Bkf00.Image, ch_Teki1_1_Px(ti1_1) - 3, ch_Teki1_1_Py(ti1_1) - 15 - 84 + 15 - 12 * ch_Teki1_1_BkfCnt1_1(ti1_1), 36, 12 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        Gr.DrawImage(PicSt1_Fbs1_2.Image, ch_Teki1_1_Px(ti1_1) - 10, ch_Teki1_1_Py(ti1_1) - 15 - 84, 50, 120)
         ' Here the spread is 2.3 px per Rt1_2 unit. Every part further out adds the same term, so
         ' the whole side moves together.
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs1_2.Image, CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 2.3 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 53, 50, 120)
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs1_2.Image, CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 2.3 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 53, 50, 120)
+        Gr.DrawImage(PicSt1_Fbs1_2.Image, CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 2.3 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 53, 50, 120)
+        Gr.DrawImage(PicSt1_Fbs1_2.Image, CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 2.3 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 53, 50, 120)
         ' The width grows 9.6 px per step, and the x shift of -4.8 px per step keeps it centred on
         ' the wing's x + 50. The height grows 24 px per step, with the bottom fixed at Py - 84.
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs1_3_Bkf00.Image, CInt(ch_Teki1_1_Px(ti1_1) - 35 - 50 - 2.3 * ch_Teki1_1_Rt1_2(ti1_1) - 2.2 * ch_Teki1_1_Rt1_3(ti1_1) + 2 + 48 - 4.8 * ch_Teki1_1_BkfCnt1_1(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67 + 51 - 24 * ch_Teki1_1_BkfCnt1_1(ti1_1), CInt(9.6 * ch_Teki1_1_BkfCnt1_1(ti1_1)), 24 * ch_Teki1_1_BkfCnt1_1(ti1_1))
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs1_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 35 - 50 - 2.3 * ch_Teki1_1_Rt1_2(ti1_1) - 2.2 * ch_Teki1_1_Rt1_3(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67, 100, 200)
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs1_3_Bkf00.Image, CInt(ch_Teki1_1_Px(ti1_1) - 35 + 50 + 2.3 * ch_Teki1_1_Rt1_2(ti1_1) + 2.2 * ch_Teki1_1_Rt1_3(ti1_1) + 2 + 48 - 4.8 * ch_Teki1_1_BkfCnt1_1(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67 + 51 - 24 * ch_Teki1_1_BkfCnt1_1(ti1_1), CInt(9.6 * ch_Teki1_1_BkfCnt1_1(ti1_1)), 24 * ch_Teki1_1_BkfCnt1_1(ti1_1))
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs1_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 35 + 50 + 2.3 * ch_Teki1_1_Rt1_2(ti1_1) + 2.2 * ch_Teki1_1_Rt1_3(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67, 100, 200)
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs1_6.Image, CInt(ch_Teki1_1_Px(ti1_1) - 30 - 45 - 2.3 * ch_Teki1_1_Rt1_2(ti1_1) - 2.2 * ch_Teki1_1_Rt1_3(ti1_1) - 79), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67 - 115, 90, 196)
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs1_7.Image, CInt(ch_Teki1_1_Px(ti1_1) - 30 + 45 + 2.3 * ch_Teki1_1_Rt1_2(ti1_1) + 2.2 * ch_Teki1_1_Rt1_3(ti1_1) + 79), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67 - 115, 90, 196)
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs1_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 60 - 75 - 2.3 * ch_Teki1_1_Rt1_2(ti1_1) - 2.2 * ch_Teki1_1_Rt1_3(ti1_1) - 2.9 * ch_Teki1_1_Rt1_4(ti1_1) + 50), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67 + 95 + 173, 50, 200)
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs1_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 60 + 75 + 2.3 * ch_Teki1_1_Rt1_2(ti1_1) + 2.2 * ch_Teki1_1_Rt1_3(ti1_1) + 2.9 * ch_Teki1_1_Rt1_4(ti1_1) + 50), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67 + 95 + 173, 50, 200)
+        Gr.DrawImage(PicSt1_Fbs1_3_Bkf00.Image, CInt(ch_Teki1_1_Px(ti1_1) - 35 - 50 - 2.3 * ch_Teki1_1_Rt1_2(ti1_1) - 2.2 * ch_Teki1_1_Rt1_3(ti1_1) + 2 + 48 - 4.8 * ch_Teki1_1_BkfCnt1_1(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67 + 51 - 24 * ch_Teki1_1_BkfCnt1_1(ti1_1), CInt(9.6 * ch_Teki1_1_BkfCnt1_1(ti1_1)), 24 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        Gr.DrawImage(PicSt1_Fbs1_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 35 - 50 - 2.3 * ch_Teki1_1_Rt1_2(ti1_1) - 2.2 * ch_Teki1_1_Rt1_3(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67, 100, 200)
+        Gr.DrawImage(PicSt1_Fbs1_3_Bkf00.Image, CInt(ch_Teki1_1_Px(ti1_1) - 35 + 50 + 2.3 * ch_Teki1_1_Rt1_2(ti1_1) + 2.2 * ch_Teki1_1_Rt1_3(ti1_1) + 2 + 48 - 4.8 * ch_Teki1_1_BkfCnt1_1(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67 + 51 - 24 * ch_Teki1_1_BkfCnt1_1(ti1_1), CInt(9.6 * ch_Teki1_1_BkfCnt1_1(ti1_1)), 24 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        Gr.DrawImage(PicSt1_Fbs1_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 35 + 50 + 2.3 * ch_Teki1_1_Rt1_2(ti1_1) + 2.2 * ch_Teki1_1_Rt1_3(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67, 100, 200)
+        Gr.DrawImage(PicSt1_Fbs1_6.Image, CInt(ch_Teki1_1_Px(ti1_1) - 30 - 45 - 2.3 * ch_Teki1_1_Rt1_2(ti1_1) - 2.2 * ch_Teki1_1_Rt1_3(ti1_1) - 79), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67 - 115, 90, 196)
+        Gr.DrawImage(PicSt1_Fbs1_7.Image, CInt(ch_Teki1_1_Px(ti1_1) - 30 + 45 + 2.3 * ch_Teki1_1_Rt1_2(ti1_1) + 2.2 * ch_Teki1_1_Rt1_3(ti1_1) + 79), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67 - 115, 90, 196)
+        Gr.DrawImage(PicSt1_Fbs1_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 60 - 75 - 2.3 * ch_Teki1_1_Rt1_2(ti1_1) - 2.2 * ch_Teki1_1_Rt1_3(ti1_1) - 2.9 * ch_Teki1_1_Rt1_4(ti1_1) + 50), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67 + 95 + 173, 50, 200)
+        Gr.DrawImage(PicSt1_Fbs1_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 60 + 75 + 2.3 * ch_Teki1_1_Rt1_2(ti1_1) + 2.2 * ch_Teki1_1_Rt1_3(ti1_1) + 2.9 * ch_Teki1_1_Rt1_4(ti1_1) + 50), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67 + 95 + 173, 50, 200)
         ' Each arm is drawn just before its own claw, so that claw lands on top of it.
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs1_4.Image, CInt(ch_Teki1_1_Px(ti1_1) - 60 - 75 - 2.3 * ch_Teki1_1_Rt1_2(ti1_1) - 2.2 * ch_Teki1_1_Rt1_3(ti1_1) - 2.9 * ch_Teki1_1_Rt1_4(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67 + 95, 150, 200)
+        Gr.DrawImage(PicSt1_Fbs1_4.Image, CInt(ch_Teki1_1_Px(ti1_1) - 60 - 75 - 2.3 * ch_Teki1_1_Rt1_2(ti1_1) - 2.2 * ch_Teki1_1_Rt1_3(ti1_1) - 2.9 * ch_Teki1_1_Rt1_4(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67 + 95, 150, 200)
 
         Dim GrL As Graphics
         Dim MxL As New System.Drawing.Drawing2D.Matrix()
@@ -55,8 +56,10 @@ Partial Public Class Form1
         Else
             GrL.DrawImage(PicSt1_Fbs1_9.Image, CInt(ch_Teki1_1_Px(ti1_1) - 60 - 75 - 2.3 * ch_Teki1_1_Rt1_2(ti1_1) - 2.2 * ch_Teki1_1_Rt1_3(ti1_1) - 2.9 * ch_Teki1_1_Rt1_4(ti1_1) + 40 + 9), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67 + 95 + 24 + 40, 52, 80)
         End If
+        GrL.Dispose()
+        MxL.Dispose()
 
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs1_4.Image, CInt(ch_Teki1_1_Px(ti1_1) - 60 + 75 + 2.3 * ch_Teki1_1_Rt1_2(ti1_1) + 2.2 * ch_Teki1_1_Rt1_3(ti1_1) + 2.9 * ch_Teki1_1_Rt1_4(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67 + 95, 150, 200)
+        Gr.DrawImage(PicSt1_Fbs1_4.Image, CInt(ch_Teki1_1_Px(ti1_1) - 60 + 75 + 2.3 * ch_Teki1_1_Rt1_2(ti1_1) + 2.2 * ch_Teki1_1_Rt1_3(ti1_1) + 2.9 * ch_Teki1_1_Rt1_4(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67 + 95, 150, 200)
 
         Dim GrR As Graphics
         Dim MxR As New System.Drawing.Drawing2D.Matrix()
@@ -70,5 +73,8 @@ Partial Public Class Form1
         Else
             GrR.DrawImage(PicSt1_Fbs1_9.Image, CInt(ch_Teki1_1_Px(ti1_1) - 60 + 75 + 2.3 * ch_Teki1_1_Rt1_2(ti1_1) + 2.2 * ch_Teki1_1_Rt1_3(ti1_1) + 2.9 * ch_Teki1_1_Rt1_4(ti1_1) + 40 + 9), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67 + 95 + 24 + 40, 52, 80)
         End If
+        GrR.Dispose()
+        MxR.Dispose()
+        Gr.Dispose()
     End Sub
 End Class
