@@ -17,21 +17,22 @@ Partial Public Class Form1
     Private Sub DisplayTeki_0_56_St2_Fbs_No2(ByVal CanvasWork As System.Drawing.Bitmap, ByVal ti1_1 As Int32)
         ' Hou0_0, Fbs0_1 and Fbs0_2 are all centred on Px + 15, so Px is not the body's centre
         ' line.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_0.Image, ch_Teki1_1_Px(ti1_1) - 10, ch_Teki1_1_Py(ti1_1) - 15, 50, 60)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_1.Image, ch_Teki1_1_Px(ti1_1) - 20, ch_Teki1_1_Py(ti1_1) - 15 + (5 + 30), 70, 140)
+        Dim g0 As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+        g0.DrawImage(PicSt2_Hou0_0.Image, ch_Teki1_1_Px(ti1_1) - 10, ch_Teki1_1_Py(ti1_1) - 15, 50, 60)
+        g0.DrawImage(PicSt2_Fbs0_1.Image, ch_Teki1_1_Px(ti1_1) - 20, ch_Teki1_1_Py(ti1_1) - 15 + (5 + 30), 70, 140)
         ' The flame's bottom edge stays at Py - 84 and it grows upward by 13 px per BkfCnt step.
         ' For example, BkfCnt = 3 gives a 39 px flame. Fbs0_2 is drawn next and covers its base.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_2_Bkf00.Image, ch_Teki1_1_Px(ti1_1) - 7, ch_Teki1_1_Py(ti1_1) - 15 - 84 + 14 + 1 - 13 * ch_Teki1_1_BkfCnt1_1(ti1_1), 44, 13 * ch_Teki1_1_BkfCnt1_1(ti1_1))
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_2.Image, ch_Teki1_1_Px(ti1_1) - 15, ch_Teki1_1_Py(ti1_1) - 15 - 84, 60, 140)
+        g0.DrawImage(PicSt2_Fbs0_2_Bkf00.Image, ch_Teki1_1_Px(ti1_1) - 7, ch_Teki1_1_Py(ti1_1) - 15 - 84 + 14 + 1 - 13 * ch_Teki1_1_BkfCnt1_1(ti1_1), 44, 13 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        g0.DrawImage(PicSt2_Fbs0_2.Image, ch_Teki1_1_Px(ti1_1) - 15, ch_Teki1_1_Py(ti1_1) - 15 - 84, 60, 140)
         ' The side cannons sit 25 + Rt1_2 px either side of the centre cannon. When Rt1_2 is 0
         ' they overlap it.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_0.Image, _
+        g0.DrawImage(PicSt2_Hou0_0.Image, _
         ch_Teki1_1_Px(ti1_1) - 10 - 25 - (ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 23, 50, 60)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou0_0.Image, _
+        g0.DrawImage(PicSt2_Hou0_0.Image, _
         ch_Teki1_1_Px(ti1_1) - 10 + 25 + (ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 23, 50, 60)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_9.Image, _
+        g0.DrawImage(PicSt2_Fbs0_9.Image, _
         ch_Teki1_1_Px(ti1_1) - 15 - 30 - ch_Teki1_1_Rt1_2(ti1_1) - 3 * ch_Teki1_1_Rt1_3(ti1_1) + 5, ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 91, 50, 300)
 
         Dim g1 As System.Drawing.Graphics
@@ -42,7 +43,7 @@ Partial Public Class Form1
         M1.RotateAt(2 * ch_Teki1_1_Rt1_4(ti1_1), _
         New System.Drawing.Point(ch_Teki1_1_Px(ti1_1) - 15 - 30 - ch_Teki1_1_Rt1_2(ti1_1) - 3 * ch_Teki1_1_Rt1_3(ti1_1) + 5 + 25, ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 91))
         ' Each rotated draw gets its own Graphics, so its Transform applies only to that draw. The
-        ' following FromImage draws start unrotated.
+        ' following g0 draws start unrotated.
         g1 = System.Drawing.Graphics.FromImage(CanvasWork)
         g1.Transform = (M1)
         g1.DrawImage(PicSt2_Fbs0_9.Image, _
@@ -60,7 +61,7 @@ Partial Public Class Form1
 
 
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_9.Image, _
+        g0.DrawImage(PicSt2_Fbs0_9.Image, _
         ch_Teki1_1_Px(ti1_1) - 15 + 30 + ch_Teki1_1_Rt1_2(ti1_1) + 3 * ch_Teki1_1_Rt1_3(ti1_1) + 5, ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 91, 50, 300)
 
 
@@ -87,28 +88,28 @@ Partial Public Class Form1
 
         ' The pods share the fins' centres, and they are drawn after the fins so the fin tops, 91
         ' px down, are hidden behind them.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_3.Image, _
+        g0.DrawImage(PicSt2_Fbs0_3.Image, _
         ch_Teki1_1_Px(ti1_1) - 15 - 30 - ch_Teki1_1_Rt1_2(ti1_1) - 3 * ch_Teki1_1_Rt1_3(ti1_1), ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44, 60, 120)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_3.Image, _
+        g0.DrawImage(PicSt2_Fbs0_3.Image, _
         ch_Teki1_1_Px(ti1_1) - 15 + 30 + ch_Teki1_1_Rt1_2(ti1_1) + 3 * ch_Teki1_1_Rt1_3(ti1_1), ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44, 60, 120)
 
         ' These parts also spread by 2 * Rt1_4, so they move outward as the fins open.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_4.Image, _
+        g0.DrawImage(PicSt2_Fbs0_4.Image, _
         ch_Teki1_1_Px(ti1_1) - 45 - 60 - ch_Teki1_1_Rt1_2(ti1_1) - 3 * ch_Teki1_1_Rt1_3(ti1_1) - 2 * ch_Teki1_1_Rt1_4(ti1_1), ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 14, 120, 90)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_4.Image, _
+        g0.DrawImage(PicSt2_Fbs0_4.Image, _
         ch_Teki1_1_Px(ti1_1) - 45 + 60 + ch_Teki1_1_Rt1_2(ti1_1) + 3 * ch_Teki1_1_Rt1_3(ti1_1) + 2 * ch_Teki1_1_Rt1_4(ti1_1), ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 14, 120, 90)
 
         ' The width 7.8 * BkfCnt with x offset -3.9 * BkfCnt keeps the flame centred on the
         ' 120-wide Fbs0_6 (base + 60). Its bottom is fixed 51 px below that part's top, and it
         ' grows 20 px upward per step.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_6_Bkf00.Image, _
+        g0.DrawImage(PicSt2_Fbs0_6_Bkf00.Image, _
         CSng(ch_Teki1_1_Px(ti1_1) - 45 - 60 - ch_Teki1_1_Rt1_2(ti1_1) - 3 * ch_Teki1_1_Rt1_3(ti1_1) - 2 * ch_Teki1_1_Rt1_4(ti1_1) - 7.1 * ch_Teki1_1_Rt1_5(ti1_1) + 21 + 39 - 3.9 * ch_Teki1_1_BkfCnt1_1(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 14 - 57 + 51 - 20 * ch_Teki1_1_BkfCnt1_1(ti1_1), CSng(7.8 * ch_Teki1_1_BkfCnt1_1(ti1_1)), 20 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 
         ' Rt1_5 is scaled by 7.1, so this x is fractional and is passed as Single. For example,
         ' Rt1_5 = 3 moves the part 21.3 px.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_6.Image, _
+        g0.DrawImage(PicSt2_Fbs0_6.Image, _
         CSng(ch_Teki1_1_Px(ti1_1) - 45 - 60 - ch_Teki1_1_Rt1_2(ti1_1) - 3 * ch_Teki1_1_Rt1_3(ti1_1) - 2 * ch_Teki1_1_Rt1_4(ti1_1) - 7.1 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 14 - 57, 120, 200)
 
         'マニュピレーターを回転
@@ -138,10 +139,10 @@ Partial Public Class Form1
 
         End If
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_6_Bkf00.Image, _
+        g0.DrawImage(PicSt2_Fbs0_6_Bkf00.Image, _
         CSng(ch_Teki1_1_Px(ti1_1) - 45 + 60 + ch_Teki1_1_Rt1_2(ti1_1) + 3 * ch_Teki1_1_Rt1_3(ti1_1) + 2 * ch_Teki1_1_Rt1_4(ti1_1) + 7.1 * ch_Teki1_1_Rt1_5(ti1_1) + 21 + 39 - 3.9 * ch_Teki1_1_BkfCnt1_1(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 14 - 57 + 51 - 20 * ch_Teki1_1_BkfCnt1_1(ti1_1), CSng(7.8 * ch_Teki1_1_BkfCnt1_1(ti1_1)), 20 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_6.Image, _
+        g0.DrawImage(PicSt2_Fbs0_6.Image, _
         CSng(ch_Teki1_1_Px(ti1_1) - 45 + 60 + ch_Teki1_1_Rt1_2(ti1_1) + 3 * ch_Teki1_1_Rt1_3(ti1_1) + 2 * ch_Teki1_1_Rt1_4(ti1_1) + 7.1 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 14 - 57, 120, 200)
 
         'マニュピレーターを回転
@@ -164,18 +165,25 @@ Partial Public Class Form1
 
         ' The 30-wide flame at +45 is centred on the 120-wide Fbs0_5. Its height grows by
         ' ch_Teki1_1_C_V1_Val0_0_0_MAX px per BkfCnt step, upward from a fixed bottom.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_5_Bkf00.Image, _
+        g0.DrawImage(PicSt2_Fbs0_5_Bkf00.Image, _
         ch_Teki1_1_Px(ti1_1) - 45 - 60 - ch_Teki1_1_Rt1_2(ti1_1) - 2 * ch_Teki1_1_Rt1_3(ti1_1) + 45, ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 14 - 193 + 70 - ch_Teki1_1_C_V1_Val0_0_0_MAX * ch_Teki1_1_BkfCnt1_1(ti1_1), 30, ch_Teki1_1_C_V1_Val0_0_0_MAX * ch_Teki1_1_BkfCnt1_1(ti1_1))
 
         ' This pair spreads by 2 * Rt1_3, not 3 * Rt1_3, and ignores Rt1_4, so it trails the pods
         ' as they open.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_5.Image, _
+        g0.DrawImage(PicSt2_Fbs0_5.Image, _
         ch_Teki1_1_Px(ti1_1) - 45 - 60 - ch_Teki1_1_Rt1_2(ti1_1) - 2 * ch_Teki1_1_Rt1_3(ti1_1), ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 14 - 193, 120, 240)
 
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_5_Bkf00.Image, _
+        g0.DrawImage(PicSt2_Fbs0_5_Bkf00.Image, _
         ch_Teki1_1_Px(ti1_1) - 45 + 60 + ch_Teki1_1_Rt1_2(ti1_1) + 2 * ch_Teki1_1_Rt1_3(ti1_1) + 45, ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 14 - 193 + 70 - ch_Teki1_1_C_V1_Val0_0_0_MAX * ch_Teki1_1_BkfCnt1_1(ti1_1), 30, ch_Teki1_1_C_V1_Val0_0_0_MAX * ch_Teki1_1_BkfCnt1_1(ti1_1))
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Fbs0_5.Image, _
+        g0.DrawImage(PicSt2_Fbs0_5.Image, _
         ch_Teki1_1_Px(ti1_1) - 45 + 60 + ch_Teki1_1_Rt1_2(ti1_1) + 2 * ch_Teki1_1_Rt1_3(ti1_1), ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 14 - 193, 120, 240)
+        g0.Dispose()
+        g1.Dispose()
+        g2.Dispose()
+        g3.Dispose()
+        g4.Dispose()
+        g_1_5.Dispose()
+        g_1_10.Dispose()
     End Sub
 End Class
