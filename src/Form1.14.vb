@@ -30,36 +30,37 @@ Partial Public Class Form1
 
 	'--------------------------------------------------------------------------------
 	'Teki Body
-	Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_1.Image,
+	Dim g_Base As Graphics = Graphics.FromImage(CanvasWork)
+	g_Base.DrawImage(PicSt3_Fbs0_1.Image,
 	                                         ch_Teki1_1_Px(ti1_1) - 10,
 	                                         ch_Teki1_1_Py(ti1_1) - 15 + 16,
 	                                         50, 60)
 
 	' Parts are painted in call order, each over the ones before it. Moving a call changes which
 	' part hides which.
-	Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_1.Image,
+	g_Base.DrawImage(PicSt3_Fbs0_1.Image,
 	                                         CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.1 * ch_Teki1_1_Rt1_2(ti1_1)),
 	                                         ch_Teki1_1_Py(ti1_1) - 15 + 16 + 23,
 	                                         50, 60)
 
-	Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_1.Image,
+	g_Base.DrawImage(PicSt3_Fbs0_1.Image,
 	                                         CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.1 * ch_Teki1_1_Rt1_2(ti1_1)),
 	                                         ch_Teki1_1_Py(ti1_1) - 15 + 16 + 23,
 	                                         50, 60)
 
-	Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0.Image,
+	g_Base.DrawImage(PicSt3_Sfs0_0.Image,
 	                                         ch_Teki1_1_Px(ti1_1) - 10,
 	                                         ch_Teki1_1_Py(ti1_1) - 15,
 	                                         50, 60)
 
 	' The constant 19 raises every upper-body part by the same amount, so changing it moves the
 	' whole upper set together.
-	Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0.Image,
+	g_Base.DrawImage(PicSt3_Sfs0_0.Image,
 	                                         CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1)),
 	                                         ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX,
 	                                         50, 60)
 
-	Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0.Image,
+	g_Base.DrawImage(PicSt3_Sfs0_0.Image,
 	                                         CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1)),
 	                                         ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX,
 	                                         50, 60)
@@ -67,7 +68,7 @@ Partial Public Class Form1
 	' The flame grows upward from a fixed base. Its height is 10 * BkfCnt and its top is raised by
 	' the same amount, so the bottom edge stays at Py - 81. For example, BkfCnt = 3 spans Py - 111
 	' to Py - 81. When BkfCnt is 0 the flame has zero height.
-	Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_2_Bkf00.Image,
+	g_Base.DrawImage(PicSt3_Fbs0_2_Bkf00.Image,
 	                                         ch_Teki1_1_Px(ti1_1) - 1,
 	                                         ch_Teki1_1_Py(ti1_1) - 15 - 77 + 11 - 10 * ch_Teki1_1_BkfCnt1_1(ti1_1),
 	                                         32, 10 * ch_Teki1_1_BkfCnt1_1(ti1_1))
@@ -75,56 +76,56 @@ Partial Public Class Form1
 	' This part is drawn after the flame so that it covers the flame's bottom 11 px (its top is Py
 	' - 92). Both are centred on Px + 15: the flame is 32 wide from Px - 1, and this part is 50
 	' wide from Px - 10.
-	Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_2.Image,
+	g_Base.DrawImage(PicSt3_Fbs0_2.Image,
 	                                         ch_Teki1_1_Px(ti1_1) - 10,
 	                                         ch_Teki1_1_Py(ti1_1) - 15 - 77,
 	                                         50, 120)
 
 	' The outer parts add 3.3 * Rt1_3 on top of the Rt1_2 spread, so Rt1_3 = 10 pushes each side
 	' out a further 33 px.
-	Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_3.Image,
+	g_Base.DrawImage(PicSt3_Fbs0_3.Image,
 	                                         CInt(ch_Teki1_1_Px(ti1_1) - 35 - 50 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
 	                                         - 3.3 * ch_Teki1_1_Rt1_3(ti1_1)),
 	                                         ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30,
 	                                         100, 60)
 
-	Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_4.Image,
+	g_Base.DrawImage(PicSt3_Fbs0_4.Image,
 	                                         CInt(ch_Teki1_1_Px(ti1_1) - 35 + 50 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
 	                                         + 3.3 * ch_Teki1_1_Rt1_3(ti1_1)),
 	                                         ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30,
 	                                         100, 60)
 
-	Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_10.Image,
+	g_Base.DrawImage(PicSt3_Fbs0_10.Image,
 	                                         CInt(ch_Teki1_1_Px(ti1_1) - 35 - 50 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
 	                                         - 3.3 * ch_Teki1_1_Rt1_3(ti1_1) - 55),
 	                                         ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 232,
 	                                         102, 240)
 
-	Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_11.Image,
+	g_Base.DrawImage(PicSt3_Fbs0_11.Image,
 	                                         CInt(ch_Teki1_1_Px(ti1_1) - 35 + 50 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
 	                                         + 3.3 * ch_Teki1_1_Rt1_3(ti1_1) + 55),
 	                                         ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 232,
 	                                         102, 240)
 
-	Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_5.Image,
+	g_Base.DrawImage(PicSt3_Fbs0_5.Image,
 	                                         CInt(ch_Teki1_1_Px(ti1_1) - 20 - 35 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
 	                                         - 3.3 * ch_Teki1_1_Rt1_3(ti1_1) - 60),
 	                                         ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26,
 	                                         70, 180)
 
-	Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_5.Image,
+	g_Base.DrawImage(PicSt3_Fbs0_5.Image,
 	                                         CInt(ch_Teki1_1_Px(ti1_1) - 20 + 35 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
 	                                         + 3.3 * ch_Teki1_1_Rt1_3(ti1_1) + 60),
 	                                         ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26,
 	                                         70, 180)
 
-	Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_6.Image,
+	g_Base.DrawImage(PicSt3_Fbs0_6.Image,
 	                                         CInt(ch_Teki1_1_Px(ti1_1) - 20 - 35 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
 	                                         - 3.3 * ch_Teki1_1_Rt1_3(ti1_1) - 60 - 25),
 	                                         ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 + 133,
 	                                         120, 80)
 
-	Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_6.Image,
+	g_Base.DrawImage(PicSt3_Fbs0_6.Image,
 	                                         CInt(ch_Teki1_1_Px(ti1_1) - 20 + 35 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
 	                                         + 3.3 * ch_Teki1_1_Rt1_3(ti1_1) + 60 - 25),
 	                                         ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 + 133,
@@ -132,7 +133,7 @@ Partial Public Class Form1
 
 	'--------------------------------------------------------------------------------
 	'Teki Right Arm (Connection Right Side)
-	Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_7.Image,
+	g_Base.DrawImage(PicSt3_Fbs0_7.Image,
 	                                         CInt(ch_Teki1_1_Px(ti1_1) - 30 - 45 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) - 13),
 	                                         ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101,
 	                                         90, 180)
@@ -152,8 +153,9 @@ Partial Public Class Form1
  	' 216 uses +1.5, which mirrors the swing, so keep both factors equal in size.
  	mx2.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(ti1_1), pt2)
  	g2_Rad2 = Graphics.FromImage(CanvasWork)
-	' Only this Graphics carries the rotation. Every other part gets its own Graphics.FromImage
-	' with an identity transform, so the rotation does not reach parts drawn outside g2_Rad2.
+	' Only this Graphics carries the rotation. Every other part is drawn through g_Base, which
+	' keeps an identity transform, or through its own Graphics, so the rotation does not reach
+	' parts drawn outside g2_Rad2.
 	g2_Rad2.Transform = mx2
 	
     'Right Arm (Connection Right Side) Main
@@ -188,7 +190,7 @@ Partial Public Class Form1
     '--------------------------------------------------------------------------------
     'Teki Left Arm (Connection Left Side)
     'Left Arm (Connection Left Side) Main
-   Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_7.Image,
+   g_Base.DrawImage(PicSt3_Fbs0_7.Image,
                                             CInt(ch_Teki1_1_Px(ti1_1) - 30 + 45 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) + 13),
                                             ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101,
                                             90, 180)
@@ -233,25 +235,25 @@ Partial Public Class Form1
    		                
 	'--------------------------------------------------------------------------------
     'Left Arm (Arm) #2
-   Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_6_Bkf00.Image,
+   g_Base.DrawImage(PicSt3_Fbs0_6_Bkf00.Image,
                                             CInt(ch_Teki1_1_Px(ti1_1) - 30 - 45 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
                                             - 13 - 15 + 16 + 44 - 4.4 * ch_Teki1_1_BkfCnt1_1(ti1_1)),
                                             ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101 - 56 + 18 - 17 * ch_Teki1_1_BkfCnt1_1(ti1_1),
                                             CInt(8.8 * ch_Teki1_1_BkfCnt1_1(ti1_1)), 17 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 
-   Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_6.Image,
+   g_Base.DrawImage(PicSt3_Fbs0_6.Image,
                                             CInt(ch_Teki1_1_Px(ti1_1) - 30 - 45 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
                                             - 13 - 15),
                                             ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101 - 56,
                                             120, 80)
 
-   Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_6_Bkf00.Image,
+   g_Base.DrawImage(PicSt3_Fbs0_6_Bkf00.Image,
                                             CInt(ch_Teki1_1_Px(ti1_1) - 30 + 45 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
                                             + 13 - 15 + 16 + 44 - 4.4 * ch_Teki1_1_BkfCnt1_1(ti1_1)),
                                             ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101 - 56 + 18 - 17 * ch_Teki1_1_BkfCnt1_1(ti1_1),
                                             CInt(8.8 * ch_Teki1_1_BkfCnt1_1(ti1_1)), 17 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 
-   Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_6.Image,
+   g_Base.DrawImage(PicSt3_Fbs0_6.Image,
                                             CInt(ch_Teki1_1_Px(ti1_1) - 30 + 45 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
                                             + 13 - 15),
                                             ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101 - 56,
@@ -259,7 +261,7 @@ Partial Public Class Form1
 	
 	'--------------------------------------------------------------------------------
 	'Teki Leg (Left Leg)
-   Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_8.Image,
+   g_Base.DrawImage(PicSt3_Fbs0_8.Image,
                                             CInt(ch_Teki1_1_Px(ti1_1) - 75 - 90 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
                                             - 3.3 * ch_Teki1_1_Rt1_3(ti1_1) - 60 - 10),
                                             ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 - 27,
@@ -308,7 +310,7 @@ Partial Public Class Form1
    
 	'--------------------------------------------------------------------------------
 	'Teki Leg (Right Leg)
-   Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Fbs0_9.Image,
+   g_Base.DrawImage(PicSt3_Fbs0_9.Image,
                                             CInt(ch_Teki1_1_Px(ti1_1) - 75 + 90 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
                                             + 3.3 * ch_Teki1_1_Rt1_3(ti1_1) + 60 + 10),
                                             ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 - 27,
@@ -350,6 +352,15 @@ Partial Public Class Form1
                             66, 76)
 	End If
                 
+	g_Leg_Rgt.Dispose()
+	mx_Leg_Rgt.Dispose()
+	g_Leg_Lft.Dispose()
+	mx_Leg_Lft.Dispose()
+	g5_Rad1.Dispose()
+	mx5.Dispose()
+	g2_Rad2.Dispose()
+	mx2.Dispose()
+	g_Base.Dispose()
 End Sub
 
 End Class
