@@ -83,6 +83,7 @@ Partial Public Class Form1
                         '画像をキャンバスに描画 「砲身」
                         g0_1.DrawImage(PicSt2_Hou0_3.Image, ch_Teki1_1_Px(Teki_No) - 3, ch_Teki1_1_Py(Teki_No) - 15 - 33, 36, 36) 'ポイント角度
 
+                        g0_1.Dispose() : gm0_1.Dispose()
                     End If
 
                     'マッピング情報「口２」
@@ -176,6 +177,7 @@ Partial Public Class Form1
                         '画像をキャンバスに描画 「本体の砲身」
                         g0_1.DrawImage(PicSt2_Hou0_3.Image, ch_Teki1_1_Px(Teki_No) - 3, ch_Teki1_1_Py(Teki_No) - 15 - 33, 36, 36)
 
+                        g0_1.Dispose() : g1_1.Dispose() : g2_1.Dispose() : gm0_1.Dispose() : gm1_1.Dispose() : gm2_1.Dispose()
                     End If
 
                     'マッピング情報「口３」
@@ -251,6 +253,7 @@ Partial Public Class Form1
                         Dim gg_9 As Graphics = Graphics.FromImage(CanvasWork)
                         gg_9.DrawImage(PicSt2_HouDai0_3.Image, CInt(ch_Teki1_1_Px(Teki_No) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 2.7 * ch_Teki1_1_Rt1_3(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 31 + 42, 60, 50)
 
+                        g0_1.Dispose() : gm0_1.Dispose() : gg_4.Dispose() : gg_5.Dispose() : gg_6.Dispose() : gg_7.Dispose() : gg_8.Dispose() : gg_9.Dispose()
                     End If
 
                     'マッピング情報「口４」
@@ -350,6 +353,7 @@ Partial Public Class Form1
                                            18, 56)
                         End If
 
+                        g8_1.Dispose() : g8_2.Dispose() : g7_1.Dispose() : g7_2.Dispose() : g0_1.Dispose() : gm0_1.Dispose()
                     End If
 
                     'マッピング情報「口５」
@@ -484,6 +488,7 @@ Partial Public Class Form1
                             g8_1.DrawImage(PicSt2_Sfs0_7.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 + 80 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 3.3 * ch_Teki1_1_Rt1_3(Teki_No) + 4.6 * ch_Teki1_1_Rt1_4(Teki_No) + 38 + 40 + 17), ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47 + 29 + 39 + 32 + 35, 46, 78)
                         End If
 
+                        g0_1.Dispose() : gm0_1.Dispose() : gg_4.Dispose() : gg_5.Dispose() : gg_6.Dispose() : gg_7.Dispose() : gg_9.Dispose() : gg_10.Dispose() : gg_11.Dispose() : gg_12.Dispose() : gg_13.Dispose() : g7_1.Dispose() : gm7_1.Dispose() : gg_16.Dispose() : g8_1.Dispose() : gm8_1.Dispose()
                     End If
 
                     'マッピング情報「口５」
@@ -535,6 +540,7 @@ Partial Public Class Form1
                         Dim gg_4 As Graphics = Graphics.FromImage(CanvasWork)
                         gg_4.DrawImage(PicSt2_Huch_0_2.Image, ch_Teki1_1_Px(Teki_No) - 75 + 8 * ch_Teki1_1_Rt1_2(Teki_No), ch_Teki1_1_Py(Teki_No) - 105, 180, 240)
 
+                        gg_2.Dispose() : g0_1.Dispose() : gm0_1.Dispose() : gg_3.Dispose() : gg_4.Dispose()
                     End If
 
                     'マッピング情報「口10」
@@ -580,6 +586,7 @@ Partial Public Class Form1
                         ' both barrels.
                         gg_11.DrawImage(PicSt2_Hou1_2.Image, ch_Teki1_1_Px(Teki_No) - 64, ch_Teki1_1_Py(Teki_No) - 15 - 21, 158, 28)
 
+                        g6_1.Dispose() : gg_4.Dispose() : gg_5.Dispose() : gg_6.Dispose() : gg_7.Dispose() : gg_10.Dispose() : gg_11.Dispose()
                     End If
 
                     'マッピング情報「口11」
@@ -624,6 +631,7 @@ Partial Public Class Form1
                         '画像をキャンバスに描画
                         g0_1.DrawImage(PicSt2_Hou0_3.Image, ch_Teki1_1_Px(Teki_No) - 3, ch_Teki1_1_Py(Teki_No) - 15 - 33, 36, 36)
 
+                        g0_1.Dispose() : gm0_1.Dispose()
                     End If
 
                     'マッピング情報「口14」
@@ -667,6 +675,7 @@ Partial Public Class Form1
                         '画像をキャンバスに描画
                         g0_1.DrawImage(PicSt2_Hou0_3.Image, ch_Teki1_1_Px(Teki_No) - 3, ch_Teki1_1_Py(Teki_No) - 15 - 33, 36, 36)
 
+                        g0_1.Dispose() : gm0_1.Dispose()
                     End If
 
                     'マッピング情報「口15」
@@ -807,6 +816,7 @@ Partial Public Class Form1
                                            30, 76)
                         End If
 
+                        gg_9.Dispose() : gg_10.Dispose() : gg_11.Dispose() : gg_7.Dispose() : gm4_1.Dispose() : gg_8.Dispose() : gg_14.Dispose() : gg_15.Dispose() : gg_16.Dispose() : gg_17.Dispose() : gg_12.Dispose() : gn0_1.Dispose() : gb_2.Dispose() : gg_13.Dispose() : gb_4.Dispose() : gn1_1.Dispose()
                     End If
 
                     'マッピング情報「口16」
@@ -1112,6 +1122,10 @@ Partial Public Class Form1
                                             30, 54)
                         End If
 
+                        g7_4.Dispose() : gm7_4.Dispose() : g7_5.Dispose() : gm7_5.Dispose() : g7_6.Dispose() : gm7_6.Dispose() : g7_7.Dispose() : gm7_7.Dispose()
+                        gg_1.Dispose() : gg_2.Dispose() : gg_3.Dispose() : gg_4.Dispose() : gg_5.Dispose() : gg_6.Dispose() : gg_7.Dispose()
+                        g7_1.Dispose() : gm7_1.Dispose() : g7_2.Dispose() : gm7_2.Dispose() : g7_3.Dispose() : gm7_3.Dispose() : g7_12.Dispose() : gm7_12.Dispose() : g7_13.Dispose() : gm7_13.Dispose()
+                        g7_8.Dispose() : gm7_8.Dispose() : g7_9.Dispose() : gm7_9.Dispose() : g7_10.Dispose() : gm7_10.Dispose() : g7_11.Dispose() : gm7_11.Dispose()
                     End If
 
                     'マッピング情報「口56」
