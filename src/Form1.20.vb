@@ -293,6 +293,8 @@ Partial Public Class Form1
                         ' -13), which centres the sprite on the bullet point. Only the top-left 8
                         ' x 26 of the source image is used.
                         g.DrawImage(Me.PicSt1_Sfs0_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(ie0, ie1) - 4, ch_Teki1_1_C_V1_Val0_0_0_y(ie0, ie1) - 13), New Size(8, 26)), New Rectangle(New Point(0, 0), New Size(8, 26)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix1.Dispose()
                     End If
                 Next ie1
             Next ie0
@@ -305,6 +307,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = matrix1
                         g.DrawImage(Me.PicSt1_Fbs1_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(ie0, ie1) - 4, ch_Teki1_1_C_V1_Val0_0_0_y(ie0, ie1) - 16), New Size(8, 32)), New Rectangle(New Point(0, 0), New Size(8, 32)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix1.Dispose()
                     End If
                 Next ie1
             Next ie0
@@ -319,6 +323,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = matrix1
                         g.DrawImage(Me.PicSt2_Sfs1_0_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(ie0, ie1) - 5, ch_Teki1_1_C_V1_Val0_0_0_y(ie0, ie1) - 16), New Size(10, 32)), New Rectangle(New Point(0, 0), New Size(10, 32)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix1.Dispose()
                     End If
                 Next ie1
             Next ie0
@@ -340,6 +346,8 @@ Partial Public Class Form1
                         If ie0 = 44 Then
                             g.DrawImage(Me.PicSt3_Sfs1_0_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(ie0, ie1) - 7, ch_Teki1_1_C_V1_Val0_0_0_y(ie0, ie1) - 17), New Size(14, 34)), New Rectangle(New Point(0, 0), New Size(14, 34)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix1.Dispose()
                     End If
                 Next ie1
             Next ie0
