@@ -29,6 +29,8 @@ Partial Public Class Form1
                         ' The destination rectangle is centred on (x, y). For example, 22/2 = 11
                         ' and 36/2 = 18, so the top-left corner is (x-11, y-18).
                         g.DrawImage(PicSt1_Sfs0_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(ie0, ie1) - 22 / 2, ch_Teki1_1_C_V2_Val0_0_0_y(ie0, ie1) - 36 / 2), New Size(22, 36)), New Rectangle(New Point(0, 0), New Size(22, 36)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        GMat.Dispose()
                     End If
                 Next ie1
             Next ie0
@@ -41,6 +43,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = GMat
                         g.DrawImage(PicSt1_Sfs3_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(ie0, ie1) - 26 / 2, ch_Teki1_1_C_V2_Val0_0_0_y(ie0, ie1) - 40 / 2), New Size(26, 40)), New Rectangle(New Point(0, 0), New Size(26, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        GMat.Dispose()
                     End If
                 Next ie1
             Next ie0
@@ -57,6 +61,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = GMat
                         g.DrawImage(PicSt2_Sfs0_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(ie0, ie1) - 38 / 2, ch_Teki1_1_C_V2_Val0_0_0_y(ie0, ie1) - 48 / 2), New Size(38, 48)), New Rectangle(New Point(0, 0), New Size(38, 48)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        GMat.Dispose()
                     End If
                 Next ie1
             Next ie0
@@ -69,6 +75,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = GMat
                         g.DrawImage(PicSt2_Sfs1_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(ie0, ie1) - 12 / 2, ch_Teki1_1_C_V2_Val0_0_0_y(ie0, ie1) - 38 / 2), New Size(12, 38)), New Rectangle(New Point(0, 0), New Size(12, 38)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        GMat.Dispose()
                     End If
                 Next ie1
             Next ie0
@@ -86,6 +94,8 @@ Partial Public Class Form1
                         ' turns with the heading.
                         g.DrawImage(PicSt2_Sfs0_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(ie0, ie1) - 10 / 2 - 10, ch_Teki1_1_C_V2_Val0_0_0_y(ie0, ie1) - 38 / 2 - 16), New Size(10, 38)), New Rectangle(New Point(0, 0), New Size(10, 38)), GraphicsUnit.Pixel)
                         g.DrawImage(PicSt2_Sfs0_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(ie0, ie1) - 10 / 2 + 10, ch_Teki1_1_C_V2_Val0_0_0_y(ie0, ie1) - 38 / 2 - 16), New Size(10, 38)), New Rectangle(New Point(0, 0), New Size(10, 38)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        GMat.Dispose()
                     End If
                 Next ie1
             Next ie0
@@ -106,6 +116,8 @@ Partial Public Class Form1
                         If ie0 = 44 Then
                             g.DrawImage(PicSt3_Sfs0_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(ie0, ie1) - 18 / 2, ch_Teki1_1_C_V2_Val0_0_0_y(ie0, ie1) - 40 / 2), New Size(18, 40)), New Rectangle(New Point(0, 0), New Size(18, 40)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        GMat.Dispose()
                     End If
                 Next ie1
             Next ie0
@@ -117,6 +129,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = GMat
                         g.DrawImage(PicSt3_Fbs0_7_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(ie0, ie1) - 12 / 2, ch_Teki1_1_C_V2_Val0_0_0_y(ie0, ie1) - 38 / 2), New Size(12, 38)), New Rectangle(New Point(0, 0), New Size(12, 38)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        GMat.Dispose()
 
                     End If
                 Next ie1
@@ -421,6 +435,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = GMat
                         g.DrawImage(PicSt2_Sfs1_4_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val1_0_0_x(ie0, ie1) - 14 / 2, ch_Teki1_1_C_V2_Val1_0_0_y(ie0, ie1) - 36 / 2), New Size(14, 36)), New Rectangle(New Point(0, 0), New Size(14, 36)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        GMat.Dispose()
                     End If
                 Next ie1
             Next ie0
@@ -440,6 +456,8 @@ Partial Public Class Form1
                         If ie0 = 44 Or ie0 = 45 Then
                             g.DrawImage(PicSt3_Sfs1_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val1_0_0_x(ie0, ie1) - 28 / 2, ch_Teki1_1_C_V2_Val1_0_0_y(ie0, ie1) - 40 / 2), New Size(28, 40)), New Rectangle(New Point(0, 0), New Size(28, 40)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        GMat.Dispose()
                     End If
                 Next ie1
             Next ie0
