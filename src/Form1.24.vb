@@ -108,6 +108,8 @@ Partial Public Class Form1
                         ' source is the top-left 30×40 of the image, so the image must be at least
                         ' that size.
                         g.DrawImage(PicSt1_Hou0_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V3_Val0_0_0_x(i1, i2) - (30 / 2), ch_Teki1_1_C_V3_Val0_0_0_y(i1, i2) - (40 / 2)), New Size(30, 40)), New Rectangle(New Point(0, 0), New Size(30, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next i2
             Next i1
@@ -126,6 +128,8 @@ Partial Public Class Form1
                         g.Transform = mtx
 
                         g.DrawImage(PicSt1_Sfs1_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V3_Val0_0_0_x(i1_2, i2_2) - (18 / 2), ch_Teki1_1_C_V3_Val0_0_0_y(i1_2, i2_2) - (42 / 2)), New Size(18, 42)), New Rectangle(New Point(0, 0), New Size(18, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next i2_2
             Next i1_2
@@ -162,6 +166,8 @@ Partial Public Class Form1
                         If i1 >= 16 And i1 <= 27 Then
                             g.DrawImage(PicSt2_Huch_0_4_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V3_Val0_0_0_x(i1, i2) - (38 / 2), ch_Teki1_1_C_V3_Val0_0_0_y(i1, i2) - (48 / 2)), New Size(38, 48)), New Rectangle(New Point(0, 0), New Size(38, 48)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next i2
             Next i1
@@ -180,6 +186,8 @@ Partial Public Class Form1
                         g.Transform = mtx
 
                         g.DrawImage(PicSt2_Hou0_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V3_Val0_0_0_x(i1_2, i2_2) - (28 / 2), ch_Teki1_1_C_V3_Val0_0_0_y(i1_2, i2_2) - (38 / 2)), New Size(28, 38)), New Rectangle(New Point(0, 0), New Size(28, 38)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next i2_2
             Next i1_2
@@ -218,6 +226,8 @@ Partial Public Class Form1
                         If i1 >= 25 And i1 <= 35 Then
                             g.DrawImage(PicSt3_HouDai0_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V3_Val0_0_0_x(i1, i2) - (30 / 2), ch_Teki1_1_C_V3_Val0_0_0_y(i1, i2) - (40 / 2)), New Size(30, 40)), New Rectangle(New Point(0, 0), New Size(30, 40)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 Next i2
