@@ -34,6 +34,8 @@ Partial Public Class Form1
 						' top-left at (x - 12, y - 19), so it turns about its own centre. Keep the
 						' two points matched if the size changes.
 						myGraphics.DrawImage(PicSt1_Hou0_3_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V3_Val0_0_0_x(j, k) - 24 / 2), CInt(ch_Teki1_1_C_L_V3_Val0_0_0_y(j, k) - 38 / 2)), New Size(24, 38)), New Rectangle(New Point(0, 0), New Size(24, 38)), GraphicsUnit.Pixel)
+						myGraphics.Dispose()
+						myMatrix.Dispose()
 						
 					End If
 				Next 
@@ -58,6 +60,8 @@ Partial Public Class Form1
 						If j >= 31 And j <= 37 Then
 							myGraphics.DrawImage(PicSt1_Sfs0_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V3_Val0_0_0_x(j, k) - 16 / 2), CInt(ch_Teki1_1_C_L_V3_Val0_0_0_y(j, k) - 30 / 2)), New Size(16, 30)), New Rectangle(New Point(0, 0), New Size(16, 30)), GraphicsUnit.Pixel)
 						End If
+						myGraphics.Dispose()
+						myMatrix.Dispose()
 					End If
 				Next 
 			Next 
@@ -75,6 +79,8 @@ Partial Public Class Form1
 						myGraphics.Transform = myMatrix
 						
 						myGraphics.DrawImage(PicSt1_Fbs1_1_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V3_Val0_0_0_x(j, k) - 10 / 2), CInt(ch_Teki1_1_C_L_V3_Val0_0_0_y(j, k) - 34 / 2)), New Size(10, 34)), New Rectangle(New Point(0, 0), New Size(10, 34)), GraphicsUnit.Pixel)
+						myGraphics.Dispose()
+						myMatrix.Dispose()
 						
 					End If
 				Next 
@@ -95,6 +101,8 @@ Partial Public Class Form1
 						myGraphics.Transform = myMatrix
 						
 						myGraphics.DrawImage(PicSt2_Sfs0_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V3_Val0_0_0_x(j, k) - 34 / 2), CInt(ch_Teki1_1_C_L_V3_Val0_0_0_y(j, k) - 54 / 2)), New Size(34, 54)), New Rectangle(New Point(0, 0), New Size(34, 54)), GraphicsUnit.Pixel)
+						myGraphics.Dispose()
+						myMatrix.Dispose()
 						
 					End If
 				Next 
@@ -112,6 +120,8 @@ Partial Public Class Form1
 						myGraphics.Transform = myMatrix
 						
 						myGraphics.DrawImage(PicSt2_Sfs1_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V3_Val0_0_0_x(j, k) - 34 / 2), CInt(ch_Teki1_1_C_L_V3_Val0_0_0_y(j, k) - 46 / 2)), New Size(34, 46)), New Rectangle(New Point(0, 0), New Size(34, 46)), GraphicsUnit.Pixel)
+						myGraphics.Dispose()
+						myMatrix.Dispose()
 					End If
 				Next 
 			Next 
@@ -128,6 +138,8 @@ Partial Public Class Form1
 						myGraphics.Transform = myMatrix
 						
 						myGraphics.DrawImage(PicSt2_Fbs0_9_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V3_Val0_0_0_x(j, k) - 26 / 2), CInt(ch_Teki1_1_C_L_V3_Val0_0_0_y(j, k) - 36 / 2)), New Size(26, 36)), New Rectangle(New Point(0, 0), New Size(26, 36)), GraphicsUnit.Pixel)
+						myGraphics.Dispose()
+						myMatrix.Dispose()
 						
 					End If
 				Next 
@@ -148,6 +160,8 @@ Partial Public Class Form1
 						myGraphics.Transform = myMatrix
 						
 						myGraphics.DrawImage(PicSt2_Fbs0_9_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V3_Val0_0_0_x(j, k) - 26 / 2), CInt(ch_Teki1_1_C_L_V3_Val0_0_0_y(j, k) - 36 / 2)), New Size(26, 36)), New Rectangle(New Point(0, 0), New Size(26, 36)), GraphicsUnit.Pixel)
+						myGraphics.Dispose()
+						myMatrix.Dispose()
 						
 					End If
 				Next 
@@ -165,6 +179,8 @@ Partial Public Class Form1
 						myGraphics.Transform = myMatrix
 						
 						myGraphics.DrawImage(PicSt3_HouDai0_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V3_Val0_0_0_x(j, k) - 28 / 2), CInt(ch_Teki1_1_C_L_V3_Val0_0_0_y(j, k) - 40 / 2)), New Size(28, 40)), New Rectangle(New Point(0, 0), New Size(28, 40)), GraphicsUnit.Pixel)
+						myGraphics.Dispose()
+						myMatrix.Dispose()
 						
 					End If
 				Next 
@@ -190,6 +206,8 @@ Partial Public Class Form1
 						If j = 44 Or j = 45 Then
 							myGraphics.DrawImage(PicSt3_Sfs1_4_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V3_Val0_0_0_x(j, k) - 28 / 2), CInt(ch_Teki1_1_C_L_V3_Val0_0_0_y(j, k) - 38 / 2)), New Size(28, 38)), New Rectangle(New Point(0, 0), New Size(28, 38)), GraphicsUnit.Pixel)
 						End If
+						myGraphics.Dispose()
+						myMatrix.Dispose()
 					End If
 				Next 
 			Next 
@@ -206,6 +224,8 @@ Partial Public Class Form1
 						myGraphics.Transform = myMatrix
 						
 						myGraphics.DrawImage(PicSt3_Fbs0_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V3_Val0_0_0_x(j, k) - 10 / 2), CInt(ch_Teki1_1_C_L_V3_Val0_0_0_y(j, k) - 38 / 2)), New Size(10, 38)), New Rectangle(New Point(0, 0), New Size(10, 38)), GraphicsUnit.Pixel)
+						myGraphics.Dispose()
+						myMatrix.Dispose()
 						
 					End If
 				Next 
