@@ -130,6 +130,8 @@ Partial Public Class Form1
                         ' The 16 by 40 source is drawn at its own size, centred on (x, y), with no
                         ' scaling.
                         g.DrawImage(PicSt1_Hou0_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V3_Val1_0_0_x(pp0, pp1) - 8), CInt(ch_Teki1_1_C_L_V3_Val1_0_0_y(pp0, pp1) - 20)), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        pr0.Dispose()
                     End If
                 Next
             Next
@@ -141,6 +143,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = pr0
                         g.DrawImage(PicSt1_Sfs1_4_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V3_Val1_0_0_x(pp0, pp1) - 11), CInt(ch_Teki1_1_C_L_V3_Val1_0_0_y(pp0, pp1) - 19)), New Size(22, 38)), New Rectangle(New Point(0, 0), New Size(22, 38)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        pr0.Dispose()
                     End If
                 Next
             Next
@@ -152,6 +156,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = pr0
                         g.DrawImage(PicSt1_Sfs3_1_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V3_Val1_0_0_x(pp0, pp1) - 4), CInt(ch_Teki1_1_C_L_V3_Val1_0_0_y(pp0, pp1) - 14)), New Size(8, 28)), New Rectangle(New Point(0, 0), New Size(8, 28)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        pr0.Dispose()
                     End If
                 Next
             Next
@@ -166,6 +172,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = pr0
                         g.DrawImage(PicSt2_Fbs0_9_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V3_Val1_0_0_x(pp0, pp1) - 13), CInt(ch_Teki1_1_C_L_V3_Val1_0_0_y(pp0, pp1) - 18)), New Size(26, 36)), New Rectangle(New Point(0, 0), New Size(26, 36)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        pr0.Dispose()
                     End If
                 Next
             Next
@@ -180,6 +188,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = pr0
                         g.DrawImage(PicSt3_Sfs1_10_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V3_Val1_0_0_x(pp0, pp1) - 24), CInt(ch_Teki1_1_C_L_V3_Val1_0_0_y(pp0, pp1) - 28)), New Size(48, 56)), New Rectangle(New Point(0, 0), New Size(48, 56)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        pr0.Dispose()
                     End If
                 Next
             Next
@@ -354,6 +364,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = pr0
                         g.DrawImage(PicSt2_Fbs0_9_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V3_Val2_0_0_x(pp0, pp1) - 13), CInt(ch_Teki1_1_C_L_V3_Val2_0_0_y(pp0, pp1) - 18)), New Size(26, 36)), New Rectangle(New Point(0, 0), New Size(26, 36)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        pr0.Dispose()
                     End If
                 Next
             Next
