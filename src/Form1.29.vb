@@ -32,6 +32,8 @@ Partial Public Class Form1
                         ' The destination is centred on (x, y): x = 100, y = 200 puts the top-left
                         ' corner at (88, 181).
                         GrTek.DrawImage(PicSt1_Hou0_3_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_R_V3_Val0_0_0_x(Kazu0, Kazu1) - 24 / 2.0#), CInt(ch_Teki1_1_C_R_V3_Val0_0_0_y(Kazu0, Kazu1) - 38 / 2.0#)), New Size(24, 38)), New Rectangle(New Point(0, 0), New Size(24, 38)), GraphicsUnit.Pixel)
+                        GrTek.Dispose()
+                        mat.Dispose()
 					End If
 				Next Kazu1
 			Next Kazu0
