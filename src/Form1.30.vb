@@ -174,6 +174,8 @@ Partial Public Class Form1
                         ' the 16 by 40 image is centred on the shot's position. The Double
                         ' coordinates are rounded to whole pixels.
                         g.DrawImage(PicSt1_Hou0_5_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_C_R_V3_Val1_0_0_x(I, J) - 8, ch_Teki1_1_C_R_V3_Val1_0_0_y(I, J) - 20), New System.Drawing.Size(16, 40)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(16, 40)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
+                        tx.Dispose()
                     End If
                 Next
             Next
@@ -185,6 +187,8 @@ Partial Public Class Form1
                         g = System.Drawing.Graphics.FromImage(CanvasWork)
                         g.Transform = tx
                         g.DrawImage(PicSt1_Sfs1_4_Val01.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_C_R_V3_Val1_0_0_x(I, J) - 11, ch_Teki1_1_C_R_V3_Val1_0_0_y(I, J) - 19), New System.Drawing.Size(22, 38)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(22, 38)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
+                        tx.Dispose()
                     End If
                 Next
             Next
@@ -196,6 +200,8 @@ Partial Public Class Form1
                         g = System.Drawing.Graphics.FromImage(CanvasWork)
                         g.Transform = tx
                         g.DrawImage(PicSt1_Sfs3_1_Val01.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_C_R_V3_Val1_0_0_x(I, J) - 4, ch_Teki1_1_C_R_V3_Val1_0_0_y(I, J) - 14), New System.Drawing.Size(8, 28)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(8, 28)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
+                        tx.Dispose()
                     End If
                 Next
             Next
@@ -210,6 +216,8 @@ Partial Public Class Form1
                         g = System.Drawing.Graphics.FromImage(CanvasWork)
                         g.Transform = tx
                         g.DrawImage(PicSt2_Fbs0_9_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_C_R_V3_Val1_0_0_x(I, J) - 13, ch_Teki1_1_C_R_V3_Val1_0_0_y(I, J) - 18), New System.Drawing.Size(26, 36)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(26, 36)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
+                        tx.Dispose()
                     End If
                 Next
             Next
@@ -224,6 +232,8 @@ Partial Public Class Form1
                         g = System.Drawing.Graphics.FromImage(CanvasWork)
                         g.Transform = tx
                         g.DrawImage(PicSt3_Sfs1_10_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_C_R_V3_Val1_0_0_x(I, J) - 24, ch_Teki1_1_C_R_V3_Val1_0_0_y(I, J) - 28), New System.Drawing.Size(48, 56)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(48, 56)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
+                        tx.Dispose()
                     End If
                 Next
             Next
@@ -448,6 +458,8 @@ Partial Public Class Form1
                         g = System.Drawing.Graphics.FromImage(CanvasWork)
                         g.Transform = tx
                         g.DrawImage(PicSt2_Fbs0_9_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_C_R_V3_Val2_0_0_x(I, J) - 13, ch_Teki1_1_C_R_V3_Val2_0_0_y(I, J) - 18), New System.Drawing.Size(26, 36)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(26, 36)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
+                        tx.Dispose()
                     End If
                 Next
             Next
