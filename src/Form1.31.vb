@@ -182,6 +182,8 @@ Partial Public Class Form1
                         ' size. With Option Strict Off the Double coordinates are converted to
                         ' Integer implicitly.
                         myDrawSurface.DrawImage(PicSt1_Fbs1_2_Val00.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_C_V4_Val0_0_0_x(KZ0, KZ1) - 7, ch_Teki1_1_C_V4_Val0_0_0_y(KZ0, KZ1) - 13), New Size(14, 26)), New Rectangle(New System.Drawing.Point(0, 0), New Size(14, 26)), GraphicsUnit.Pixel)
+                        myDrawSurface.Dispose()
+                        myMatrix.Dispose()
                     End If
 				Next KZ1
 			Next KZ0
@@ -385,6 +387,8 @@ Partial Public Class Form1
 						myDrawSurface.Transform = myMatrix
                         ' This uses the same centring for the 16 by 46 sprite.
                         myDrawSurface.DrawImage(PicSt1_Hou0_7_Val00.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_C_L_V4_Val0_0_0_x(KZ0, KZ1) - 8, ch_Teki1_1_C_L_V4_Val0_0_0_y(KZ0, KZ1) - 23), New Size(16, 46)), New Rectangle(New System.Drawing.Point(0, 0), New Size(16, 46)), GraphicsUnit.Pixel)
+                        myDrawSurface.Dispose()
+                        myMatrix.Dispose()
                     End If
 				Next KZ1
 			Next KZ0
@@ -400,6 +404,8 @@ Partial Public Class Form1
 						myDrawSurface.Transform = myMatrix
                         ' This uses the same centring for the 14 by 44 stage-two sprite.
                         myDrawSurface.DrawImage(PicSt2_Fbs0_5_Val03.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_C_L_V4_Val0_0_0_x(KZ0, KZ1) - 7, ch_Teki1_1_C_L_V4_Val0_0_0_y(KZ0, KZ1) - 22), New Size(14, 44)), New Rectangle(New System.Drawing.Point(0, 0), New Size(14, 44)), GraphicsUnit.Pixel)
+                        myDrawSurface.Dispose()
+                        myMatrix.Dispose()
                     End If
 				Next KZ1
 			Next KZ0
