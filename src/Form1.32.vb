@@ -202,6 +202,8 @@ Partial Public Class Form1
 
                         '(1-3)（２）出力側　rect,Point,Imageを用いて（1）ソース側、デストティネーション側を合体
                         myGraphics1.DrawImage(PicSt2_Fbs0_5_Val03.Image, New Rectangle(New Point(ch_Teki1_1_C_L_V4_Val1_0_0_x(ie0, ie1) - 7, ch_Teki1_1_C_L_V4_Val1_0_0_y(ie0, ie1) - 22), New Size(14, 44)), srcRct_C_L_V1, GraphicsUnit.Pixel)
+                        myGraphics1.Dispose()
+                        myMatrix1.Dispose()
 
                     End If
                 Next
@@ -447,6 +449,8 @@ Partial Public Class Form1
 
                         '(1-3)（２）出力側　rect,Point,Imageを用いて（1）ソース側、デストティネーション側を合体
                         myGraphics1.DrawImage(PicSt1_Hou0_7_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) - 8, ch_Teki1_1_C_R_V4_Val0_0_0_y(ie0, ie1) - 23), New Size(16, 46)), srcRct_C_R_V1, GraphicsUnit.Pixel)
+                        myGraphics1.Dispose()
+                        myMatrix1.Dispose()
                     End If
                 Next
             Next
@@ -474,6 +478,8 @@ Partial Public Class Form1
 
                         '(1-3)（２）出力側　rect,Point,Imageを用いて（1）ソース側、デストティネーション側を合体
                         myGraphics1.DrawImage(PicSt2_Fbs0_5_Val03.Image, New Rectangle(New Point(ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) - 7, ch_Teki1_1_C_R_V4_Val0_0_0_y(ie0, ie1) - 22), New Size(14, 44)), srcRct_C_R_V2, GraphicsUnit.Pixel)
+                        myGraphics1.Dispose()
+                        myMatrix1.Dispose()
                     End If
                 Next
             Next
