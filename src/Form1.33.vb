@@ -211,6 +211,8 @@ Partial Public Class Form1
                     ' sits on (x, y). The Double coordinates become Integer pixels.
                     g.DrawImage(PicSt2_Fbs0_5_Val03.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_C_R_V4_Val1_0_0_x(ie0, ie1) - 7, ch_Teki1_1_C_R_V4_Val1_0_0_y(ie0, ie1) - 22),
                                                                 New Size(14, 44)), New System.Drawing.Rectangle(New Point(0, 0), New Size(14, 44)), System.Drawing.GraphicsUnit.Pixel)
+                    g.Dispose()
+                    matrix.Dispose()
                 End If
 
             Next ie1
@@ -451,6 +453,8 @@ Partial Public Class Form1
                         g.Transform = matrix
                         g.DrawImage(PicSt1_Sfs3_1_Val00.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_C_V5_Val0_0_0_x(ie0, ie1) - 14, ch_Teki1_1_C_V5_Val0_0_0_y(ie0, ie1) - 22),
                                                                    New Size(28, 44)), New System.Drawing.Rectangle(New Point(0, 0), New Size(28, 44)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next ie1
             Next ie0
@@ -479,6 +483,8 @@ Partial Public Class Form1
                         g.Transform = matrix
                         g.DrawImage(PicSt2_Hou1_1_Val00.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_C_V5_Val0_0_0_x(ie0, ie1) - 20, ch_Teki1_1_C_V5_Val0_0_0_y(ie0, ie1) - 21),
                                                                    New Size(40, 42)), New System.Drawing.Rectangle(New Point(0, 0), New Size(40, 42)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next ie1
             Next ie0
