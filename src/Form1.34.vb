@@ -237,6 +237,8 @@ Partial Public Class Form1
 						' The destination rectangle is offset by half its size (8, 23), which
 						' centres the 16 x 46 sprite on the bullet and on the rotation pivot.
 						g.DrawImage(PicSt1_Hou0_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V5_Val0_0_0_x(i, j) - 8), CInt(ch_Teki1_1_C_L_V5_Val0_0_0_y(i, j) - 23)), New Size(16, 46)), New Rectangle(New Point(0, 0), New Size(16, 46)), GraphicsUnit.Pixel)
+						g.Dispose()
+						m.Dispose()
 					End If
 				Next 
 			Next 
@@ -254,6 +256,8 @@ Partial Public Class Form1
 						If i >= 11 And i <= 14 Then g.DrawImage(PicSt2_HouDai1_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V5_Val0_0_0_x(i, j) - 10), CInt(ch_Teki1_1_C_L_V5_Val0_0_0_y(i, j) - 23)), New Size(20, 46)), New Rectangle(New Point(0, 0), New Size(20, 46)), GraphicsUnit.Pixel)
 						' Centred the same way: 58 x 60 offset by (29, 30).
 						If i = 15 Then g.DrawImage(PicSt2_Sfs0_7_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V5_Val0_0_0_x(i, j) - 29), CInt(ch_Teki1_1_C_L_V5_Val0_0_0_y(i, j) - 30)), New Size(58, 60)), New Rectangle(New Point(0, 0), New Size(58, 60)), GraphicsUnit.Pixel)
+						g.Dispose()
+						m.Dispose()
 					End If
 				Next 
 			Next 
@@ -265,6 +269,8 @@ Partial Public Class Form1
 						g = Graphics.FromImage(CanvasWork)
 						g.Transform = m
 						If i >= 37 And i <= 40 Then g.DrawImage(PicSt2_Sfs1_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_C_L_V5_Val0_0_0_x(i, j) - 18), CInt(ch_Teki1_1_C_L_V5_Val0_0_0_y(i, j) - 23)), New Size(36, 46)), New Rectangle(New Point(0, 0), New Size(36, 46)), GraphicsUnit.Pixel)
+						g.Dispose()
+						m.Dispose()
 					End If
 				Next 
 			Next 
