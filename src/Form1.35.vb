@@ -266,6 +266,8 @@ Partial Public Class Form1
                         ' The 16x46 sprite is offset by half its size so its centre sits on the
                         ' shell position.
                         g.DrawImage(PicSt1_Hou0_7_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_R_V5_Val0_0_0_x(i, j) - 8, ch_Teki1_1_C_R_V5_Val0_0_0_y(i, j) - 23), New Size(16, 46)), New Rectangle(New Point(0, 0), New Size(16, 46)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        AfineMatrix.Dispose()
                     End If
                 Next j
             Next i
@@ -286,6 +288,8 @@ Partial Public Class Form1
                         If i = 15 Then
                             g.DrawImage(PicSt2_Sfs0_7_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_R_V5_Val0_0_0_x(i, j) - 29, ch_Teki1_1_C_R_V5_Val0_0_0_y(i, j) - 30), New Size(58, 60)), New Rectangle(New Point(0, 0), New Size(58, 60)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        AfineMatrix.Dispose()
                     End If
                 Next j
             Next i
@@ -300,6 +304,8 @@ Partial Public Class Form1
                         If i >= 37 And i <= 40 Then
                             g.DrawImage(PicSt2_Sfs1_5_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_R_V5_Val0_0_0_x(i, j) - 18, ch_Teki1_1_C_R_V5_Val0_0_0_y(i, j) - 23), New Size(36, 46)), New Rectangle(New Point(0, 0), New Size(36, 46)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        AfineMatrix.Dispose()
                     End If
                 Next j
             Next i
