@@ -36,6 +36,8 @@ Partial Public Class Form1
 						' sprite on the pivot point. If the size changes, the offsets must change
 						' with it or the sprite will swing off centre when rotated.
 						g.DrawImage(PicSt1_Sfs2_13_Val00.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_Arm_L_V5_Val0_0_0_x(Kazu0, Kazu1) - 13, ch_Teki1_1_Arm_L_V5_Val0_0_0_y(Kazu0, Kazu1) - 22), New System.Drawing.Size(26, 44)), New Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(26, 44)), GraphicsUnit.Pixel)
+						g.Dispose()
+						idMatrix.Dispose()
 						
 					End If
 					
@@ -53,6 +55,8 @@ Partial Public Class Form1
 						
 						' The offsets 11 and 17 are half of 22 x 34.
 						g.DrawImage(PicSt1_Fbs1_5_Val00.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_Arm_L_V5_Val0_0_0_x(Kazu0, Kazu1) - 11, ch_Teki1_1_Arm_L_V5_Val0_0_0_y(Kazu0, Kazu1) - 17), New System.Drawing.Size(22, 34)), New Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(22, 34)), GraphicsUnit.Pixel)
+						g.Dispose()
+						idMatrix.Dispose()
 						
 					End If
 					
@@ -73,6 +77,8 @@ Partial Public Class Form1
 						
 						' The offsets 19 and 26 are half of 38 x 52.
 						g.DrawImage(PicSt2_Sfs2_11_Val00.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_Arm_L_V5_Val0_0_0_x(Kazu0, Kazu1) - 19, ch_Teki1_1_Arm_L_V5_Val0_0_0_y(Kazu0, Kazu1) - 26), New System.Drawing.Size(38, 52)), New Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(38, 52)), GraphicsUnit.Pixel)
+						g.Dispose()
+						idMatrix.Dispose()
 						
 					End If
 					
@@ -90,6 +96,8 @@ Partial Public Class Form1
 						
 						' The offsets 9 and 22 are half of 18 x 44.
 						g.DrawImage(PicSt2_Fbs0_6_Val03.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_Arm_L_V5_Val0_0_0_x(Kazu0, Kazu1) - 9, ch_Teki1_1_Arm_L_V5_Val0_0_0_y(Kazu0, Kazu1) - 22), New System.Drawing.Size(18, 44)), New Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(18, 44)), GraphicsUnit.Pixel)
+						g.Dispose()
+						idMatrix.Dispose()
 						
 					End If
 					
@@ -110,6 +118,8 @@ Partial Public Class Form1
 						
 						' The offsets 15 and 24 are half of 30 x 48.
 						g.DrawImage(PicSt3_Robo0_11_Val00.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_Arm_L_V5_Val0_0_0_x(Kazu0, Kazu1) - 15, ch_Teki1_1_Arm_L_V5_Val0_0_0_y(Kazu0, Kazu1) - 24), New System.Drawing.Size(30, 48)), New Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(30, 48)), GraphicsUnit.Pixel)
+						g.Dispose()
+						idMatrix.Dispose()
 						
 					End If
 					
@@ -127,6 +137,8 @@ Partial Public Class Form1
 						
 						' The offsets 31 and 27 are half of 62 x 54.
 						g.DrawImage(PicSt3_Sfs2_14_Val00.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_Arm_L_V5_Val0_0_0_x(Kazu0, Kazu1) - 31, ch_Teki1_1_Arm_L_V5_Val0_0_0_y(Kazu0, Kazu1) - 27), New System.Drawing.Size(62, 54)), New Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(62, 54)), GraphicsUnit.Pixel)
+						g.Dispose()
+						idMatrix.Dispose()
 						
 					End If
 					
@@ -144,6 +156,8 @@ Partial Public Class Form1
 						
 						' The offsets 7 and 23 are half of 14 x 46.
 						g.DrawImage(PicSt3_Fbs0_6_Val01.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_Arm_L_V5_Val0_0_0_x(Kazu0, Kazu1) - 7, ch_Teki1_1_Arm_L_V5_Val0_0_0_y(Kazu0, Kazu1) - 23), New System.Drawing.Size(14, 46)), New Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(14, 46)), GraphicsUnit.Pixel)
+						g.Dispose()
+						idMatrix.Dispose()
 						
 					End If
 					
@@ -387,6 +401,8 @@ Partial Public Class Form1
 						' The offsets 9 and 22 are half of 18 x 44, the same sprite as stage 2,
 						' slot 56, in the L-Arm Val0 drawing.
 						g.DrawImage(PicSt2_Fbs0_6_Val03.Image, New Rectangle(New System.Drawing.Point(ch_Teki1_1_Arm_L_V5_Val1_0_0_x(Kazu0, Kazu1) - 9, ch_Teki1_1_Arm_L_V5_Val1_0_0_y(Kazu0, Kazu1) - 22), New System.Drawing.Size(18, 44)), New Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(18, 44)), GraphicsUnit.Pixel)
+						g.Dispose()
+						idMatrix.Dispose()
 						
 					End If
 					
