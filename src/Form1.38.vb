@@ -199,13 +199,13 @@ Partial Public Class Form1
 					' The hit test runs in the same frame, including for a shot just parked. Shots
 					' at x <= 0 are never tested.
 					If ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) > 0 Then
-						If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+						If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 							' The hit box spans x from Px + 20 to Px + 50 and y from Py + 30 to Py
 							' + 70, an area 30 wide and 40 tall.
 							If ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 50 Then
 								If ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) <= ch_Jiki1_1_Py + 70 Then
 									' Only the flag is set. The shot stays active and keeps
-									' flying, and further hits just set the flag again.
+									' flying.
 									ch_Jiki1_1_BonBon = 1
 								End If
 							End If
