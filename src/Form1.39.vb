@@ -24,6 +24,8 @@ Partial Public Class Form1
                         ' centres the 26x44 image on x, y. The other blocks follow the same rule
                         ' with their own sizes.
                         gc.DrawImage(PicSt1_Sfs2_13_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) - 13), CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) - 22)), New Size(26, 44)), New Rectangle(New Point(0, 0), New Size(26, 44)), GraphicsUnit.Pixel)
+                        gc.Dispose()
+                        matrix.Dispose()
                     End If
                 Next j
             Next i
@@ -36,6 +38,8 @@ Partial Public Class Form1
                         gc = Graphics.FromImage(CanvasWork)
                         gc.Transform = matrix
                         gc.DrawImage(PicSt1_Fbs1_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) - 11), CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) - 17)), New Size(22, 34)), New Rectangle(New Point(0, 0), New Size(22, 34)), GraphicsUnit.Pixel)
+                        gc.Dispose()
+                        matrix.Dispose()
                     End If
                 Next j
             Next i
@@ -52,6 +56,8 @@ Partial Public Class Form1
                         gc = Graphics.FromImage(CanvasWork)
                         gc.Transform = matrix
                         gc.DrawImage(PicSt2_Sfs2_11_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) - 19), CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) - 26)), New Size(38, 52)), New Rectangle(New Point(0, 0), New Size(38, 52)), GraphicsUnit.Pixel)
+                        gc.Dispose()
+                        matrix.Dispose()
                     End If
                 Next j
             Next i
@@ -64,6 +70,8 @@ Partial Public Class Form1
                         gc = Graphics.FromImage(CanvasWork)
                         gc.Transform = matrix
                         gc.DrawImage(PicSt2_Fbs0_6_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) - 9), CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) - 22)), New Size(18, 44)), New Rectangle(New Point(0, 0), New Size(18, 44)), GraphicsUnit.Pixel)
+                        gc.Dispose()
+                        matrix.Dispose()
                     End If
                 Next j
             Next i
@@ -79,6 +87,8 @@ Partial Public Class Form1
                         gc = Graphics.FromImage(CanvasWork)
                         gc.Transform = matrix
                         gc.DrawImage(PicSt3_Robo0_11_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) - 15), CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) - 24)), New Size(30, 48)), New Rectangle(New Point(0, 0), New Size(30, 48)), GraphicsUnit.Pixel)
+                        gc.Dispose()
+                        matrix.Dispose()
                     End If
                 Next j
             Next i
@@ -91,6 +101,8 @@ Partial Public Class Form1
                         gc = Graphics.FromImage(CanvasWork)
                         gc.Transform = matrix
                         gc.DrawImage(PicSt3_Sfs2_14_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) - 31), CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) - 27)), New Size(62, 54)), New Rectangle(New Point(0, 0), New Size(62, 54)), GraphicsUnit.Pixel)
+                        gc.Dispose()
+                        matrix.Dispose()
                     End If
                 Next j
             Next i
@@ -103,6 +115,8 @@ Partial Public Class Form1
                         gc = Graphics.FromImage(CanvasWork)
                         gc.Transform = matrix
                         gc.DrawImage(PicSt3_Fbs0_6_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) - 7), CInt(ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) - 23)), New Size(14, 46)), New Rectangle(New Point(0, 0), New Size(14, 46)), GraphicsUnit.Pixel)
+                        gc.Dispose()
+                        matrix.Dispose()
                     End If
                 Next j
             Next i
