@@ -360,7 +360,7 @@ Partial Class Form1
         Me.PicBack_Wide_5_0_0.Location = New System.Drawing.Point(-1, 91)
         Me.PicBack_Wide_5_0_0.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
         Me.PicBack_Wide_5_0_0.Name = "PicBack_Wide_5_0_0"
-        Me.PicBack_Wide_5_0_0.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 12)
+        Me.PicBack_Wide_5_0_0.Size = New System.Drawing.Size(19, 12)
         Me.PicBack_Wide_5_0_0.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicBack_Wide_5_0_0.TabIndex = 192
         Me.PicBack_Wide_5_0_0.TabStop = False
