@@ -190,39 +190,41 @@ Partial Public Class Form1
 			' Eight 320x360 tiles build two stacked copies of the 640x720 source, one from Py -
 			' 720 and one from Py. As Py grows, the upper copy fills the gap opened above the
 			' lower one.
-			Graphics.FromImage(CanvasWork).DrawImage(
+			Using g As Graphics = Graphics.FromImage(CanvasWork)
+			g.DrawImage(
 			Img,
 			New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py - 720), New Size(320, 360)),
 			New Rectangle(New Point(0, 0), New Size(320, 360)), GraphicsUnit.Pixel)
-			Graphics.FromImage(CanvasWork).DrawImage(
+			g.DrawImage(
 			Img,
 			New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py - 720), New Size(320, 360)),
 			New Rectangle(New Point(320, 0), New Size(320, 360)), GraphicsUnit.Pixel)
-			Graphics.FromImage(CanvasWork).DrawImage(
+			g.DrawImage(
 			Img,
 			New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py - 360), New Size(320, 360)),
 			New Rectangle(New Point(0, 360), New Size(320, 360)), GraphicsUnit.Pixel)
-			Graphics.FromImage(CanvasWork).DrawImage(
+			g.DrawImage(
 			Img,
 			New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py - 360), New Size(320, 360)),
 			New Rectangle(New Point(320, 360), New Size(320, 360)), GraphicsUnit.Pixel)
 
-			Graphics.FromImage(CanvasWork).DrawImage(
+			g.DrawImage(
 			Img,
 			New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py), New Size(320, 360)),
 			New Rectangle(New Point(0, 0), New Size(320, 360)), GraphicsUnit.Pixel)
-			Graphics.FromImage(CanvasWork).DrawImage(
+			g.DrawImage(
 			Img,
 			New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py), New Size(320, 360)),
 			New Rectangle(New Point(320, 0), New Size(320, 360)), GraphicsUnit.Pixel)
-			Graphics.FromImage(CanvasWork).DrawImage(
+			g.DrawImage(
 			Img,
 			New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py + 360), New Size(320, 360)),
 			New Rectangle(New Point(0, 360), New Size(320, 360)), GraphicsUnit.Pixel)
-			Graphics.FromImage(CanvasWork).DrawImage(
+			g.DrawImage(
 			Img,
 			New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py + 360), New Size(320, 360)),
 			New Rectangle(New Point(320, 360), New Size(320, 360)), GraphicsUnit.Pixel)
+			End Using
 #Enable Warning BC42016 ' 暗黙的な型変換です。'Integer' から 'Single' への変換です。
 		Else
 			' When off, only the rectangle at x = WG, B270 wide and B480 tall, is blacked. The
@@ -278,13 +280,15 @@ Partial Public Class Form1
 				' keep the 640:720 shape of the source. At t = 100 the rectangle is 320x360 with
 				' its corner at (WG + 160, 180). Double results are rounded into Integer per
 				' coordinate, so the centre can drift by a pixel.
-				Graphics.FromImage(CanvasWork).DrawImage(PicBack4_0_0_Frm00.Image,
+				Using g As Graphics = Graphics.FromImage(CanvasWork)
+				g.DrawImage(PicBack4_0_0_Frm00.Image,
 					New Rectangle(New Point(WG + 320 - 1.6 * (m_GameTime - Suu501),
 					360 - 1.8 * (m_GameTime - Suu501)),
 					New Size(3.2 * (m_GameTime - Suu501),
 					3.6 * (m_GameTime - Suu501))),
 					New Rectangle(New Point(0, 0), New Size(640, 720)),
 					GraphicsUnit.Pixel)
+				End Using
 #Enable Warning BC42016 ' 暗黙的な型変換です。'Double' から 'Single' への変換です。
 #Enable Warning BC42016 ' 暗黙的な型変換です。'Double' から 'Integer' への変換です。
 
@@ -294,13 +298,15 @@ Partial Public Class Form1
 			If m_GameTime >= Suu501 And m_GameTime <= Suu900 Then
 				' Wide mode centres on (640, 360) and grows 1.6 times faster: 5.12 = 1.6 x 3.2 and
 				' 5.76 = 1.6 x 3.6, so the 640:720 shape is kept. At t = 100 the frame is 512x576.
-				Graphics.FromImage(CanvasWork).DrawImage(PicBack4_0_0_Frm00.Image,
+				Using g As Graphics = Graphics.FromImage(CanvasWork)
+				g.DrawImage(PicBack4_0_0_Frm00.Image,
 					New Rectangle(New Point(640 - 2.5600000000000005 * (m_GameTime - Suu501),
 					360 - 2.8800000000000003 * (m_GameTime - Suu501)),
 					New Size(5.120000000000001 * (m_GameTime - Suu501),
 					5.760000000000001 * (m_GameTime - Suu501))),
 					New Rectangle(New Point(0, 0), New Size(640, 720)),
 					GraphicsUnit.Pixel)
+				End Using
 			End If
 		End If
 	End Sub
@@ -368,25 +374,27 @@ Partial Public Class Form1
 		' Left strip (x 0..WG) and right strip (from WG + B270) are each drawn at Py - B480 and at
 		' Py. This repeats them every B480, which matches the wrap in MoveBack0_0_0. Only Py is
 		' used, and the source x ranges equal the target ones.
-		Graphics.FromImage(CanvasWork).DrawImage(
+		Using g As Graphics = Graphics.FromImage(CanvasWork)
+		g.DrawImage(
 		Img00,
 		New Rectangle(New Point(0, ch_Back0_0_0_Py - B480), New Size(WG, B480)),
 		New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
 
-		Graphics.FromImage(CanvasWork).DrawImage(
+		g.DrawImage(
 		Img00,
 		New Rectangle(New Point(WG + B270, ch_Back0_0_0_Py - B480), New Size(WG, B480)),
 		New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
 
-		Graphics.FromImage(CanvasWork).DrawImage(
+		g.DrawImage(
 		Img00,
 		New Rectangle(New Point(0, ch_Back0_0_0_Py), New Size(WG, B480)),
 		New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
 
-		Graphics.FromImage(CanvasWork).DrawImage(
+		g.DrawImage(
 		Img00,
 		New Rectangle(New Point(WG + B270, ch_Back0_0_0_Py), New Size(WG, B480)),
 		New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+		End Using
 #Enable Warning BC42016 ' 暗黙的な型変換です。'Integer' から 'Single' への変換です。
 	End Sub
 	''' <summary>
