@@ -264,6 +264,8 @@ Partial Public Class Form1
                         g.DrawImage(PicSt1_Fbs1_9_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V3_Val0_0_0_x(iz0, iz1) - 26), CInt(ch_Teki1_1_Hou_L_V3_Val0_0_0_y(iz0, iz1) - 28)), New Size(52, 56)), _
                           New Rectangle(New Point(0, 0), New Size(52, 56)), _
                           GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next
             Next
@@ -282,6 +284,8 @@ Partial Public Class Form1
                         g.DrawImage(PicSt2_Fbs0_8_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V3_Val0_0_0_x(iz0, iz1) - 19), CInt(ch_Teki1_1_Hou_L_V3_Val0_0_0_y(iz0, iz1) - 26)), New Size(38, 52)), _
                           New Rectangle(New Point(0, 0), New Size(38, 52)), _
                           GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next
             Next
@@ -301,6 +305,8 @@ Partial Public Class Form1
                         g.DrawImage(PicSt3_Fbs0_15_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V3_Val0_0_0_x(iz0, iz1) - 32), CInt(ch_Teki1_1_Hou_L_V3_Val0_0_0_y(iz0, iz1) - 28)), New Size(64, 56)), _
                           New Rectangle(New Point(0, 0), New Size(64, 56)), _
                           GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next
             Next
