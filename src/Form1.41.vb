@@ -26,6 +26,8 @@ Partial Public Class Form1
                         ' -18/-22 offsets are half that size, centring the sprite on the bullet's
                         ' x,y.
                         g.DrawImage(PicSt3_Fbs0_13_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_L_V3_Val1_0_0_x(ie0, ie1) - 18), CInt(ch_Teki1_1_Hou_L_V3_Val1_0_0_y(ie0, ie1) - 22)), New Size(36, 44)), New Rectangle(New Point(0, 0), New Size(36, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Matrix1.Dispose()
 
                     End If
                 Next
@@ -344,6 +346,8 @@ Partial Public Class Form1
                         g.Transform = Matrix1
 
                         g.DrawImage(PicSt1_Fbs1_9_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_R_V3_Val0_0_0_x(ie0, ie1) - 26), CInt(ch_Teki1_1_Hou_R_V3_Val0_0_0_y(ie0, ie1) - 28)), New Size(52, 56)), New Rectangle(New Point(0, 0), New Size(52, 56)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Matrix1.Dispose()
 
                     End If
                 Next
@@ -364,6 +368,8 @@ Partial Public Class Form1
                         g.Transform = Matrix1
 
                         g.DrawImage(PicSt2_Fbs0_8_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_R_V3_Val0_0_0_x(ie0, ie1) - 19), CInt(ch_Teki1_1_Hou_R_V3_Val0_0_0_y(ie0, ie1) - 26)), New Size(38, 52)), New Rectangle(New Point(0, 0), New Size(38, 52)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Matrix1.Dispose()
 
                     End If
                 Next
@@ -384,6 +390,8 @@ Partial Public Class Form1
                         g.Transform = Matrix1
 
                         g.DrawImage(PicSt3_Fbs0_15_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_R_V3_Val0_0_0_x(ie0, ie1) - 32), CInt(ch_Teki1_1_Hou_R_V3_Val0_0_0_y(ie0, ie1) - 28)), New Size(64, 56)), New Rectangle(New Point(0, 0), New Size(64, 56)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Matrix1.Dispose()
 
                     End If
                 Next
