@@ -119,6 +119,8 @@ Partial Public Class Form1
 						' The 36×44 sprite is centred on (x, y), the same point the rotation
 						' pivots on.
 						g.DrawImage(PicSt3_Fbs0_13_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_R_V3_Val1_0_0_x(ie0, ie1) - 18), CInt(ch_Teki1_1_Hou_R_V3_Val1_0_0_y(ie0, ie1) - 22)), New Size(36, 44)), New Rectangle(New Point(0, 0), New Size(36, 44)), GraphicsUnit.Pixel)
+						g.Dispose()
+						mtx.Dispose()
 
 					End If
 					
