@@ -129,6 +129,8 @@ Partial Public Class Form1
                         ' by 38 gives offsets 13 and 19.
                         If ie0 >= 38 And ie0 <= 40 Then g.DrawImage(PicSt1_Sfs2_8_Val00.Image, New Rectangle(New Point(ch_Teki1_1_YW_V2_Val0_0_0_x(ie0, ie1) - (13), ch_Teki1_1_YW_V2_Val0_0_0_y(ie0, ie1) - (19)), New Size(26, 38)), New Rectangle(New Point(0, 0), New Size(26, 38)), GraphicsUnit.Pixel)
                         If ie0 >= 41 And ie0 <= 43 Then g.DrawImage(PicSt1_Sfs3_2_Val02.Image, New Rectangle(New Point(ch_Teki1_1_YW_V2_Val0_0_0_x(ie0, ie1) - (14), ch_Teki1_1_YW_V2_Val0_0_0_y(ie0, ie1) - (20)), New Size(28, 40)), New Rectangle(New Point(0, 0), New Size(28, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix1.Dispose()
                     End If
                 Next ie1
             Next ie0
@@ -264,14 +266,14 @@ Partial Public Class Form1
                     If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
                         ' For stage 3 the base is Px + 15, and y is based on Py - 25 - MAX.
                         ch_Teki1_1_YW_BW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - (85) - (100) - ((0.5) * ch_Teki1_1_Rt1_2(Kazu0)) - ((2.2) * ch_Teki1_1_Rt1_3(Kazu0)) + 200 + (130) * Math.Cos((190 + ((1.1) * ch_Teki1_1_Rt1_10(Kazu0))) * Math.PI / 180)
-                        ch_Teki1_1_YW_BW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - (15) - ch_Teki1_1_C_V1_Val0_0_0_MAX - (45) + 35 + (130) * Math.Sin((190 + ((1.3) * ch_Teki1_1_Rt1_10(Kazu0))) * Math.PI / 180)
+                        ch_Teki1_1_YW_BW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - (15) - ch_Teki1_1_C_V1_Val0_0_0_MAX - (45) + 35 + (130) * Math.Sin((190 + ((1.1) * ch_Teki1_1_Rt1_10(Kazu0))) * Math.PI / 180)
                         ' On stage 3 the craft's heading points outward along the same angle it
                         ' was placed at on the ring.
                         ch_Teki1_1_YW_BW_V2_Val0_0_0_dr(Kazu0, Kazu1) = ((190 + ((1.1) * ch_Teki1_1_Rt1_10(Kazu0))) * Math.PI / 180)
                     End If
                     If Kazu1 >= 20 And Kazu1 <= 39 Then
                         ch_Teki1_1_YW_BW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - (85) + (100) + ((+0.5) * ch_Teki1_1_Rt1_2(Kazu0)) + ((2.2) * ch_Teki1_1_Rt1_3(Kazu0)) + (130) * Math.Cos((350 + ((1.1) * ch_Teki1_1_Rt1_10(Kazu0))) * Math.PI / 180)
-                        ch_Teki1_1_YW_BW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - (15) - ch_Teki1_1_C_V1_Val0_0_0_MAX - (45) + 35 + (130) * Math.Sin((350 + ((1.3) * ch_Teki1_1_Rt1_10(Kazu0))) * Math.PI / 180)
+                        ch_Teki1_1_YW_BW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - (15) - ch_Teki1_1_C_V1_Val0_0_0_MAX - (45) + 35 + (130) * Math.Sin((350 + ((1.1) * ch_Teki1_1_Rt1_10(Kazu0))) * Math.PI / 180)
                         ch_Teki1_1_YW_BW_V2_Val0_0_0_dr(Kazu0, Kazu1) = ((350 + ((1.1) * ch_Teki1_1_Rt1_10(Kazu0))) * Math.PI / 180)
                     End If
                 End If
