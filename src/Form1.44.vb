@@ -208,7 +208,7 @@ Partial Public Class Form1
         ' The stage and index ranges here must match the ones in PutTeki1_1_V18_108_En_C_Val0_0_0
         ' that set a start position. Otherwise a ring starts from wherever the slot was last
         ' parked.
-        If m_Back_No = 1 And ((Kazu0 >= 0 And Kazu0 <= 37) Or (Kazu0 >= 41 And Kazu0 <= 43)) Or m_Back_No = 2 And ((Kazu0 >= 0 And Kazu0 <= 40)) Or m_Back_No = 3 And ((Kazu0 >= 0 And Kazu0 <= 35) Or (Kazu0 >= 41 And Kazu0 <= 45) Or (Kazu0 = 56)) Then
+        If m_Back_No = 1 And ((Kazu0 >= 0 And Kazu0 <= 37) Or (Kazu0 >= 41 And Kazu0 <= 43)) Or m_Back_No = 2 And ((Kazu0 >= 0 And Kazu0 <= 14) Or (Kazu0 >= 16 And Kazu0 <= 40)) Or m_Back_No = 3 And ((Kazu0 >= 0 And Kazu0 <= 35) Or (Kazu0 >= 41 And Kazu0 <= 45) Or (Kazu0 = 56)) Then
             ch_Teki1_1_V18_108_En_C_Val0_0_0_cnt(Kazu0) += 1
             If ch_Teki1_1_V18_108_En_C_Val0_0_0_cnt(Kazu0) = 10 Then
                 For ii = 0 To 17
@@ -316,6 +316,8 @@ Partial Public Class Form1
                         ' about its own middle. Its source rectangle is the same size, so the
                         ' sprite is not scaled.
                         g.DrawImage(PicSt1_Sfs2_6_Val02.Image, New Rectangle(New Point(CType(ch_Teki1_1_YW_BW_V2_Val0_0_0_x(i, j) - 15.0, Integer), CType(ch_Teki1_1_YW_BW_V2_Val0_0_0_y(i, j) - 19.0, Integer)), New Size(30, 38)), New Rectangle(New Point(0, 0), New Size(30, 38)), GraphicsUnit.Pixel)       '表示座標
+                        g.Dispose()
+                        spinmatrix.Dispose()
                     End If
                 Next j
             Next i
@@ -332,6 +334,8 @@ Partial Public Class Form1
                         g.Transform = spinmatrix 'Transform で角度を代入
                         ' The 26 by 42 sprite is centred on (x, y) with -13 and -21.
                         g.DrawImage(PicSt2_Sfs2_5_Val01.Image, New Rectangle(New Point(CType(ch_Teki1_1_YW_BW_V2_Val0_0_0_x(i, j) - 13.0, Integer), CType(ch_Teki1_1_YW_BW_V2_Val0_0_0_y(i, j) - 21.0, Integer)), New Size(26, 42)), New Rectangle(New Point(0, 0), New Size(26, 42)), GraphicsUnit.Pixel)       '表示座標
+                        g.Dispose()
+                        spinmatrix.Dispose()
                     End If
                 Next j
             Next i
@@ -348,6 +352,8 @@ Partial Public Class Form1
                         g.Transform = spinmatrix 'Transform で角度を代入
                         ' The 18 by 42 sprite is centred on (x, y) with -9 and -21.
                         g.DrawImage(PicSt3_Robo0_5_Val00.Image, New Rectangle(New Point(CType(ch_Teki1_1_YW_BW_V2_Val0_0_0_x(i, j) - 9.0, Integer), CType(ch_Teki1_1_YW_BW_V2_Val0_0_0_y(i, j) - 21.0, Integer)), New Size(18, 42)), New Rectangle(New Point(0, 0), New Size(18, 42)), GraphicsUnit.Pixel)       '表示座標
+                        g.Dispose()
+                        spinmatrix.Dispose()
                     End If
                 Next j
             Next i
