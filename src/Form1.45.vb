@@ -45,6 +45,8 @@ Partial Public Class Form1
                         If i1 >= 41 And i1 <= 43 Then
                             CanvasG.DrawImage(Me.PicSt1_Sfs3_1_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i1, i2) - 8), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i1, i2) - 20)), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
                         End If
+                        CanvasG.Dispose()
+                        mat.Dispose()
 
                     End If
                 Next i2
@@ -84,6 +86,8 @@ Partial Public Class Form1
                         If i1 >= 37 And i1 <= 40 Then
                             CanvasG.DrawImage(Me.PicSt2_Hou0_0_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i1, i2) - 10), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i1, i2) - 21)), New Size(20, 42)), New Rectangle(New Point(0, 0), New Size(20, 42)), GraphicsUnit.Pixel)
                         End If
+                        CanvasG.Dispose()
+                        mat.Dispose()
 
                     End If
                 Next i2
@@ -116,6 +120,8 @@ Partial Public Class Form1
                         If i1 >= 25 And i1 <= 35 Then
                             CanvasG.DrawImage(Me.PicSt3_HouDai0_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i1, i2) - 13), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i1, i2) - 21)), New Size(26, 42)), New Rectangle(New Point(0, 0), New Size(26, 42)), GraphicsUnit.Pixel)
                         End If
+                        CanvasG.Dispose()
+                        mat.Dispose()
 
                     End If
                 Next i2
@@ -140,6 +146,8 @@ Partial Public Class Form1
                         If i1 = 44 Or i1 = 45 Then
                             CanvasG.DrawImage(Me.PicSt3_Sfs1_0_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i1, i2) - 10), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i1, i2) - 19)), New Size(20, 38)), New Rectangle(New Point(0, 0), New Size(20, 38)), GraphicsUnit.Pixel)
                         End If
+                        CanvasG.Dispose()
+                        mat.Dispose()
 
                     End If
                 Next i2
@@ -159,6 +167,8 @@ Partial Public Class Form1
                         CanvasG.Transform = mat
 
                         CanvasG.DrawImage(Me.PicSt3_Fbs0_0_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i1, i2) - 10), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i1, i2) - 22)), New Size(20, 44)), New Rectangle(New Point(0, 0), New Size(20, 44)), GraphicsUnit.Pixel)
+                        CanvasG.Dispose()
+                        mat.Dispose()
                     End If
                 Next i2
             Next i1
