@@ -40,6 +40,8 @@ Partial Public Class Form1
 									.DrawImage(PicSt1_Sfs3_4_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val0_0_0_x(Kazu0, Kazu1) - 6), CInt(ch_Teki1_1_V18_108_En_L_Val0_0_0_y(Kazu0, Kazu1) - 18)), New Size(12, 36)), New Rectangle(New Point(0, 0), New Size(12, 36)), GraphicsUnit.Pixel)
 								End If 'Kazu0 >= 41 And Kazu0 <= 43 Then
 							End With 'With CanvasWork_graphics
+							CanvasWork_graphics.Dispose()
+							m.Dispose()
 						End With 'With CanvasWork
 					End If 'ch_Teki1_1_V18_108_En_L_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
 				Next Kazu1
