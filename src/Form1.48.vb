@@ -181,6 +181,8 @@ Partial Public Class Form1
                             ' width and half its height.
                             gra.DrawImage(PicSt1_Sfs2_9_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val2_0_0_x(i, j) - (14 / 2)), CInt(ch_Teki1_1_V18_108_En_L_Val2_0_0_y(i, j) - (40 / 2))), New Size(14, 40)), New Rectangle(New Point(0, 0), New Size(14, 40)), System.Drawing.GraphicsUnit.Pixel)
                         End If
+                        gra.Dispose()
+                        rect.Dispose()
                     End If
                 Next j
             Next i
