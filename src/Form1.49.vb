@@ -86,6 +86,8 @@ Partial Public Class Form1
                         If i >= 41 And i <= 43 Then
                             g.DrawImage(PicSt1_Sfs3_4_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 6, ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 18), New Size(12, 36)), New Rectangle(New Point(0, 0), New Size(12, 36)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 Next
@@ -102,6 +104,8 @@ Partial Public Class Form1
                         g.Transform = mtx
 
                         g.DrawImage(PicSt1_Fbs1_6_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 6, ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 20), New Size(12, 40)), New Rectangle(New Point(0, 0), New Size(12, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 Next
@@ -121,6 +125,8 @@ Partial Public Class Form1
                         g.Transform = mtx
 
                         g.DrawImage(PicSt2_Sfs0_4_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 7, ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 23), New Size(14, 46)), New Rectangle(New Point(0, 0), New Size(14, 46)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 Next
@@ -142,6 +148,8 @@ Partial Public Class Form1
                         If i >= 41 And i <= 48 Then
                             g.DrawImage(PicSt2_Sfs2_11_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 15, ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 21), New Size(30, 42)), New Rectangle(New Point(0, 0), New Size(30, 42)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 Next
@@ -155,6 +163,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtx
                         g.DrawImage(PicSt2_Fbs0_5_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 7, ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 19), New Size(14, 38)), New Rectangle(New Point(0, 0), New Size(14, 38)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -169,6 +179,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtx
                         g.DrawImage(PicSt3_Robo0_11_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 10, ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 21), New Size(20, 42)), New Rectangle(New Point(0, 0), New Size(20, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -180,6 +192,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtx
                         g.DrawImage(PicSt3_Sfs1_7_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 11, ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 21), New Size(22, 42)), New Rectangle(New Point(0, 0), New Size(22, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -191,6 +205,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtx
                         g.DrawImage(PicSt3_Fbs0_6_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) - 6, ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) - 18), New Size(12, 36)), New Rectangle(New Point(0, 0), New Size(12, 36)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
