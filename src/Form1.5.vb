@@ -430,18 +430,19 @@ Partial Public Class Form1
     ''' coordinates are rounded to Integer when each Point and Size is built.
     ''' </summary>
     Private Sub Display_Jiki1_1(CanvasWork As Bitmap)
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
 
         If m_Jiki_No = 1 Then
 
             ' Flames are drawn before the hull so the hull covers their top: the flames start at
             ' Py + 47 and the hull ends at Py + 55. With zero stretch the left flame spans Px + 9
             ' to Px + 24, and its height is 6 + 7 * BkfCnt, which is 6 to 76 pixels.
-            Graphics.FromImage(CanvasWork).DrawImage(
+            g.DrawImage(
             PicJiki1_Bkf00.Image,
             New Rectangle(
             New Point((ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 / 2.0) + 5.0 + 4.0, ch_Jiki1_1_Py + (ch_Jiki1_1_Sy1_1 / 2.0) + 47.0), New Size(15.0 + (ch_Jiki1_1_Sx1_1 / 4.0), 6 + ch_Jiki1_1_Sy1_1 + (7 * ch_Jiki1_1_BkfCnt1_1))),
             New Rectangle(New Point(0, 0), New Size(15, 68)), GraphicsUnit.Pixel)
-            Graphics.FromImage(CanvasWork).DrawImage(
+            g.DrawImage(
             PicJiki1_Bkf00.Image,
             New Rectangle(
             New Point((ch_Jiki1_1_Px + 25 + 5.0) - 4.0 + (ch_Jiki1_1_Sx1_2 / 8.0), ch_Jiki1_1_Py + (ch_Jiki1_1_Sy1_2 / 2.0) + 47.0), New Size(15.0 + (ch_Jiki1_1_Sx1_2 / 4.0), 6 + ch_Jiki1_1_Sy1_2 + (7 * ch_Jiki1_1_BkfCnt1_1))),
@@ -451,13 +452,13 @@ Partial Public Class Form1
             ' half grows leftward by Sx1_1 and the right half grows rightward by Sx1_2. Each half
             ' is lifted by half its Sy so the stretch stays centred vertically. Source row 60 *
             ' Acn picks the blink frame, so the image must be at least 600 pixels tall for Acn 9.
-            Graphics.FromImage(CanvasWork).DrawImage(
+            g.DrawImage(
             PicJiki1.Image,
             New Rectangle(
             New Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_1 / 2.0) - 5.0), New Size(25 + ch_Jiki1_1_Sx1_1, 60 + ch_Jiki1_1_Sy1_1)),
             New Rectangle(New Point(0, 60 * ch_Jiki1_1_Acn), New Size(25, 60)), GraphicsUnit.Pixel)
 
-            Graphics.FromImage(CanvasWork).DrawImage(
+            g.DrawImage(
             PicJiki1.Image,
             New Rectangle(
             New Point(ch_Jiki1_1_Px + 25, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_2 / 2.0) - 5.0), New Size(25 + ch_Jiki1_1_Sx1_2, 60 + ch_Jiki1_1_Sy1_2)),
@@ -467,12 +468,12 @@ Partial Public Class Form1
 
         If m_Jiki_No = 2 Then
 
-            Graphics.FromImage(CanvasWork).DrawImage(
+            g.DrawImage(
             PicJiki2_Bkf00.Image,
             New Rectangle(
             New Point((ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 / 2.0) + 5.0 + 4.0, ch_Jiki1_1_Py + (ch_Jiki1_1_Sy1_1 / 2.0) + 47.0), New Size(15.0 + (ch_Jiki1_1_Sx1_1 / 4.0), 6 + ch_Jiki1_1_Sy1_1 + (7 * ch_Jiki1_1_BkfCnt1_1))),
             New Rectangle(New Point(0, 0), New Size(15, 61)), GraphicsUnit.Pixel)
-            Graphics.FromImage(CanvasWork).DrawImage(
+            g.DrawImage(
             PicJiki2_Bkf00.Image,
             New Rectangle(
             New Point((ch_Jiki1_1_Px + 25 + 5.0) - 4.0 + (ch_Jiki1_1_Sx1_2 / 8.0), ch_Jiki1_1_Py + (ch_Jiki1_1_Sy1_2 / 2.0) + 47.0), New Size(15.0 + (ch_Jiki1_1_Sx1_2 / 4.0), 6 + ch_Jiki1_1_Sy1_2 + (7 * ch_Jiki1_1_BkfCnt1_1))),
@@ -480,13 +481,13 @@ Partial Public Class Form1
 
             ' This sprite is 122 pixels tall and is raised 62 pixels so its bottom lands at Py +
             ' 55, the same as the 60-pixel ships (Py - 5 + 60).
-            Graphics.FromImage(CanvasWork).DrawImage(
+            g.DrawImage(
             PicJiki2_1.Image,
             New Rectangle(
             New Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_1 / 2.0) - 5.0 - 62.0), New Size(25 + ch_Jiki1_1_Sx1_1, 122 + ch_Jiki1_1_Sy1_1)),
             New Rectangle(New Point(0, 122 * ch_Jiki1_1_Acn), New Size(25, 122)), GraphicsUnit.Pixel)
 
-            Graphics.FromImage(CanvasWork).DrawImage(
+            g.DrawImage(
             PicJiki2_1.Image,
             New Rectangle(
             New Point(ch_Jiki1_1_Px + 25, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_2 / 2.0) - 5.0 - 62.0), New Size(25 + ch_Jiki1_1_Sx1_2, 122 + ch_Jiki1_1_Sy1_2)),
@@ -497,25 +498,25 @@ Partial Public Class Form1
 
             ' Ship 3 flames grow 9 pixels per BkfCnt step, up to 96 pixels, from an 83-pixel
             ' source.
-            Graphics.FromImage(CanvasWork).DrawImage(
+            g.DrawImage(
             PicJiki3_Bkf00.Image,
             New Rectangle(
             New Point((ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 / 2.0) + 5.0 + 4.0, ch_Jiki1_1_Py + (ch_Jiki1_1_Sy1_1 / 2.0) + 47.0), New Size(15.0 + (ch_Jiki1_1_Sx1_1 / 4.0), 6 + ch_Jiki1_1_Sy1_1 + (9 * ch_Jiki1_1_BkfCnt1_1))),
             New Rectangle(New Point(0, 0), New Size(15, 75 + 8)), GraphicsUnit.Pixel)
-            Graphics.FromImage(CanvasWork).DrawImage(
+            g.DrawImage(
             PicJiki3_Bkf00.Image,
             New Rectangle(
             New Point((ch_Jiki1_1_Px + 25 + 5.0) - 4.0 + (ch_Jiki1_1_Sx1_2 / 8.0), ch_Jiki1_1_Py + (ch_Jiki1_1_Sy1_2 / 2.0) + 47.0), New Size(15.0 + (ch_Jiki1_1_Sx1_2 / 4.0), 6 + ch_Jiki1_1_Sy1_2 + (9 * ch_Jiki1_1_BkfCnt1_1))),
             New Rectangle(New Point(0, 0), New Size(15, 75 + 8)), GraphicsUnit.Pixel)
 
 
-            Graphics.FromImage(CanvasWork).DrawImage(
+            g.DrawImage(
             PicJiki3.Image,
             New Rectangle(
             New Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_1 / 2.0) - 5.0), New Size(25 + ch_Jiki1_1_Sx1_1, 60 + ch_Jiki1_1_Sy1_1)),
             New Rectangle(New Point(0, 60 * ch_Jiki1_1_Acn), New Size(25, 60)), GraphicsUnit.Pixel)
 
-            Graphics.FromImage(CanvasWork).DrawImage(
+            g.DrawImage(
             PicJiki3.Image,
             New Rectangle(
             New Point(ch_Jiki1_1_Px + 25, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_2 / 2.0) - 5.0), New Size(25 + ch_Jiki1_1_Sx1_2, 60 + ch_Jiki1_1_Sy1_2)),
@@ -524,30 +525,31 @@ Partial Public Class Form1
 
         If m_Jiki_No = 4 Then
 
-            Graphics.FromImage(CanvasWork).DrawImage(
+            g.DrawImage(
             PicJiki4_Bkf00.Image,
             New Rectangle(
             New Point((ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 / 2.0) + 5.0 + 4.0, ch_Jiki1_1_Py + (ch_Jiki1_1_Sy1_1 / 2.0) + 47.0), New Size(15.0 + (ch_Jiki1_1_Sx1_1 / 4.0), 6 + ch_Jiki1_1_Sy1_1 + (7 * ch_Jiki1_1_BkfCnt1_1))),
             New Rectangle(New Point(0, 0), New Size(15, 62)), GraphicsUnit.Pixel)
-            Graphics.FromImage(CanvasWork).DrawImage(
+            g.DrawImage(
             PicJiki4_Bkf00.Image,
             New Rectangle(
             New Point((ch_Jiki1_1_Px + 25 + 5.0) - 4.0 + (ch_Jiki1_1_Sx1_2 / 8.0), ch_Jiki1_1_Py + (ch_Jiki1_1_Sy1_2 / 2.0) + 47.0), New Size(15.0 + (ch_Jiki1_1_Sx1_2 / 4.0), 6 + ch_Jiki1_1_Sy1_2 + (7 * ch_Jiki1_1_BkfCnt1_1))),
             New Rectangle(New Point(0, 0), New Size(15, 62)), GraphicsUnit.Pixel)
 
-            Graphics.FromImage(CanvasWork).DrawImage(
+            g.DrawImage(
             PicJiki4.Image,
             New Rectangle(
             New Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_1 / 2.0) - 5.0), New Size(25 + ch_Jiki1_1_Sx1_1, 60 + ch_Jiki1_1_Sy1_1)),
             New Rectangle(New Point(0, 60 * ch_Jiki1_1_Acn), New Size(25, 60)), GraphicsUnit.Pixel)
 
-            Graphics.FromImage(CanvasWork).DrawImage(
+            g.DrawImage(
             PicJiki4.Image,
             New Rectangle(
             New Point(ch_Jiki1_1_Px + 25, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_2 / 2.0) - 5.0), New Size(25 + ch_Jiki1_1_Sx1_2, 60 + ch_Jiki1_1_Sy1_2)),
             New Rectangle(New Point(25, 60 * ch_Jiki1_1_Acn), New Size(25, 60)), GraphicsUnit.Pixel)
         End If
 
+        End Using
     End Sub
     ''' <summary>
     ''' Puts every shot slot back to inactive. The arrays must already reach index
