@@ -24,6 +24,8 @@ Partial Public Class Form1
                     If Kazu0 >= 38 And Kazu0 <= 40 Then
                         gr.DrawImage(Me.PicSt1_Sfs2_6_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_R_Val1_0_0_x(Kazu0, Kazu1) - 7), CInt(ch_Teki1_1_V18_108_En_R_Val1_0_0_y(Kazu0, Kazu1) - 20)), New Size(14, 40)), New Rectangle(New Point(0, 0), New Size(14, 40)), GraphicsUnit.Pixel)
                     End If
+                    gr.Dispose()
+                    m1.Dispose()
                 End If
             Next Kazu1
         Next Kazu0
@@ -211,6 +213,8 @@ Partial Public Class Form1
                         ' on x,y to match the rotation pivot.
                         gr.DrawImage(Me.PicSt1_Sfs2_9_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_R_Val2_0_0_x(Kazu0, Kazu1) - 7), CInt(ch_Teki1_1_V18_108_En_R_Val2_0_0_y(Kazu0, Kazu1) - 20)), New Size(14, 40)), New Rectangle(New Point(0, 0), New Size(14, 40)), GraphicsUnit.Pixel)
                     End If
+                    gr.Dispose()
+                    m1.Dispose()
 
                 End If
             Next Kazu1
