@@ -85,8 +85,8 @@ Partial Public Class Form1
 						.ch_Teki1_1_V36_Val0_0_0_dr(Kazu0, Kazu1) = 270.0 * Math.PI / 180.0 - 10 * Kazu1 * Math.PI / 180.0 + 180.0 * Math.PI / 180.0
 					End If
 					If Kazu0 >= 16 And Kazu0 <= 27 Then
-						.ch_Teki1_1_V36_Val0_0_0_x(Kazu0, Kazu1) = .ch_Teki1_1_Px(Kazu0) + 15 + 34.0 * Math.Cos(180.0 + 1.5 * .ch_Teki1_1_Rt1_10(Kazu0) * Math.PI / 180.0)
-						.ch_Teki1_1_V36_Val0_0_0_y(Kazu0, Kazu1) = .ch_Teki1_1_Py(Kazu0) + 15 + 34.0 * Math.Sin(180.0 + 1.5 * .ch_Teki1_1_Rt1_10(Kazu0) * Math.PI / 180.0)
+						.ch_Teki1_1_V36_Val0_0_0_x(Kazu0, Kazu1) = .ch_Teki1_1_Px(Kazu0) + 15 + 34.0 * Math.Cos((180.0 + 1.5 * .ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180.0)
+						.ch_Teki1_1_V36_Val0_0_0_y(Kazu0, Kazu1) = .ch_Teki1_1_Py(Kazu0) + 15 + 34.0 * Math.Sin((180.0 + 1.5 * .ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180.0)
 						If Kazu0 = 8000 Then .ch_Teki1_1_V36_Val0_0_0_dr(Kazu0, Kazu1) = 360.0 * Math.PI / 180.0 - 10 * Kazu1 * Math.PI / 180.0 + (180.0 + 1.5 * .ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180.0
 						If Kazu0 = 16 Or Kazu0 = 18 Or Kazu0 = 20 Or Kazu0 = 22 Or Kazu0 = 24 Or Kazu0 = 26 Then .ch_Teki1_1_V36_Val0_0_0_dr(Kazu0, Kazu1) = 360.0 * Math.PI / 180.0 + 10 * Kazu1 * Math.PI / 180.0 + (180.0 + 1.5 * .ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180.0
 						' The constant ch_Teki1_1_C_V1_Val0_0_0_MAX (19) is used here as an enemy
@@ -121,8 +121,8 @@ Partial Public Class Form1
 						If Kazu0 = 12 Or (Kazu0 >= 17 And Kazu0 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then .ch_Teki1_1_V36_Val0_0_0_dr(Kazu0, Kazu1) = 270.0 * Math.PI / 180.0 - 10 * Kazu1 * Math.PI / 180.0 + 180.0 * Math.PI / 180.0
 					End If
 					If Kazu0 >= 25 And Kazu0 <= 27 Then
-						.ch_Teki1_1_V36_Val0_0_0_x(Kazu0, Kazu1) = .ch_Teki1_1_Px(Kazu0) + 15 + 34.0 * Math.Cos(180.0 + 1.5 * .ch_Teki1_1_Rt1_10(Kazu0) * Math.PI / 180.0)
-						.ch_Teki1_1_V36_Val0_0_0_y(Kazu0, Kazu1) = .ch_Teki1_1_Py(Kazu0) + 15 + 34.0 * Math.Sin(180.0 + 1.5 * .ch_Teki1_1_Rt1_10(Kazu0) * Math.PI / 180.0)
+						.ch_Teki1_1_V36_Val0_0_0_x(Kazu0, Kazu1) = .ch_Teki1_1_Px(Kazu0) + 15 + 34.0 * Math.Cos((180.0 + 1.5 * .ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180.0)
+						.ch_Teki1_1_V36_Val0_0_0_y(Kazu0, Kazu1) = .ch_Teki1_1_Py(Kazu0) + 15 + 34.0 * Math.Sin((180.0 + 1.5 * .ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180.0)
 						.ch_Teki1_1_V36_Val0_0_0_dr(Kazu0, Kazu1) = 360.0 * Math.PI / 180.0 - 10 * Kazu1 * Math.PI / 180.0 + (180.0 + 1.5 * .ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180.0
 					End If
 					If Kazu0 >= 28 And Kazu0 <= 30 Then
