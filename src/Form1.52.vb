@@ -291,14 +291,13 @@ Partial Public Class Form1
                     '画面内にいたら当たり判定を行う
                     If ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) > 0 Then
                         '自機にヒットしたときの処理
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box spans x from Px + 20 to Px + 30, both ends inclusive.
                             If ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) <= ch_Jiki1_1_Px + 30 Then
                                 ' The hit box spans y from Py + 30 to Py + 70, both ends
                                 ' inclusive.
                                 If ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) <= ch_Jiki1_1_Py + 70 Then
-                                    ' Only the ship's flag is set. The bullet stays active, and
-                                    ' setting the flag again on later frames changes nothing.
+                                    ' Only the ship's flag is set. The bullet stays active.
                                     ch_Jiki1_1_BonBon = 1
                                 End If
                             End If

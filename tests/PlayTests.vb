@@ -46,7 +46,16 @@ Public Class PlayTests
             Game.TickUntil(f, Function() f.m_Jiki_Suu = 0, 1200)
             Assert.Equal(0, f.m_Jiki_Suu)
             Assert.Equal(2, CInt(Game.Field(f, "ch_Jiki1_1_Active")))
-            Game.Tick(f, 185)
+            ' A shot standing on the ship during the game over does not hit it.
+            f.ch_Teki1_1_V36_Val0_0_1_x(0, 0) = CInt(Game.Field(f, "ch_Jiki1_1_Px")) + 25
+            f.ch_Teki1_1_V36_Val0_0_1_y(0, 0) = CInt(Game.Field(f, "ch_Jiki1_1_Py")) + 50
+            f.ch_Teki1_1_V36_Val0_0_1_dx(0, 0) = 0
+            f.ch_Teki1_1_V36_Val0_0_1_dy(0, 0) = 0
+            f.ch_Teki1_1_V36_Val0_0_1_active(0, 0) = 1
+            Game.Tick(f)
+            Assert.Equal(0, CInt(Game.Field(f, "ch_Jiki1_1_BonBon")))
+            f.ch_Teki1_1_V36_Val0_0_1_active(0, 0) = 0
+            Game.Tick(f, 184)
             Assert.Equal(5, f.m_Jiki_Suu)
             Assert.Equal(1, CInt(Game.Field(f, "ch_Jiki1_1_Active")))
             Game.TickUntil(f, Function() f.m_Score_p1 > 0, 600)
