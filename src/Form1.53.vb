@@ -83,6 +83,8 @@ Partial Public Class Form1
                             ' half-size rule, and each offset must change together with its size.
                             g.DrawImage(PicSt1_Hou0_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(f, count) - 6, ch_Teki1_1_V36_Val0_0_0_y(f, count) - 17), New Size(12, 34)), New Rectangle(New Point(0, 0), New Size(12, 34)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next
             Next
@@ -107,6 +109,8 @@ Partial Public Class Form1
                         If f >= 41 And f <= 43 Then
                             g.DrawImage(PicSt1_Sfs3_2_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(f, count) - 6, ch_Teki1_1_V36_Val0_0_0_y(f, count) - 18), New Size(12, 36)), New Rectangle(New Point(0, 0), New Size(12, 36)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next
             Next
@@ -122,6 +126,8 @@ Partial Public Class Form1
                         g.Transform = matrix
 
                         g.DrawImage(PicSt1_Fbs1_4_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(f, count) - 6, ch_Teki1_1_V36_Val0_0_0_y(f, count) - 18), New Size(12, 36)), New Rectangle(New Point(0, 0), New Size(12, 36)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
                 Next
@@ -142,6 +148,8 @@ Partial Public Class Form1
                         If f >= 8 And f <= 10 Then
                             g.DrawImage(PicSt2_HouDai0_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(f, count) - 9, ch_Teki1_1_V36_Val0_0_0_y(f, count) - 23), New Size(18, 46)), New Rectangle(New Point(0, 0), New Size(18, 46)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next
             Next
@@ -168,6 +176,8 @@ Partial Public Class Form1
                         If f >= 28 And f <= 30 Then
                             g.DrawImage(PicSt2_Hou1_0_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(f, count) - 8, ch_Teki1_1_V36_Val0_0_0_y(f, count) - 20), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next
             Next
@@ -183,6 +193,8 @@ Partial Public Class Form1
                         If f >= 37 And f <= 40 Then
                             g.DrawImage(PicSt2_Sfs1_5_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(f, count) - 9, ch_Teki1_1_V36_Val0_0_0_y(f, count) - 23), New Size(18, 46)), New Rectangle(New Point(0, 0), New Size(18, 46)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next
             Next
@@ -196,6 +208,8 @@ Partial Public Class Form1
                         g.Transform = matrix
 
                         g.DrawImage(PicSt2_Fbs0_6_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(f, count) - 7, ch_Teki1_1_V36_Val0_0_0_y(f, count) - 19), New Size(14, 38)), New Rectangle(New Point(0, 0), New Size(14, 38)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
                 Next
@@ -216,6 +230,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = matrix
                         g.DrawImage(PicSt3_Hou0_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(f, count) - 12, ch_Teki1_1_V36_Val0_0_0_y(f, count) - 14), New Size(24, 28)), New Rectangle(New Point(0, 0), New Size(24, 28)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
                 Next
@@ -230,6 +246,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = matrix
                         g.DrawImage(PicSt3_HouDai0_1_Val02.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(f, count) - 12, ch_Teki1_1_V36_Val0_0_0_y(f, count) - 17), New Size(24, 34)), New Rectangle(New Point(0, 0), New Size(24, 34)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next
             Next
@@ -256,6 +274,8 @@ Partial Public Class Form1
                             ' sprite, at 20x42.
                             g.DrawImage(PicSt3_Sfs1_5_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(f, count) - 10, ch_Teki1_1_V36_Val0_0_0_y(f, count) - 21), New Size(20, 42)), New Rectangle(New Point(0, 0), New Size(20, 42)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next
             Next
@@ -268,6 +288,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = matrix
                         g.DrawImage(PicSt3_Fbs0_8_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(f, count) - 9, ch_Teki1_1_V36_Val0_0_0_y(f, count) - 24), New Size(18, 48)), New Rectangle(New Point(0, 0), New Size(18, 48)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next
             Next
