@@ -32,6 +32,8 @@ Partial Public Class Form1
 						If (((Kazu0 >= 8) And (Kazu0 <= 15))) Then
 							Canvas.DrawImage(PicSt1_Hou0_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) - 6, ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) - 17), New Size(12, 34)), New Rectangle(New Point(0, 0), New Size(12, 34)), GraphicsUnit.Pixel)
 						End If
+						Canvas.Dispose()
+						MyMat.Dispose()
 					End If
 				Next 
 			Next 
@@ -53,6 +55,8 @@ Partial Public Class Form1
 						If (((Kazu0 >= 41) And (Kazu0 <= 43))) Then
 							Canvas.DrawImage(PicSt1_Sfs3_2_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) - 6, ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) - 18), New Size(12, 36)), New Rectangle(New Point(0, 0), New Size(12, 36)), GraphicsUnit.Pixel)
 						End If
+						Canvas.Dispose()
+						MyMat.Dispose()
 					End If
 				Next 
 			Next 
@@ -64,6 +68,8 @@ Partial Public Class Form1
 						Canvas = Graphics.FromImage(CanvasWork)
 						Canvas.Transform = MyMat
 						Canvas.DrawImage(PicSt1_Fbs1_4_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) - 6, ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) - 18), New Size(12, 36)), New Rectangle(New Point(0, 0), New Size(12, 36)), GraphicsUnit.Pixel)
+						Canvas.Dispose()
+						MyMat.Dispose()
 					End If
 				Next 
 			Next 
@@ -80,6 +86,8 @@ Partial Public Class Form1
 						If (((Kazu0 >= 8) And (Kazu0 <= 10))) Then
 							Canvas.DrawImage(PicSt2_HouDai0_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) - 9, ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) - 23), New Size(18, 46)), New Rectangle(New Point(0, 0), New Size(18, 46)), GraphicsUnit.Pixel)
 						End If
+						Canvas.Dispose()
+						MyMat.Dispose()
 					End If
 				Next 
 			Next 
@@ -99,6 +107,8 @@ Partial Public Class Form1
 						If (((Kazu0 >= 28) And (Kazu0 <= 30))) Then
 							Canvas.DrawImage(PicSt2_Hou1_0_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) - 8, ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) - 20), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
 						End If
+						Canvas.Dispose()
+						MyMat.Dispose()
 					End If
 				Next 
 			Next 
@@ -112,6 +122,8 @@ Partial Public Class Form1
 						If (((Kazu0 >= 37) And (Kazu0 <= 40))) Then
 							Canvas.DrawImage(PicSt2_Sfs1_5_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) - 9, ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) - 23), New Size(18, 46)), New Rectangle(New Point(0, 0), New Size(18, 46)), GraphicsUnit.Pixel)
 						End If
+						Canvas.Dispose()
+						MyMat.Dispose()
 					End If
 				Next 
 			Next 
@@ -123,6 +135,8 @@ Partial Public Class Form1
 						Canvas = Graphics.FromImage(CanvasWork)
 						Canvas.Transform = MyMat
 						Canvas.DrawImage(PicSt2_Fbs0_6_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) - 7, ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) - 19), New Size(14, 38)), New Rectangle(New Point(0, 0), New Size(14, 38)), GraphicsUnit.Pixel)
+						Canvas.Dispose()
+						MyMat.Dispose()
 					End If
 				Next 
 			Next 
@@ -139,6 +153,8 @@ Partial Public Class Form1
 						Canvas = Graphics.FromImage(CanvasWork)
 						Canvas.Transform = MyMat
 						Canvas.DrawImage(PicSt3_Hou0_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) - 12, ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) - 14), New Size(24, 28)), New Rectangle(New Point(0, 0), New Size(24, 28)), GraphicsUnit.Pixel)
+						Canvas.Dispose()
+						MyMat.Dispose()
 					End If
 				Next 
 			Next 
@@ -150,6 +166,8 @@ Partial Public Class Form1
 						Canvas = Graphics.FromImage(CanvasWork)
 						Canvas.Transform = MyMat
 						Canvas.DrawImage(PicSt3_HouDai0_1_Val02.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) - 12, ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) - 17), New Size(24, 34)), New Rectangle(New Point(0, 0), New Size(24, 34)), GraphicsUnit.Pixel)
+						Canvas.Dispose()
+						MyMat.Dispose()
 					End If
 				Next 
 			Next 
@@ -168,6 +186,8 @@ Partial Public Class Form1
 						If (((Kazu0 = 44) Or (Kazu0 = 45))) Then
 							Canvas.DrawImage(PicSt3_Sfs1_5_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) - 10, ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) - 21), New Size(20, 42)), New Rectangle(New Point(0, 0), New Size(20, 42)), GraphicsUnit.Pixel)
 						End If
+						Canvas.Dispose()
+						MyMat.Dispose()
 					End If
 				Next 
 			Next 
@@ -179,6 +199,8 @@ Partial Public Class Form1
 						Canvas = Graphics.FromImage(CanvasWork)
 						Canvas.Transform = MyMat
 						Canvas.DrawImage(PicSt3_Fbs0_8_Val00.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) - 9, ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) - 24), New Size(18, 48)), New Rectangle(New Point(0, 0), New Size(18, 48)), GraphicsUnit.Pixel)
+						Canvas.Dispose()
+						MyMat.Dispose()
 					End If
 				Next 
 			Next 
