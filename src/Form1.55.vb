@@ -105,6 +105,8 @@ Partial Public Class Form1
                         ' -15 and -23. Stage 2 uses 40 by 58 and stage 3 uses 22 by 50 in the same
                         ' way.
                         GraTeki.DrawImage(PicSt1_Sfs2_8_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(i, j) - 15), CInt(ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(i, j) - 23)), New Size(30, 46)), New Rectangle(New Point(0, 0), New Size(30, 46)), GraphicsUnit.Pixel)
+                        GraTeki.Dispose()
+                        mtrGraTk.Dispose()
                     End If
                 Next
             Next
@@ -118,6 +120,8 @@ Partial Public Class Form1
                         GraTeki = Graphics.FromImage(CanvasWork)
                         GraTeki.Transform = mtrGraTk
                         GraTeki.DrawImage(PicSt2_Sfs2_8_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(i, j) - 20), CInt(ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(i, j) - 29)), New Size(40, 58)), New Rectangle(New Point(0, 0), New Size(40, 58)), GraphicsUnit.Pixel)
+                        GraTeki.Dispose()
+                        mtrGraTk.Dispose()
                     End If
                 Next
             Next
@@ -131,6 +135,8 @@ Partial Public Class Form1
                         GraTeki = Graphics.FromImage(CanvasWork)
                         GraTeki.Transform = mtrGraTk
                         GraTeki.DrawImage(PicSt3_Robo0_8_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(i, j) - 11), CInt(ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(i, j) - 25)), New Size(22, 50)), New Rectangle(New Point(0, 0), New Size(22, 50)), GraphicsUnit.Pixel)
+                        GraTeki.Dispose()
+                        mtrGraTk.Dispose()
                     End If
                 Next
             Next
@@ -335,6 +341,8 @@ Partial Public Class Form1
                         GraTeki = Graphics.FromImage(CanvasWork)
                         GraTeki.Transform = mtrGraTk
                         GraTeki.DrawImage(PicSt1_Sfs2_8_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(i, j) - 15), CInt(ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(i, j) - 23)), New Size(30, 46)), New Rectangle(New Point(0, 0), New Size(30, 46)), GraphicsUnit.Pixel)
+                        GraTeki.Dispose()
+                        mtrGraTk.Dispose()
                     End If
                 Next
             Next
@@ -348,6 +356,8 @@ Partial Public Class Form1
                         GraTeki = Graphics.FromImage(CanvasWork)
                         GraTeki.Transform = mtrGraTk
                         GraTeki.DrawImage(PicSt2_Sfs2_8_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(i, j) - 20), CInt(ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(i, j) - 29)), New Size(40, 58)), New Rectangle(New Point(0, 0), New Size(40, 58)), GraphicsUnit.Pixel)
+                        GraTeki.Dispose()
+                        mtrGraTk.Dispose()
                     End If
                 Next
             Next
@@ -361,6 +371,8 @@ Partial Public Class Form1
                         GraTeki = Graphics.FromImage(CanvasWork)
                         GraTeki.Transform = mtrGraTk
                         GraTeki.DrawImage(PicSt3_Robo0_8_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(i, j) - 11), CInt(ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(i, j) - 25)), New Size(22, 50)), New Rectangle(New Point(0, 0), New Size(22, 50)), GraphicsUnit.Pixel)
+                        GraTeki.Dispose()
+                        mtrGraTk.Dispose()
                     End If
                 Next
             Next
