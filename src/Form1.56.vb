@@ -189,6 +189,8 @@ Partial Public Class Form1
                         ' The destination is centred on the bullet point (half of 30×44 is 15×22)
                         ' and equals the source size, so the image is not scaled.
                         g.DrawImage(PicSt2_Sfs2_13_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_x(Kazu0, Kazu1) - 30 / 2, ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_y(Kazu0, Kazu1) - 44 / 2), New System.Drawing.Size(30, 44)), New Rectangle(0, 0, 30, 44), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -203,6 +205,8 @@ Partial Public Class Form1
                         g.Transform = matrix '座標変換に設定
                         ' The stage 3 image is 28×42, centred by 14×21.
                         g.DrawImage(PicSt3_Robo0_13_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_x(Kazu0, Kazu1) - 28 / 2, ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_y(Kazu0, Kazu1) - 42 / 2), New System.Drawing.Size(28, 42)), New Rectangle(0, 0, 28, 42), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -383,6 +387,8 @@ Partial Public Class Form1
                         Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                         g.Transform = matrix '座標変換に設定
                         g.DrawImage(PicSt2_Sfs2_13_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_x(Kazu0, Kazu1) - 30 / 2, ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_y(Kazu0, Kazu1) - 44 / 2), New System.Drawing.Size(30, 44)), New Rectangle(0, 0, 30, 44), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -396,6 +402,8 @@ Partial Public Class Form1
                         Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                         g.Transform = matrix '座標変換に設定
                         g.DrawImage(PicSt3_Robo0_13_Val00.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_x(Kazu0, Kazu1) - 28 / 2, ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_y(Kazu0, Kazu1) - 42 / 2), New System.Drawing.Size(28, 42)), New Rectangle(0, 0, 28, 42), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
