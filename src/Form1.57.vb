@@ -319,6 +319,8 @@ Partial Public Class Form1
                         ' Subtracting half its size (13, 21) centres it on (x, y), the same point
                         ' the rotation turns around.
                         g.DrawImage(PicSt1_Sfs2_8_Val01.Image, New Rectangle(New Point(CType(ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(i, j) - (26 / 2), Integer), CType(ch_Teki1_1_BW_Setuno_V2_Val0_0_0_y(i, j) - (42 / 2), Integer)), New Size(26, 42)), New Rectangle(New Point(0, 0), New Size(26, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        sctRot.Dispose()
                     End If
                 Next
             Next
@@ -335,6 +337,8 @@ Partial Public Class Form1
                         g = System.Drawing.Graphics.FromImage(CanvasWork) '追加
                         g.Transform = sctRot
                         g.DrawImage(PicSt2_Sfs2_8_Val01.Image, New Rectangle(New Point(CType(ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(i, j) - (32 / 2), Integer), CType(ch_Teki1_1_BW_Setuno_V2_Val0_0_0_y(i, j) - (42 / 2), Integer)), New Size(32, 42)), New Rectangle(New Point(0, 0), New Size(32, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        sctRot.Dispose()
                     End If
                 Next
             Next
@@ -351,6 +355,8 @@ Partial Public Class Form1
                         ' Stage 2, enemy 56 uses its own 18 x 50 sprite instead of the 32 x 42
                         ' one.
                         g.DrawImage(PicSt2_Fbs0_5_Val01.Image, New Rectangle(New Point(CType(ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(i, j) - (18 / 2), Integer), CType(ch_Teki1_1_BW_Setuno_V2_Val0_0_0_y(i, j) - (50 / 2), Integer)), New Size(18, 50)), New Rectangle(New Point(0, 0), New Size(18, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        sctRot.Dispose()
                     End If
                 Next
             Next
@@ -367,6 +373,8 @@ Partial Public Class Form1
                         g = System.Drawing.Graphics.FromImage(CanvasWork) '追加
                         g.Transform = sctRot
                         g.DrawImage(PicSt3_Fbs0_6_Val02.Image, New Rectangle(New Point(CType(ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(i, j) - (14 / 2), Integer), CType(ch_Teki1_1_BW_Setuno_V2_Val0_0_0_y(i, j) - (44 / 2), Integer)), New Size(14, 44)), New Rectangle(New Point(0, 0), New Size(14, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        sctRot.Dispose()
                     End If
                 Next
             Next
