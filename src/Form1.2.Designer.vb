@@ -305,7 +305,7 @@ Partial Class Form1
         Me.PicKabegami00.Location = New System.Drawing.Point(-1, 31)
         Me.PicKabegami00.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
         Me.PicKabegami00.Name = "PicKabegami00"
-        Me.PicKabegami00.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 15)
+        Me.PicKabegami00.Size = New System.Drawing.Size(19, 15)
         Me.PicKabegami00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicKabegami00.TabIndex = 0
         Me.PicKabegami00.TabStop = False
@@ -516,7 +516,7 @@ Partial Class Form1
         Me.PicJiki4_Bkf00.Name = "PicJiki4_Bkf00"
         Me.PicJiki4_Bkf00.Size = New System.Drawing.Size(13, 15)
         Me.PicJiki4_Bkf00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PicJiki4_Bkf00.TabIndex = ch_Teki1_1_C_V1_Val0_0_0_MAX
+        Me.PicJiki4_Bkf00.TabIndex = 19
         Me.PicJiki4_Bkf00.TabStop = False
         Me.PicJiki4_Bkf00.Visible = False
         '

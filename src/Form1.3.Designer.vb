@@ -82,7 +82,7 @@ Partial Class Form1
         Me.PicSt1_Sfs0_1_Val00.Location = New System.Drawing.Point(-1, 52)
         Me.PicSt1_Sfs0_1_Val00.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
         Me.PicSt1_Sfs0_1_Val00.Name = "PicSt1_Sfs0_1_Val00"
-        Me.PicSt1_Sfs0_1_Val00.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 12)
+        Me.PicSt1_Sfs0_1_Val00.Size = New System.Drawing.Size(19, 12)
         Me.PicSt1_Sfs0_1_Val00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt1_Sfs0_1_Val00.TabIndex = 64
         Me.PicSt1_Sfs0_1_Val00.TabStop = False
@@ -786,7 +786,7 @@ Partial Class Form1
         Me.PicSt1_Fbs1_5.Location = New System.Drawing.Point(-1, 71)
         Me.PicSt1_Fbs1_5.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
         Me.PicSt1_Fbs1_5.Name = "PicSt1_Fbs1_5"
-        Me.PicSt1_Fbs1_5.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 14)
+        Me.PicSt1_Fbs1_5.Size = New System.Drawing.Size(19, 14)
         Me.PicSt1_Fbs1_5.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt1_Fbs1_5.TabIndex = ch_Jiki1_1_Bakuhatuen1_1_0_MAX
         Me.PicSt1_Fbs1_5.TabStop = False

@@ -410,7 +410,7 @@ Partial Class Form1
         Me.PicSt2_Hou1_0_Val02.Location = New System.Drawing.Point(-1, 110)
         Me.PicSt2_Hou1_0_Val02.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
         Me.PicSt2_Hou1_0_Val02.Name = "PicSt2_Hou1_0_Val02"
-        Me.PicSt2_Hou1_0_Val02.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 11)
+        Me.PicSt2_Hou1_0_Val02.Size = New System.Drawing.Size(19, 11)
         Me.PicSt2_Hou1_0_Val02.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt2_Hou1_0_Val02.TabIndex = 258
         Me.PicSt2_Hou1_0_Val02.TabStop = False
@@ -1114,7 +1114,7 @@ Partial Class Form1
         Me.PicSt2_Fbs0_6_Val01.Location = New System.Drawing.Point(-1, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
         Me.PicSt2_Fbs0_6_Val01.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
         Me.PicSt2_Fbs0_6_Val01.Name = "PicSt2_Fbs0_6_Val01"
-        Me.PicSt2_Fbs0_6_Val01.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 12)
+        Me.PicSt2_Fbs0_6_Val01.Size = New System.Drawing.Size(19, 12)
         Me.PicSt2_Fbs0_6_Val01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt2_Fbs0_6_Val01.TabIndex = 323
         Me.PicSt2_Fbs0_6_Val01.TabStop = False

@@ -94,7 +94,7 @@ Partial Class Form1
         '
         Me.PicSt3_Fbs0_0_Val00.Location = New System.Drawing.Point(-1, 164)
         Me.PicSt3_Fbs0_0_Val00.Name = "PicSt3_Fbs0_0_Val00"
-        Me.PicSt3_Fbs0_0_Val00.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 12)
+        Me.PicSt3_Fbs0_0_Val00.Size = New System.Drawing.Size(19, 12)
         Me.PicSt3_Fbs0_0_Val00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt3_Fbs0_0_Val00.TabIndex = 451
         Me.PicSt3_Fbs0_0_Val00.TabStop = False
