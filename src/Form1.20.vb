@@ -245,9 +245,9 @@ Partial Public Class Form1
 
                     If ch_Teki1_1_C_V1_Val0_0_0_x(ie0, ie1) > 0 Then
 
-                        ' The test runs when either the player is active or the hit flag is still
+                        ' The test runs only while the player is active and the hit flag is still
                         ' clear.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 
                             ' The hit box is 30 by 40 px, from Px + 20 to Px + 50 and from Py + 30
                             ' to Py + 70.

@@ -332,10 +332,10 @@ Partial Public Class Form1
 					End If
 					'----------------------------|
 					If ch_Teki1_1_C_V2_Val0_0_0_x(i0, i1) > 0 Then
-						' Because of the Or, a hit is still recorded while the ship is inactive as
-						' long as BonBon is 0. The bullet stays active after a hit, and BonBon is
+						' A hit is recorded only while the ship is active and BonBon is still 0.
+						' The bullet stays active after a hit, and BonBon is
 						' only ever set here, never cleared.
-						If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+						If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 							' The hit box is relative to the ship origin: x from Px+20 to Px+50
 							' and y from Py+30 to Py+70. It is tested against the bullet's single
 							' point.

@@ -387,8 +387,8 @@ Partial Public Class Form1
                     End If
 
                     If ch_Teki1_1_C_V2_Val1_0_0_x(ie0, ie1) > 0 Then
-                        ' The hit test runs while the ship is active or not yet marked as hit.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' The hit test runs only while the ship is active and not yet marked as hit.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 
                             ' The hit box is 30 x 40 px, offset from the ship's (Px, Py) by 20-50
                             ' px in x and 30-70 px in y.

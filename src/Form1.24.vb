@@ -53,9 +53,9 @@ Partial Public Class Form1
 
                     ' Only enemies with x above 0 are hit-tested.
                     If ch_Teki1_1_C_V3_Val0_0_0_x(i1, i2) > 0.0R Then
-                        ' The test runs while the ship is active, or at any time while it has not
+                        ' The test runs only while the ship is active and has not
                         ' been hit yet.
-                        If (ch_Jiki1_1_Active = 1) Or (ch_Jiki1_1_BonBon = 0) Then
+                        If (ch_Jiki1_1_Active = 1) And (ch_Jiki1_1_BonBon = 0) Then
 
                             ' Only the enemy's centre point is tested against a box offset from
                             ' the ship's position. With Px=100 and Py=300, the box spans x 120–150

@@ -402,7 +402,7 @@ Partial Public Class Form1
 
 					' Only bullets at x > 0 can hit the player.
 					If ch_Teki1_1_C_L_V3_Val0_0_0_x(Kazu0, Kazu1) > 0 Then
-						If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+						If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 							' The hit box is x from Px+20 to Px+50 and y from Py+30 to Py+70,
 							' edges included, so 31 by 41 px. A hit only sets the flag: the bullet
 							' stays active and keeps moving.

@@ -91,8 +91,8 @@ Partial Public Class Form1
 
                     ' Only bullets with x above 0 can register a hit.
                     If (ch_Teki1_1_C_L_V3_Val1_0_0_x(pp0, pp1) > 0) Then
-                        ' Passes while the ship is active, or while no hit has yet been flagged.
-                        If (ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0) Then
+                        ' Passes only while the ship is active and no hit has yet been flagged.
+                        If (ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0) Then
                             ' The hit box is a 30 by 40 area offset from the ship's position: x
                             ' from Px + 20 to Px + 50 and y from Py + 30 to Py + 70, both ends
                             ' inclusive.
@@ -341,7 +341,7 @@ Partial Public Class Form1
                     End If
 
                     If (ch_Teki1_1_C_L_V3_Val2_0_0_x(pp0, pp1) > 0) Then
-                        If (ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0) Then
+                        If (ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0) Then
                             If (ch_Teki1_1_C_L_V3_Val2_0_0_x(pp0, pp1) >= (ch_Jiki1_1_Px + 20) And ch_Teki1_1_C_L_V3_Val2_0_0_x(pp0, pp1) <= ch_Jiki1_1_Px + 50) Then
                                 If (ch_Teki1_1_C_L_V3_Val2_0_0_y(pp0, pp1) >= (ch_Jiki1_1_Py + 30) And ch_Teki1_1_C_L_V3_Val2_0_0_y(pp0, pp1) <= ch_Jiki1_1_Py + 70) Then
                                     ch_Jiki1_1_BonBon = 1

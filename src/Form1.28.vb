@@ -263,8 +263,8 @@ Partial Public Class Form1
                     ' The hit test runs after the move, so it uses the new position, and only for
                     ' x above 0.
                     If ch_Teki1_1_C_R_V3_Val0_0_0_x(i0, i1) > 0 Then
-                        ' The test is skipped only when the ship is inactive and already hit.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' The test is skipped when the ship is inactive or already hit.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 wide (Px + 20 to Px + 50) and 40 tall (Py + 30 to
                             ' Py + 70), measured from the ship's position.
                             If ch_Teki1_1_C_R_V3_Val0_0_0_x(i0, i1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_C_R_V3_Val0_0_0_x(i0, i1) <= ch_Jiki1_1_Px + 50 Then

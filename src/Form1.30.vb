@@ -129,7 +129,7 @@ Partial Public Class Form1
                     ' The hit test follows the cull in the same tick, so it reads whatever x and y
                     ' the slot holds at that point. It is skipped whenever x is not above 0.
                     If ch_Teki1_1_C_R_V3_Val1_0_0_x(I, J) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is a fixed window relative to the ship's position: x
                             ' from Px + 20 to Px + 50 and y from Py + 30 to Py + 70, a 30 by 40
                             ' area.
@@ -424,7 +424,7 @@ Partial Public Class Form1
                     End If
 
                     If ch_Teki1_1_C_R_V3_Val2_0_0_x(I, J) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_C_R_V3_Val2_0_0_x(I, J) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_C_R_V3_Val2_0_0_x(I, J) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_C_R_V3_Val2_0_0_y(I, J) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_C_R_V3_Val2_0_0_y(I, J) <= ch_Jiki1_1_Py + 70 Then
                                     ch_Jiki1_1_BonBon = 1

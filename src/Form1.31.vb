@@ -147,8 +147,8 @@ Partial Public Class Form1
                     ' The hit test runs after the reset in the same pass, so a bullet that was
                     ' just parked is tested at its parked position.
                     If ch_Teki1_1_C_V4_Val0_0_0_x(KZ0, KZ1) > 0 Then
-                        ' The test runs when the player is active or not yet hit.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' The test runs only when the player is active and not yet hit.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 pixels wide (Px + 20 to Px + 50) and 40 tall (Py +
                             ' 30 to Py + 70), checked against the bullet's centre point. A hit
                             ' only sets the flag, and the bullet keeps flying.
@@ -361,7 +361,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_L_V4_Val0_0_0_active(KZ0, KZ1) = 0
                     End If
                     If ch_Teki1_1_C_L_V4_Val0_0_0_x(KZ0, KZ1) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If (ch_Teki1_1_C_L_V4_Val0_0_0_x(KZ0, KZ1) >= ch_Jiki1_1_Px + 20) And (ch_Teki1_1_C_L_V4_Val0_0_0_x(KZ0, KZ1) <= ch_Jiki1_1_Px + 50) Then
                                 If (ch_Teki1_1_C_L_V4_Val0_0_0_y(KZ0, KZ1) >= ch_Jiki1_1_Py + 30) And (ch_Teki1_1_C_L_V4_Val0_0_0_y(KZ0, KZ1) <= ch_Jiki1_1_Py + 70) Then
                                     ch_Jiki1_1_BonBon = 1

@@ -156,10 +156,10 @@ Partial Public Class Form1
                     End If
 
                     If ch_Teki1_1_C_L_V4_Val1_0_0_x(ie0, ie1) > 0 Then
-                        ' Either condition lets the test run. The ship's hit box is x from Px + 20
+                        ' Both conditions must hold for the test to run. The ship's hit box is x from Px + 20
                         ' to Px + 50 and y from Py + 30 to Py + 70, 30 by 40 px. The bullet stays
                         ' active after a hit, and this block only sets the flag, never clears it.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_C_L_V4_Val1_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_C_L_V4_Val1_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_C_L_V4_Val1_0_0_y(ie0, ie1) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_C_L_V4_Val1_0_0_y(ie0, ie1) <= ch_Jiki1_1_Py + 70 Then
                                     ch_Jiki1_1_BonBon = 1
@@ -409,7 +409,7 @@ Partial Public Class Form1
 
 
                     If ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_C_R_V4_Val0_0_0_y(ie0, ie1) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_C_R_V4_Val0_0_0_y(ie0, ie1) <= ch_Jiki1_1_Py + 70 Then
                                     ch_Jiki1_1_BonBon = 1

@@ -161,9 +161,8 @@ Partial Public Class Form1
                     ' This runs in the same pass even if the slot was just parked. Bullets with x
                     ' at or below 0 are skipped.
                     If ch_Teki1_1_C_R_V4_Val1_0_0_x(a, i1) > 0 Then
-                        ' With Or, the check runs if either condition holds. Setting BonBon to 1
-                        ' again changes nothing in this code.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' With And, the check runs only while the ship is active and not yet hit.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is the ship's Px+20..Px+50 by Py+30..Py+70, 30 × 40 px,
                             ' tested against the bullet's centre point only. The bullet stays
                             ' active after a hit.
@@ -411,7 +410,7 @@ Partial Public Class Form1
                     End If
 
                     If ch_Teki1_1_C_V5_Val0_0_0_x(a, i1) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_C_V5_Val0_0_0_x(a, i1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_C_V5_Val0_0_0_x(a, i1) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_C_V5_Val0_0_0_y(a, i1) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_C_V5_Val0_0_0_y(a, i1) <= ch_Jiki1_1_Py + 70 Then
                                     ch_Jiki1_1_BonBon = 1

@@ -195,7 +195,7 @@ Partial Public Class Form1
 					' This test still runs in the same pass after a bullet is parked, using the
 					' parked position.
 					If ch_Teki1_1_C_L_V5_Val0_0_0_x(i, j) > 0 Then
-						If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+						If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 							' The hit box is a point test on the bullet centre against a 30 x 40
 							' px area, from Px+20 to Px+50 and from Py+30 to Py+70.
 							If ch_Teki1_1_C_L_V5_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_C_L_V5_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 50 Then

@@ -228,8 +228,8 @@ Partial Public Class Form1
                         ch_Teki1_1_C_R_V5_Val0_0_0_active(i, j) = 0
                     End If
                     If ch_Teki1_1_C_R_V5_Val0_0_0_x(i, j) > 0 Then
-                        ' Or: the hit test runs while the ship is active or not already hit.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' And: the hit test runs only while the ship is active and not already hit.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 px wide (Px + 20 to Px + 50) and 40 px tall (Py +
                             ' 30 to Py + 70), tested against the shell's centre point.
                             If ch_Teki1_1_C_R_V5_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_C_R_V5_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 50 Then

@@ -222,7 +222,7 @@ Partial Public Class Form1
                     ' Collision is checked in the same pass as movement and only for x > 0. The
                     ' parked position from just above still takes part in this test.
                     If ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 px wide (Px+20 to Px+50) and 40 px tall (Py+30 to
                             ' Py+70), offset from the player's top-left corner.
                             If ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 50 Then

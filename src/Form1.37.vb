@@ -350,9 +350,9 @@ Partial Public Class Form1
 					' Shots left of x = 0 are never tested for a hit.
 					If ch_Teki1_1_Arm_L_V5_Val1_0_0_x(Kazu0, Kazu1) > 0 Then
 						
-						' The hit test runs while the player's ship is active or not yet flagged
+						' The hit test runs only while the player's ship is active and not yet flagged
 						' as hit.
-						If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+						If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 							
 							' Only the shot's centre point is tested, against a box 30 wide and 40
 							' high, offset from the ship's Px and Py. A hit only sets the flag:

@@ -265,14 +265,13 @@ Partial Public Class Form1
                     ' The hit test still runs for a shot that was just reset in this pass, using
                     ' its parked position.
                     If ch_Teki1_1_Arm_R_V5_Val1_0_0_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 px wide (Px + 20 to Px + 50) and 40 px tall (Py +
                             ' 30 to Py + 70), with the ends included.
                             If ch_Teki1_1_Arm_R_V5_Val1_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_Arm_R_V5_Val1_0_0_x(i, j) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_Arm_R_V5_Val1_0_0_y(i, j) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_Arm_R_V5_Val1_0_0_y(i, j) <= ch_Jiki1_1_Py + 70 Then
                                     ' Only the player flag is set. The shot stays active and keeps
-                                    ' moving. Setting the flag again on later passes changes
-                                    ' nothing.
+                                    ' moving.
                                     ch_Jiki1_1_BonBon = 1
                                 End If
                             End If

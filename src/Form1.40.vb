@@ -223,7 +223,7 @@ Partial Public Class Form1
                     '“–‚½‚è”»’èí‚Ì‚Æ‚«
                     If ch_Teki1_1_Hou_L_V3_Val0_0_0_x(iz0, iz1) > 0 Then
                         '@©‹@‚ªƒAƒNƒeƒBƒu‚Ȃǂ̂Ƃ«A“–‚½‚è”»’è
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The bullet is treated as a point. The hit box spans 30 pixels from
                             ' Px + 20 to Px + 50 and 40 pixels from Py + 30 to Py + 70.
                             If ch_Teki1_1_Hou_L_V3_Val0_0_0_x(iz0, iz1) >= ch_Jiki1_1_Px + 20 And _
@@ -461,7 +461,7 @@ Partial Public Class Form1
                     '“–‚½‚è”»’èí‚Ì‚Æ‚«
                     If ch_Teki1_1_Hou_L_V3_Val1_0_0_x(iz0, iz1) > 0 Then
                         '@©‹@‚ªƒAƒNƒeƒBƒu‚Ȃǂ̂Ƃ«A“–‚½‚è”»’è
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_Hou_L_V3_Val1_0_0_x(iz0, iz1) >= ch_Jiki1_1_Px + 20 And _
                                    ch_Teki1_1_Hou_L_V3_Val1_0_0_x(iz0, iz1) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_Hou_L_V3_Val1_0_0_y(iz0, iz1) >= ch_Jiki1_1_Py + 30 And _

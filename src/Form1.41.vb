@@ -305,7 +305,7 @@ Partial Public Class Form1
 
                     If ch_Teki1_1_Hou_R_V3_Val0_0_0_x(ie0, ie1) > 0 Then
 
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 
                             ' The hit box spans 30 units wide (Px+20..Px+50) and 40 tall
                             ' (Py+30..Py+70), measured from the ship's Px,Py.

@@ -64,9 +64,9 @@ Partial Public Class Form1
 					' This test still runs in the same pass for a shot that was just parked above,
 					' checking it at its parked position.
 					If ch_Teki1_1_Hou_R_V3_Val1_0_0_x(ie0, ie1) > 0 Then
-						' The test is skipped only when the player is inactive and already flagged
+						' The test is skipped when the player is inactive or already flagged
 						' as hit.
-						If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+						If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 							' The hit box spans x from Px + 20 to Px + 50 and y from Py + 30 to Py
 							' + 70; a hit sets the flag but leaves the shot flying.
 							If ch_Teki1_1_Hou_R_V3_Val1_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_Hou_R_V3_Val1_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 50 Then

@@ -86,7 +86,7 @@ Partial Public Class Form1
                     End If
                     ' Slots parked or still off the left edge are kept out of the hit test.
                     If ch_Teki1_1_YW_V2_Val0_0_0_x(i, ir) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 wide and 40 tall, offset from the ship's Px, Py
                             ' corner by +20..+50 in x and +30..+70 in y.
                             If (ch_Teki1_1_YW_V2_Val0_0_0_x(i, ir) >= ch_Jiki1_1_Px + (+20) And ch_Teki1_1_YW_V2_Val0_0_0_x(i, ir) <= ch_Jiki1_1_Px + (+50)) Then

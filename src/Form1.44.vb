@@ -73,7 +73,7 @@ Partial Public Class Form1
                         ch_Teki1_1_YW_BW_V2_Val0_0_0_active(i, j) = 0
                     End If
                     If ch_Teki1_1_YW_BW_V2_Val0_0_0_x(i, j) > 0.0 Then '画面内に有る場合
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The player's hit box is 30 by 40 pixels, from Px+20 to Px+50 and
                             ' from Py+30 to Py+70. Ships test their x, y directly because they are
                             ' drawn centred on that point.
@@ -274,7 +274,7 @@ Partial Public Class Form1
                     End If
 
                     If ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) > 0.0 Then '画面内に有る場合
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' Bullets test their centre, x+5 and y+5, against the same 30 by 40
                             ' box used for the ships.
                             If ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) + 5 >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) + 5 <= ch_Jiki1_1_Px + 50 Then

@@ -166,8 +166,8 @@ Partial Public Class Form1
 						ch_Teki1_1_V18_108_En_L_Val0_0_0_active(Kazu0, Kazu1) = 0
 					End If
 					If ch_Teki1_1_V18_108_En_L_Val0_0_0_x(Kazu0, Kazu1) > 0 Then 'Val0 の場合
-						' Hits count while the ship is active or not yet hit.
-						If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+						' Hits count only while the ship is active and not yet hit.
+						If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 							' The hit box is 30 by 40: the bullet point x+5 must lie in Px+20 to
 							' Px+50, and y+5 in Py+30 to Py+70. This code only ever sets BonBon to
 							' 1.

@@ -344,14 +344,14 @@ Partial Public Class Form1
 					' against a 30 by 40 box on the ship, from Px + 20 to Px + 50 and from Py + 30
 					' to Py + 70.
 					If ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) > 0 Then
-						If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+						If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 							If ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) + 5 >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) + 5 <= ch_Jiki1_1_Px + 50 Then
 								If ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) + 5 >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) + 5 <= ch_Jiki1_1_Py + 70 Then
 									' Marks the ship as hit. Nothing in this code clears the flag.
 									ch_Jiki1_1_BonBon = 1
 								End If 'If ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) + 5 >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) + 5 <= ch_Jiki1_1_Py + 70 Then
 							End If 'If ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) + 5 >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) + 5 <= ch_Jiki1_1_Px + 50 Then
-						End If 'If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+						End If 'If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 					End If 'If ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) > 0 Then
 				End If 'If ch_Teki1_1_V18_108_En_L_Val1_0_0_active(Kazu0, Kazu1) = 1 Then
 			Next Kazu1

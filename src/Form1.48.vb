@@ -138,7 +138,7 @@ Partial Public Class Form1
                     ' This test still runs in the frame a bullet was parked, using the parked
                     ' coordinates. A bullet at x <= 0 never hits.
                     If ch_Teki1_1_V18_108_En_L_Val2_0_0_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The bullet point (x + 5, y + 5) must fall inside a 30 × 40 box from
                             ' (Px + 20, Py + 30) to (Px + 50, Py + 70). A hit only sets
                             ' ch_Jiki1_1_BonBon to 1; the bullet stays active and keeps moving.

@@ -29,7 +29,7 @@ Partial Public Class Form1
                     End If
                     ' The contact test still runs after a bullet is parked in the same pass.
                     If ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' Contact uses the bullet point (x+5, y+5) against a 30 by 40 box on
                             ' the player. With Px = 100, x+5 must lie in 120 to 150, so x lies in
                             ' 115 to 145.
@@ -371,7 +371,7 @@ Partial Public Class Form1
                     ' Contact uses the same 30 by 40 box as the Val0 set. Change both sets
                     ' together so the hit areas stay the same.
                     If ch_Teki1_1_V18_108_En_R_Val1_0_0_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_V18_108_En_R_Val1_0_0_x(i, j) + 5.0 >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_V18_108_En_R_Val1_0_0_x(i, j) + 5.0 <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_V18_108_En_R_Val1_0_0_y(i, j) + 5.0 >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_V18_108_En_R_Val1_0_0_y(i, j) + 5.0 <= ch_Jiki1_1_Py + 70 Then
                                     ch_Jiki1_1_BonBon = 1

@@ -176,7 +176,7 @@ Partial Public Class Form1
                         ch_Teki1_1_V18_108_En_R_Val2_0_0_active(Kazu0, Kazu1) = 0
                     End If
                     If ch_Teki1_1_V18_108_En_R_Val2_0_0_x(Kazu0, Kazu1) > 0 Then '座標が範囲外であれば処理を行わない
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is Px+20 to Px+50 by Py+30 to Py+70, a 30x40 area,
                             ' tested against the bullet point offset by +5.
                             If ch_Teki1_1_V18_108_En_R_Val2_0_0_x(Kazu0, Kazu1) + 5 >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_V18_108_En_R_Val2_0_0_x(Kazu0, Kazu1) + 5 <= ch_Jiki1_1_Px + 50 Then '自機の座標処理

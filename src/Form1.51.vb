@@ -269,7 +269,7 @@ Partial Public Class Form1
 						End If
 						'
 						If .ch_Teki1_1_V36_Val0_0_0_x([iN], Kazu1) > 0 Then
-							If .ch_Jiki1_1_Active = 1 Or .ch_Jiki1_1_BonBon = 0 Then
+							If .ch_Jiki1_1_Active = 1 And .ch_Jiki1_1_BonBon = 0 Then
 								' The hit box is 10 px wide (Px+20 to Px+30) and 40 px tall (Py+30
 								' to Py+70). A hit only sets the flag; the bullet keeps flying.
 								If .ch_Teki1_1_V36_Val0_0_0_x([iN], Kazu1) >= .ch_Jiki1_1_Px + 20 And .ch_Teki1_1_V36_Val0_0_0_x([iN], Kazu1) <= .ch_Jiki1_1_Px + 30 Then

@@ -69,9 +69,8 @@ Partial Public Class Form1
                     ' The hit test still runs in the frame a shot is parked, using the parked
                     ' position. Shots at x <= 0 never count as hits.
                     If ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(i, j) > 0 Then
-                        ' A hit registers while the ship is active or not already hit. Setting
-                        ' BonBon again is harmless.
-                        If (ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0) Then
+                        ' A hit registers only while the ship is active and not already hit.
+                        If (ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0) Then
                             ' The hit box is 30 by 40 px: x from Px+20 to Px+50 and y from Py+30
                             ' to Py+70. The shot stays active after a hit.
                             If ((ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 20) And ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 50) Then
@@ -312,7 +311,7 @@ Partial Public Class Form1
                         ch_Teki1_1_Setuno_R_V3_Val0_0_0_active(i, j) = 0
                     End If
                     If ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(i, j) > 0 Then
-                        If (ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0) Then
+                        If (ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0) Then
                             If ((ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 20) And ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 50) Then
                                 If ((ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(i, j) >= ch_Jiki1_1_Py + 30) And ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(i, j) <= ch_Jiki1_1_Py + 70) Then
                                     ch_Jiki1_1_BonBon = 1

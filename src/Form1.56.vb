@@ -153,9 +153,9 @@ Partial Public Class Form1
 						ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_active(Kazu0, Kazu1) = 0
 					End If
 					If (ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_x(Kazu0, Kazu1) > 0) Then
-						' The test runs when either the ship is active or no hit has been flagged
+						' The test runs only when the ship is active and no hit has been flagged
 						' yet.
-						If (ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0) Then
+						If (ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0) Then
 							' Hit test on the bullet's point: x within Px+20..Px+50 and y within
 							' Py+30..Py+70, a 30×40 box. A hit only sets the flag, and the bullet
 							' keeps flying.
@@ -361,7 +361,7 @@ Partial Public Class Form1
 						ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_active(Kazu0, Kazu1) = 0
 					End If
 					If (ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_x(Kazu0, Kazu1) > 0) Then
-						If (ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0) Then
+						If (ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0) Then
 							If (ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_x(Kazu0, Kazu1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_x(Kazu0, Kazu1) <= ch_Jiki1_1_Px + 50) Then
 								If (ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_y(Kazu0, Kazu1) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_y(Kazu0, Kazu1) <= ch_Jiki1_1_Py + 70) Then
 									ch_Jiki1_1_BonBon = 1

@@ -281,7 +281,7 @@ Partial Public Class Form1
 
                     ' Bullets at x <= 0 never hit.
                     If ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 px wide by 40 px tall, offset (20, 30) from the
                             ' ship's Px, Py. A hit only sets BonBon; the bullet stays active and
                             ' keeps flying.

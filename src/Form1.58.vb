@@ -317,7 +317,7 @@ Partial Public Class Form1
                     '
                     If ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1) > 0 Then
                         ' A hit only sets BonBon to 1; nothing here clears it.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 px wide (Px + 20 to Px + 50) and 40 px tall (Py +
                             ' 30 to Py + 70).
                             If ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 50 Then

@@ -232,7 +232,7 @@ Partial Public Class Form1
                     ' The hit test uses the position after this tick's move, and only bullets with
                     ' x > 0 are tested.
                     If ch_Teki1_1_BW_Setuno_V2_Val2_0_0_x(i, j) > 0.0R Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 px wide (Px+20..Px+50) and 40 px tall
                             ' (Py+30..Py+70), with inclusive edges. The bullet stays active after
                             ' it hits.

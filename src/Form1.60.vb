@@ -49,9 +49,9 @@ Partial Public Class Form1
                     ' The hit test uses the position from this frame, including a position just
                     ' reset to the parked spot.
                     If ch_Teki1_1_BW_Setuno_V2_Val3_0_0_x(i, j) > 0 Then
-                        ' This test also runs while the ship is inactive, as long as it has not
+                        ' This test runs only while the ship is active and has not
                         ' been hit yet.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 px wide (Px+20 to Px+50) and 40 px tall (Py+30 to
                             ' Py+70). A hit sets BonBon only; the bullet stays active.
                             If ch_Teki1_1_BW_Setuno_V2_Val3_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_BW_Setuno_V2_Val3_0_0_x(i, j) <= ch_Jiki1_1_Px + 50 Then

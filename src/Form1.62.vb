@@ -236,9 +236,9 @@ Partial Public Class Form1
 
                     '******** 味方に対する当たり判定【プレー中】***************************
                     If ch_Teki1_1_BW_V2_Val0_0_0_x(ie0, ie1) > 0 Then
-                        ' Only shots with x greater than 0 are tested. The test runs while the
-                        ' ship is active or has not yet been hit.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' Only shots with x greater than 0 are tested. The test runs only while the
+                        ' ship is active and has not yet been hit.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 
                             ' The hit box is 30 wide (Px + 20 to Px + 50) and 40 tall (Py + 30 to
                             ' Py + 70), bounds included, checked against the shot's centre point

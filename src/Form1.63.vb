@@ -327,7 +327,7 @@ Partial Public Class Form1
                     ' A hit only sets ch_Jiki1_1_BonBon to 1. The shot stays active and keeps
                     ' flying.
                     If ch_Teki1_1_BW_V2_Val1_0_0_x(i1, j1) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 pixels wide and 40 tall, from (Px + 20, Py + 30)
                             ' to (Px + 50, Py + 70) relative to the ship.
                             If ch_Teki1_1_BW_V2_Val1_0_0_x(i1, j1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_BW_V2_Val1_0_0_x(i1, j1) <= ch_Jiki1_1_Px + 50 Then

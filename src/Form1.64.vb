@@ -441,9 +441,9 @@ Partial Public Class Form1
 					
 					If ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) > 0 Then
 						
-						' The hit test runs while the ship is active or not already bombed. A hit
+						' The hit test runs only while the ship is active and not already bombed. A hit
 						' only sets the bomb flag; the shot stays active and keeps moving.
-						If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+						If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 							
 							' The hit box is 30 wide and 40 tall, offset 20 right and 30 down from
 							' the ship position.

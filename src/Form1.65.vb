@@ -70,10 +70,9 @@ Partial Public Class Form1
                     ' This test still runs on a shot parked just above. Its x of B270 + 2550
                     ' matches only a ship that far out.
                     If ch_Teki1_1_BW_L_V3_Val0_0_0_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 × 40 px, from ship origin + (20, 30) to + (50,
-                            ' 70). The shot stays active after a hit, and further hits just set
-                            ' BonBon to 1 again.
+                            ' 70). The shot stays active after a hit.
                             If (ch_Teki1_1_BW_L_V3_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_BW_L_V3_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 50) Then '================================
                                 If (ch_Teki1_1_BW_L_V3_Val0_0_0_y(i, j) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_BW_L_V3_Val0_0_0_y(i, j) <= ch_Jiki1_1_Py + 70) Then '============================
                                     ch_Jiki1_1_BonBon = 1
@@ -343,7 +342,7 @@ Partial Public Class Form1
                     End If
 
                     If ch_Teki1_1_BW_L_V3_Val1_0_0_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If (ch_Teki1_1_BW_L_V3_Val1_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_BW_L_V3_Val1_0_0_x(i, j) <= ch_Jiki1_1_Px + 50) Then '================================
                                 If (ch_Teki1_1_BW_L_V3_Val1_0_0_y(i, j) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_BW_L_V3_Val1_0_0_y(i, j) <= ch_Jiki1_1_Py + 70) Then '============================
                                     ch_Jiki1_1_BonBon = 1

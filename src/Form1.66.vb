@@ -57,7 +57,7 @@ Partial Public Class Form1
 					' This test runs after the free step, so a bullet freed this frame is tested
 					' at its parked position.
 					If ch_Teki1_1_BW_R_V3_Val0_0_0_x(ie0, ie1) > 0 Then
-						If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+						If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 							' The hit box is x from Px+20 to Px+50 and y from Py+30 to Py+70 of
 							' the ship. The bullet stays active after a hit.
 							If ch_Teki1_1_BW_R_V3_Val0_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_BW_R_V3_Val0_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 50 Then
@@ -289,7 +289,7 @@ Partial Public Class Form1
 						ch_Teki1_1_BW_R_V3_Val1_0_0_active(ie0, ie1) = 0
 					End If
 					If ch_Teki1_1_BW_R_V3_Val1_0_0_x(ie0, ie1) > 0 Then
-						If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+						If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 							If ch_Teki1_1_BW_R_V3_Val1_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_BW_R_V3_Val1_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 50 Then
 								If ch_Teki1_1_BW_R_V3_Val1_0_0_y(ie0, ie1) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_BW_R_V3_Val1_0_0_y(ie0, ie1) <= ch_Jiki1_1_Py + 70 Then
 									ch_Jiki1_1_BonBon = 1

@@ -75,7 +75,7 @@ Partial Public Class Form1
                     'TTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTT
 
                     If ch_Teki1_1_BW_L_V5_Val0_0_0_x(ie0, ie1) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 
 
                             If ch_Teki1_1_BW_L_V5_Val0_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_BW_L_V5_Val0_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 50 Then
@@ -411,9 +411,9 @@ Partial Public Class Form1
                     'TTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTTT
 
                     If ch_Teki1_1_BW_R_V5_Val0_0_0_x(ie0, ie1) > 0 Then
-                        ' The box is skipped only when the ship is inactive and a hit is already
+                        ' The box is skipped when the ship is inactive or a hit is already
                         ' flagged.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 
 
                             ' The hit box is 30 wide by 40 tall, offset from the ship's top-left

@@ -63,7 +63,7 @@ Partial Public Class Form1
 					'===============================================
 					'当り判定
 					If ch_Teki1_1_BW_L_V7_Val0_0_0_x(ie0, ie1) > 0 Then
-						If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+						If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 							If ch_Teki1_1_BW_L_V7_Val0_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_BW_L_V7_Val0_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 50 Then
 								If ch_Teki1_1_BW_L_V7_Val0_0_0_y(ie0, ie1) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_BW_L_V7_Val0_0_0_y(ie0, ie1) <= ch_Jiki1_1_Py + 70 Then
 									ch_Jiki1_1_BonBon = 1
@@ -274,9 +274,9 @@ Partial Public Class Form1
 					'===============================================
 					'当り判定
 					If ch_Teki1_1_BW_R_V7_Val0_0_0_x(ie0, ie1) > 0 Then
-						' The hit is only recorded while the fighter is active or BonBon is still
+						' The hit is only recorded while the fighter is active and BonBon is still
 						' 0, and it only ever sets BonBon to 1.
-						If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+						If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 							If ch_Teki1_1_BW_R_V7_Val0_0_0_x(ie0, ie1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_BW_R_V7_Val0_0_0_x(ie0, ie1) <= ch_Jiki1_1_Px + 50 Then
 								If ch_Teki1_1_BW_R_V7_Val0_0_0_y(ie0, ie1) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_BW_R_V7_Val0_0_0_y(ie0, ie1) <= ch_Jiki1_1_Py + 70 Then
 									ch_Jiki1_1_BonBon = 1
