@@ -46,6 +46,7 @@ Partial Public Class Form1
         ' following g0 draws start unrotated.
         g1 = System.Drawing.Graphics.FromImage(CanvasWork)
         g1.Transform = (M1)
+        M1.Dispose()
         g1.DrawImage(PicSt2_Fbs0_9.Image, _
         ch_Teki1_1_Px(ti1_1) - 15 - 30 - ch_Teki1_1_Rt1_2(ti1_1) - 3 * ch_Teki1_1_Rt1_3(ti1_1) + 5, ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 91, 50, 300)
 
@@ -56,6 +57,7 @@ Partial Public Class Form1
         New System.Drawing.Point(ch_Teki1_1_Px(ti1_1) - 15 - 30 - ch_Teki1_1_Rt1_2(ti1_1) - 3 * ch_Teki1_1_Rt1_3(ti1_1) + 5 + 25, ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 91))
         g2 = System.Drawing.Graphics.FromImage(CanvasWork)
         g2.Transform = (M2)
+        M2.Dispose()
         g2.DrawImage(PicSt2_Fbs0_9.Image, _
         ch_Teki1_1_Px(ti1_1) - 15 - 30 - ch_Teki1_1_Rt1_2(ti1_1) - 3 * ch_Teki1_1_Rt1_3(ti1_1) + 5, ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 91, 50, 300)
 
@@ -72,6 +74,7 @@ Partial Public Class Form1
         New System.Drawing.Point(ch_Teki1_1_Px(ti1_1) - 15 + 30 + ch_Teki1_1_Rt1_2(ti1_1) + 3 * ch_Teki1_1_Rt1_3(ti1_1) + 5 + 25, ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 91))
         g3 = System.Drawing.Graphics.FromImage(CanvasWork)
         g3.Transform = (M3)
+        M3.Dispose()
         g3.DrawImage(PicSt2_Fbs0_9.Image, _
         ch_Teki1_1_Px(ti1_1) - 15 + 30 + ch_Teki1_1_Rt1_2(ti1_1) + 3 * ch_Teki1_1_Rt1_3(ti1_1) + 5, ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 91, 50, 300)
 
@@ -82,6 +85,7 @@ Partial Public Class Form1
         New System.Drawing.Point(ch_Teki1_1_Px(ti1_1) - 15 + 30 + ch_Teki1_1_Rt1_2(ti1_1) + 3 * ch_Teki1_1_Rt1_3(ti1_1) + 5 + 25, ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 91))
         g4 = System.Drawing.Graphics.FromImage(CanvasWork)
         g4.Transform = (M4)
+        M4.Dispose()
         g4.DrawImage(PicSt2_Fbs0_9.Image, _
         ch_Teki1_1_Px(ti1_1) - 15 + 30 + ch_Teki1_1_Rt1_2(ti1_1) + 3 * ch_Teki1_1_Rt1_3(ti1_1) + 5, ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 91, 50, 300)
 
@@ -122,6 +126,7 @@ Partial Public Class Form1
         New System.Drawing.Point(ch_Teki1_1_Px(ti1_1) - 45 - 60 - ch_Teki1_1_Rt1_2(ti1_1) - 3 * ch_Teki1_1_Rt1_3(ti1_1) - 2 * ch_Teki1_1_Rt1_4(ti1_1) - 7.1 * ch_Teki1_1_Rt1_5(ti1_1) + 20 + 40, ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 14 - 57 + 26 + 30))
         g_1_5 = System.Drawing.Graphics.FromImage(CanvasWork)
         g_1_5.Transform = (M5)
+        M5.Dispose()
         g_1_5.DrawImage(PicSt2_Fbs0_7.Image, _
         CSng(ch_Teki1_1_Px(ti1_1) - 45 - 60 - ch_Teki1_1_Rt1_2(ti1_1) - 3 * ch_Teki1_1_Rt1_3(ti1_1) - 2 * ch_Teki1_1_Rt1_4(ti1_1) - 7.1 * ch_Teki1_1_Rt1_5(ti1_1) + 20), ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 14 - 57 + 26, 80, 60)
 
@@ -152,6 +157,7 @@ Partial Public Class Form1
         New System.Drawing.Point(ch_Teki1_1_Px(ti1_1) - 45 + 60 + ch_Teki1_1_Rt1_2(ti1_1) + 3 * ch_Teki1_1_Rt1_3(ti1_1) + 2 * ch_Teki1_1_Rt1_4(ti1_1) + 7.1 * ch_Teki1_1_Rt1_5(ti1_1) + 20 + 40, ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 14 - 57 + 26 + 30))
         g_1_10 = System.Drawing.Graphics.FromImage(CanvasWork)
         g_1_10.Transform = (M6)
+        M6.Dispose()
         g_1_10.DrawImage(PicSt2_Fbs0_7.Image, _
         CSng(ch_Teki1_1_Px(ti1_1) - 45 + 60 + ch_Teki1_1_Rt1_2(ti1_1) + 3 * ch_Teki1_1_Rt1_3(ti1_1) + 2 * ch_Teki1_1_Rt1_4(ti1_1) + 7.1 * ch_Teki1_1_Rt1_5(ti1_1) + 20), ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 14 - 57 + 26, 80, 60)
         If ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= B480 - 100 Then

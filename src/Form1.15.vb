@@ -290,12 +290,14 @@ Partial Public Class Form1
                             myMatrix187jNo7.RotateAt(1.5 * ch_Teki1_1_Rt1_10(i3), New Point(CSng(ch_Teki1_1_Px(i3) - 10 + 25), CSng(ch_Teki1_1_Py(i3) - 15 + 66 + 120 + 30)))
                             g187jNo7 = Graphics.FromImage(CanvasWork)
                             g187jNo7.Transform = myMatrix187jNo7
+                            myMatrix187jNo7.Dispose()
                             g187jNo7.DrawImage(Me.PicSt1_Hou0_0.Image, ch_Teki1_1_Px(i3) - 10 + 0, ch_Teki1_1_Py(i3) - 15 + 66 + 120 + 0, 50, 60)
                             If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B480 - 100) Then
                                 g187jNo7.DrawImage(Me.PicSt1_Sfs1_4.Image, ch_Teki1_1_Px(i3) - 10 + 12 + 0, ch_Teki1_1_Py(i3) - 15 + 66 + 120 + 41 - Rnd.Next(12), 26, 48)
                             Else
                                 g187jNo7.DrawImage(Me.PicSt1_Sfs1_4.Image, ch_Teki1_1_Px(i3) - 10 + 12 + 0, ch_Teki1_1_Py(i3) - 15 + 66 + 120 + 41, 26, 48)
                             End If
+                            g187jNo7.Dispose()
                             '***************************
 
                             '***************************
@@ -306,12 +308,14 @@ Partial Public Class Form1
                             myMatrix187jNo8.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(i3), New Point(CSng(ch_Teki1_1_Px(i3) - 10 + 25), CSng(ch_Teki1_1_Py(i3) - 15 + 66 + 47 + 30)))
                             g187jNo8 = Graphics.FromImage(CanvasWork)
                             g187jNo8.Transform = myMatrix187jNo8
+                            myMatrix187jNo8.Dispose()
                             g187jNo8.DrawImage(Me.PicSt1_Hou0_0.Image, ch_Teki1_1_Px(i3) - 10 + 0, ch_Teki1_1_Py(i3) - 15 + 66 + 47 + 0, 50, 60)
                             If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B480 - 100) Then
                                 g187jNo8.DrawImage(Me.PicSt1_Sfs1_4.Image, ch_Teki1_1_Px(i3) - 10 + 12 + 0, ch_Teki1_1_Py(i3) - 15 + 66 + 47 + 41 - Rnd.Next(12), 26, 48)
                             Else
                                 g187jNo8.DrawImage(Me.PicSt1_Sfs1_4.Image, ch_Teki1_1_Px(i3) - 10 + 12 + 0, ch_Teki1_1_Py(i3) - 15 + 66 + 47 + 41, 26, 48)
                             End If
+                            g187jNo8.Dispose()
                             '***************************
 
 
@@ -323,12 +327,14 @@ Partial Public Class Form1
                             myMatrix187jNo9.RotateAt(1.5 * ch_Teki1_1_Rt1_10(i3), New Point(CSng(ch_Teki1_1_Px(i3) - 10 - 26 + 25), CSng(ch_Teki1_1_Py(i3) - 15 + 66 - 2 + 30)))
                             g187jNo9 = Graphics.FromImage(CanvasWork)
                             g187jNo9.Transform = myMatrix187jNo9
+                            myMatrix187jNo9.Dispose()
                             g187jNo9.DrawImage(Me.PicSt1_Hou0_0.Image, ch_Teki1_1_Px(i3) - 10 - 26 + 0, ch_Teki1_1_Py(i3) - 15 + 66 - 2 + 0, 50, 60)
                             If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B480 - 100) Then
                                 g187jNo9.DrawImage(Me.PicSt1_Sfs1_4.Image, ch_Teki1_1_Px(i3) - 10 - 26 + 12 + 0, ch_Teki1_1_Py(i3) - 15 + 66 - 2 + 41 - Rnd.Next(12), 26, 48)
                             Else
                                 g187jNo9.DrawImage(Me.PicSt1_Sfs1_4.Image, ch_Teki1_1_Px(i3) - 10 - 26 + 12 + 0, ch_Teki1_1_Py(i3) - 15 + 66 - 2 + 41, 26, 48)
                             End If
+                            g187jNo9.Dispose()
                             '***************************
 
                             '***************************
@@ -337,12 +343,14 @@ Partial Public Class Form1
                             myMatrix187jNo10.RotateAt(1.5 * ch_Teki1_1_Rt1_10(i3), New Point(CSng(ch_Teki1_1_Px(i3) - 10 + 26 + 25), CSng(ch_Teki1_1_Py(i3) - 15 + 66 - 2 + 30)))
                             g187jNo10 = Graphics.FromImage(CanvasWork)
                             g187jNo10.Transform = myMatrix187jNo10
+                            myMatrix187jNo10.Dispose()
                             g187jNo10.DrawImage(Me.PicSt1_Hou0_0.Image, ch_Teki1_1_Px(i3) - 10 + 26 - 0, ch_Teki1_1_Py(i3) - 15 + 66 - 2 - 0, 50, 60)
                             If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B480 - 100) Then
                                 g187jNo10.DrawImage(Me.PicSt1_Sfs1_4.Image, ch_Teki1_1_Px(i3) - 10 + 26 + 12 + 0, ch_Teki1_1_Py(i3) - 15 + 66 - 2 + 41 - Rnd.Next(12), 26, 48)
                             Else
                                 g187jNo10.DrawImage(Me.PicSt1_Sfs1_4.Image, ch_Teki1_1_Px(i3) - 10 + 26 + 12 + 0, ch_Teki1_1_Py(i3) - 15 + 66 - 2 + 41, 26, 48)
                             End If
+                            g187jNo10.Dispose()
                             '***************************
                             System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i3) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(i3)), CInt(ch_Teki1_1_Py(i3) - 15 + 30 - 20 + 2 * ch_Teki1_1_Rt1_3(i3)), 40, 50)
                             System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i3) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(i3)), CInt(ch_Teki1_1_Py(i3) - 15 + 30 - 20 + 2 * ch_Teki1_1_Rt1_3(i3)), 40, 50)

@@ -58,6 +58,7 @@ Partial Public Class Form1
                 ' Every later draw on g_L, including the flame below, uses this rotation, so the
                 ' flame turns with the tower tip.
                 g_L.Transform = imageAttributes_L 'Matrix
+                imageAttributes_L.Dispose()
                 g_L.DrawImage(PicSt3_Huch_0_3.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15 - 0, 50, 60)
 
                 'ファイヤーパック
@@ -70,6 +71,7 @@ Partial Public Class Form1
                     ' this method uses the same band and the same shake.
                     g_L.DrawImage(PicSt2_Huch_0_4.Image, ch_Teki1_1_Px(I) - 3, ch_Teki1_1_Py(I) - 15 + 34, 36, 44)
                 End If
+                g_L.Dispose()
 
                 'Stレイヤー２の後ろ
                 '****************★★★★★★★★★★★★フットパック
@@ -100,6 +102,7 @@ Partial Public Class Form1
                 imageAttributes_L.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) + 15, ch_Teki1_1_Py(I) + 15))
                 Dim g_L As Graphics = Graphics.FromImage(CanvasWork)
                 g_L.Transform = imageAttributes_L 'Matrix
+                imageAttributes_L.Dispose()
                 g_L.DrawImage(PicSt3_Huch_0_3.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15 - 0, 50, 60)
 
                 'ファイヤーパック
@@ -109,6 +112,7 @@ Partial Public Class Form1
                 Else
                     g_L.DrawImage(PicSt2_Huch_0_4.Image, ch_Teki1_1_Px(I) - 3, ch_Teki1_1_Py(I) - 15 + 34, 36, 44)
                 End If
+                g_L.Dispose()
 
                 'Stレイヤー２の後ろ
                 '****************★★★★★★★★★★★★フットパック
@@ -159,6 +163,7 @@ Partial Public Class Form1
                 imageAttributesChL.RotateAt(50 - 5 * ch_Teki1_1_Rt1_2(I), New Point(ch_Teki1_1_Px(I) - 5 + 10, ch_Teki1_1_Py(I) - 15 + 46))
                 Dim gChL As Graphics = Graphics.FromImage(CanvasWork)
                 gChL.Transform = imageAttributesChL 'Matrix
+                imageAttributesChL.Dispose()
                 ' The left barrel draws the 20x76 strip at x 0 of PicSt3_Hou0_1, and the right
                 ' barrel the strip at x 20. That image holds both halves side by side, and each
                 ' half turns on its own transform.
@@ -168,6 +173,7 @@ Partial Public Class Form1
                 Else
                     gChL.DrawImage(PicSt3_Hou0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) - 5, ch_Teki1_1_Py(I) - 15 + 46), New Size(20, 76)), New Rectangle(New Point(0, 0), New Size(20, 76)), GraphicsUnit.Pixel)
                 End If
+                gChL.Dispose()
 
                 'チェーンキャノン　オプション
                 '************************
@@ -176,12 +182,14 @@ Partial Public Class Form1
                 imageAttributesChR.RotateAt(-50 + 5 * ch_Teki1_1_Rt1_2(I), New Point(ch_Teki1_1_Px(I) - 5 + 20 + 10, ch_Teki1_1_Py(I) - 15 + 46))
                 Dim gChR As Graphics = Graphics.FromImage(CanvasWork)
                 gChR.Transform = imageAttributesChR 'Matrix
+                imageAttributesChR.Dispose()
                 If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
                     'ミサイル同調ON
                     gChR.DrawImage(PicSt3_Hou0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) - 5 + 20, ch_Teki1_1_Py(I) - 15 + 46 - Rnd.Next(12)), New Size(20, 76)), New Rectangle(New Point(20, 0), New Size(20, 76)), GraphicsUnit.Pixel)
                 Else
                     gChR.DrawImage(PicSt3_Hou0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) - 5 + 20, ch_Teki1_1_Py(I) - 15 + 46), New Size(20, 76)), New Rectangle(New Point(20, 0), New Size(20, 76)), GraphicsUnit.Pixel)
                 End If
+                gChR.Dispose()
 
 
                 'チェーンキャノンベース
@@ -225,12 +233,14 @@ Partial Public Class Form1
                 imageAttributes_PicHou1_0.RotateAt(50 - 5 * ch_Teki1_1_Rt1_2(I), New Point(ch_Teki1_1_Px(I) - 5 + 10, ch_Teki1_1_Py(I) - 15 + 36))
                 Dim g_PicHou1_0 As Graphics = Graphics.FromImage(CanvasWork)
                 g_PicHou1_0.Transform = imageAttributes_PicHou1_0 'Matrix
+                imageAttributes_PicHou1_0.Dispose()
                 'ミサイル同調ON
                 If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
                     g_PicHou1_0.DrawImage(PicSt3_Hou2_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) - 5, ch_Teki1_1_Py(I) - 15 + 36 - Rnd.Next(12)), New Size(20, 100)), New Rectangle(New Point(0, 0), New Size(20, 100)), GraphicsUnit.Pixel)
                 Else
                     g_PicHou1_0.DrawImage(PicSt3_Hou2_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) - 5, ch_Teki1_1_Py(I) - 15 + 36), New Size(20, 100)), New Rectangle(New Point(0, 0), New Size(20, 100)), GraphicsUnit.Pixel)
                 End If
+                g_PicHou1_0.Dispose()
 
                 'ミサイル右本体　追加部分　10_0
                 '****************★★★★★★★★★★★★★★★★★★
@@ -238,6 +248,7 @@ Partial Public Class Form1
                 imageAttributes_PicHou1_0_R.RotateAt(-50 + 5 * ch_Teki1_1_Rt1_2(I), New Point(ch_Teki1_1_Px(I) - 5 + 20 + 10, ch_Teki1_1_Py(I) - 15 + 36))
                 Dim g_PicHou1_0_R As Graphics = Graphics.FromImage(CanvasWork)
                 g_PicHou1_0_R.Transform = imageAttributes_PicHou1_0_R 'Matrix
+                imageAttributes_PicHou1_0_R.Dispose()
                 'ミサイル同調ON
                 If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
 
@@ -246,6 +257,7 @@ Partial Public Class Form1
 
                     g_PicHou1_0_R.DrawImage(PicSt3_Hou2_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) - 5 + 20, ch_Teki1_1_Py(I) - 15 + 36), New Size(20, 100)), New Rectangle(New Point(20, 0), New Size(20, 100)), GraphicsUnit.Pixel)
                 End If
+                g_PicHou1_0_R.Dispose()
 
                 'ミサイル進行方向　ベース　その下の部分プレート部
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★★★
@@ -286,6 +298,7 @@ Partial Public Class Form1
                 imageAttributes_HouDai0_1.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) + 15, ch_Teki1_1_Py(I) + 15))
                 Dim g_HouDai0_1 As Graphics = Graphics.FromImage(CanvasWork)
                 g_HouDai0_1.Transform = imageAttributes_HouDai0_1 'Matrix
+                imageAttributes_HouDai0_1.Dispose()
                 '自走式発射台後部キャタピラup 0_1
                 g_HouDai0_1.DrawImage(PicSt3_HouDai0_1_Bkf00.Image, ch_Teki1_1_Px(I) - 4, ch_Teki1_1_Py(I) - 15 + 9 - 8 * ch_Teki1_1_BkfCnt1_1(I), 38, 8 * ch_Teki1_1_BkfCnt1_1(I))
                 g_HouDai0_1.DrawImage(PicSt3_HouDai0_1.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15, 50, 60)
@@ -307,6 +320,7 @@ Partial Public Class Form1
                         g_HouDai0_1.DrawImage(PicSt3_HouDai0_2.Image, ch_Teki1_1_Px(I) + 3, ch_Teki1_1_Py(I) - 15 + 41, 24, 70)
                     End If
                 Else
+                g_HouDai0_1.Dispose()
 
                     ' The halves pivot on their top centres, (Px+9, Py+26) on the left and (Px+21,
                     ' Py+26) on the right. They fan out by the same 50 - 5*Rt1_2 as the cannons
@@ -315,23 +329,27 @@ Partial Public Class Form1
                     imageAttributesChL.RotateAt(50 - 5 * ch_Teki1_1_Rt1_2(I), New Point(ch_Teki1_1_Px(I) + 3 + 6, ch_Teki1_1_Py(I) - 15 + 41))
                     Dim gChL As Graphics = Graphics.FromImage(CanvasWork)
                     gChL.Transform = imageAttributesChL 'Matrix
+                    imageAttributesChL.Dispose()
                     If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
                         'ミサイル同調ON
                         gChL.DrawImage(PicSt3_HouDai0_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) + 3, ch_Teki1_1_Py(I) - 15 + 41 - Rnd.Next(12)), New Size(12, 70)), New Rectangle(New Point(0, 0), New Size(12, 70)), GraphicsUnit.Pixel)
                     Else
                         gChL.DrawImage(PicSt3_HouDai0_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) + 3, ch_Teki1_1_Py(I) - 15 + 41), New Size(12, 70)), New Rectangle(New Point(0, 0), New Size(12, 70)), GraphicsUnit.Pixel)
                     End If
+                    gChL.Dispose()
 
                     Dim imageAttributesChR As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                     imageAttributesChR.RotateAt(-50 + 5 * ch_Teki1_1_Rt1_2(I), New Point(ch_Teki1_1_Px(I) + 3 + 12 + 6, ch_Teki1_1_Py(I) - 15 + 41))
                     Dim gChR As Graphics = Graphics.FromImage(CanvasWork)
                     gChR.Transform = imageAttributesChR 'Matrix
+                    imageAttributesChR.Dispose()
                     If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
                         'ミサイル同調ON
                         gChR.DrawImage(PicSt3_HouDai0_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) + 3 + 12, ch_Teki1_1_Py(I) - 15 + 41 - Rnd.Next(12)), New Size(12, 70)), New Rectangle(New Point(12, 0), New Size(12, 70)), GraphicsUnit.Pixel)
                     Else
                         gChR.DrawImage(PicSt3_HouDai0_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) + 3 + 12, ch_Teki1_1_Py(I) - 15 + 41), New Size(12, 70)), New Rectangle(New Point(12, 0), New Size(12, 70)), GraphicsUnit.Pixel)
                     End If
+                    gChR.Dispose()
                 End If
                 '****************★★★★★★★★★★★★★★★★
             End If
@@ -363,6 +381,7 @@ Partial Public Class Form1
                 'Xア
                 Dim gEha As Graphics = Graphics.FromImage(CanvasWork)
                 gEha.Transform = imageAttributesE 'Matrix
+                imageAttributesE.Dispose()
                 ' The PicSt3_HouDai0_7 flame is drawn on this same rotated graphics, so it turns
                 ' with the piece.
                 gEha.DrawImage(PicSt3_HouDai0_6.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(I) + 30 + 0 - 5), ch_Teki1_1_Py(I) - 5, 30, 40)
@@ -374,6 +393,7 @@ Partial Public Class Form1
                 Else
                     gEha.DrawImage(PicSt3_HouDai0_7.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(I) + 30 + 0 - 5 + 7), ch_Teki1_1_Py(I) - 5 + 26, 16, 40)
                 End If
+                gEha.Dispose()
 
                 '中央　縦になる　右
                 Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_4.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 65, 80, 160)
@@ -386,6 +406,7 @@ Partial Public Class Form1
                 'Xア
                 Dim gEha_R As Graphics = Graphics.FromImage(CanvasWork)
                 gEha_R.Transform = imageAttributesE_R 'Matrix
+                imageAttributesE_R.Dispose()
                 gEha_R.DrawImage(PicSt3_HouDai0_6.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(I) + 30 + 0 - 5), ch_Teki1_1_Py(I) - 5, 30, 40)
                 'Xア右
                 If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
@@ -393,6 +414,7 @@ Partial Public Class Form1
                 Else
                     gEha_R.DrawImage(PicSt3_HouDai0_7.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(I) + 30 + 0 - 5 + 7), ch_Teki1_1_Py(I) - 5 + 26, 16, 40)
                 End If
+                gEha_R.Dispose()
 
                 '自走式発射台　キャタピラ回転
                 '左右****************★★★★★★★★★★★★★★★★★★★★★★
@@ -402,6 +424,7 @@ Partial Public Class Form1
                 imageAttributes_HouDai0_1.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) + 15, ch_Teki1_1_Py(I) + 15))
                 Dim g_HouDai0_1 As Graphics = Graphics.FromImage(CanvasWork)
                 g_HouDai0_1.Transform = imageAttributes_HouDai0_1 'Matrix
+                imageAttributes_HouDai0_1.Dispose()
                 'ノーマルのとき
                 '自走式発射台後部キャタピラup 0_1
                 g_HouDai0_1.DrawImage(PicSt3_HouDai0_1_Bkf00.Image, ch_Teki1_1_Px(I) - 4, ch_Teki1_1_Py(I) - 15 + 9 - 8 * ch_Teki1_1_BkfCnt1_1(I), 38, 8 * ch_Teki1_1_BkfCnt1_1(I))
@@ -413,6 +436,7 @@ Partial Public Class Form1
                 Else
                     g_HouDai0_1.DrawImage(PicSt3_HouDai0_2.Image, ch_Teki1_1_Px(I) + 3, ch_Teki1_1_Py(I) - 15 + 41, 24, 70)
                 End If
+                g_HouDai0_1.Dispose()
             End If
             '********************************************************************************************
 
@@ -443,6 +467,7 @@ Partial Public Class Form1
                 imageAttributesE.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 25 - 40 - 2.2 * ch_Teki1_1_Rt1_2(I) + 25 + 15, ch_Teki1_1_Py(I) - 65 - 50 + 60 + 20))
                 Dim gEha As Graphics = Graphics.FromImage(CanvasWork)
                 gEha.Transform = imageAttributesE 'Matrix
+                imageAttributesE.Dispose()
                 gEha.DrawImage(PicSt3_HouDai0_6.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 2.2 * ch_Teki1_1_Rt1_2(I) + 25), ch_Teki1_1_Py(I) - 65 - 50 + 60, 30, 40)
                 '大砲　オート展開
                 'ミサイル同調ON
@@ -451,6 +476,7 @@ Partial Public Class Form1
                 Else
                     gEha.DrawImage(PicSt3_HouDai0_7.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 2.2 * ch_Teki1_1_Rt1_2(I) + 25 + 7), ch_Teki1_1_Py(I) - 65 - 50 + 60 + 26, 16, 40)
                 End If
+                gEha.Dispose()
 
                 '中央　縦になる　右
                 Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_4.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 65 - 50, 80, 160)
@@ -460,12 +486,14 @@ Partial Public Class Form1
                 imageAttributesE_R.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(I) + 25 + 15, ch_Teki1_1_Py(I) - 65 - 50 + 60 + 20))
                 Dim gEha_R As Graphics = Graphics.FromImage(CanvasWork)
                 gEha_R.Transform = imageAttributesE_R 'Matrix
+                imageAttributesE_R.Dispose()
                 gEha_R.DrawImage(PicSt3_HouDai0_6.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(I) + 25), ch_Teki1_1_Py(I) - 65 - 50 + 60, 30, 40)
                 If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
                     gEha_R.DrawImage(PicSt3_HouDai0_7.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(I) + 25 + 7), ch_Teki1_1_Py(I) - 65 - 50 + 60 + 26 - Rnd.Next(12), 16, 40)
                 Else
                     gEha_R.DrawImage(PicSt3_HouDai0_7.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(I) + 25 + 7), ch_Teki1_1_Py(I) - 65 - 50 + 60 + 26, 16, 40)
                 End If
+                gEha_R.Dispose()
 
                 '自走式発射台　キャタピラ回転
                 '****************★★★★★★★★★★★★★★★★★★★★★★
@@ -473,6 +501,7 @@ Partial Public Class Form1
                 imageAttributes_HouDai0_1.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) + 15, ch_Teki1_1_Py(I) + 15))
                 Dim g_HouDai0_1 As Graphics = Graphics.FromImage(CanvasWork)
                 g_HouDai0_1.Transform = imageAttributes_HouDai0_1 'Matrix
+                imageAttributes_HouDai0_1.Dispose()
                 '自走式発射台後部キャタピラup 0_1
                 g_HouDai0_1.DrawImage(PicSt3_HouDai0_1_Bkf00.Image, ch_Teki1_1_Px(I) - 4, ch_Teki1_1_Py(I) - 15 + 9 - 8 * ch_Teki1_1_BkfCnt1_1(I), 38, 8 * ch_Teki1_1_BkfCnt1_1(I))
                 g_HouDai0_1.DrawImage(PicSt3_HouDai0_1.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15, 50, 60)
@@ -481,6 +510,7 @@ Partial Public Class Form1
                 Else
                     g_HouDai0_1.DrawImage(PicSt3_HouDai0_2.Image, ch_Teki1_1_Px(I) + 3, ch_Teki1_1_Py(I) - 15 + 41, 24, 70)
                 End If
+                g_HouDai0_1.Dispose()
             End If
             '********************************************************************************************
 
@@ -505,15 +535,19 @@ Partial Public Class Form1
                 imageAttributesLeg.RotateAt(-0.8 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 11 - 26 - 0.6 * ch_Teki1_1_Rt1_2(I) + 26 + 26, ch_Teki1_1_Py(I) - 15 + 32 + 29))
                 Dim gLeg As Graphics = Graphics.FromImage(CanvasWork)
                 gLeg.Transform = imageAttributesLeg 'Matrix
+                imageAttributesLeg.Dispose()
                 ''マシン本体　脚
                 gLeg.DrawImage(PicSt3_Robo0_2.Image, CInt(ch_Teki1_1_Px(I) - 11 - 26 - 0.6 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 32 + 29, 26 + 26, 37 + 37)
+                gLeg.Dispose()
 
                 Dim imageAttributesLegR As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 imageAttributesLegR.RotateAt(-0.8 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 11 + 26 + 0.6 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 15 + 32 + 29))
                 Dim gLegR As Graphics = Graphics.FromImage(CanvasWork)
                 gLegR.Transform = imageAttributesLegR 'Matrix
+                imageAttributesLegR.Dispose()
                 ''マシン本体　脚
                 gLegR.DrawImage(PicSt3_Robo0_3.Image, CInt(ch_Teki1_1_Px(I) - 11 + 26 + 0.6 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 32 + 29, 26 + 26, 37 + 37)
+                gLegR.Dispose()
 
 
                 'マシン　脚　上下
@@ -523,15 +557,19 @@ Partial Public Class Form1
                 imageAttributesUE.RotateAt(-0.6 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 10 - 20 - 0.3 * ch_Teki1_1_Rt1_2(I) + 20, ch_Teki1_1_Py(I) - 15 + 32))
                 Dim gUE As Graphics = Graphics.FromImage(CanvasWork)
                 gUE.Transform = imageAttributesUE 'Matrix
+                imageAttributesUE.Dispose()
                 ''マシン本体　脚
                 gUE.DrawImage(PicSt3_Robo0_1.Image, CInt(ch_Teki1_1_Px(I) - 10 - 20 - 0.3 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 32, 20 + 20, 25 + 25)
+                gUE.Dispose()
 
                 Dim imageAttributesUE_R As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 imageAttributesUE_R.RotateAt(-0.6 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 10 + 20 + 0.3 * ch_Teki1_1_Rt1_2(I) + 20, ch_Teki1_1_Py(I) - 15 + 32))
                 Dim gUE_R As Graphics = Graphics.FromImage(CanvasWork)
                 gUE_R.Transform = imageAttributesUE_R 'Matrix
+                imageAttributesUE_R.Dispose()
                 ''マシン本体　脚
                 gUE_R.DrawImage(PicSt3_Robo0_1.Image, CInt(ch_Teki1_1_Px(I) - 10 + 20 + 0.3 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 32, 20 + 20, 25 + 25)
+                gUE_R.Dispose()
 
 
                 Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Robo0_0.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15, 50, 60)
@@ -554,13 +592,17 @@ Partial Public Class Form1
                 imageAttributesGouLeft.RotateAt(-1.1 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 17 - 32 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 39 - 17 + 32, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20 + 95))
                 Dim gGouLeft As Graphics = Graphics.FromImage(CanvasWork)
                 gGouLeft.Transform = imageAttributesGouLeft 'Matrix
+                imageAttributesGouLeft.Dispose()
                 gGouLeft.DrawImage(PicSt3_Robo0_11.Image, CInt(ch_Teki1_1_Px(I) - 17 - 32 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 39 - 17), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20 + 95, 64, 180)
+                gGouLeft.Dispose()
                 '回転エフェクト
                 Dim imageAttributesGouRight As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 imageAttributesGouRight.RotateAt(-1.1 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 17 + 32 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 39 + 17 + 32, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20 + 95))
                 Dim gGouRight As Graphics = Graphics.FromImage(CanvasWork)
                 gGouRight.Transform = imageAttributesGouRight 'Matrix
+                imageAttributesGouRight.Dispose()
                 gGouRight.DrawImage(PicSt3_Robo0_11.Image, CInt(ch_Teki1_1_Px(I) - 17 + 32 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 39 + 17), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20 + 95, 64, 180)
+                gGouRight.Dispose()
 
                 '腕左右  Robo0_5  Robo0_6
                 Dim imageAttributesUdeLeft As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
@@ -570,14 +612,18 @@ Partial Public Class Form1
                 imageAttributesUdeLeft.RotateAt(1.1 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 85 - 100 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) + 200, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 35))
                 Dim gUdeLeft As Graphics = Graphics.FromImage(CanvasWork)
                 gUdeLeft.Transform = imageAttributesUdeLeft 'Matrix
+                imageAttributesUdeLeft.Dispose()
                 gUdeLeft.DrawImage(PicSt3_Robo0_5.Image, CInt(ch_Teki1_1_Px(I) - 85 - 100 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I)), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45, 50 + 50 + 50 + 50, 25 + 25 + 20)
+                gUdeLeft.Dispose()
 
                 '腕左右  Robo0_5  Robo0_6
                 Dim imageAttributesUdeRight As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 imageAttributesUdeRight.RotateAt(1.1 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 85 + 100 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 35))
                 Dim gUdeRight As Graphics = Graphics.FromImage(CanvasWork)
                 gUdeRight.Transform = imageAttributesUdeRight 'Matrix
+                imageAttributesUdeRight.Dispose()
                 gUdeRight.DrawImage(PicSt3_Robo0_6.Image, CInt(ch_Teki1_1_Px(I) - 85 + 100 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I)), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45, 50 + 50 + 50 + 50, 25 + 25 + 20)
+                gUdeRight.Dispose()
 
                 '頭側面
                 Dim imageAttributesAzama As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
@@ -585,12 +631,14 @@ Partial Public Class Form1
                 imageAttributesAzama.RotateAt(-0.6 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) + 15, ch_Teki1_1_Py(I) - 15 - 31 + 23))
                 Dim gAzama As Graphics = Graphics.FromImage(CanvasWork)
                 gAzama.Transform = imageAttributesAzama 'Matrix
+                imageAttributesAzama.Dispose()
                 '自走式発射台　チェーンキャノン先端バレル部分　 0_0
                 '****************★★★★★★★★★★★★★
                 gAzama.DrawImage(PicSt3_Robo0_7_Bkf00.Image, ch_Teki1_1_Px(I), ch_Teki1_1_Py(I) - 15 - 31 + 10 - 8 * ch_Teki1_1_BkfCnt1_1(I), 30, 8 * ch_Teki1_1_BkfCnt1_1(I))
                 ' Drawn over the exhaust on the same rotated graphics, so the exhaust turns with
                 ' the head.
                 gAzama.DrawImage(PicSt3_Robo0_7.Image, ch_Teki1_1_Px(I) - 7, ch_Teki1_1_Py(I) - 15 - 31, 44, 60)
+                gAzama.Dispose()
 
                 'センサー3D
                 Dim imageAttributesSens_Bullet As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
@@ -601,10 +649,12 @@ Partial Public Class Form1
                 imageAttributesSens_Bullet.RotateAt(1.2 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 45, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 94))
                 Dim g_Sens_Bullet As Graphics = Graphics.FromImage(CanvasWork)
                 g_Sens_Bullet.Transform = imageAttributesSens_Bullet 'Matrix
+                imageAttributesSens_Bullet.Dispose()
                 'センサーピーム　0_0
                 '****************★★★★★★★★★★★★★
                 g_Sens_Bullet.DrawImage(PicSt3_Robo0_8_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 18 + 27 - ch_Teki1_1_BkfCnt1_1(I) * 2.7), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX * (ch_Teki1_1_BkfCnt1_1(I)), CInt(2.7 * 2 * (ch_Teki1_1_BkfCnt1_1(I))), ch_Teki1_1_C_V1_Val0_0_0_MAX * (ch_Teki1_1_BkfCnt1_1(I)))
                 g_Sens_Bullet.DrawImage(PicSt3_Robo0_8.Image, CInt(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I)), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59, 30 + 30 + 30, 50 + 50 + 50 + 50)
+                g_Sens_Bullet.Dispose()
 
                 '脚　上下   タワー先端左右に稼働
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★★★
@@ -615,6 +665,7 @@ Partial Public Class Form1
                 imageAttributes_L.RotateAt(-1.2 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 45, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 94))
                 Dim g_L As Graphics = Graphics.FromImage(CanvasWork)
                 g_L.Transform = imageAttributes_L 'Matrix
+                imageAttributes_L.Dispose()
 
                 g_L.DrawImage(PicSt3_Robo0_12.Image, CInt(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 20), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 72, 25 + 25, 30 + 30)
 
@@ -625,6 +676,7 @@ Partial Public Class Form1
                 Else
                     g_L.DrawImage(PicSt3_Robo0_13.Image, CInt(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 20 + 13), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 72 + 25, 12 + 12, 35 + 35)
                 End If
+                g_L.Dispose()
 
                 'センサー3D　右
                 Dim imageAttributesSens_BulletR As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
@@ -633,9 +685,11 @@ Partial Public Class Form1
                 imageAttributesSens_BulletR.RotateAt(1.2 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 45, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 94))
                 Dim g_Sens_BulletR As Graphics = Graphics.FromImage(CanvasWork)
                 g_Sens_BulletR.Transform = imageAttributesSens_BulletR 'Matrix
+                imageAttributesSens_BulletR.Dispose()
                 'センサーピーム　0_0
                 g_Sens_BulletR.DrawImage(PicSt3_Robo0_8_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 18 + 27 - ch_Teki1_1_BkfCnt1_1(I) * 2.7), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX * (ch_Teki1_1_BkfCnt1_1(I)), CInt(2.7 * 2 * (ch_Teki1_1_BkfCnt1_1(I))), ch_Teki1_1_C_V1_Val0_0_0_MAX * (ch_Teki1_1_BkfCnt1_1(I)))
                 g_Sens_BulletR.DrawImage(PicSt3_Robo0_8.Image, CInt(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I)), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59, 30 + 30 + 30, 50 + 50 + 50 + 50)
+                g_Sens_BulletR.Dispose()
 
                 '脚　上下   タワー先端左右に稼働
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★★★
@@ -644,6 +698,7 @@ Partial Public Class Form1
                 imageAttributes_R.RotateAt(-1.2 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 45, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 94))
                 Dim gR As Graphics = Graphics.FromImage(CanvasWork)
                 gR.Transform = imageAttributes_R 'Matrix
+                imageAttributes_R.Dispose()
 
                 gR.DrawImage(PicSt3_Robo0_12.Image, CInt(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 20), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 72, 25 + 25, 30 + 30)
 
@@ -654,6 +709,7 @@ Partial Public Class Form1
                 Else
                     gR.DrawImage(PicSt3_Robo0_13.Image, CInt(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 20 + 13), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 72 + 25, 12 + 12, 35 + 35)
                 End If
+                gR.Dispose()
 
             End If
             '********************************************************************************************
@@ -682,8 +738,10 @@ Partial Public Class Form1
                     imageAttributesLTris.RotateAt(-0.9 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 8 - 23 - 0.4 * ch_Teki1_1_Rt1_2(I) + 26 + 20, ch_Teki1_1_Py(I) - 15 + 38 + 24))
                     Dim gLTris As Graphics = Graphics.FromImage(CanvasWork)
                     gLTris.Transform = imageAttributesLTris 'Matrix
+                    imageAttributesLTris.Dispose()
                     'フットパック　カラダと同じ色のトライアングル　左右から　15なり組み合わせ
                     gLTris.DrawImage(PicSt3_Sfs2_15.Image, CInt(ch_Teki1_1_Px(I) - 8 - 23 - 0.4 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 38 + 24, 23 + 23, 36 + 36)
+                    gLTris.Dispose()
 
                     '右
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★
@@ -691,8 +749,10 @@ Partial Public Class Form1
                     imageAttributesTris.RotateAt(-0.9 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 8 + 23 + 0.4 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 15 + 38 + 24))
                     Dim gTris As Graphics = Graphics.FromImage(CanvasWork)
                     gTris.Transform = imageAttributesTris 'Matrix
+                    imageAttributesTris.Dispose()
                     'フットパック　カラダと同じ色のトライアングル　左右から 16なり組み合わせ
                     gTris.DrawImage(PicSt3_Sfs2_16.Image, CInt(ch_Teki1_1_Px(I) - 8 + 23 + 0.4 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 38 + 24, 23 + 23, 36 + 36)
+                    gTris.Dispose()
 
                     '****************★★★★★★★★★★★★★★★★★★★★
                     Dim imageAttributesTL As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
@@ -700,14 +760,18 @@ Partial Public Class Form1
                     imageAttributesTL.RotateAt(-0.7 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 5 - 20 - 0.2 * ch_Teki1_1_Rt1_2(I) + 10 + 10, ch_Teki1_1_Py(I) - 15 + 38))
                     Dim gTL As Graphics = Graphics.FromImage(CanvasWork)
                     gTL.Transform = imageAttributesTL 'Matrix
+                    imageAttributesTL.Dispose()
                     gTL.DrawImage(PicSt3_Sfs0_1.Image, CInt(ch_Teki1_1_Px(I) - 5 - 20 - 0.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 38, 20 + 20, 24 + 24)
+                    gTL.Dispose()
 
                     '****************★★★★★★★★★★★★★★★★★★★★
                     Dim imageAttributesTR As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                     imageAttributesTR.RotateAt(-0.7 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 5 + 20 + 0.2 * ch_Teki1_1_Rt1_2(I) + 10 + 10, ch_Teki1_1_Py(I) - 15 + 38))
                     Dim gTR As Graphics = Graphics.FromImage(CanvasWork)
                     gTR.Transform = imageAttributesTR 'Matrix
+                    imageAttributesTR.Dispose()
                     gTR.DrawImage(PicSt3_Sfs0_1.Image, CInt(ch_Teki1_1_Px(I) - 5 + 20 + 0.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 38, 20 + 20, 24 + 24)
+                    gTR.Dispose()
                 End If
 
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
@@ -754,14 +818,18 @@ Partial Public Class Form1
                     imageAttributesReng.RotateAt(0.9 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 12 - 27 + 30, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44 + 66))
                     Dim gReng As Graphics = Graphics.FromImage(CanvasWork)
                     gReng.Transform = imageAttributesReng 'Matrix
+                    imageAttributesReng.Dispose()
                     gReng.DrawImage(PicSt3_Sfs2_14.Image, CInt(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 12 - 27), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44 + 66, 30 + 30, 90 + 90)
+                    gReng.Dispose()
                     'フットパック外サイドの正三角形右
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
                     Dim imageAttributesRRS As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                     imageAttributesRRS.RotateAt(0.9 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 12 + 27 + 30, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44 + 66))
                     Dim gRRS As Graphics = Graphics.FromImage(CanvasWork)
                     gRRS.Transform = imageAttributesRRS 'Matrix
+                    imageAttributesRRS.Dispose()
                     gRRS.DrawImage(PicSt3_Sfs2_14.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 12 + 27), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44 + 66, 30 + 30, 90 + 90)
+                    gRRS.Dispose()
 
                 End If
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
@@ -777,8 +845,10 @@ Partial Public Class Form1
                     imageAttributesSMK.RotateAt(-0.8 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) + 15, ch_Teki1_1_Py(I) - 15 - 28 + 23))
                     Dim gSMK As Graphics = Graphics.FromImage(CanvasWork)
                     gSMK.Transform = imageAttributesSMK 'Matrix
+                    imageAttributesSMK.Dispose()
                     gSMK.DrawImage(PicSt3_Sfs0_0_Bkf00.Image, ch_Teki1_1_Px(I) + 5, ch_Teki1_1_Py(I) - 15 - 28 + 12 - 7 * ch_Teki1_1_BkfCnt1_1(I), 20, 7 * ch_Teki1_1_BkfCnt1_1(I))
                     gSMK.DrawImage(PicSt3_Sfs2_11.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15 - 28, 50, 70)
+                    gSMK.Dispose()
                 End If
 
                 ' Only slots 41 to 43 show this small exhaust; 44 and 45 draw the triangle without
@@ -801,6 +871,7 @@ Partial Public Class Form1
                 imageAttributesUTris.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) + 15 + 15, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48 + 18))
                 Dim gUTris As Graphics = Graphics.FromImage(CanvasWork)
                 gUTris.Transform = imageAttributesUTris 'Matrix
+                imageAttributesUTris.Dispose()
                 gUTris.DrawImage(PicSt3_Sfs0_3.Image, CInt(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) + 15), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48, 15 + 15, 18 + 18)
                 'Xh回転
                 If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
@@ -809,6 +880,7 @@ Partial Public Class Form1
                     gUTris.DrawImage(PicSt3_Sfs0_4.Image, CInt(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) + 15 + 1), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48 + 22, 14 + 14, 19 + 19)
 
                 End If
+                gUTris.Dispose()
 
                 If I >= 41 And I <= 43 Then
                     'フットパック上の三角左右内部黒　大　スモークガス吹き部分 左右
@@ -823,6 +895,7 @@ Partial Public Class Form1
                 imageAttributesDTris.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 15 + 15, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48 + 18))
                 Dim gDTris As Graphics = Graphics.FromImage(CanvasWork)
                 gDTris.Transform = imageAttributesDTris 'Matrix
+                imageAttributesDTris.Dispose()
                 gDTris.DrawImage(PicSt3_Sfs0_3.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 15), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48, 15 + 15, 18 + 18)
                 If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
                     gDTris.DrawImage(PicSt3_Sfs0_4.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 15 + 1), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48 + 22 - Rnd.Next(12), 14 + 14, 19 + 19)
@@ -830,6 +903,7 @@ Partial Public Class Form1
                     gDTris.DrawImage(PicSt3_Sfs0_4.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 15 + 1), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48 + 22, 14 + 14, 19 + 19)
 
                 End If
+                gDTris.Dispose()
 
                 ' The wings spread outward by 0.8, 3.1 and 3.2 px per step of Rt1_2, Rt1_3 and
                 ' Rt1_4. The outermost pieces add a further 4.9 px per Rt1_5 step.
@@ -856,6 +930,7 @@ Partial Public Class Form1
                     imageAttributesUDSL.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 75 - 90 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) - 4.9 * ch_Teki1_1_Rt1_5(I) + 65 + 25, ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50 + 30))
                     Dim gUDSL As Graphics = Graphics.FromImage(CanvasWork)
                     gUDSL.Transform = imageAttributesUDSL 'Matrix
+                    imageAttributesUDSL.Dispose()
                     gUDSL.DrawImage(PicSt3_Sfs1_9.Image, CInt(ch_Teki1_1_Px(I) - 75 - 90 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) - 4.9 * ch_Teki1_1_Rt1_5(I) + 65), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50, 25 + 25, 30 + 30)
 
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
@@ -867,6 +942,7 @@ Partial Public Class Form1
                         gUDSL.DrawImage(PicSt3_Sfs1_10.Image, CInt(ch_Teki1_1_Px(I) - 75 - 90 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) - 4.9 * ch_Teki1_1_Rt1_5(I) + 65 + 4), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50 + 39, 21 + 21, 29 + 29)
 
                     End If
+                    gUDSL.Dispose()
 
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
                     'UエフT
@@ -879,6 +955,7 @@ Partial Public Class Form1
                     imageAttributesUDSR.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 75 + 90 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 4.9 * ch_Teki1_1_Rt1_5(I) + 65 + 25, ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50 + 30))
                     Dim gUDSR As Graphics = Graphics.FromImage(CanvasWork)
                     gUDSR.Transform = imageAttributesUDSR 'Matrix
+                    imageAttributesUDSR.Dispose()
                     gUDSR.DrawImage(PicSt3_Sfs1_9.Image, CInt(ch_Teki1_1_Px(I) - 75 + 90 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 4.9 * ch_Teki1_1_Rt1_5(I) + 65), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50, 25 + 25, 30 + 30)
 
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
@@ -889,6 +966,7 @@ Partial Public Class Form1
                     Else
                         gUDSR.DrawImage(PicSt3_Sfs1_10.Image, CInt(ch_Teki1_1_Px(I) - 75 + 90 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 4.9 * ch_Teki1_1_Rt1_5(I) + 65 + 4), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50 + 39, 21 + 21, 29 + 29)
                     End If
+                    gUDSR.Dispose()
                 End If
 
             End If

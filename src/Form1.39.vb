@@ -298,7 +298,9 @@ Partial Public Class Form1
                         matrix.RotateAt(CInt(-90.0 + ch_Teki1_1_Arm_R_V5_Val1_0_0_dr(i, j) * 180.0 / Math.PI), New Point(CInt(ch_Teki1_1_Arm_R_V5_Val1_0_0_x(i, j)), CInt(ch_Teki1_1_Arm_R_V5_Val1_0_0_y(i, j))))
                         gc = Graphics.FromImage(CanvasWork)
                         gc.Transform = matrix
+                        matrix.Dispose()
                         gc.DrawImage(PicSt2_Fbs0_6_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Arm_R_V5_Val1_0_0_x(i, j) - 9), CInt(ch_Teki1_1_Arm_R_V5_Val1_0_0_y(i, j) - 22)), New Size(18, 44)), New Rectangle(New Point(0, 0), New Size(18, 44)), GraphicsUnit.Pixel)
+                        gc.Dispose()
                     End If
                 Next j
             Next i

@@ -380,7 +380,9 @@ Partial Public Class Form1
 									.DrawImage(PicSt1_Sfs2_6_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) - 7), CInt(ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) - 20)), New Size(14, 40)), New Rectangle(New Point(0, 0), New Size(14, 40)), GraphicsUnit.Pixel)
 								End If 'If Kazu0 >= 38 And Kazu0 <= 40 Then
 							End With 'With CanvasWork_graphics
+							CanvasWork_graphics.Dispose()
 						End With 'With CanvasWork
+						m.Dispose()
 					End If 'ch_Teki1_1_V18_108_En_L_Val1_0_0_active(Kazu0, Kazu1) = 1 Then
 				Next Kazu1
 			Next Kazu0

@@ -362,6 +362,7 @@ Partial Public Class Form1
                         matTWGx.RotateAt(CInt(-90 + ch_Teki1_1_BW_Setuno_V2_Val1_0_0_dr(ie0, ie1) * 180 / Math.PI), New Point(ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1), ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(ie0, ie1)))
                         TWGgraphic = Graphics.FromImage(CanvasWork)
                         TWGgraphic.Transform = matTWGx
+                        matTWGx.Dispose()
                         ' The offsets are half of the 22 x 42 size, so the sprite is centred on
                         ' the pivot.
                         TWGp.X = ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1) - 11
@@ -370,6 +371,7 @@ Partial Public Class Form1
                         ' The source and destination are the same size, so the sprite is drawn
                         ' without scaling.
                         TWGgraphic.DrawImage(PicSt1_Sfs2_8_Val02.Image, New Rectangle(TWGp, TWGs), New Rectangle(New Point(0, 0), TWGs), GraphicsUnit.Pixel)
+                        TWGgraphic.Dispose()
 
                     End If
                 Next
@@ -386,10 +388,12 @@ Partial Public Class Form1
                         matTWGx.RotateAt(CInt(-90 + ch_Teki1_1_BW_Setuno_V2_Val1_0_0_dr(ie0, ie1) * 180 / Math.PI), New Point(ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1), ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(ie0, ie1)))
                         TWGgraphic = Graphics.FromImage(CanvasWork)
                         TWGgraphic.Transform = matTWGx
+                        matTWGx.Dispose()
                         TWGp.X = ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1) - 13
                         TWGp.Y = ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(ie0, ie1) - 19
                         TWGs.Width = 26 : TWGs.Height = 38
                         TWGgraphic.DrawImage(PicSt2_Sfs2_8_Val02.Image, New Rectangle(TWGp, TWGs), New Rectangle(New Point(0, 0), TWGs), GraphicsUnit.Pixel)
+                        TWGgraphic.Dispose()
 
                     End If
                 Next
@@ -404,10 +408,12 @@ Partial Public Class Form1
                         matTWGx.RotateAt(CInt(-90 + ch_Teki1_1_BW_Setuno_V2_Val1_0_0_dr(ie0, ie1) * 180 / Math.PI), New Point(ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1), ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(ie0, ie1)))
                         TWGgraphic = Graphics.FromImage(CanvasWork)
                         TWGgraphic.Transform = matTWGx
+                        matTWGx.Dispose()
                         TWGp.X = ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1) - 9
                         TWGp.Y = ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(ie0, ie1) - 25
                         TWGs.Width = 18 : TWGs.Height = 50
                         TWGgraphic.DrawImage(PicSt2_Fbs0_5_Val02.Image, New Rectangle(TWGp, TWGs), New Rectangle(New Point(0, 0), TWGs), GraphicsUnit.Pixel)
+                        TWGgraphic.Dispose()
 
                     End If
                 Next
@@ -424,11 +430,13 @@ Partial Public Class Form1
                         matTWGx.RotateAt(CInt(-90 + ch_Teki1_1_BW_Setuno_V2_Val1_0_0_dr(ie0, ie1) * 180 / Math.PI), New Point(ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1), ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(ie0, ie1)))
                         TWGgraphic = Graphics.FromImage(CanvasWork)
                         TWGgraphic.Transform = matTWGx
+                        matTWGx.Dispose()
                         TWGp.X = ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1) - 13
                         TWGp.Y = ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(ie0, ie1) - 17
 
                         TWGs.Width = 26 : TWGs.Height = 34
                         TWGgraphic.DrawImage(PicSt3_Robo0_8_Val01.Image, New Rectangle(TWGp, TWGs), New Rectangle(New Point(0, 0), TWGs), GraphicsUnit.Pixel)
+                        TWGgraphic.Dispose()
 
                     End If
                 Next

@@ -276,10 +276,12 @@ Partial Public Class Form1
 
                         myGraphics = Graphics.FromImage(CanvasWork)
                         myGraphics.Transform = myMatrix
+                        myMatrix.Dispose()
                         ' `\` binds tighter than `-`, so the corner is x - 17, y - 23, which
                         ' centres the 34×46 sprite on the bullet point.
                         myGraphics.DrawImage(PicSt1_Sfs2_9_Val00.Image,
                             New Rectangle(New Point(CType(ch_Teki1_1_BW_Setuno_V2_Val2_0_0_x(i, j) - 34 \ 2, Integer), CType(ch_Teki1_1_BW_Setuno_V2_Val2_0_0_y(i, j) - 46 \ 2, Integer)), New Size(34, 46)), New Rectangle(New Point(0, 0), New Size(34, 46)), GraphicsUnit.Pixel)
+                        myGraphics.Dispose()
 
                     End If
 
@@ -299,9 +301,11 @@ Partial Public Class Form1
 
                         myGraphics = Graphics.FromImage(CanvasWork)
                         myGraphics.Transform = myMatrix
+                        myMatrix.Dispose()
                         ' The corner is x - 37, y - 43, which centres the 74×86 sprite.
                         myGraphics.DrawImage(PicSt2_Sfs2_8_Val03.Image,
                             New Rectangle(New Point(CType(ch_Teki1_1_BW_Setuno_V2_Val2_0_0_x(i, j) - 74 \ 2, Integer), CType(ch_Teki1_1_BW_Setuno_V2_Val2_0_0_y(i, j) - 86 \ 2, Integer)), New Size(74, 86)), New Rectangle(New Point(0, 0), New Size(74, 86)), GraphicsUnit.Pixel)
+                        myGraphics.Dispose()
 
                     End If
 
@@ -321,8 +325,10 @@ Partial Public Class Form1
 
                         myGraphics = Graphics.FromImage(CanvasWork)
                         myGraphics.Transform = myMatrix
+                        myMatrix.Dispose()
                         myGraphics.DrawImage(PicSt2_Fbs0_6_Val01.Image,
                             New Rectangle(New Point(CType(ch_Teki1_1_BW_Setuno_V2_Val2_0_0_x(i, j) - 16 \ 2, Integer), CType(ch_Teki1_1_BW_Setuno_V2_Val2_0_0_y(i, j) - 44 \ 2, Integer)), New Size(16, 44)), New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
+                        myGraphics.Dispose()
 
                     End If
 

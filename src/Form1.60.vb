@@ -85,8 +85,10 @@ Partial Public Class Form1
 
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = MyMatrix
+                        MyMatrix.Dispose()
 
                         g.DrawImage(PicSt2_Fbs0_6_Val02.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_BW_Setuno_V2_Val3_0_0_x(i, j) - 9, ch_Teki1_1_BW_Setuno_V2_Val3_0_0_y(i, j) - 21), New System.Drawing.Size(18, 42)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(18, 42)), System.Drawing.GraphicsUnit.Pixel)
+                        g.Dispose()
                     End If
                 Next j
             Next i

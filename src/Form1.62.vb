@@ -294,6 +294,7 @@ Partial Public Class Form1
                         ' shot.
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = m
+                        m.Dispose()
                         If ie0 >= 8 And ie0 <= 10 Then
                             ' The destination rectangle is centred on the shot by subtracting half
                             ' the sprite size (14 of 28, 17 of 34). The source rectangle has the
@@ -314,6 +315,7 @@ Partial Public Class Form1
                                 New Rectangle(New Point(0, 0), New Size(24, 38)), _
                                 GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
                     End If
                 Next
             Next
@@ -327,6 +329,7 @@ Partial Public Class Form1
                                 CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(ie0, ie1))))
                         g2 = Graphics.FromImage(CanvasWork)
                         g2.Transform = m
+                        m.Dispose()
                         If ie0 >= 28 And ie0 <= 37 Then
                             ' Same centring rule: 6 and 18 are half of 12 and 36.
                             g2.DrawImage(PicSt1_Sfs0_2_Val02.Image, _
@@ -335,6 +338,7 @@ Partial Public Class Form1
                                 New Rectangle(New Point(0, 0), New Size(12, 36)), _
                                 GraphicsUnit.Pixel)
                         End If
+                        g2.Dispose()
                     End If
                 Next
             Next
@@ -348,6 +352,7 @@ Partial Public Class Form1
                                 CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(ie0, ie1))))
                         g3 = Graphics.FromImage(CanvasWork)
                         g3.Transform = m
+                        m.Dispose()
                         If ie0 >= 41 And ie0 <= 43 Then
                             ' Same centring rule: 11 and 21 are half of 22 and 42.
                             g3.DrawImage(PicSt1_Sfs3_4_Val00.Image, _
@@ -356,6 +361,7 @@ Partial Public Class Form1
                                 New Rectangle(New Point(0, 0), New Size(22, 42)), _
                                 GraphicsUnit.Pixel)
                         End If
+                        g3.Dispose()
                     End If
                 Next
             Next
@@ -374,6 +380,7 @@ Partial Public Class Form1
                                 CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(ie0, ie1))))
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = m
+                        m.Dispose()
                         If ie0 >= 3 And ie0 <= 7 Then
                             g.DrawImage(PicSt2_Hou0_3_Val00.Image, _
                                 New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(ie0, ie1) - 10, _
@@ -388,6 +395,7 @@ Partial Public Class Form1
                                 New Rectangle(New Point(0, 0), New Size(20, 46)), _
                                 GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
                     End If
                 Next
             Next
@@ -403,6 +411,7 @@ Partial Public Class Form1
                                 CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(ie0, ie1))))
                         g1 = Graphics.FromImage(CanvasWork)
                         g1.Transform = m
+                        m.Dispose()
                         If ie0 = 15 Then
                             g1.DrawImage(PicSt2_Sfs0_2_Val01.Image, _
                                 New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(ie0, ie1) - 7, _
@@ -424,6 +433,7 @@ Partial Public Class Form1
                                 New Rectangle(New Point(0, 0), New Size(18, 44)), _
                                 GraphicsUnit.Pixel)
                         End If
+                        g1.Dispose()
                     End If
                 Next
             Next
@@ -437,6 +447,7 @@ Partial Public Class Form1
                                 CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(ie0, ie1))))
                         g4 = Graphics.FromImage(CanvasWork)
                         g4.Transform = m
+                        m.Dispose()
                         If ie0 >= 37 And ie0 <= 40 Then
                             g4.DrawImage(PicSt2_Sfs1_4_Val01.Image, _
                                 New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(ie0, ie1) - 10, _
@@ -444,6 +455,7 @@ Partial Public Class Form1
                                 New Rectangle(New Point(0, 0), New Size(20, 48)), _
                                 GraphicsUnit.Pixel)
                         End If
+                        g4.Dispose()
                     End If
                 Next
             Next
@@ -462,6 +474,7 @@ Partial Public Class Form1
                                 CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(ie0, ie1))))
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = m
+                        m.Dispose()
                         If ie0 >= 0 And ie0 <= 9 Then
                             g.DrawImage(PicSt2_Huch_0_3_Val02.Image, _
                                 New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(ie0, ie1) - 12, _
@@ -490,6 +503,7 @@ Partial Public Class Form1
                                 New Rectangle(New Point(0, 0), New Size(26, 44)), _
                                 GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
                     End If
                 Next
             Next
@@ -506,6 +520,7 @@ Partial Public Class Form1
                                 CInt(ch_Teki1_1_BW_V2_Val0_0_0_y(ie0, ie1))))
                         g3 = Graphics.FromImage(CanvasWork)
                         g3.Transform = m
+                        m.Dispose()
                         If ie0 >= 41 And ie0 <= 43 Then
                             g3.DrawImage(PicSt3_Sfs0_2_Val02.Image, _
                                 New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(ie0, ie1) - 12, _
@@ -520,6 +535,7 @@ Partial Public Class Form1
                                 New Rectangle(New Point(0, 0), New Size(24, 46)), _
                                 GraphicsUnit.Pixel)
                         End If
+                        g3.Dispose()
                     End If
                 Next
             Next

@@ -363,6 +363,7 @@ Partial Public Class Form1
                         cgMatrix.RotateAt(CInt(-90 + (ch_Teki1_1_BW_V2_Val1_0_0_dr(i1, j1) * 180 / System.Math.PI)), New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i1, j1), ch_Teki1_1_BW_V2_Val1_0_0_y(i1, j1)))
                         cgQue = Graphics.FromImage(CanvasWork)
                         cgQue.Transform = cgMatrix
+                        cgMatrix.Dispose()
                         If i1 >= 28 And i1 <= 37 Then
                             ' The destination is offset by half of the 14 by 44 size so that (x,
                             ' y) is the sprite's centre. The source takes the same size from the
@@ -374,6 +375,7 @@ Partial Public Class Form1
                                 New Rectangle(New Point(0, 0), New Size(14, 44)),
                                 GraphicsUnit.Pixel)
                         End If
+                        cgQue.Dispose()
                     End If
                 Next j1
             Next i1
@@ -391,6 +393,7 @@ Partial Public Class Form1
                         tgMatrix.RotateAt(CInt(-90 + (ch_Teki1_1_BW_V2_Val1_0_0_dr(i1, j1) * 180 / System.Math.PI)), New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i1, j1), ch_Teki1_1_BW_V2_Val1_0_0_y(i1, j1)))
                         tgQue = Graphics.FromImage(CanvasWork)
                         tgQue.Transform = tgMatrix
+                        tgMatrix.Dispose()
                         If i1 = 15 Then
                             tgQue.DrawImage(
                                 PicSt2_Sfs0_3_Val01.Image,
@@ -398,6 +401,7 @@ Partial Public Class Form1
                                 New Rectangle(New Point(0, 0), New Size(24, 44)),
                                 GraphicsUnit.Pixel)
                         End If
+                        tgQue.Dispose()
                     End If
                 Next j1
             Next i1
@@ -412,6 +416,7 @@ Partial Public Class Form1
                         QgMatrix.RotateAt(CInt(-90 + (ch_Teki1_1_BW_V2_Val1_0_0_dr(i1, j1) * 180 / System.Math.PI)), New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i1, j1), ch_Teki1_1_BW_V2_Val1_0_0_y(i1, j1)))
                         QgQue = Graphics.FromImage(CanvasWork)
                         QgQue.Transform = QgMatrix
+                        QgMatrix.Dispose()
                         If i1 >= 28 And i1 <= 30 Then
                             QgQue.DrawImage(
                                 PicSt2_Hou1_2_Val00.Image,
@@ -419,6 +424,7 @@ Partial Public Class Form1
                                 New Rectangle(New Point(0, 0), New Size(16, 42)),
                                 GraphicsUnit.Pixel)
                         End If
+                        QgQue.Dispose()
                     End If
                 Next j1
             Next i1
@@ -433,6 +439,7 @@ Partial Public Class Form1
                         yvMatrix.RotateAt(CInt(-90 + (ch_Teki1_1_BW_V2_Val1_0_0_dr(i1, j1) * 180 / System.Math.PI)), New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i1, j1), ch_Teki1_1_BW_V2_Val1_0_0_y(i1, j1)))
                         yvQue = Graphics.FromImage(CanvasWork)
                         yvQue.Transform = yvMatrix
+                        yvMatrix.Dispose()
                         If i1 >= 37 And i1 <= 40 Then
                             yvQue.DrawImage(
                                 PicSt2_Sfs1_5_Val03.Image,
@@ -440,6 +447,7 @@ Partial Public Class Form1
                                 New Rectangle(New Point(0, 0), New Size(20, 46)),
                                 GraphicsUnit.Pixel)
                         End If
+                        yvQue.Dispose()
                     End If
                 Next j1
             Next i1
@@ -456,11 +464,13 @@ Partial Public Class Form1
                         ojMatrix.RotateAt(CInt(-90 + (ch_Teki1_1_BW_V2_Val1_0_0_dr(i1, j1) * 180 / System.Math.PI)), New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i1, j1), ch_Teki1_1_BW_V2_Val1_0_0_y(i1, j1)))
                         ojQue = Graphics.FromImage(CanvasWork)
                         ojQue.Transform = ojMatrix
+                        ojMatrix.Dispose()
                         ojQue.DrawImage(
                             PicSt3_Sfs1_7_Val01.Image,
                             New Rectangle(New Point(ch_Teki1_1_BW_V2_Val1_0_0_x(i1, j1) - 13, ch_Teki1_1_BW_V2_Val1_0_0_y(i1, j1) - 23), New Size(26, 46)),
                             New Rectangle(New Point(0, 0), New Size(26, 46)),
                             GraphicsUnit.Pixel)
+                        ojQue.Dispose()
                     End If
                 Next j1
             Next i1

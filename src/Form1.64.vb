@@ -500,6 +500,7 @@ Partial Public Class Form1
 						mat1.RotateAt(CInt(-90 + (ch_Teki1_1_BW_V2_Val2_0_0_dr(ie0, ie1) * 180 / (Math.PI))), New Point(ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1), ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1)))
 						g = Graphics.FromImage(CanvasWork)
 						g.Transform = mat1
+						mat1.Dispose()
 						
 						
 						If ie0 >= 28 And ie0 <= 30 Then
@@ -511,6 +512,7 @@ Partial Public Class Form1
 							g.DrawImage(PicSt1_Sfs0_2_Val04.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) - 9, ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1) - 21), New System.Drawing.Size(18, 42)), New System.Drawing.Rectangle(New Point(0, 0), New System.Drawing.Size(18, 42)), GraphicsUnit.Pixel)
 							
 						End If
+						g.Dispose()
 						
 					End If
 					
@@ -538,6 +540,7 @@ Partial Public Class Form1
 						mat1.RotateAt(CInt(-90 + (ch_Teki1_1_BW_V2_Val2_0_0_dr(ie0, ie1) * 180 / (Math.PI))), New Point(ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1), ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1)))
 						g = Graphics.FromImage(CanvasWork)
 						g.Transform = mat1
+						mat1.Dispose()
 						
 						
 						If ie0 = 15 Then
@@ -545,6 +548,7 @@ Partial Public Class Form1
 							g.DrawImage(PicSt2_Sfs0_4_Val02.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) - 11, ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1) - 23), New System.Drawing.Size(22, 46)), New System.Drawing.Rectangle(New Point(0, 0), New System.Drawing.Size(22, 46)), GraphicsUnit.Pixel)
 							
 						End If
+						g.Dispose()
 						
 					End If
 					
@@ -567,6 +571,7 @@ Partial Public Class Form1
 						mat1.RotateAt(CInt(-90 + (ch_Teki1_1_BW_V2_Val2_0_0_dr(ie0, ie1) * 180 / (Math.PI))), New Point(ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1), ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1)))
 						g = Graphics.FromImage(CanvasWork)
 						g.Transform = mat1
+						mat1.Dispose()
 						
 						
 						If ie0 >= 37 And ie0 <= 40 Then
@@ -574,6 +579,7 @@ Partial Public Class Form1
 							g.DrawImage(PicSt2_Sfs1_5_Val04.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) - 11, ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1) - 25), New System.Drawing.Size(22, 50)), New System.Drawing.Rectangle(New Point(0, 0), New System.Drawing.Size(22, 50)), GraphicsUnit.Pixel)
 							
 						End If
+						g.Dispose()
 						
 					End If
 					
@@ -601,6 +607,7 @@ Partial Public Class Form1
 						mat1.RotateAt(CInt(-90 + (ch_Teki1_1_BW_V2_Val2_0_0_dr(ie0, ie1) * 180 / (Math.PI))), New Point(ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1), ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1)))
 						g = Graphics.FromImage(CanvasWork)
 						g.Transform = mat1
+						mat1.Dispose()
 						
 						
 						If ie0 = 44 Or ie0 = 45 Then
@@ -608,6 +615,7 @@ Partial Public Class Form1
 							g.DrawImage(PicSt3_Sfs1_6_Val00.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) - 11, ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1) - 21), New System.Drawing.Size(22, 42)), New System.Drawing.Rectangle(New Point(0, 0), New System.Drawing.Size(22, 42)), GraphicsUnit.Pixel)
 							
 						End If
+						g.Dispose()
 						
 					End If
 					

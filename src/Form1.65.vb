@@ -108,7 +108,9 @@ Partial Public Class Form1
                         mat.RotateAt(CInt((-90) + ch_Teki1_1_BW_L_V3_Val0_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_y(i, j))))
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mat
+                        mat.Dispose()
                         g.DrawImage(Me.PicSt1_Fbs1_4_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_x(i, j) - 6), CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_y(i, j) - 21)), New Size(12, 42)), New Rectangle(New Point(0, 0), New Size(12, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
 
                     End If
                 Next j
@@ -125,7 +127,9 @@ Partial Public Class Form1
                         mat.RotateAt(CInt((-90) + ch_Teki1_1_BW_L_V3_Val0_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_x(i, j)), CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_y(i, j))))
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mat
+                        mat.Dispose()
                         g.DrawImage(Me.PicSt3_Fbs0_8_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_x(i, j) - 6), CInt(ch_Teki1_1_BW_L_V3_Val0_0_0_y(i, j) - 18)), New Size(12, 36)), New Rectangle(New Point(0, 0), New Size(12, 36)), GraphicsUnit.Pixel)
+                        g.Dispose()
 
                     End If
                 Next j
@@ -373,8 +377,10 @@ Partial Public Class Form1
                         mat.RotateAt(CInt((-90) + ch_Teki1_1_BW_L_V3_Val1_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_BW_L_V3_Val1_0_0_x(i, j)), CInt(ch_Teki1_1_BW_L_V3_Val1_0_0_y(i, j))))
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mat
+                        mat.Dispose()
                         ' 12 × 34 sprite, offset by half its size so it is centred on the shot.
                         g.DrawImage(Me.PicSt1_Fbs1_4_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_L_V3_Val1_0_0_x(i, j) - 6), CInt(ch_Teki1_1_BW_L_V3_Val1_0_0_y(i, j) - 17)), New Size(12, 34)), New Rectangle(New Point(0, 0), New Size(12, 34)), GraphicsUnit.Pixel)
+                        g.Dispose()
 
                     End If
                 Next j
@@ -391,8 +397,10 @@ Partial Public Class Form1
                         mat.RotateAt(CInt((-90) + ch_Teki1_1_BW_L_V3_Val1_0_0_dr(i, j) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_BW_L_V3_Val1_0_0_x(i, j)), CInt(ch_Teki1_1_BW_L_V3_Val1_0_0_y(i, j))))
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mat
+                        mat.Dispose()
                         ' Stage 3 uses a 14 × 38 sprite, offset by half its size to stay centred.
                         g.DrawImage(Me.PicSt3_Fbs0_8_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_L_V3_Val1_0_0_x(i, j) - 7), CInt(ch_Teki1_1_BW_L_V3_Val1_0_0_y(i, j) - 19)), New Size(14, 38)), New Rectangle(New Point(0, 0), New Size(14, 38)), GraphicsUnit.Pixel)
+                        g.Dispose()
 
                     End If
                 Next j

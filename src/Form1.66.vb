@@ -86,11 +86,13 @@ Partial Public Class Form1
 						mx.RotateAt(CInt(-90 + ch_Teki1_1_BW_R_V3_Val0_0_0_dr(ie0, ie1) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_BW_R_V3_Val0_0_0_x(ie0, ie1)), CInt(ch_Teki1_1_BW_R_V3_Val0_0_0_y(ie0, ie1))))
 						Dim g As Graphics = Graphics.FromImage(CanvasWork)
 						g.Transform = mx
+						mx.Dispose()
 						With Me
 							' The destination rectangle is centred on (x, y), so a 12 × 42 sprite
 							' starts 6 px left and 21 px up.
 							g.DrawImage(.PicSt1_Fbs1_4_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_R_V3_Val0_0_0_x(ie0, ie1) - 6), CInt(ch_Teki1_1_BW_R_V3_Val0_0_0_y(ie0, ie1) - 21)), New System.Drawing.Size(12, 42)), New Rectangle(New Point(0, 0), New System.Drawing.Size(12, 42)), GraphicsUnit.Pixel)
 						End With
+						g.Dispose()
 					End If
 				Next ie1
 			Next ie0
@@ -103,9 +105,11 @@ Partial Public Class Form1
 						mx.RotateAt(CInt(-90 + ch_Teki1_1_BW_R_V3_Val0_0_0_dr(ie0, ie1) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_BW_R_V3_Val0_0_0_x(ie0, ie1)), CInt(ch_Teki1_1_BW_R_V3_Val0_0_0_y(ie0, ie1))))
 						Dim g As Graphics = Graphics.FromImage(CanvasWork)
 						g.Transform = mx
+						mx.Dispose()
 						With Me
 							g.DrawImage(.PicSt3_Fbs0_8_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_R_V3_Val0_0_0_x(ie0, ie1) - 6), CInt(ch_Teki1_1_BW_R_V3_Val0_0_0_y(ie0, ie1) - 18)), New System.Drawing.Size(12, 36)), New Rectangle(New Point(0, 0), New System.Drawing.Size(12, 36)), GraphicsUnit.Pixel)
 						End With
+						g.Dispose()
 					End If
 				Next ie1
 			Next ie0
@@ -312,9 +316,11 @@ Partial Public Class Form1
 						mx.RotateAt(CInt(-90 + ch_Teki1_1_BW_R_V3_Val1_0_0_dr(ie0, ie1) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_BW_R_V3_Val1_0_0_x(ie0, ie1)), CInt(ch_Teki1_1_BW_R_V3_Val1_0_0_y(ie0, ie1))))
 						Dim g As Graphics = Graphics.FromImage(CanvasWork)
 						g.Transform = mx
+						mx.Dispose()
 						With Me
 							g.DrawImage(.PicSt1_Fbs1_4_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_R_V3_Val1_0_0_x(ie0, ie1) - 6), CInt(ch_Teki1_1_BW_R_V3_Val1_0_0_y(ie0, ie1) - 17)), New System.Drawing.Size(12, 34)), New Rectangle(New Point(0, 0), New System.Drawing.Size(12, 34)), GraphicsUnit.Pixel)
 						End With
+						g.Dispose()
 					End If
 				Next ie1
 			Next ie0
@@ -327,11 +333,13 @@ Partial Public Class Form1
 						mx.RotateAt(CInt(-90 + ch_Teki1_1_BW_R_V3_Val1_0_0_dr(ie0, ie1) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_BW_R_V3_Val1_0_0_x(ie0, ie1)), CInt(ch_Teki1_1_BW_R_V3_Val1_0_0_y(ie0, ie1))))
 						Dim g As Graphics = Graphics.FromImage(CanvasWork)
 						g.Transform = mx
+						mx.Dispose()
 						With Me
 							' The stage 3 sprite is 14 × 38 and is centred with offsets of 7 and
 							' 19.
 							g.DrawImage(.PicSt3_Fbs0_8_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_R_V3_Val1_0_0_x(ie0, ie1) - 7), CInt(ch_Teki1_1_BW_R_V3_Val1_0_0_y(ie0, ie1) - 19)), New System.Drawing.Size(14, 38)), New Rectangle(New Point(0, 0), New System.Drawing.Size(14, 38)), GraphicsUnit.Pixel)
 						End With
+						g.Dispose()
 					End If
 				Next ie1
 			Next ie0

@@ -115,9 +115,11 @@ Partial Public Class Form1
                         m.RotateAt(CInt(-90 + ch_Teki1_1_BW_L_V5_Val0_0_0_dr(ie0, ie1) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_BW_L_V5_Val0_0_0_x(ie0, ie1)), CInt(ch_Teki1_1_BW_L_V5_Val0_0_0_y(ie0, ie1))))
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = m
+                        m.Dispose()
                         ' The destination rectangle is centred on (x, y): half of 12 by 42 is
                         ' taken off each side. The source is the image's top-left 12 by 42 pixels.
                         g.DrawImage(PicSt1_Fbs1_4_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_L_V5_Val0_0_0_x(ie0, ie1) - 6), CInt(ch_Teki1_1_BW_L_V5_Val0_0_0_y(ie0, ie1) - 21)), New Size(12, 42)), New Rectangle(New Point(0, 0), New Size(12, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
 
                     End If
                 Next
@@ -134,9 +136,11 @@ Partial Public Class Form1
                         m.RotateAt(CInt(-90 + ch_Teki1_1_BW_L_V5_Val0_0_0_dr(ie0, ie1) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_BW_L_V5_Val0_0_0_x(ie0, ie1)), CInt(ch_Teki1_1_BW_L_V5_Val0_0_0_y(ie0, ie1))))
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = m
+                        m.Dispose()
 
                         ' Stage 3 uses a 14 by 44 sprite, centred the same way.
                         g.DrawImage(PicSt3_Fbs0_10_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_L_V5_Val0_0_0_x(ie0, ie1) - 7), CInt(ch_Teki1_1_BW_L_V5_Val0_0_0_y(ie0, ie1) - 22)), New Size(14, 44)), New Rectangle(New Point(0, 0), New Size(14, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
                     End If
                 Next
             Next
@@ -453,7 +457,9 @@ Partial Public Class Form1
                         m.RotateAt(CInt(-90 + ch_Teki1_1_BW_R_V5_Val0_0_0_dr(ie0, ie1) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_BW_R_V5_Val0_0_0_x(ie0, ie1)), CInt(ch_Teki1_1_BW_R_V5_Val0_0_0_y(ie0, ie1))))
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = m
+                        m.Dispose()
                         g.DrawImage(PicSt1_Fbs1_4_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_R_V5_Val0_0_0_x(ie0, ie1) - 6), CInt(ch_Teki1_1_BW_R_V5_Val0_0_0_y(ie0, ie1) - 21)), New Size(12, 42)), New Rectangle(New Point(0, 0), New Size(12, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
 
                     End If
                 Next
@@ -470,8 +476,10 @@ Partial Public Class Form1
                         m.RotateAt(CInt(-90 + ch_Teki1_1_BW_R_V5_Val0_0_0_dr(ie0, ie1) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_BW_R_V5_Val0_0_0_x(ie0, ie1)), CInt(ch_Teki1_1_BW_R_V5_Val0_0_0_y(ie0, ie1))))
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = m
+                        m.Dispose()
 
                         g.DrawImage(PicSt3_Fbs0_10_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_R_V5_Val0_0_0_x(ie0, ie1) - 7), CInt(ch_Teki1_1_BW_R_V5_Val0_0_0_y(ie0, ie1) - 22)), New Size(14, 44)), New Rectangle(New Point(0, 0), New Size(14, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
                     End If
                 Next
             Next

@@ -97,7 +97,9 @@ Partial Public Class Form1
 						m.RotateAt(CInt(-90 + ch_Teki1_1_BW_L_V7_Val0_0_0_dr(ie0, ie1) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_BW_L_V7_Val0_0_0_x(ie0, ie1)), CInt(ch_Teki1_1_BW_L_V7_Val0_0_0_y(ie0, ie1))))
 						g = Graphics.FromImage(CanvasWork)
 						g.Transform = m
+						m.Dispose()
 						g.DrawImage(PicSt1_Fbs1_6_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_L_V7_Val0_0_0_x(ie0, ie1) - 10), CInt(ch_Teki1_1_BW_L_V7_Val0_0_0_y(ie0, ie1) - 22)), New Size(20, 44)), New Rectangle(New Point(0, 0), New Size(20, 44)), System.Drawing.GraphicsUnit.Pixel)
+						g.Dispose()
 						
 					End If
 				Next 
@@ -310,9 +312,11 @@ Partial Public Class Form1
 						m.RotateAt(CInt(-90 + ch_Teki1_1_BW_R_V7_Val0_0_0_dr(ie0, ie1) * 180 / Math.PI), New Point(CInt(ch_Teki1_1_BW_R_V7_Val0_0_0_x(ie0, ie1)), CInt(ch_Teki1_1_BW_R_V7_Val0_0_0_y(ie0, ie1))))
 						g = Graphics.FromImage(CanvasWork)
 						g.Transform = m
+						m.Dispose()
 						' The 20 x 44 source image is drawn centred on x, y, hence the offsets of
 						' 10 and 22.
 						g.DrawImage(PicSt1_Fbs1_6_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_R_V7_Val0_0_0_x(ie0, ie1) - 10), CInt(ch_Teki1_1_BW_R_V7_Val0_0_0_y(ie0, ie1) - 22)), New Size(20, 44)), New Rectangle(New Point(0, 0), New Size(20, 44)), System.Drawing.GraphicsUnit.Pixel)
+						g.Dispose()
 					End If
 				Next 
 			Next 

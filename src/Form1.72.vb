@@ -372,11 +372,13 @@ Partial Public Class Form1
 
                                     rdc = Graphics.FromImage(CanvasWork)
                                     rdc.Transform = myMatrix
+                                    myMatrix.Dispose()
 
                                     rdc.DrawImage(Me.PicItem0_0.Image, _
                                                   New Rectangle(New Point(ch_Item1_1_x(ch_CNT_1, ch_CNT_2) - 24, ch_Item1_1_y(ch_CNT_1, ch_CNT_2) - 12), New Size(48, 24)), _
                                                   New Rectangle(New Point(0, 0), New Size(48, 24)), _
                                                   GraphicsUnit.Pixel)
+                                    rdc.Dispose()
 
                                 End If
 
@@ -387,11 +389,13 @@ Partial Public Class Form1
 
                                     rdc = Graphics.FromImage(CanvasWork)
                                     rdc.Transform = myMatrix
+                                    myMatrix.Dispose()
 
                                     rdc.DrawImage(Me.PicItem0_0.Image, _
                                                   New Rectangle(New Point(ch_Item1_1_x(ch_CNT_1, ch_CNT_2) - 24, ch_Item1_1_y(ch_CNT_1, ch_CNT_2) - 12), New Size(48, 24)), _
                                                   New Rectangle(New Point(0, 0), New Size(48, 24)), _
                                                   GraphicsUnit.Pixel)
+                                    rdc.Dispose()
 
                                 End If
 
@@ -423,6 +427,7 @@ Partial Public Class Form1
                           New Rectangle(New Point(CInt((B270 - 400) / 2 + WG + 200 - 5 * (ch_GameOver_Scnt - 41)), CInt((B480 - 200) / 2 + 100 - 2.5 * (ch_GameOver_Scnt - 41))), New Size(10 * (ch_GameOver_Scnt - 41), 5 * (ch_GameOver_Scnt - 41))), _
                           New Rectangle(New Point(0, 0), New Size(400, 200)), _
                           GraphicsUnit.Pixel)
+            rdc.Dispose()
 
         End If
 
@@ -436,6 +441,7 @@ Partial Public Class Form1
                           New Rectangle(New Point(CInt((B270 - 400) / 2 + WG), CInt((B480 - 200) / 2)), New Size(400, 200)), _
                           New Rectangle(New Point(0, 0), New Size(400, 200)), _
                           GraphicsUnit.Pixel)
+            rdc.Dispose()
 
         End If
 
@@ -449,6 +455,7 @@ Partial Public Class Form1
                           New Rectangle(New Point(CInt((B270 - 400) / 2 + WG + 5 * (ch_GameOver_Scnt - 141)), CInt((B480 - 200) / 2 + 2.5 * (ch_GameOver_Scnt - 141))), New Size(400 - 10 * (ch_GameOver_Scnt - 141), 200 - 5 * (ch_GameOver_Scnt - 141))), _
                           New Rectangle(New Point(0, 0), New Size(400, 200)), _
                           GraphicsUnit.Pixel)
+            rdc.Dispose()
 
         End If
 

@@ -150,9 +150,11 @@ Partial Public Class Form1
 			' The transform is set on a fresh Graphics from FromImage, so the rotation affects
 			' only this DrawImage.
 			gra.Transform = matrix
+			matrix.Dispose()
 			' CInt(7.5 * n) rounds half to even. For example, n = 1 gives 8 and n = 3 gives 22, so
 			' the centre can wobble by a pixel.
 			gra.DrawImage(ImageCg2, CInt(WG + 50 + 7.5 * (m_GameTime - (164 + Suu200))), CInt(90 + 7.5 * (m_GameTime - (164 + Suu200))), 540 - 15 * (m_GameTime - (164 + Suu200)), 540 - 15 * (m_GameTime - (164 + Suu200)))
+			gra.Dispose()
 		End If
 		'å„ÇÈÇ©ÇÁÇÃÇîÕÇﬂÇÈ------------------------------
 		If m_Jiki_No = 1 Then
@@ -164,9 +166,11 @@ Partial Public Class Form1
 				matrix.RotateAt(+18 * (m_GameTime - (164 + Suu200)), New Point(640, 360))
 				gra = Graphics.FromImage(CanvasWork)
 				gra.Transform = matrix
+				matrix.Dispose()
 				' The close-up grows 32 px per frame around (WG+320, 360). It is 0 px at t = 71
 				' and 608 px at t = 90, then jumps to the full 640 px frame at t = 91.
 				gra.DrawImage(PicCdCg01_CFR02.Image, WG + 320 - 16 * (m_GameTime - (71 + Suu200)), 360 - 16 * (m_GameTime - (71 + Suu200)), 32 * (m_GameTime - (71 + Suu200)), 32 * (m_GameTime - (71 + Suu200)))
+				gra.Dispose()
 			End If
 			If m_GameTime >= 91 + Suu200 And m_GameTime <= 180 + Suu200 Then
 				Graphics.FromImage(CanvasWork).DrawImage(PicCdCg01_CFR02.Image, WG, 40, 640, 640)
@@ -184,7 +188,9 @@ Partial Public Class Form1
 				matrix.RotateAt(+18 * (m_GameTime - (164 + Suu200)), New Point(640, 360))
 				gra = Graphics.FromImage(CanvasWork)
 				gra.Transform = matrix
+				matrix.Dispose()
 				gra.DrawImage(PicCdCg01_CFR03.Image, WG + 320 - 16 * (m_GameTime - (71 + Suu200)), 360 - 16 * (m_GameTime - (71 + Suu200)), 32 * (m_GameTime - (71 + Suu200)), 32 * (m_GameTime - (71 + Suu200)))
+				gra.Dispose()
 			End If
 			If m_GameTime >= 91 + Suu200 And m_GameTime <= 180 + Suu200 Then
 				Graphics.FromImage(CanvasWork).DrawImage(PicCdCg01_CFR03.Image, WG, 40, 640, 640)
@@ -200,7 +206,9 @@ Partial Public Class Form1
 				matrix.RotateAt(+18 * (m_GameTime - (164 + Suu200)), New Point(640, 360))
 				gra = Graphics.FromImage(CanvasWork)
 				gra.Transform = matrix
+				matrix.Dispose()
 				gra.DrawImage(PicCdCg01_CFR04.Image, WG + 320 - 16 * (m_GameTime - (71 + Suu200)), 360 - 16 * (m_GameTime - (71 + Suu200)), 32 * (m_GameTime - (71 + Suu200)), 32 * (m_GameTime - (71 + Suu200)))
+				gra.Dispose()
 			End If
 			If m_GameTime >= 91 + Suu200 And m_GameTime <= 180 + Suu200 Then
 				Graphics.FromImage(CanvasWork).DrawImage(PicCdCg01_CFR04.Image, WG, 40, 640, 640)
@@ -216,7 +224,9 @@ Partial Public Class Form1
 				matrix.RotateAt(+18 * (m_GameTime - (164 + Suu200)), New Point(640, 360))
 				gra = Graphics.FromImage(CanvasWork)
 				gra.Transform = matrix
+				matrix.Dispose()
 				gra.DrawImage(PicCdCg01_CFR05.Image, WG + 320 - 16 * (m_GameTime - (71 + Suu200)), 360 - 16 * (m_GameTime - (71 + Suu200)), 32 * (m_GameTime - (71 + Suu200)), 32 * (m_GameTime - (71 + Suu200)))
+				gra.Dispose()
 			End If
 			If m_GameTime >= 91 + Suu200 And m_GameTime <= 180 + Suu200 Then
 				Graphics.FromImage(CanvasWork).DrawImage(PicCdCg01_CFR05.Image, WG, 40, 640, 640)
@@ -235,7 +245,9 @@ Partial Public Class Form1
 			matrix.RotateAt(+10 * (m_GameTime - (1 + Suu200)), New Point(640, 360))
 			gra = Graphics.FromImage(CanvasWork)
 			gra.Transform = matrix
+			matrix.Dispose()
 			gra.DrawImage(ImageCg1, CInt(640 - 7.5 * (m_GameTime - (1 + Suu200))), CInt(360 - 7.5 * (m_GameTime - (1 + Suu200))), 15 * (m_GameTime - (1 + Suu200)), 15 * (m_GameTime - (1 + Suu200)))
+			gra.Dispose()
 		End If
 		If m_GameTime >= 37 + Suu200 And m_GameTime <= 50 + Suu200 Then
 			Graphics.FromImage(CanvasWork).DrawImage(ImageCg1, New Rectangle(WG + 50, 90, 540, 540))

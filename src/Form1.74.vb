@@ -232,7 +232,9 @@ Partial Public Class Form1
             m.RotateAt(10 * ((m_GameTime) - (1 + Suu200)), New Point(320 + WG, 360))
             g = Graphics.FromImage(CanvasWork)
             g.Transform = m
+            m.Dispose()
             g.DrawImage(ImageCg, CSng(320 + WG - 3.3 * ((m_GameTime) - (1 + Suu200))), CSng(360 - 1.1 * ((m_GameTime) - (1 + Suu200))), CSng(6.6 * ((m_GameTime) - (1 + Suu200))), CSng(2.2 * ((m_GameTime) - (1 + Suu200))))
+            g.Dispose()
         End If
 
         ' The held rectangle spans x 200 to 440 (plus WG) and y 320 to 400, centred on the spin
@@ -250,7 +252,9 @@ Partial Public Class Form1
             m.RotateAt(-10 * ((m_GameTime) - (164 + Suu200)), New Point(320 + WG, 360))
             g = Graphics.FromImage(CanvasWork)
             g.Transform = m
+            m.Dispose()
             g.DrawImage(ImageCg, CSng(200 + WG + 3.3 * ((m_GameTime) - (164 + Suu200))), CSng(320 + 1.1 * ((m_GameTime) - (164 + Suu200))), CSng(240 - 6.6 * ((m_GameTime) - (164 + Suu200))), CSng(80 - 2.2 * ((m_GameTime) - (164 + Suu200))))
+            g.Dispose()
         End If
     End Sub
     ''' <summary>
@@ -265,7 +269,9 @@ Partial Public Class Form1
             m.RotateAt(10 * ((m_GameTime) - (1 + Suu200)), New Point(320 + WG, 360 + SuuY))
             g = Graphics.FromImage(CanvasWork)
             g.Transform = m
+            m.Dispose()
             g.DrawImage(ImageCg, CSng(320 + WG - 3.3 * ((m_GameTime) - (1 + Suu200))), CSng(360 - 1.1 * ((m_GameTime) - (1 + Suu200)) + SuuY), CSng(6.6 * ((m_GameTime) - (1 + Suu200))), CSng(2.2 * ((m_GameTime) - (1 + Suu200))))
+            g.Dispose()
         End If
         If m_GameTime >= (37 + Suu200) And m_GameTime <= (163 + Suu200) Then
             Graphics.FromImage(CanvasWork).DrawImage(ImageCg, 200 + WG, 320 + SuuY, 240, 80)
@@ -275,7 +281,9 @@ Partial Public Class Form1
             m.RotateAt(-10 * ((m_GameTime) - (164 + Suu200)), New Point(320 + WG, 360 + SuuY))
             g = Graphics.FromImage(CanvasWork)
             g.Transform = m
+            m.Dispose()
             g.DrawImage(ImageCg, CSng(200 + WG + 3.3 * ((m_GameTime) - (164 + Suu200))), CSng(320 + 1.1 * ((m_GameTime) - (164 + Suu200)) + SuuY), CSng(240 - 6.6 * ((m_GameTime) - (164 + Suu200))), CSng(80 - 2.2 * ((m_GameTime) - (164 + Suu200))))
+            g.Dispose()
         End If
     End Sub
 #End Region

@@ -74,6 +74,7 @@ Partial Public Class Form1
                 ' shrunk by 637.2 and 720.
                 .DrawImage(Img00, CInt(0 + 8.85 * (m_GameTime + 1200)), CInt(-360 + 10 * (m_GameTime + 1200)), CInt(B1280 - 17.7 * (m_GameTime + 1200)), B480 * 2 - 20 * (m_GameTime + 1200))
             End With
+            matrix1.Dispose()
         End If
         ' After the spin, the title is drawn still in the centre strip until -1000.
         If m_GameTime >= -1163 And m_GameTime <= -1000 Then

@@ -21,6 +21,7 @@ Partial Public Class Form1
                     Dim G As Graphics
                     G = Graphics.FromImage(CanvasWork)
                     G.Transform = MyMatrix
+                    MyMatrix.Dispose()
                     If ch_Jiki1_1_Shot1_1_No = 1 Then
                         ' Slots 0 to 19 use the first sprite, because the bound is 19. Slots 20 to
                         ' 59, 60 to 99 and 100 to 179 each take their own sprite. Under ship 1,
@@ -41,11 +42,13 @@ Partial Public Class Form1
                         ' never turned. It sits at the ship's position, not the shot's, and is
                         ' cleared once drawn, so it shows for one frame per shot.
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
+                            G.Dispose()
                             G = Graphics.FromImage(CanvasWork)
                             G.DrawImage(PicShot1_0_Stf00.Image, ch_Jiki1_1_Px + 1, ch_Jiki1_1_Py - 29, 48, 38)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
+                    G.Dispose()
                 End If
                 If m_Jiki_No = 2 Then
                     Dim MyMatrix As Matrix
@@ -54,6 +57,7 @@ Partial Public Class Form1
                     Dim G As Graphics
                     G = Graphics.FromImage(CanvasWork)
                     G.Transform = MyMatrix
+                    MyMatrix.Dispose()
                     If ch_Jiki1_1_Shot1_1_No = 1 Then
                         If i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
                             G.DrawImage(PicShot2_0.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) - 16), CInt(ch_Jiki1_1_Shot1_1_Py(i) - 20), 32, 40)
@@ -64,11 +68,13 @@ Partial Public Class Form1
                             G.DrawImage(PicShot2_0.Image, New Rectangle(New Point(CInt(ch_Jiki1_1_Shot1_1_Px(i) - 8), CInt(ch_Jiki1_1_Shot1_1_Py(i) - 20)), New Size(16, 40)), New Rectangle(New Point(0 * 16, 0), New Size(1 * 16, 1 * 40)), GraphicsUnit.Pixel)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
+                            G.Dispose()
                             G = Graphics.FromImage(CanvasWork)
                             G.DrawImage(PicShot2_0_Stf00.Image, ch_Jiki1_1_Px - 15, ch_Jiki1_1_Py - 116, 80, 54)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
+                    G.Dispose()
                 End If
                 If m_Jiki_No = 3 Then
                     Dim MyMatrix As Matrix
@@ -77,6 +83,7 @@ Partial Public Class Form1
                     Dim G As Graphics
                     G = Graphics.FromImage(CanvasWork)
                     G.Transform = MyMatrix
+                    MyMatrix.Dispose()
                     If ch_Jiki1_1_Shot1_1_No = 1 Then
                         If i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
                             G.DrawImage(PicShot3_0.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) - 20), CInt(ch_Jiki1_1_Shot1_1_Py(i) - 24), 40, 48)
@@ -87,11 +94,13 @@ Partial Public Class Form1
                             G.DrawImage(PicShot3_1.Image, New Rectangle(New Point(CInt(ch_Jiki1_1_Shot1_1_Px(i) - 11), CInt(ch_Jiki1_1_Shot1_1_Py(i) - 24)), New Size(22, 48)), New Rectangle(New Point(0 * 22, 0), New Size(1 * 22, 1 * 48)), GraphicsUnit.Pixel)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
+                            G.Dispose()
                             G = Graphics.FromImage(CanvasWork)
                             G.DrawImage(PicShot3_0_Stf00.Image, ch_Jiki1_1_Px - 13, ch_Jiki1_1_Py - 37, 76, 46)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
+                    G.Dispose()
                 End If
                 If m_Jiki_No = 4 Then
                     Dim MyMatrix As Matrix
@@ -100,6 +109,7 @@ Partial Public Class Form1
                     Dim G As Graphics
                     G = Graphics.FromImage(CanvasWork)
                     G.Transform = MyMatrix
+                    MyMatrix.Dispose()
                     If ch_Jiki1_1_Shot1_1_No = 1 Then
                         If i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
                             G.DrawImage(PicShot4_0.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) - 13), CInt(ch_Jiki1_1_Shot1_1_Py(i) - 19), 26, 38)
@@ -108,11 +118,13 @@ Partial Public Class Form1
                             G.DrawImage(PicShot4_0.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) - 13), CInt(ch_Jiki1_1_Shot1_1_Py(i) - 19), 26, 38)
                         End If
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
+                            G.Dispose()
                             G = Graphics.FromImage(CanvasWork)
                             G.DrawImage(PicShot4_0_Stf00.Image, ch_Jiki1_1_Px - 15, ch_Jiki1_1_Py - 39, 80, 42)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
+                    G.Dispose()
                 End If
 
                 ' Enemy index runs 0 to 64, the second bound of Stb. Only pairs tagged 1 in
@@ -129,6 +141,7 @@ Partial Public Class Form1
                             Dim G As Graphics
                             G = Graphics.FromImage(CanvasWork)
                             G.Transform = MyMatrix
+                            MyMatrix.Dispose()
                             ' Four sparks are drawn under the shot's rotation: two 24 px either
                             ' side at enemy y + 30, and two 12 px either side at enemy y + 20. The
                             ' -12 centres each 24 px wide spark on its point.
@@ -136,6 +149,7 @@ Partial Public Class Form1
                             G.DrawImage(PicMyshot1ygy.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) + 24 - 12), ch_Teki1_1_Py(ii) + 30, 24, 38)
                             G.DrawImage(PicMyshot1ygy.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) - 12 - 12), ch_Teki1_1_Py(ii) + 20, 24, 38)
                             G.DrawImage(PicMyshot1ygy.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) + 12 - 12), ch_Teki1_1_Py(ii) + 20, 24, 38)
+                            G.Dispose()
                             ' Clearing both flags keeps the shot from being drawn or scoring
                             ' again. Enemies later in this loop are still tested for this shot's
                             ' other tags.
@@ -228,6 +242,7 @@ Partial Public Class Form1
                             ' Fragment k takes the 8 × 8 cell at x = k × 8 of the strip, so the 8
                             ' fragments of one hit each show a different cell. The -4 centres it.
                             G.DrawImage(PicHahenen_0_7.Image, New Rectangle(New Point(ch_Jiki1_1_Stb1_1_Shot1_1_Px(i, j, k) - 4, ch_Jiki1_1_Stb1_1_Shot1_1_Py(i, j, k) - 4), New Size(1 * 08, 1 * 08)), New Rectangle(New Point(k * 8, 0), New Size(1 * 8, 1 * 8)), GraphicsUnit.Pixel)
+                            G.Dispose()
                         End If
                     Next k
                 Next j
@@ -306,34 +321,42 @@ Partial Public Class Form1
                         If i >= 0 And i <= 15 Then
                             G = Graphics.FromImage(CanvasWork)
                             G.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            G.Dispose()
                         End If
                         If i >= 16 And i <= 31 Then
                             G = Graphics.FromImage(CanvasWork)
                             G.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 20), New Size(40, 40)), New Rectangle(New Point(2 * 80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            G.Dispose()
                         End If
                         If i >= 32 And i <= 47 Then
                             G = Graphics.FromImage(CanvasWork)
                             G.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 30), New Size(60, 60)), New Rectangle(New Point(3 * 80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            G.Dispose()
                         End If
                         If i >= 48 And i <= 64 Then
                             G = Graphics.FromImage(CanvasWork)
                             G.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 40), New Size(80, 80)), New Rectangle(New Point(5 * 80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            G.Dispose()
                         End If
                         If i >= 65 And i <= 79 Then
                             G = Graphics.FromImage(CanvasWork)
                             G.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            G.Dispose()
                         End If
                         If i >= 80 And i <= 96 Then
                             G = Graphics.FromImage(CanvasWork)
                             G.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 20), New Size(40, 40)), New Rectangle(New Point(2 * 80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            G.Dispose()
                         End If
                         If i >= 97 And i <= 109 Then
                             G = Graphics.FromImage(CanvasWork)
                             G.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 30), New Size(60, 60)), New Rectangle(New Point(3 * 80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            G.Dispose()
                         End If
                         If i >= 110 And i <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
                             G = Graphics.FromImage(CanvasWork)
                             G.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 40), New Size(80, 80)), New Rectangle(New Point(5 * 80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            G.Dispose()
                         End If
                     End If
                 End If
