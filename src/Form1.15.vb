@@ -10,6 +10,7 @@ Partial Public Class Form1
     ''' active one there draws nothing but is still counted when ch_Teki1_1_BonBon is positive.
     ''' </summary>
     Private Sub DisplayTeki_0_56_St1(ByVal CanvasWork As Bitmap)
+        Dim g_Base As Graphics = Graphics.FromImage(CanvasWork)
 
         '****                             ****
         '**** ｷｬﾗｸﾀｰ画面 187                ****
@@ -38,8 +39,8 @@ Partial Public Class Form1
                             myMatrix187.RotateAt(-90 + ch_Teki1_1_Mr1_1(i3), New Point(CSng(ch_Teki1_1_Px(i3) + 15), CSng(ch_Teki1_1_Py(i3) + 15)))
                             g187 = Graphics.FromImage(CanvasWork)
                             ' The Transform must be set before the draws it should affect. It
-                            ' belongs to this Graphics only, so other blocks, which each take
-                            ' their own Graphics from FromImage, start with no rotation.
+                            ' belongs to this Graphics only, so other blocks, which draw through
+                            ' g_Base or their own Graphics, start with no rotation.
                             g187.Transform = myMatrix187
                             ' The flame's bottom edge stays at Py-7 in the unrotated frame, and
                             ' the flame grows upward by 8 px per step of ch_Teki1_1_BkfCnt1_1. The
@@ -228,7 +229,7 @@ Partial Public Class Form1
                             '***************************
                         End If
 
-                        ' No transform is used; each call takes a fresh Graphics from FromImage,
+                        ' No transform is used; each call draws through g_Base,
                         ' which starts with no rotation. Parts go back to front: side pieces,
                         ' centre flame and body, side turrets, then outer pods with their flames.
                         If (i3 >= 28) And (i3 <= 30) Then
@@ -279,7 +280,7 @@ Partial Public Class Form1
                             Call Teki1_1_Kaihei2_6(i3)
                             Call Teki1_1_Kaihei9_10(i3)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs1_3.Image, ch_Teki1_1_Px(i3) - 20 + 0, ch_Teki1_1_Py(i3) - 15 + 66 + 0, 70, 322)
+                            g_Base.DrawImage(Me.PicSt1_Sfs1_3.Image, ch_Teki1_1_Px(i3) - 20 + 0, ch_Teki1_1_Py(i3) - 15 + 66 + 0, 70, 322)
 
 
                             '***************************
@@ -352,26 +353,26 @@ Partial Public Class Form1
                             End If
                             g187jNo10.Dispose()
                             '***************************
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i3) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(i3)), CInt(ch_Teki1_1_Py(i3) - 15 + 30 - 20 + 2 * ch_Teki1_1_Rt1_3(i3)), 40, 50)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i3) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(i3)), CInt(ch_Teki1_1_Py(i3) - 15 + 30 - 20 + 2 * ch_Teki1_1_Rt1_3(i3)), 40, 50)
+                            g_Base.DrawImage(Me.PicSt1_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i3) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(i3)), CInt(ch_Teki1_1_Py(i3) - 15 + 30 - 20 + 2 * ch_Teki1_1_Rt1_3(i3)), 40, 50)
+                            g_Base.DrawImage(Me.PicSt1_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i3) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(i3)), CInt(ch_Teki1_1_Py(i3) - 15 + 30 - 20 + 2 * ch_Teki1_1_Rt1_3(i3)), 40, 50)
 
                             ' This is the same flame rule as the turret slots, with a 34x60 source
                             ' and 8 px per step.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs1_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(i3) - 2 + 0, ch_Teki1_1_Py(i3) - 15 + 8 - (8 * ch_Teki1_1_BkfCnt1_1(i3))), New Size(34, 8 * ch_Teki1_1_BkfCnt1_1(i3))), New Rectangle(New Point(0, 0), New Size(34, 60)), GraphicsUnit.Pixel)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Hou0_0.Image, ch_Teki1_1_Px(i3) - 10 + 0, ch_Teki1_1_Py(i3) - 15 + 0, 50, 60)
+                            g_Base.DrawImage(Me.PicSt1_Sfs1_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(i3) - 2 + 0, ch_Teki1_1_Py(i3) - 15 + 8 - (8 * ch_Teki1_1_BkfCnt1_1(i3))), New Size(34, 8 * ch_Teki1_1_BkfCnt1_1(i3))), New Rectangle(New Point(0, 0), New Size(34, 60)), GraphicsUnit.Pixel)
+                            g_Base.DrawImage(Me.PicSt1_Hou0_0.Image, ch_Teki1_1_Px(i3) - 10 + 0, ch_Teki1_1_Py(i3) - 15 + 0, 50, 60)
 
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Hou0_0.Image, CInt(ch_Teki1_1_Px(i3) - 10 - 25 - 0.9 * ch_Teki1_1_Rt1_2(i3)), ch_Teki1_1_Py(i3) - 15 - 25 + 0, 50, 60)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Hou0_0.Image, CInt(ch_Teki1_1_Px(i3) - 10 + 25 + 0.9 * ch_Teki1_1_Rt1_2(i3)), ch_Teki1_1_Py(i3) - 15 - 25 + 0, 50, 60)
+                            g_Base.DrawImage(Me.PicSt1_Hou0_0.Image, CInt(ch_Teki1_1_Px(i3) - 10 - 25 - 0.9 * ch_Teki1_1_Rt1_2(i3)), ch_Teki1_1_Py(i3) - 15 - 25 + 0, 50, 60)
+                            g_Base.DrawImage(Me.PicSt1_Hou0_0.Image, CInt(ch_Teki1_1_Px(i3) - 10 + 25 + 0.9 * ch_Teki1_1_Rt1_2(i3)), ch_Teki1_1_Py(i3) - 15 - 25 + 0, 50, 60)
 
                             ' The flame is 5.6 px wide and 15 px tall per step, and the -2.8 per
                             ' step shift keeps it centred 30 px into the 60-wide pod. Vertical
                             ' travel follows ch_Teki1_1_Rt1_4 here while sideways travel still
                             ' uses Rt1_3, unlike slots 28 to 30.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs1_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i3) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(i3) - 2.5 * ch_Teki1_1_Rt1_3(i3) + 2 + 28 - 2.8 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(ch_Teki1_1_Py(i3) - 15 - 25 - 38 + 70 + 0 - 7 * ch_Teki1_1_Rt1_4(i3) + 16 + 13 - 15 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(5.6 * ch_Teki1_1_BkfCnt1_1(i3)), 15 * ch_Teki1_1_BkfCnt1_1(i3))
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i3) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(i3) - 2.5 * ch_Teki1_1_Rt1_3(i3)), CInt(ch_Teki1_1_Py(i3) - 15 - 25 - 38 + 70 + 0 - 7 * ch_Teki1_1_Rt1_4(i3)), 60, 120)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs1_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i3) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(i3) + 2.5 * ch_Teki1_1_Rt1_3(i3) + 2 + 28 - 2.8 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(ch_Teki1_1_Py(i3) - 15 - 25 - 38 + 70 + 0 - 7 * ch_Teki1_1_Rt1_4(i3) + 16 + 13 - 15 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(5.6 * ch_Teki1_1_BkfCnt1_1(i3)), 15 * ch_Teki1_1_BkfCnt1_1(i3))
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i3) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(i3) + 2.5 * ch_Teki1_1_Rt1_3(i3)), CInt(ch_Teki1_1_Py(i3) - 15 - 25 - 38 + 70 + 0 - 7 * ch_Teki1_1_Rt1_4(i3)), 60, 120)
+                            g_Base.DrawImage(Me.PicSt1_Sfs1_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i3) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(i3) - 2.5 * ch_Teki1_1_Rt1_3(i3) + 2 + 28 - 2.8 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(ch_Teki1_1_Py(i3) - 15 - 25 - 38 + 70 + 0 - 7 * ch_Teki1_1_Rt1_4(i3) + 16 + 13 - 15 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(5.6 * ch_Teki1_1_BkfCnt1_1(i3)), 15 * ch_Teki1_1_BkfCnt1_1(i3))
+                            g_Base.DrawImage(Me.PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i3) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(i3) - 2.5 * ch_Teki1_1_Rt1_3(i3)), CInt(ch_Teki1_1_Py(i3) - 15 - 25 - 38 + 70 + 0 - 7 * ch_Teki1_1_Rt1_4(i3)), 60, 120)
+                            g_Base.DrawImage(Me.PicSt1_Sfs1_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i3) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(i3) + 2.5 * ch_Teki1_1_Rt1_3(i3) + 2 + 28 - 2.8 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(ch_Teki1_1_Py(i3) - 15 - 25 - 38 + 70 + 0 - 7 * ch_Teki1_1_Rt1_4(i3) + 16 + 13 - 15 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(5.6 * ch_Teki1_1_BkfCnt1_1(i3)), 15 * ch_Teki1_1_BkfCnt1_1(i3))
+                            g_Base.DrawImage(Me.PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i3) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(i3) + 2.5 * ch_Teki1_1_Rt1_3(i3)), CInt(ch_Teki1_1_Py(i3) - 15 - 25 - 38 + 70 + 0 - 7 * ch_Teki1_1_Rt1_4(i3)), 60, 120)
                             '***************************
 
                         End If
@@ -431,19 +432,19 @@ Partial Public Class Form1
                             g190.DrawImage(Me.PicSt1_Sfs2_1.Image, CInt(ch_Teki1_1_Px(i3) - 10 + 25 + 0.2 * ch_Teki1_1_Rt1_2(i3)), ch_Teki1_1_Py(i3) - 15 + 31, 50, 60)
                             '***************************
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Hou0_0.Image, ch_Teki1_1_Px(i3) - 10 + 0, ch_Teki1_1_Py(i3) - 15 + 0, 50, 60)
+                            g_Base.DrawImage(Me.PicSt1_Hou0_0.Image, ch_Teki1_1_Px(i3) - 10 + 0, ch_Teki1_1_Py(i3) - 15 + 0, 50, 60)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Hou0_0.Image, CInt(ch_Teki1_1_Px(i3) - 10 - 25 - 0.6 * ch_Teki1_1_Rt1_2(i3)), ch_Teki1_1_Py(i3) - 15 - 25 - 4, 50, 60)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Hou0_0.Image, CInt(ch_Teki1_1_Px(i3) - 10 + 25 + 0.6 * ch_Teki1_1_Rt1_2(i3)), ch_Teki1_1_Py(i3) - 15 - 25 - 4, 50, 60)
+                            g_Base.DrawImage(Me.PicSt1_Hou0_0.Image, CInt(ch_Teki1_1_Px(i3) - 10 - 25 - 0.6 * ch_Teki1_1_Rt1_2(i3)), ch_Teki1_1_Py(i3) - 15 - 25 - 4, 50, 60)
+                            g_Base.DrawImage(Me.PicSt1_Hou0_0.Image, CInt(ch_Teki1_1_Px(i3) - 10 + 25 + 0.6 * ch_Teki1_1_Rt1_2(i3)), ch_Teki1_1_Py(i3) - 15 - 25 - 4, 50, 60)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs2_4.Image, CInt(ch_Teki1_1_Px(i3) - 15 - 30 - 0.6 * ch_Teki1_1_Rt1_2(i3) - 2.5 * ch_Teki1_1_Rt1_3(i3)), ch_Teki1_1_Py(i3) - 15 - 29 - 43, 60, 120)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs2_4.Image, CInt(ch_Teki1_1_Px(i3) - 15 + 30 + 0.6 * ch_Teki1_1_Rt1_2(i3) + 2.5 * ch_Teki1_1_Rt1_3(i3)), ch_Teki1_1_Py(i3) - 15 - 29 - 43, 60, 120)
+                            g_Base.DrawImage(Me.PicSt1_Sfs2_4.Image, CInt(ch_Teki1_1_Px(i3) - 15 - 30 - 0.6 * ch_Teki1_1_Rt1_2(i3) - 2.5 * ch_Teki1_1_Rt1_3(i3)), ch_Teki1_1_Py(i3) - 15 - 29 - 43, 60, 120)
+                            g_Base.DrawImage(Me.PicSt1_Sfs2_4.Image, CInt(ch_Teki1_1_Px(i3) - 15 + 30 + 0.6 * ch_Teki1_1_Rt1_2(i3) + 2.5 * ch_Teki1_1_Rt1_3(i3)), ch_Teki1_1_Py(i3) - 15 - 29 - 43, 60, 120)
 
                             ' These parts add a third outward term of 1.8 px per unit of
                             ' ch_Teki1_1_Rt1_4. With Rt1_2 = 10, Rt1_3 = 4 and Rt1_4 = 5, each
                             ' moves 6 + 10 + 9 = 25 px outward.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i3) - 22 - 37 - 0.6 * ch_Teki1_1_Rt1_2(i3) - 2.5 * ch_Teki1_1_Rt1_3(i3) - 1.8 * ch_Teki1_1_Rt1_4(i3) - 33), ch_Teki1_1_Py(i3) - 15 - 29 - 43 - 35 + 35, 74, 148)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs2_12.Image, CInt(ch_Teki1_1_Px(i3) - 22 + 37 + 0.6 * ch_Teki1_1_Rt1_2(i3) + 2.5 * ch_Teki1_1_Rt1_3(i3) + 1.8 * ch_Teki1_1_Rt1_4(i3) + 33), ch_Teki1_1_Py(i3) - 15 - 29 - 43 - 35 + 35, 74, 148)
+                            g_Base.DrawImage(Me.PicSt1_Sfs2_11.Image, CInt(ch_Teki1_1_Px(i3) - 22 - 37 - 0.6 * ch_Teki1_1_Rt1_2(i3) - 2.5 * ch_Teki1_1_Rt1_3(i3) - 1.8 * ch_Teki1_1_Rt1_4(i3) - 33), ch_Teki1_1_Py(i3) - 15 - 29 - 43 - 35 + 35, 74, 148)
+                            g_Base.DrawImage(Me.PicSt1_Sfs2_12.Image, CInt(ch_Teki1_1_Px(i3) - 22 + 37 + 0.6 * ch_Teki1_1_Rt1_2(i3) + 2.5 * ch_Teki1_1_Rt1_3(i3) + 1.8 * ch_Teki1_1_Rt1_4(i3) + 33), ch_Teki1_1_Py(i3) - 15 - 29 - 43 - 35 + 35, 74, 148)
 
                             '***************************
                             Dim g187twixNo1 As System.Drawing.Graphics
@@ -469,12 +470,12 @@ Partial Public Class Form1
 
                             '***************************
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs2_9.Image, CInt(ch_Teki1_1_Px(i3) - 43 - 58 - 0.6 * ch_Teki1_1_Rt1_2(i3) - 2.5 * ch_Teki1_1_Rt1_3(i3) - 1.8 * ch_Teki1_1_Rt1_4(i3) - 33), ch_Teki1_1_Py(i3) - 15 - 29 - 43 - 35 - 105, 116, 182)
+                            g_Base.DrawImage(Me.PicSt1_Sfs2_9.Image, CInt(ch_Teki1_1_Px(i3) - 43 - 58 - 0.6 * ch_Teki1_1_Rt1_2(i3) - 2.5 * ch_Teki1_1_Rt1_3(i3) - 1.8 * ch_Teki1_1_Rt1_4(i3) - 33), ch_Teki1_1_Py(i3) - 15 - 29 - 43 - 35 - 105, 116, 182)
                             '***************************
 
                             '***************************
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs2_10.Image, CInt(ch_Teki1_1_Px(i3) - 43 + 58 + 0.6 * ch_Teki1_1_Rt1_2(i3) + 2.5 * ch_Teki1_1_Rt1_3(i3) + 1.8 * ch_Teki1_1_Rt1_4(i3) + 33), ch_Teki1_1_Py(i3) - 15 - 29 - 43 - 35 - 105, 116, 182)
+                            g_Base.DrawImage(Me.PicSt1_Sfs2_10.Image, CInt(ch_Teki1_1_Px(i3) - 43 + 58 + 0.6 * ch_Teki1_1_Rt1_2(i3) + 2.5 * ch_Teki1_1_Rt1_3(i3) + 1.8 * ch_Teki1_1_Rt1_4(i3) + 33), ch_Teki1_1_Py(i3) - 15 - 29 - 43 - 35 - 105, 116, 182)
                             '***************************
 
                             '***************************
@@ -559,7 +560,7 @@ Partial Public Class Form1
 
                         End If
 
-                        ' This layout has no rotation, and each draw uses a fresh Graphics. The
+                        ' This layout has no rotation, and each draw goes through g_Base. The
                         ' back pieces and the 100x260 centre go first, then the three turrets, the
                         ' Sfs3_2 pods, and last the Sfs3_3 pods with their flames.
                         If (i3 >= 41) And (i3 <= 43) Then
@@ -568,27 +569,27 @@ Partial Public Class Form1
                             Call Teki1_1_Kaihei2_6(i3)
                             Call Teki1_1_Kaihei9_10(i3)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs3_4.Image, CInt(ch_Teki1_1_Px(i3) - 40 - 55 - 0.8 * ch_Teki1_1_Rt1_2(i3) - 2.2 * ch_Teki1_1_Rt1_3(i3)), ch_Teki1_1_Py(i3) - 15 - 31 - 164, 110, 178)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs3_5.Image, CInt(ch_Teki1_1_Px(i3) - 40 + 55 + 0.8 * ch_Teki1_1_Rt1_2(i3) + 2.2 * ch_Teki1_1_Rt1_3(i3)), ch_Teki1_1_Py(i3) - 15 - 31 - 164, 110, 178)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs3_1.Image, ch_Teki1_1_Px(i3) - 35 + 0, ch_Teki1_1_Py(i3) - 15 - 72, 100, 260)
+                            g_Base.DrawImage(Me.PicSt1_Sfs3_4.Image, CInt(ch_Teki1_1_Px(i3) - 40 - 55 - 0.8 * ch_Teki1_1_Rt1_2(i3) - 2.2 * ch_Teki1_1_Rt1_3(i3)), ch_Teki1_1_Py(i3) - 15 - 31 - 164, 110, 178)
+                            g_Base.DrawImage(Me.PicSt1_Sfs3_5.Image, CInt(ch_Teki1_1_Px(i3) - 40 + 55 + 0.8 * ch_Teki1_1_Rt1_2(i3) + 2.2 * ch_Teki1_1_Rt1_3(i3)), ch_Teki1_1_Py(i3) - 15 - 31 - 164, 110, 178)
+                            g_Base.DrawImage(Me.PicSt1_Sfs3_1.Image, ch_Teki1_1_Px(i3) - 35 + 0, ch_Teki1_1_Py(i3) - 15 - 72, 100, 260)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Hou0_0.Image, ch_Teki1_1_Px(i3) - 10 + 0, ch_Teki1_1_Py(i3) - 15 + 0, 50, 60)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Hou0_0.Image, CInt(ch_Teki1_1_Px(i3) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i3)), ch_Teki1_1_Py(i3) - 15 - 31 + 0, 50, 60)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Hou0_0.Image, CInt(ch_Teki1_1_Px(i3) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i3)), ch_Teki1_1_Py(i3) - 15 - 31 + 0, 50, 60)
+                            g_Base.DrawImage(Me.PicSt1_Hou0_0.Image, ch_Teki1_1_Px(i3) - 10 + 0, ch_Teki1_1_Py(i3) - 15 + 0, 50, 60)
+                            g_Base.DrawImage(Me.PicSt1_Hou0_0.Image, CInt(ch_Teki1_1_Px(i3) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(i3)), ch_Teki1_1_Py(i3) - 15 - 31 + 0, 50, 60)
+                            g_Base.DrawImage(Me.PicSt1_Hou0_0.Image, CInt(ch_Teki1_1_Px(i3) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(i3)), ch_Teki1_1_Py(i3) - 15 - 31 + 0, 50, 60)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs3_2.Image, CInt(ch_Teki1_1_Px(i3) - 20 - 35 - 0.8 * ch_Teki1_1_Rt1_2(i3) - 2.2 * ch_Teki1_1_Rt1_3(i3)), CInt(ch_Teki1_1_Py(i3) - 15 - 31 - 51 + 0), 70, 140)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs3_2.Image, CInt(ch_Teki1_1_Px(i3) - 20 + 35 + 0.8 * ch_Teki1_1_Rt1_2(i3) + 2.2 * ch_Teki1_1_Rt1_3(i3)), CInt(ch_Teki1_1_Py(i3) - 15 - 31 - 51 + 0), 70, 140)
+                            g_Base.DrawImage(Me.PicSt1_Sfs3_2.Image, CInt(ch_Teki1_1_Px(i3) - 20 - 35 - 0.8 * ch_Teki1_1_Rt1_2(i3) - 2.2 * ch_Teki1_1_Rt1_3(i3)), CInt(ch_Teki1_1_Py(i3) - 15 - 31 - 51 + 0), 70, 140)
+                            g_Base.DrawImage(Me.PicSt1_Sfs3_2.Image, CInt(ch_Teki1_1_Px(i3) - 20 + 35 + 0.8 * ch_Teki1_1_Rt1_2(i3) + 2.2 * ch_Teki1_1_Rt1_3(i3)), CInt(ch_Teki1_1_Py(i3) - 15 - 31 - 51 + 0), 70, 140)
 
                             ' These pods spread only 0.5 px per unit of ch_Teki1_1_Rt1_2 and
                             ' ignore Rt1_3, so they drift more slowly than the Sfs3_2 pods beneath
                             ' them. The flame is 6.2 px wide and 17 px tall per step, centred 35
                             ' px into the 70-wide pod, with its bottom fixed 36 px below the pod's
                             ' top.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs3_3_Bkf00.Image, CInt(ch_Teki1_1_Px(i3) - 20 - 35 - 0.5 * ch_Teki1_1_Rt1_2(i3) + 4 + 31 - 3.1 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(ch_Teki1_1_Py(i3) - 15 - 31 - 51 - 54 + 36 + 0 - 17 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(6.2 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(17 * ch_Teki1_1_BkfCnt1_1(i3)))
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs3_3.Image, CInt(ch_Teki1_1_Px(i3) - 20 - 35 - 0.5 * ch_Teki1_1_Rt1_2(i3) + 0), CInt(ch_Teki1_1_Py(i3) - 15 - 31 - 51 - 54 + 0), 70, 140)
+                            g_Base.DrawImage(Me.PicSt1_Sfs3_3_Bkf00.Image, CInt(ch_Teki1_1_Px(i3) - 20 - 35 - 0.5 * ch_Teki1_1_Rt1_2(i3) + 4 + 31 - 3.1 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(ch_Teki1_1_Py(i3) - 15 - 31 - 51 - 54 + 36 + 0 - 17 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(6.2 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(17 * ch_Teki1_1_BkfCnt1_1(i3)))
+                            g_Base.DrawImage(Me.PicSt1_Sfs3_3.Image, CInt(ch_Teki1_1_Px(i3) - 20 - 35 - 0.5 * ch_Teki1_1_Rt1_2(i3) + 0), CInt(ch_Teki1_1_Py(i3) - 15 - 31 - 51 - 54 + 0), 70, 140)
 
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs3_3_Bkf00.Image, CInt(ch_Teki1_1_Px(i3) - 20 + 35 + 0.5 * ch_Teki1_1_Rt1_2(i3) + 4 + 31 - 3.1 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(ch_Teki1_1_Py(i3) - 15 - 31 - 51 - 54 + 36 + 0 - 17 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(6.2 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(17 * ch_Teki1_1_BkfCnt1_1(i3)))
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt1_Sfs3_3.Image, CInt(ch_Teki1_1_Px(i3) - 20 + 35 + 0.5 * ch_Teki1_1_Rt1_2(i3) + 0), CInt(ch_Teki1_1_Py(i3) - 15 - 31 - 51 - 54 + 0), 70, 140)
+                            g_Base.DrawImage(Me.PicSt1_Sfs3_3_Bkf00.Image, CInt(ch_Teki1_1_Px(i3) - 20 + 35 + 0.5 * ch_Teki1_1_Rt1_2(i3) + 4 + 31 - 3.1 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(ch_Teki1_1_Py(i3) - 15 - 31 - 51 - 54 + 36 + 0 - 17 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(6.2 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(17 * ch_Teki1_1_BkfCnt1_1(i3)))
+                            g_Base.DrawImage(Me.PicSt1_Sfs3_3.Image, CInt(ch_Teki1_1_Px(i3) - 20 + 35 + 0.5 * ch_Teki1_1_Rt1_2(i3) + 0), CInt(ch_Teki1_1_Py(i3) - 15 - 31 - 51 - 54 + 0), 70, 140)
                         End If
 
                         ' Slot 56 is drawn by DisplayTeki_0_56_St1_Fbs_No1 on the same canvas,
@@ -618,6 +619,7 @@ Partial Public Class Form1
             Next i3
         End If
 
+        g_Base.Dispose()
     End Sub
 
 End Class

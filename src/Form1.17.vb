@@ -13,6 +13,7 @@ Partial Public Class Form1
     Private Sub DisplayTeki_0_56_St3(CanvasWork As Bitmap)
 
         If m_Back_No <> 3 Then Exit Sub
+        Dim g_Base As Graphics = Graphics.FromImage(CanvasWork)
 
         '敵
         For I As Integer = 0 To 56 Step 1
@@ -45,7 +46,7 @@ Partial Public Class Form1
 
                 'ベース0_0
                 '****************★★★★★★★★★★★★開閉
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Huch_0_0.Image, ch_Teki1_1_Px(I) - 96, ch_Teki1_1_Py(I) - 163, 222, 356)
+                g_Base.DrawImage(PicSt3_Huch_0_0.Image, ch_Teki1_1_Px(I) - 96, ch_Teki1_1_Py(I) - 163, 222, 356)
 
                 'タワー先端左右に稼働
                 '****************★★★★★★★★★★★★タワー稼働
@@ -75,10 +76,10 @@ Partial Public Class Form1
 
                 'Stレイヤー２の後ろ
                 '****************★★★★★★★★★★★★フットパック
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Huch_0_1.Image, ch_Teki1_1_Px(I) - 96, ch_Teki1_1_Py(I) - 163 - 5 * ch_Teki1_1_Rt1_2(I), 222, 178)
+                g_Base.DrawImage(PicSt3_Huch_0_1.Image, ch_Teki1_1_Px(I) - 96, ch_Teki1_1_Py(I) - 163 - 5 * ch_Teki1_1_Rt1_2(I), 222, 178)
 
                 'Stレイヤー１の前
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Huch_0_2.Image, ch_Teki1_1_Px(I) - 96, ch_Teki1_1_Py(I) - 163 + 0 + 178 + 5 * 1 * ch_Teki1_1_Rt1_2(I), 222, 178)
+                g_Base.DrawImage(PicSt3_Huch_0_2.Image, ch_Teki1_1_Px(I) - 96, ch_Teki1_1_Py(I) - 163 + 0 + 178 + 5 * 1 * ch_Teki1_1_Rt1_2(I), 222, 178)
 
             End If
             '***************************************************
@@ -92,7 +93,7 @@ Partial Public Class Form1
 
                 'ベース0_0
                 '****************★★★★★★★★★★★★開閉
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Huch_0_0.Image, ch_Teki1_1_Px(I) - 96, ch_Teki1_1_Py(I) - 163, 222, 356)
+                g_Base.DrawImage(PicSt3_Huch_0_0.Image, ch_Teki1_1_Px(I) - 96, ch_Teki1_1_Py(I) - 163, 222, 356)
 
                 'タワー先端左右に稼働
                 '****************★★★★★★★★★★★★タワー稼働
@@ -116,10 +117,10 @@ Partial Public Class Form1
 
                 'Stレイヤー２の後ろ
                 '****************★★★★★★★★★★★★フットパック
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Huch_0_1.Image, ch_Teki1_1_Px(I) - 96, ch_Teki1_1_Py(I) - 163 - 5 * ch_Teki1_1_Rt1_2(I), 222, 178)
+                g_Base.DrawImage(PicSt3_Huch_0_1.Image, ch_Teki1_1_Px(I) - 96, ch_Teki1_1_Py(I) - 163 - 5 * ch_Teki1_1_Rt1_2(I), 222, 178)
 
                 'Stレイヤー１の前
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Huch_0_2.Image, ch_Teki1_1_Px(I) - 96, ch_Teki1_1_Py(I) - 163 + 0 + 178 + 5 * 1 * ch_Teki1_1_Rt1_2(I), 222, 178)
+                g_Base.DrawImage(PicSt3_Huch_0_2.Image, ch_Teki1_1_Px(I) - 96, ch_Teki1_1_Py(I) - 163 + 0 + 178 + 5 * 1 * ch_Teki1_1_Rt1_2(I), 222, 178)
 
             End If
 
@@ -147,12 +148,12 @@ Partial Public Class Form1
                     ' height is 8*BkfCnt1_1 and its top is Py-3 minus that height, e.g. a count of
                     ' 2 gives 16 px starting at Py-19. Every _Bkf image in this method follows
                     ' this pattern and is drawn before the part that sits over its anchored edge.
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou0_0_Bkf00.Image, ch_Teki1_1_Px(I) - 3, ch_Teki1_1_Py(I) - 15 + 12 - 8 * ch_Teki1_1_BkfCnt1_1(I), 36, 8 * ch_Teki1_1_BkfCnt1_1(I))
+                    g_Base.DrawImage(PicSt3_Hou0_0_Bkf00.Image, ch_Teki1_1_Px(I) - 3, ch_Teki1_1_Py(I) - 15 + 12 - 8 * ch_Teki1_1_BkfCnt1_1(I), 36, 8 * ch_Teki1_1_BkfCnt1_1(I))
                 Else
 
                 End If
                 'マシン本体ベース
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Huch_0_3.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15 - 0, 50, 60)
+                g_Base.DrawImage(PicSt3_Huch_0_3.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15 - 0, 50, 60)
 
                 'チェーンキャノン　オプション
                 '************************
@@ -193,15 +194,15 @@ Partial Public Class Form1
 
 
                 'チェーンキャノンベース
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou0_2.Image, ch_Teki1_1_Px(I) - 38, ch_Teki1_1_Py(I) - 15 + ch_Teki1_1_C_V1_Val0_0_0_MAX, 106, 36)
+                g_Base.DrawImage(PicSt3_Hou0_2.Image, ch_Teki1_1_Px(I) - 38, ch_Teki1_1_Py(I) - 15 + ch_Teki1_1_C_V1_Val0_0_0_MAX, 106, 36)
 
                 ' Only slots 13 up to the bound get the raised base. Its exhaust is anchored at
                 ' Py-29 and stretches upward 9 px per count, and the piece drawn next covers that
                 ' anchor.
                 If I >= 13 And I <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
                     'チェーンキャノンベース　オプション　ch_Teki1_1_Status
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou0_3_Bkf00.Image, ch_Teki1_1_Px(I) - 9, ch_Teki1_1_Py(I) - 15 - 28 + 14 - 9 * ch_Teki1_1_BkfCnt1_1(I), 48, 9 * ch_Teki1_1_BkfCnt1_1(I))
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou0_3.Image, ch_Teki1_1_Px(I) - 15, ch_Teki1_1_Py(I) - 15 - 28, 60, 34)
+                    g_Base.DrawImage(PicSt3_Hou0_3_Bkf00.Image, ch_Teki1_1_Px(I) - 9, ch_Teki1_1_Py(I) - 15 - 28 + 14 - 9 * ch_Teki1_1_BkfCnt1_1(I), 48, 9 * ch_Teki1_1_BkfCnt1_1(I))
+                    g_Base.DrawImage(PicSt3_Hou0_3.Image, ch_Teki1_1_Px(I) - 15, ch_Teki1_1_Py(I) - 15 - 28, 60, 34)
                 Else
 
                 End If
@@ -217,13 +218,13 @@ Partial Public Class Form1
                 Teki1_1_Kaihei9_10(I)
 
                 'ミサイル左　本体　基本部分
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Huch_0_3.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15 - 0, 50, 60)
+                g_Base.DrawImage(PicSt3_Huch_0_3.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15 - 0, 50, 60)
                 'ミサイル左本体　ベース　アーム
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Huch_0_3.Image, CInt(ch_Teki1_1_Px(I) - 10 - 25 - 1.1 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 - 31, 50, 60)
+                g_Base.DrawImage(PicSt3_Huch_0_3.Image, CInt(ch_Teki1_1_Px(I) - 10 - 25 - 1.1 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 - 31, 50, 60)
                 'ミサイル右本体　ベース　アーム
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Huch_0_3.Image, CInt(ch_Teki1_1_Px(I) - 10 + 25 + 1.1 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 - 31, 50, 60)
+                g_Base.DrawImage(PicSt3_Huch_0_3.Image, CInt(ch_Teki1_1_Px(I) - 10 + 25 + 1.1 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 - 31, 50, 60)
                 '頂点ベース
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou2_3.Image, ch_Teki1_1_Px(I) + 12, ch_Teki1_1_Py(I) - 15 - 32, 6, 38)
+                g_Base.DrawImage(PicSt3_Hou2_3.Image, ch_Teki1_1_Px(I) + 12, ch_Teki1_1_Py(I) - 15 - 32, 6, 38)
 
                 'ミサイル左　本体　追加部分　10_0
                 '****************★★★★★★★★★★★★
@@ -261,16 +262,16 @@ Partial Public Class Form1
 
                 'ミサイル進行方向　ベース　その下の部分プレート部
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★★★
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou2_2.Image, ch_Teki1_1_Px(I) - 71, ch_Teki1_1_Py(I) - 15 - 12, 172, 62)
+                g_Base.DrawImage(PicSt3_Hou2_2.Image, ch_Teki1_1_Px(I) - 71, ch_Teki1_1_Py(I) - 15 - 12, 172, 62)
 
                 'ミサイル発射台そのもの左
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★★★
 
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou2_4_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 43 + 58 - 33 - 1.8 * ch_Teki1_1_BkfCnt1_1(I)), ch_Teki1_1_Py(I) - 15 - 89 + 10 - 13 * ch_Teki1_1_BkfCnt1_1(I), CInt(3.6 * ch_Teki1_1_BkfCnt1_1(I)), 13 * ch_Teki1_1_BkfCnt1_1(I))
+                g_Base.DrawImage(PicSt3_Hou2_4_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 43 + 58 - 33 - 1.8 * ch_Teki1_1_BkfCnt1_1(I)), ch_Teki1_1_Py(I) - 15 - 89 + 10 - 13 * ch_Teki1_1_BkfCnt1_1(I), CInt(3.6 * ch_Teki1_1_BkfCnt1_1(I)), 13 * ch_Teki1_1_BkfCnt1_1(I))
                 'ミサイル発射台そのもの右
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou2_4_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 43 + 58 + 33 - 1.8 * ch_Teki1_1_BkfCnt1_1(I)), ch_Teki1_1_Py(I) - 15 - 89 + 10 - 13 * ch_Teki1_1_BkfCnt1_1(I), CInt(3.6 * ch_Teki1_1_BkfCnt1_1(I)), 13 * ch_Teki1_1_BkfCnt1_1(I))
+                g_Base.DrawImage(PicSt3_Hou2_4_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 43 + 58 + 33 - 1.8 * ch_Teki1_1_BkfCnt1_1(I)), ch_Teki1_1_Py(I) - 15 - 89 + 10 - 13 * ch_Teki1_1_BkfCnt1_1(I), CInt(3.6 * ch_Teki1_1_BkfCnt1_1(I)), 13 * ch_Teki1_1_BkfCnt1_1(I))
                 'ミサイル発射台
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou2_4.Image, ch_Teki1_1_Px(I) - 43, ch_Teki1_1_Py(I) - 15 - 89, 116, 68)
+                g_Base.DrawImage(PicSt3_Hou2_4.Image, ch_Teki1_1_Px(I) - 43, ch_Teki1_1_Py(I) - 15 - 89, 116, 68)
 
             End If
 
@@ -284,11 +285,11 @@ Partial Public Class Form1
 
                 '自走式発射台　後ろ部分　ch_Teki1_1_BkfCnt1_1
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_0_Bkf00.Image, ch_Teki1_1_Px(I) - 2, ch_Teki1_1_Py(I) - 37 + 11 - 10 * ch_Teki1_1_BkfCnt1_1(I), 34, 10 * ch_Teki1_1_BkfCnt1_1(I))
+                g_Base.DrawImage(PicSt3_HouDai0_0_Bkf00.Image, ch_Teki1_1_Px(I) - 2, ch_Teki1_1_Py(I) - 37 + 11 - 10 * ch_Teki1_1_BkfCnt1_1(I), 34, 10 * ch_Teki1_1_BkfCnt1_1(I))
 
                 '自走式発射台　後ろ部分　フロント
                 '****************★★★★★★★★★★★★★★★★★★★★★★★
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_0.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 37, 50, 104)
+                g_Base.DrawImage(PicSt3_HouDai0_0.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 37, 50, 104)
 
                 '自走式発射台　キャタピラ回転
                 '****************★★★★★★★★★★★★★★★★★★★★★★
@@ -364,13 +365,13 @@ Partial Public Class Form1
 
                 '自走式発射台　後ろ部分　フロント
                 '****************★★★★★★★★★★★★★★★★★★★★★★★
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_0.Image, CInt(ch_Teki1_1_Px(I) - 10 - 25 - 0.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 37, 50, 104)
+                g_Base.DrawImage(PicSt3_HouDai0_0.Image, CInt(ch_Teki1_1_Px(I) - 10 - 25 - 0.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 37, 50, 104)
                 ' The two rear pieces start 50 px apart, at Px-35 and Px+15, and each moves 0.2 px
                 ' outward per Rt1_2 step.
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_0.Image, CInt(ch_Teki1_1_Px(I) - 10 + 25 + 0.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 37, 50, 104)
+                g_Base.DrawImage(PicSt3_HouDai0_0.Image, CInt(ch_Teki1_1_Px(I) - 10 + 25 + 0.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 37, 50, 104)
 
                 '中央　縦になる
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_3.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 65, 80, 160)
+                g_Base.DrawImage(PicSt3_HouDai0_3.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 65, 80, 160)
                 'モリモリキャラの追加
                 '****************★★★★★★★★★★★★★★★★
                 Dim imageAttributesE As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
@@ -396,7 +397,7 @@ Partial Public Class Form1
                 gEha.Dispose()
 
                 '中央　縦になる　右
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_4.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 65, 80, 160)
+                g_Base.DrawImage(PicSt3_HouDai0_4.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 65, 80, 160)
 
                 '****************★★★★★★★★★★★★★★★★
                 Dim imageAttributesE_R As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
@@ -452,14 +453,14 @@ Partial Public Class Form1
 
                 '自走式発射台　後ろ部分　フロント
                 '****************★★★★★★★★★★★★★★★★★★★★★★★
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_0.Image, CInt(ch_Teki1_1_Px(I) - 10 - 25 - 0.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 37, 50, 104)
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_0.Image, CInt(ch_Teki1_1_Px(I) - 10 + 25 + 0.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 37, 50, 104)
+                g_Base.DrawImage(PicSt3_HouDai0_0.Image, CInt(ch_Teki1_1_Px(I) - 10 - 25 - 0.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 37, 50, 104)
+                g_Base.DrawImage(PicSt3_HouDai0_0.Image, CInt(ch_Teki1_1_Px(I) - 10 + 25 + 0.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 37, 50, 104)
 
                 '横のプレート
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_5.Image, ch_Teki1_1_Px(I) - 65, ch_Teki1_1_Py(I) - 15 + 54, 160, 80)
+                g_Base.DrawImage(PicSt3_HouDai0_5.Image, ch_Teki1_1_Px(I) - 65, ch_Teki1_1_Py(I) - 15 + 54, 160, 80)
 
                 '中央　縦になる
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_3.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 2.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 65 - 50, 80, 160)
+                g_Base.DrawImage(PicSt3_HouDai0_3.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 2.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 65 - 50, 80, 160)
                 '****************★★★★★★★★★★★★★★★★
                 Dim imageAttributesE As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' The pivot is the centre of the 30x40 piece at (Px-40-2.2*Rt1_2, Py-55), that is
@@ -479,7 +480,7 @@ Partial Public Class Form1
                 gEha.Dispose()
 
                 '中央　縦になる　右
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_HouDai0_4.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 65 - 50, 80, 160)
+                g_Base.DrawImage(PicSt3_HouDai0_4.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 65 - 50, 80, 160)
 
                 '****************★★★★★★★★★★★★★★★★
                 Dim imageAttributesE_R As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
@@ -572,16 +573,16 @@ Partial Public Class Form1
                 gUE_R.Dispose()
 
 
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Robo0_0.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15, 50, 60)
+                g_Base.DrawImage(PicSt3_Robo0_0.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15, 50, 60)
 
                 ' The vertical position is offset by ch_Teki1_1_C_V1_Val0_0_0_MAX, as are the side
                 ' pieces, effects, arms and sensors below. Changing that value moves the upper
                 ' body against the legs and head.
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Robo0_4.Image, CInt(ch_Teki1_1_Px(I) - 15 - 30 - 0.5 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 60, 60)
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Robo0_4.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.5 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 60, 60)
+                g_Base.DrawImage(PicSt3_Robo0_4.Image, CInt(ch_Teki1_1_Px(I) - 15 - 30 - 0.5 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 60, 60)
+                g_Base.DrawImage(PicSt3_Robo0_4.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.5 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 60, 60)
 
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Robo0_9.Image, CInt(ch_Teki1_1_Px(I) - 22 - 37 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 39), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20, 74, 156)
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Robo0_10.Image, CInt(ch_Teki1_1_Px(I) - 22 + 37 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 39), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20, 74, 156)
+                g_Base.DrawImage(PicSt3_Robo0_9.Image, CInt(ch_Teki1_1_Px(I) - 22 - 37 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 39), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20, 74, 156)
+                g_Base.DrawImage(PicSt3_Robo0_10.Image, CInt(ch_Teki1_1_Px(I) - 22 + 37 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 39), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20, 74, 156)
 
 
                 '回転エフェクト
@@ -778,38 +779,38 @@ Partial Public Class Form1
                 If I >= 41 And I <= 44 Then
                     'フットパック　逆三角　左右　分離後
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_1.Image, CInt(ch_Teki1_1_Px(I) - 5 - 20 - 0.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 38, 20 + 20, 24 + 24)
+                    g_Base.DrawImage(PicSt3_Sfs0_1.Image, CInt(ch_Teki1_1_Px(I) - 5 - 20 - 0.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 38, 20 + 20, 24 + 24)
                     ' Unrotated copy of the slot-45 pair drawn at 595 and 602.
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_1.Image, CInt(ch_Teki1_1_Px(I) - 5 + 20 + 0.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 38, 20 + 20, 24 + 24)
+                    g_Base.DrawImage(PicSt3_Sfs0_1.Image, CInt(ch_Teki1_1_Px(I) - 5 + 20 + 0.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 38, 20 + 20, 24 + 24)
 
                 End If
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
                 If I >= 41 And I <= 44 Then
                     'チェーンキャノン　0_0
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0_Bkf00.Image, ch_Teki1_1_Px(I) + 5, ch_Teki1_1_Py(I) - 15 + 10 - 7 * ch_Teki1_1_BkfCnt1_1(I), 20, 7 * ch_Teki1_1_BkfCnt1_1(I))
+                    g_Base.DrawImage(PicSt3_Sfs0_0_Bkf00.Image, ch_Teki1_1_Px(I) + 5, ch_Teki1_1_Py(I) - 15 + 10 - 7 * ch_Teki1_1_BkfCnt1_1(I), 20, 7 * ch_Teki1_1_BkfCnt1_1(I))
                 End If
                 'チェーンキャノン　本体　前部
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15, 50, 60)
+                g_Base.DrawImage(PicSt3_Sfs0_0.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15, 50, 60)
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
                 'チェーンキャノン外左
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(I) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(I) + 18), ch_Teki1_1_Py(I) - 15 - 14 + 11 - 9 * ch_Teki1_1_BkfCnt1_1(I), 14, 9 * ch_Teki1_1_BkfCnt1_1(I))
+                g_Base.DrawImage(PicSt3_Sfs0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(I) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(I) + 18), ch_Teki1_1_Py(I) - 15 - 14 + 11 - 9 * ch_Teki1_1_BkfCnt1_1(I), 14, 9 * ch_Teki1_1_BkfCnt1_1(I))
                 ' The outer cannons move out 0.8 px per Rt1_2 step. Each exhaust strip is 14 px
                 ' wide, 18 px in from its cannon's left edge, with its bottom at Py-18.
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0.Image, CInt(ch_Teki1_1_Px(I) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 - 14, 50, 60)
+                g_Base.DrawImage(PicSt3_Sfs0_0.Image, CInt(ch_Teki1_1_Px(I) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 - 14, 50, 60)
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
                 'チェーンキャノン外右
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(I) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(I) + 18), ch_Teki1_1_Py(I) - 15 - 14 + 11 - 9 * ch_Teki1_1_BkfCnt1_1(I), 14, 9 * ch_Teki1_1_BkfCnt1_1(I))
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_0.Image, CInt(ch_Teki1_1_Px(I) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 - 14, 50, 60)
+                g_Base.DrawImage(PicSt3_Sfs0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(I) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(I) + 18), ch_Teki1_1_Py(I) - 15 - 14 + 11 - 9 * ch_Teki1_1_BkfCnt1_1(I), 14, 9 * ch_Teki1_1_BkfCnt1_1(I))
+                g_Base.DrawImage(PicSt3_Sfs0_0.Image, CInt(ch_Teki1_1_Px(I) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 - 14, 50, 60)
 
                 'フットパック上の正三角形左右
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
                 If I = 45 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_12.Image, CInt(ch_Teki1_1_Px(I) - 12 - 27 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 12), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44, 27 + 27, 48 + 48)
+                    g_Base.DrawImage(PicSt3_Sfs2_12.Image, CInt(ch_Teki1_1_Px(I) - 12 - 27 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 12), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44, 27 + 27, 48 + 48)
                     'フットパック外サイドの正三角形
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs2_13.Image, CInt(ch_Teki1_1_Px(I) - 12 + 27 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 12), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44, 27 + 27, 48 + 48)
+                    g_Base.DrawImage(PicSt3_Sfs2_13.Image, CInt(ch_Teki1_1_Px(I) - 12 + 27 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 12), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44, 27 + 27, 48 + 48)
                     'フットパック外サイドの正三角形左
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
                     Dim imageAttributesReng As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
@@ -857,9 +858,9 @@ Partial Public Class Form1
                 If I >= 41 And I <= 43 Then
                     'フットパック上の三角左右　小　スモークガス吹き部分 左右
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) + 7 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 15 - 12 * ch_Teki1_1_BkfCnt1_1(I), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(I)), 12 * ch_Teki1_1_BkfCnt1_1(I))
+                    g_Base.DrawImage(PicSt3_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) + 7 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 15 - 12 * ch_Teki1_1_BkfCnt1_1(I), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(I)), 12 * ch_Teki1_1_BkfCnt1_1(I))
                 End If
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2.Image, CInt(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37, 60, 120)
+                g_Base.DrawImage(PicSt3_Sfs0_2.Image, CInt(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37, 60, 120)
 
                 '三角内部黒　スモークガス吹き部分
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
@@ -884,9 +885,9 @@ Partial Public Class Form1
 
                 If I >= 41 And I <= 43 Then
                     'フットパック上の三角左右内部黒　大　スモークガス吹き部分 左右
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 7 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 15 - 12 * ch_Teki1_1_BkfCnt1_1(I), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(I)), 12 * ch_Teki1_1_BkfCnt1_1(I))
+                    g_Base.DrawImage(PicSt3_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 7 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 15 - 12 * ch_Teki1_1_BkfCnt1_1(I), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(I)), 12 * ch_Teki1_1_BkfCnt1_1(I))
                 End If
-                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37, 60, 120)
+                g_Base.DrawImage(PicSt3_Sfs0_2.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37, 60, 120)
 
                 '三角内部黒　スモークガス吹き部分
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
@@ -910,15 +911,15 @@ Partial Public Class Form1
                 If I = 44 Or I = 45 Then
                     'UエフT
                     '主翼大前後
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_7.Image, CInt(ch_Teki1_1_Px(I) - 41 - 56 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) - 70), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 - 60, 56 + 56, 65 + 65) 'TW←
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_8.Image, CInt(ch_Teki1_1_Px(I) - 41 + 56 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 70), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 - 60, 56 + 56, 65 + 65) 'TW→
+                    g_Base.DrawImage(PicSt3_Sfs1_7.Image, CInt(ch_Teki1_1_Px(I) - 41 - 56 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) - 70), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 - 60, 56 + 56, 65 + 65) 'TW←
+                    g_Base.DrawImage(PicSt3_Sfs1_8.Image, CInt(ch_Teki1_1_Px(I) - 41 + 56 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 70), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 - 60, 56 + 56, 65 + 65) 'TW→
 
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) + 27 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 15 - 12 * ch_Teki1_1_BkfCnt1_1(I), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(I)), 12 * ch_Teki1_1_BkfCnt1_1(I))
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_5.Image, CInt(ch_Teki1_1_Px(I) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60, 50 + 50, 70 + 70)
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 27 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 15 - 12 * ch_Teki1_1_BkfCnt1_1(I), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(I)), 12 * ch_Teki1_1_BkfCnt1_1(I))
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_5.Image, CInt(ch_Teki1_1_Px(I) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60, 50 + 50, 70 + 70)
+                    g_Base.DrawImage(PicSt3_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) + 27 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 15 - 12 * ch_Teki1_1_BkfCnt1_1(I), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(I)), 12 * ch_Teki1_1_BkfCnt1_1(I))
+                    g_Base.DrawImage(PicSt3_Sfs1_5.Image, CInt(ch_Teki1_1_Px(I) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60, 50 + 50, 70 + 70)
+                    g_Base.DrawImage(PicSt3_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 27 + 23 - 2.3 * ch_Teki1_1_BkfCnt1_1(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 15 - 12 * ch_Teki1_1_BkfCnt1_1(I), CInt(4.6 * ch_Teki1_1_BkfCnt1_1(I)), 12 * ch_Teki1_1_BkfCnt1_1(I))
+                    g_Base.DrawImage(PicSt3_Sfs1_5.Image, CInt(ch_Teki1_1_Px(I) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60, 50 + 50, 70 + 70)
 
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_6.Image, CInt(ch_Teki1_1_Px(I) - 75 - 90 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) - 4.9 * ch_Teki1_1_Rt1_5(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51, 90 + 90, 60 + 60)
+                    g_Base.DrawImage(PicSt3_Sfs1_6.Image, CInt(ch_Teki1_1_Px(I) - 75 - 90 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) - 4.9 * ch_Teki1_1_Rt1_5(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51, 90 + 90, 60 + 60)
 
 
                     'フットパック外サイドの正三角形左
@@ -947,7 +948,7 @@ Partial Public Class Form1
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
                     'UエフT
                     '主翼大前後
-                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Sfs1_6.Image, CInt(ch_Teki1_1_Px(I) - 75 + 90 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 4.9 * ch_Teki1_1_Rt1_5(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51, 90 + 90, 60 + 60)
+                    g_Base.DrawImage(PicSt3_Sfs1_6.Image, CInt(ch_Teki1_1_Px(I) - 75 + 90 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 4.9 * ch_Teki1_1_Rt1_5(I)), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51, 90 + 90, 60 + 60)
 
                     'フットパック外サイドの正三角形右
                     '主翼小前後
@@ -994,6 +995,7 @@ Teki_0_St3BonBon:
 Teki_0_St3Next:
         Next I
 
+        g_Base.Dispose()
     End Sub
 
 End Class

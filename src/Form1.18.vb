@@ -171,6 +171,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub DisplayTeki1_1_Bakuhatuen1_1_0(
         ByVal CanvasWork As Bitmap)
+        Dim g_Base As Graphics = Graphics.FromImage(CanvasWork)
         Dim i0 As Integer
         Dim i1 As Integer
         For i0 = 0 To 64
@@ -201,7 +202,7 @@ Partial Public Class Form1
                                 End Using
                             End If
                             If i1 >= 16 And i1 <= 31 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(
+                                g_Base.DrawImage(
                                      PicZbak5b_y.Image,
                                 New Rectangle(
                                     New Point(
@@ -214,7 +215,7 @@ Partial Public Class Form1
                                     GraphicsUnit.Pixel)
                             End If
                             If i1 >= 32 And i1 <= 47 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(
+                                g_Base.DrawImage(
                                      PicZbak5b.Image,
                                 New Rectangle(
                                     New Point(
@@ -227,7 +228,7 @@ Partial Public Class Form1
                                     GraphicsUnit.Pixel)
                             End If
                             If i1 >= 48 And i1 <= 55 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(
+                                g_Base.DrawImage(
                                      PicZbak5b_y.Image,
                                 New Rectangle(
                                     New Point(
@@ -240,7 +241,7 @@ Partial Public Class Form1
                                     GraphicsUnit.Pixel)
                             End If
                             If i1 >= 56 And i1 <= 64 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(
+                                g_Base.DrawImage(
                                      PicZbak5b.Image,
                                 New Rectangle(
                                     New Point(
@@ -263,7 +264,7 @@ Partial Public Class Form1
                         If ch_Teki1_1_BonBon_Cnt(i0) >= 12 And
                             ch_Teki1_1_BonBon_Cnt(i0) <= 22 Then
                             If i1 >= 0 And i1 <= 15 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(
+                                g_Base.DrawImage(
                                      PicZbak5b_y.Image,
                                  New Rectangle(
                                     New Point(
@@ -280,7 +281,7 @@ Partial Public Class Form1
                                     GraphicsUnit.Pixel)
                             End If
                             If i1 >= 16 And i1 <= 31 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(
+                                g_Base.DrawImage(
                                      PicZbak5b_y.Image,
                                  New Rectangle(
                                     New Point(
@@ -297,7 +298,7 @@ Partial Public Class Form1
                                     GraphicsUnit.Pixel)
                             End If
                             If i1 >= 32 And i1 <= 47 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(
+                                g_Base.DrawImage(
                                      PicZbak5b.Image,
                                  New Rectangle(
                                     New Point(
@@ -314,7 +315,7 @@ Partial Public Class Form1
                                     GraphicsUnit.Pixel)
                             End If
                             If i1 >= 48 And i1 <= 55 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(
+                                g_Base.DrawImage(
                                      PicZbak5b_y.Image,
                                  New Rectangle(
                                     New Point(
@@ -331,7 +332,7 @@ Partial Public Class Form1
                                     GraphicsUnit.Pixel)
                             End If
                             If i1 >= 56 And i1 <= 64 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(
+                                g_Base.DrawImage(
                                      PicZbak5b.Image,
                                  New Rectangle(
                                     New Point(
@@ -353,6 +354,7 @@ Partial Public Class Form1
             Next
         Next
 
+        g_Base.Dispose()
     End Sub
 
     ''' <summary>

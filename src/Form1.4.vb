@@ -185,6 +185,7 @@ Partial Public Class Form1
 	End Sub
 
 	Private Sub Ptn_DrawBack0_0_0(CanvasWork As Bitmap, Img As Image)
+		Dim g_Base As Graphics = Graphics.FromImage(CanvasWork)
 #Disable Warning BC42016 ' 暗黙的な型変換です。'Integer' から 'Single' への変換です。
 		If m_Back_On = 1 Then
 			' Eight 320x360 tiles build two stacked copies of the 640x720 source, one from Py -
@@ -229,8 +230,9 @@ Partial Public Class Form1
 		Else
 			' When off, only the rectangle at x = WG, B270 wide and B480 tall, is blacked. The
 			' side areas are handled in DisplayBack_Wide_0_0.
-			Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, WG, 0, B270, B480)
+			g_Base.FillRectangle(Brushes.Black, WG, 0, B270, B480)
 		End If
+		g_Base.Dispose()
 	End Sub
 
 	Private Sub DisplayBack0_0_0(CanvasWork As Bitmap)
@@ -401,6 +403,7 @@ Partial Public Class Form1
 	''' 背景処理（左、右）
 	''' </summary>
 	Private Sub DisplayBack_Wide_0_0(CanvasWork As Bitmap)
+		Dim g_Base As Graphics = Graphics.FromImage(CanvasWork)
 		' Side strips are drawn only in wide mode. Background 0 has no strip image here, so it
 		' draws none.
 		If m_Screen_No = 1 Then
@@ -428,11 +431,12 @@ Partial Public Class Form1
 				End If
 			Else
 				' Fixed columns x 0..320 and 960..1280 are blacked, not WG or B270.
-				Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, 320, B480)
-				Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 960, 0, 320, B480)
+				g_Base.FillRectangle(Brushes.Black, 0, 0, 320, B480)
+				g_Base.FillRectangle(Brushes.Black, 960, 0, 320, B480)
 			End If
 		End If
 
+		g_Base.Dispose()
 	End Sub
 
 	Private Sub InitJiki1_1()

@@ -13,6 +13,7 @@ Partial Public Class Form1
 	'   ÉAÉjÉÅÅ[ÉVÉáÉì 0 (EXEÉTÉCÉY:0 KB)
 	'Å°ÉXÉ^ÉbÉtÉçÅ[Å°
 	Private Sub DrawPtnStaffRoll1_1_1(ByVal CanvasWork As Bitmap, ByVal Cl_01 As Color)
+		Dim g_Base As Graphics = Graphics.FromImage(CanvasWork)
 		' The fonts and brush are rebuilt on every call, which means every frame from 2100 to
 		' 3100.
 		Dim MyFont11 As New Font("Geneva", 11, FontStyle.Bold)
@@ -27,116 +28,118 @@ Partial Public Class Form1
 			' on each axis. Both bounds are inclusive, so when Py is an exact multiple of 160, two
 			' neighbouring lines shake together.
 			MyPoint = New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("STAFF ROLL", MyFont11, MyBrush, MyPoint)
 		Else
 			' Outside its window, a line is drawn steady at its exact slot.
 			MyPoint = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
-			Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("STAFF ROLL", MyFont11, MyBrush, MyPoint)
 		End If
 		'--
 		If ch_StaffRoll1_1_Py >= 0 And ch_StaffRoll1_1_Py <= 160 Then
 			MyPoint = New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 160 + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString("Programing   J. Sample", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("Programing   J. Sample", MyFont11, MyBrush, MyPoint)
 		Else
 			MyPoint = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 160)
-			Graphics.FromImage(CanvasWork).DrawString("Programing   J. Sample", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("Programing   J. Sample", MyFont11, MyBrush, MyPoint)
 		End If
 		'--
 		If ch_StaffRoll1_1_Py >= -160 And ch_StaffRoll1_1_Py <= 0 Then
 			MyPoint = New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 320 + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString("CG   Jun Sample", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("CG   Jun Sample", MyFont11, MyBrush, MyPoint)
 		Else
 			MyPoint = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 320)
-			Graphics.FromImage(CanvasWork).DrawString("CG   Jun Sample", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("CG   Jun Sample", MyFont11, MyBrush, MyPoint)
 		End If
 		'--
 		If ch_StaffRoll1_1_Py >= -320 And ch_StaffRoll1_1_Py <= -160 Then
 			MyPoint = New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 480 + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString("BGM  Kei Sample", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("BGM  Kei Sample", MyFont11, MyBrush, MyPoint)
 		Else
 			MyPoint = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 480)
-			Graphics.FromImage(CanvasWork).DrawString("BGM  Kei Sample", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("BGM  Kei Sample", MyFont11, MyBrush, MyPoint)
 		End If
 		'--
 		If ch_StaffRoll1_1_Py >= -480 And ch_StaffRoll1_1_Py <= -320 Then
 			MyPoint = New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 640 + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString("Produce  Mio Sample", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("Produce  Mio Sample", MyFont11, MyBrush, MyPoint)
 		Else
 			MyPoint = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 640)
-			Graphics.FromImage(CanvasWork).DrawString("Produce  Mio Sample", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("Produce  Mio Sample", MyFont11, MyBrush, MyPoint)
 		End If
 		'--
 		If ch_StaffRoll1_1_Py >= -640 And ch_StaffRoll1_1_Py <= -480 Then
 			MyPoint = New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 800 + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString("Text  Rin Sample", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("Text  Rin Sample", MyFont11, MyBrush, MyPoint)
 		Else
 			MyPoint = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 800)
-			Graphics.FromImage(CanvasWork).DrawString("Text  Rin Sample", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("Text  Rin Sample", MyFont11, MyBrush, MyPoint)
 		End If
 		'--
 		If ch_StaffRoll1_1_Py >= -800 And ch_StaffRoll1_1_Py <= -640 Then
 			MyPoint = New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 960 + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString("Test Play   Sora Sample", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("Test Play   Sora Sample", MyFont11, MyBrush, MyPoint)
 		Else
 			MyPoint = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 960)
-			Graphics.FromImage(CanvasWork).DrawString("Test Play   Sora Sample", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("Test Play   Sora Sample", MyFont11, MyBrush, MyPoint)
 		End If
 		'--
 		If ch_StaffRoll1_1_Py >= -960 And ch_StaffRoll1_1_Py <= -800 Then
 			MyPoint = New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 1120 + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString("Hp  EXAMPLE STUDIO HOME", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("Hp  EXAMPLE STUDIO HOME", MyFont11, MyBrush, MyPoint)
 		Else
 			MyPoint = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1120)
-			Graphics.FromImage(CanvasWork).DrawString("Hp  EXAMPLE STUDIO HOME", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("Hp  EXAMPLE STUDIO HOME", MyFont11, MyBrush, MyPoint)
 		End If
 		'--
 		If ch_StaffRoll1_1_Py >= -1120 And ch_StaffRoll1_1_Py <= -960 Then
 			MyPoint = New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 1280 + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString("Hp  EXAMPLE STUDIO SHOOTER SITE", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("Hp  EXAMPLE STUDIO SHOOTER SITE", MyFont11, MyBrush, MyPoint)
 		Else
 			MyPoint = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1280)
-			Graphics.FromImage(CanvasWork).DrawString("Hp  EXAMPLE STUDIO SHOOTER SITE", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("Hp  EXAMPLE STUDIO SHOOTER SITE", MyFont11, MyBrush, MyPoint)
 		End If
 		'--
 		If ch_StaffRoll1_1_Py >= -1280 And ch_StaffRoll1_1_Py <= -1120 Then
 			MyPoint = New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 1440 + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString("Hp  SAMPLE MUSIC PAGE", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("Hp  SAMPLE MUSIC PAGE", MyFont11, MyBrush, MyPoint)
 		Else
 			MyPoint = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1440)
-			Graphics.FromImage(CanvasWork).DrawString("Hp  SAMPLE MUSIC PAGE", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("Hp  SAMPLE MUSIC PAGE", MyFont11, MyBrush, MyPoint)
 		End If
 		'--
 		If ch_StaffRoll1_1_Py >= -1440 And ch_StaffRoll1_1_Py <= -1280 Then
 			MyPoint = New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 1600 + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString("Blog  EXAMPLE STUDIO", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("Blog  EXAMPLE STUDIO", MyFont11, MyBrush, MyPoint)
 		Else
 			MyPoint = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1600)
-			Graphics.FromImage(CanvasWork).DrawString("Blog  EXAMPLE STUDIO", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("Blog  EXAMPLE STUDIO", MyFont11, MyBrush, MyPoint)
 		End If
 		'--
 		If ch_StaffRoll1_1_Py >= -1600 And ch_StaffRoll1_1_Py <= -1440 Then
 			MyPoint = New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 1760 + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString("Ci-en  EXAMPLE STUDIO", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("Ci-en  EXAMPLE STUDIO", MyFont11, MyBrush, MyPoint)
 		Else
 			MyPoint = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1760)
-			Graphics.FromImage(CanvasWork).DrawString("Ci-en  EXAMPLE STUDIO", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("Ci-en  EXAMPLE STUDIO", MyFont11, MyBrush, MyPoint)
 		End If
 		'--
 		If ch_StaffRoll1_1_Py >= -1760 And ch_StaffRoll1_1_Py <= -1600 Then
 			MyPoint = New Point(ch_StaffRoll1_1_Px + Rnd.Next(10) - Rnd.Next(10), ch_StaffRoll1_1_Py + 1920 + Rnd.Next(10) - Rnd.Next(10))
-			Graphics.FromImage(CanvasWork).DrawString("(c)2026  EXAMPLE STUDIO", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("(c)2026  EXAMPLE STUDIO", MyFont11, MyBrush, MyPoint)
 		Else
 			MyPoint = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
-			Graphics.FromImage(CanvasWork).DrawString("(c)2026  EXAMPLE STUDIO", MyFont11, MyBrush, MyPoint)
+			g_Base.DrawString("(c)2026  EXAMPLE STUDIO", MyFont11, MyBrush, MyPoint)
 		End If
+		g_Base.Dispose()
 	End Sub
 	'Å°CGÅ°
 	Private Sub DisplayCdCg1_1_1(ByVal CanvasWork As Bitmap, ByVal ImageCg1 As Image, ByVal ImageCg2 As Image, ByVal Suu200 As Integer, ByVal M_St As Integer)
+		Dim g_Base As Graphics = Graphics.FromImage(CanvasWork)
 		'å„ÇÎÇ©ÇÁÇÃÇîÕÇﬂÇÈ------------------------------
 		If m_GameTime >= 37 + Suu200 And m_GameTime <= 164 + Suu200 Then
 			' t = m_GameTime - Suu200 runs 1..200 in each slot. ImageCg2 is drawn first so that
 			' the ship close-up and ImageCg1 cover it.
-			Graphics.FromImage(CanvasWork).DrawImage(ImageCg2, New Rectangle(WG + 50, 90, 540, 540))
+			g_Base.DrawImage(ImageCg2, New Rectangle(WG + 50, 90, 540, 540))
 		End If
 		'--
 		If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then
@@ -173,12 +176,12 @@ Partial Public Class Form1
 				gra.Dispose()
 			End If
 			If m_GameTime >= 91 + Suu200 And m_GameTime <= 180 + Suu200 Then
-				Graphics.FromImage(CanvasWork).DrawImage(PicCdCg01_CFR02.Image, WG, 40, 640, 640)
+				g_Base.DrawImage(PicCdCg01_CFR02.Image, WG, 40, 640, 640)
 			End If
 			If m_GameTime >= 181 + Suu200 And m_GameTime <= 200 + Suu200 Then
 				' The close-up shrinks 32 px per frame, with a 16 px shift to stay centred. At t =
 				' 200 it is still 32 px wide.
-				Graphics.FromImage(CanvasWork).DrawImage(PicCdCg01_CFR02.Image, CInt(WG + 16 * (m_GameTime - (181 + Suu200))), CInt(40 + 16 * (m_GameTime - (181 + Suu200))), 640 - 32 * (m_GameTime - (181 + Suu200)), 640 - 32 * (m_GameTime - (181 + Suu200)))
+				g_Base.DrawImage(PicCdCg01_CFR02.Image, CInt(WG + 16 * (m_GameTime - (181 + Suu200))), CInt(40 + 16 * (m_GameTime - (181 + Suu200))), 640 - 32 * (m_GameTime - (181 + Suu200)), 640 - 32 * (m_GameTime - (181 + Suu200)))
 			End If
 		End If
 		If m_Jiki_No = 2 Then
@@ -193,10 +196,10 @@ Partial Public Class Form1
 				gra.Dispose()
 			End If
 			If m_GameTime >= 91 + Suu200 And m_GameTime <= 180 + Suu200 Then
-				Graphics.FromImage(CanvasWork).DrawImage(PicCdCg01_CFR03.Image, WG, 40, 640, 640)
+				g_Base.DrawImage(PicCdCg01_CFR03.Image, WG, 40, 640, 640)
 			End If
 			If m_GameTime >= 181 + Suu200 And m_GameTime <= 200 + Suu200 Then
-				Graphics.FromImage(CanvasWork).DrawImage(PicCdCg01_CFR03.Image, CInt(WG + 16 * (m_GameTime - (181 + Suu200))), CInt(40 + 16 * (m_GameTime - (181 + Suu200))), 640 - 32 * (m_GameTime - (181 + Suu200)), 640 - 32 * (m_GameTime - (181 + Suu200)))
+				g_Base.DrawImage(PicCdCg01_CFR03.Image, CInt(WG + 16 * (m_GameTime - (181 + Suu200))), CInt(40 + 16 * (m_GameTime - (181 + Suu200))), 640 - 32 * (m_GameTime - (181 + Suu200)), 640 - 32 * (m_GameTime - (181 + Suu200)))
 			End If
 		End If
 		If m_Jiki_No = 3 Then
@@ -211,10 +214,10 @@ Partial Public Class Form1
 				gra.Dispose()
 			End If
 			If m_GameTime >= 91 + Suu200 And m_GameTime <= 180 + Suu200 Then
-				Graphics.FromImage(CanvasWork).DrawImage(PicCdCg01_CFR04.Image, WG, 40, 640, 640)
+				g_Base.DrawImage(PicCdCg01_CFR04.Image, WG, 40, 640, 640)
 			End If
 			If m_GameTime >= 181 + Suu200 And m_GameTime <= 200 + Suu200 Then
-				Graphics.FromImage(CanvasWork).DrawImage(PicCdCg01_CFR04.Image, CInt(WG + 16 * (m_GameTime - (181 + Suu200))), CInt(40 + 16 * (m_GameTime - (181 + Suu200))), 640 - 32 * (m_GameTime - (181 + Suu200)), 640 - 32 * (m_GameTime - (181 + Suu200)))
+				g_Base.DrawImage(PicCdCg01_CFR04.Image, CInt(WG + 16 * (m_GameTime - (181 + Suu200))), CInt(40 + 16 * (m_GameTime - (181 + Suu200))), 640 - 32 * (m_GameTime - (181 + Suu200)), 640 - 32 * (m_GameTime - (181 + Suu200)))
 			End If
 		End If
 		If m_Jiki_No = 4 Then
@@ -229,10 +232,10 @@ Partial Public Class Form1
 				gra.Dispose()
 			End If
 			If m_GameTime >= 91 + Suu200 And m_GameTime <= 180 + Suu200 Then
-				Graphics.FromImage(CanvasWork).DrawImage(PicCdCg01_CFR05.Image, WG, 40, 640, 640)
+				g_Base.DrawImage(PicCdCg01_CFR05.Image, WG, 40, 640, 640)
 			End If
 			If m_GameTime >= 181 + Suu200 And m_GameTime <= 200 + Suu200 Then
-				Graphics.FromImage(CanvasWork).DrawImage(PicCdCg01_CFR05.Image, CInt(WG + 16 * (m_GameTime - (181 + Suu200))), CInt(40 + 16 * (m_GameTime - (181 + Suu200))), 640 - 32 * (m_GameTime - (181 + Suu200)), 640 - 32 * (m_GameTime - (181 + Suu200)))
+				g_Base.DrawImage(PicCdCg01_CFR05.Image, CInt(WG + 16 * (m_GameTime - (181 + Suu200))), CInt(40 + 16 * (m_GameTime - (181 + Suu200))), 640 - 32 * (m_GameTime - (181 + Suu200)), 640 - 32 * (m_GameTime - (181 + Suu200)))
 			End If
 		End If
 		' ImageCg1 is drawn last, so it covers ImageCg2 while both show during t = 37..70.
@@ -250,17 +253,18 @@ Partial Public Class Form1
 			gra.Dispose()
 		End If
 		If m_GameTime >= 37 + Suu200 And m_GameTime <= 50 + Suu200 Then
-			Graphics.FromImage(CanvasWork).DrawImage(ImageCg1, New Rectangle(WG + 50, 90, 540, 540))
+			g_Base.DrawImage(ImageCg1, New Rectangle(WG + 50, 90, 540, 540))
 		End If
 		If m_GameTime >= 51 + Suu200 And m_GameTime <= 70 + Suu200 Then
 			' M_St picks the exit direction: 0 moves left 70 px per frame, 1 up 50, 2 right 70, 3
 			' down 50. By t = 70 the image has moved 1330 px or 950 px. Values outside 0..3 make
 			' ImageCg1 vanish during t = 51..70.
-			If M_St = 0 Then Graphics.FromImage(CanvasWork).DrawImage(ImageCg1, New Rectangle(WG + 50 - 70 * (m_GameTime - (51 + Suu200)), 90, 540, 540))
-			If M_St = 1 Then Graphics.FromImage(CanvasWork).DrawImage(ImageCg1, New Rectangle(WG + 50, 90 - 50 * (m_GameTime - (51 + Suu200)), 540, 540))
-			If M_St = 2 Then Graphics.FromImage(CanvasWork).DrawImage(ImageCg1, New Rectangle(WG + 50 + 70 * (m_GameTime - (51 + Suu200)), 90, 540, 540))
-			If M_St = 3 Then Graphics.FromImage(CanvasWork).DrawImage(ImageCg1, New Rectangle(WG + 50, 90 + 50 * (m_GameTime - (51 + Suu200)), 540, 540))
+			If M_St = 0 Then g_Base.DrawImage(ImageCg1, New Rectangle(WG + 50 - 70 * (m_GameTime - (51 + Suu200)), 90, 540, 540))
+			If M_St = 1 Then g_Base.DrawImage(ImageCg1, New Rectangle(WG + 50, 90 - 50 * (m_GameTime - (51 + Suu200)), 540, 540))
+			If M_St = 2 Then g_Base.DrawImage(ImageCg1, New Rectangle(WG + 50 + 70 * (m_GameTime - (51 + Suu200)), 90, 540, 540))
+			If M_St = 3 Then g_Base.DrawImage(ImageCg1, New Rectangle(WG + 50, 90 + 50 * (m_GameTime - (51 + Suu200)), 540, 540))
 		End If
+		g_Base.Dispose()
 	End Sub
 	Private Sub DisplayText_CdCg01(ByVal CanvasWork As Bitmap)
 		' The text panels and artwork slots run only on background 4.
@@ -337,6 +341,7 @@ Partial Public Class Form1
 	End Sub
 	
 	Private Sub DisplayPtnLayerImage1_1_1(ByVal CanvasWork As Bitmap, ByVal Img As Image)
+		Dim g_Base As Graphics = Graphics.FromImage(CanvasWork)
 		If m_GameTime >= 201 And m_GameTime <= 400 Then
 			Dim R1 As Integer, R2 As Integer, R3 As Integer, R4 As Integer
 			' The layer slides in 3 px per frame from 600 px right of its resting place. At frame
@@ -348,14 +353,14 @@ Partial Public Class Form1
 			R3 = 360 : R4 = 800
 			' The source rectangle takes the top-left 360x800 region of Img and draws it at 1:1
 			' scale.
-			Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point(R1, R2), New System.Drawing.Size(R3, R4)), New Rectangle(0, 0, 360, 800), GraphicsUnit.Pixel)
+			g_Base.DrawImage(Img, New Rectangle(New Point(R1, R2), New System.Drawing.Size(R3, R4)), New Rectangle(0, 0, 360, 800), GraphicsUnit.Pixel)
 		End If
 		If m_GameTime >= 401 And m_GameTime <= 1200 Then
 			Dim R1 As Integer, R2 As Integer, R3 As Integer, R4 As Integer
 			R1 = CInt((B270 - 360) / 2 + WG + 200)
 			R2 = CInt((B480 - 800) / 2 + 200)
 			R3 = 360 : R4 = 800
-			Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point(R1, R2), New System.Drawing.Size(R3, R4)), New Rectangle(0, 0, 360, 800), GraphicsUnit.Pixel)
+			g_Base.DrawImage(Img, New Rectangle(New Point(R1, R2), New System.Drawing.Size(R3, R4)), New Rectangle(0, 0, 360, 800), GraphicsUnit.Pixel)
 		End If
 		If m_GameTime >= 1201 And m_GameTime <= 1600 Then
 			Dim R1 As Integer, R2 As Integer, R3 As Integer, R4 As Integer
@@ -364,8 +369,9 @@ Partial Public Class Form1
 			R1 = CInt((B270 - 360) / 2 + WG + 200 - 3 * (m_GameTime - 1201))
 			R2 = CInt((B480 - 800) / 2 + 200)
 			R3 = 360 : R4 = 800
-			Graphics.FromImage(CanvasWork).DrawImage(Img, New Rectangle(New Point(R1, R2), New System.Drawing.Size(R3, R4)), New Rectangle(0, 0, 360, 800), GraphicsUnit.Pixel)
+			g_Base.DrawImage(Img, New Rectangle(New Point(R1, R2), New System.Drawing.Size(R3, R4)), New Rectangle(0, 0, 360, 800), GraphicsUnit.Pixel)
 		End If
+		g_Base.Dispose()
 	End Sub
 	
 #End Region

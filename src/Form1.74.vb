@@ -29,6 +29,7 @@ Partial Public Class Form1
         ' The last banner, CGCA, ends at 5750, so this guard leaves the whole roll visible.
         If m_GameTime < 200 Then Exit Sub
         If m_GameTime > 5800 Then Exit Sub
+        Dim g_Base As Graphics = Graphics.FromImage(CanvasWork)
 
         ' The layer is drawn first so that text and banners land on top of it. If m_Jiki_No is
         ' outside 1 to 4, nothing is drawn here and m_Score keeps whatever it held before.
@@ -57,10 +58,10 @@ Partial Public Class Form1
         Dim Startpoint1 As Point = New Point(10 + WG + 110 - 15, 60)
         If m_GameTime >= (221 + Suu20) And m_GameTime <= (1120 - Suu19 + Suu20) Then
             ' 文字列を描画する
-            If m_Jiki_No = 1 Then Graphics.FromImage(CanvasWork).DrawString("1P SCORE RANKING", Font1, Brashtext1, Startpoint1)
-            If m_Jiki_No = 2 Then Graphics.FromImage(CanvasWork).DrawString("2P SCORE RANKING", Font1, Brashtext1, Startpoint1)
-            If m_Jiki_No = 3 Then Graphics.FromImage(CanvasWork).DrawString("3P SCORE RANKING", Font1, Brashtext1, Startpoint1)
-            If m_Jiki_No = 4 Then Graphics.FromImage(CanvasWork).DrawString("4P SCORE RANKING", Font1, Brashtext1, Startpoint1)
+            If m_Jiki_No = 1 Then g_Base.DrawString("1P SCORE RANKING", Font1, Brashtext1, Startpoint1)
+            If m_Jiki_No = 2 Then g_Base.DrawString("2P SCORE RANKING", Font1, Brashtext1, Startpoint1)
+            If m_Jiki_No = 3 Then g_Base.DrawString("3P SCORE RANKING", Font1, Brashtext1, Startpoint1)
+            If m_Jiki_No = 4 Then g_Base.DrawString("4P SCORE RANKING", Font1, Brashtext1, Startpoint1)
         End If
 
 
@@ -113,46 +114,46 @@ Partial Public Class Form1
         ' out bottom-up; row 12 shows from 461 to 600. Row k shows m_Score - 322(k-1), so row 12
         ' shows m_Score - 3542. Str puts a leading space before a non-negative value and a minus
         ' sign once m_Score is below the step.
-        If m_GameTime >= (241 + Suu20) And m_GameTime <= (1110 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_01 : " & Str(m_Score), Font2, Brashtext2, Startpoint2_01)
-        If m_GameTime >= (261 + Suu20) And m_GameTime <= (1100 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_02 : " & Str(m_Score - 322), Font2, Brashtext2, Startpoint2_02)
-        If m_GameTime >= (281 + Suu20) And m_GameTime <= (1090 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_03 : " & Str(m_Score - 644), Font2, Brashtext2, Startpoint2_03)
-        If m_GameTime >= (301 + Suu20) And m_GameTime <= (1080 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_04 : " & Str(m_Score - 966), Font2, Brashtext2, Startpoint2_04)
-        If m_GameTime >= (321 + Suu20) And m_GameTime <= (1070 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_05 : " & Str(m_Score - 1288), Font2, Brashtext2, Startpoint2_05)
-        If m_GameTime >= (341 + Suu20) And m_GameTime <= (1060 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_06 : " & Str(m_Score - 1610), Font2, Brashtext2, Startpoint2_06)
-        If m_GameTime >= (361 + Suu20) And m_GameTime <= (1050 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_07 : " & Str(m_Score - 1932), Font2, Brashtext2, Startpoint2_07)
-        If m_GameTime >= (381 + Suu20) And m_GameTime <= (1040 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_08 : " & Str(m_Score - 2254), Font2, Brashtext2, Startpoint2_08)
-        If m_GameTime >= (401 + Suu20) And m_GameTime <= (1030 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_09 : " & Str(m_Score - 2576), Font2, Brashtext2, Startpoint2_09)
-        If m_GameTime >= (421 + Suu20) And m_GameTime <= (1020 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_10 : " & Str(m_Score - 2898), Font2, Brashtext2, Startpoint2_10)
-        If m_GameTime >= (441 + Suu20) And m_GameTime <= (1010 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_11 : " & Str(m_Score - 3220), Font2, Brashtext2, Startpoint2_11)
-        If m_GameTime >= (461 + Suu20) And m_GameTime <= (1000 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_12 : " & Str(m_Score - 3542), Font2, Brashtext2, Startpoint2_12)
+        If m_GameTime >= (241 + Suu20) And m_GameTime <= (1110 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_01 : " & Str(m_Score), Font2, Brashtext2, Startpoint2_01)
+        If m_GameTime >= (261 + Suu20) And m_GameTime <= (1100 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_02 : " & Str(m_Score - 322), Font2, Brashtext2, Startpoint2_02)
+        If m_GameTime >= (281 + Suu20) And m_GameTime <= (1090 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_03 : " & Str(m_Score - 644), Font2, Brashtext2, Startpoint2_03)
+        If m_GameTime >= (301 + Suu20) And m_GameTime <= (1080 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_04 : " & Str(m_Score - 966), Font2, Brashtext2, Startpoint2_04)
+        If m_GameTime >= (321 + Suu20) And m_GameTime <= (1070 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_05 : " & Str(m_Score - 1288), Font2, Brashtext2, Startpoint2_05)
+        If m_GameTime >= (341 + Suu20) And m_GameTime <= (1060 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_06 : " & Str(m_Score - 1610), Font2, Brashtext2, Startpoint2_06)
+        If m_GameTime >= (361 + Suu20) And m_GameTime <= (1050 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_07 : " & Str(m_Score - 1932), Font2, Brashtext2, Startpoint2_07)
+        If m_GameTime >= (381 + Suu20) And m_GameTime <= (1040 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_08 : " & Str(m_Score - 2254), Font2, Brashtext2, Startpoint2_08)
+        If m_GameTime >= (401 + Suu20) And m_GameTime <= (1030 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_09 : " & Str(m_Score - 2576), Font2, Brashtext2, Startpoint2_09)
+        If m_GameTime >= (421 + Suu20) And m_GameTime <= (1020 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_10 : " & Str(m_Score - 2898), Font2, Brashtext2, Startpoint2_10)
+        If m_GameTime >= (441 + Suu20) And m_GameTime <= (1010 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_11 : " & Str(m_Score - 3220), Font2, Brashtext2, Startpoint2_11)
+        If m_GameTime >= (461 + Suu20) And m_GameTime <= (1000 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_12 : " & Str(m_Score - 3542), Font2, Brashtext2, Startpoint2_12)
 
         ' The second column repeats the first column's values and timing, 150 px to the right.
-        If m_GameTime >= (241 + Suu20) And m_GameTime <= (1110 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_13 : " & Str(m_Score), Font2, Brashtext2, Startpoint2_13)
-        If m_GameTime >= (261 + Suu20) And m_GameTime <= (1100 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_14 : " & Str(m_Score - 322), Font2, Brashtext2, Startpoint2_14)
-        If m_GameTime >= (281 + Suu20) And m_GameTime <= (1090 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_15 : " & Str(m_Score - 644), Font2, Brashtext2, Startpoint2_15)
-        If m_GameTime >= (301 + Suu20) And m_GameTime <= (1080 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_16 : " & Str(m_Score - 966), Font2, Brashtext2, Startpoint2_16)
-        If m_GameTime >= (321 + Suu20) And m_GameTime <= (1070 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_17 : " & Str(m_Score - 1288), Font2, Brashtext2, Startpoint2_17)
-        If m_GameTime >= (341 + Suu20) And m_GameTime <= (1060 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_18 : " & Str(m_Score - 1610), Font2, Brashtext2, Startpoint2_18)
-        If m_GameTime >= (361 + Suu20) And m_GameTime <= (1050 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_19 : " & Str(m_Score - 1932), Font2, Brashtext2, Startpoint2_19)
-        If m_GameTime >= (381 + Suu20) And m_GameTime <= (1040 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_20 : " & Str(m_Score - 2254), Font2, Brashtext2, Startpoint2_20)
-        If m_GameTime >= (401 + Suu20) And m_GameTime <= (1030 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_21 : " & Str(m_Score - 2576), Font2, Brashtext2, Startpoint2_21)
-        If m_GameTime >= (421 + Suu20) And m_GameTime <= (1020 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_22 : " & Str(m_Score - 2898), Font2, Brashtext2, Startpoint2_22)
-        If m_GameTime >= (441 + Suu20) And m_GameTime <= (1010 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_23 : " & Str(m_Score - 3220), Font2, Brashtext2, Startpoint2_23)
-        If m_GameTime >= (461 + Suu20) And m_GameTime <= (1000 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_24 : " & Str(m_Score - 3542), Font2, Brashtext2, Startpoint2_24)
+        If m_GameTime >= (241 + Suu20) And m_GameTime <= (1110 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_13 : " & Str(m_Score), Font2, Brashtext2, Startpoint2_13)
+        If m_GameTime >= (261 + Suu20) And m_GameTime <= (1100 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_14 : " & Str(m_Score - 322), Font2, Brashtext2, Startpoint2_14)
+        If m_GameTime >= (281 + Suu20) And m_GameTime <= (1090 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_15 : " & Str(m_Score - 644), Font2, Brashtext2, Startpoint2_15)
+        If m_GameTime >= (301 + Suu20) And m_GameTime <= (1080 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_16 : " & Str(m_Score - 966), Font2, Brashtext2, Startpoint2_16)
+        If m_GameTime >= (321 + Suu20) And m_GameTime <= (1070 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_17 : " & Str(m_Score - 1288), Font2, Brashtext2, Startpoint2_17)
+        If m_GameTime >= (341 + Suu20) And m_GameTime <= (1060 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_18 : " & Str(m_Score - 1610), Font2, Brashtext2, Startpoint2_18)
+        If m_GameTime >= (361 + Suu20) And m_GameTime <= (1050 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_19 : " & Str(m_Score - 1932), Font2, Brashtext2, Startpoint2_19)
+        If m_GameTime >= (381 + Suu20) And m_GameTime <= (1040 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_20 : " & Str(m_Score - 2254), Font2, Brashtext2, Startpoint2_20)
+        If m_GameTime >= (401 + Suu20) And m_GameTime <= (1030 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_21 : " & Str(m_Score - 2576), Font2, Brashtext2, Startpoint2_21)
+        If m_GameTime >= (421 + Suu20) And m_GameTime <= (1020 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_22 : " & Str(m_Score - 2898), Font2, Brashtext2, Startpoint2_22)
+        If m_GameTime >= (441 + Suu20) And m_GameTime <= (1010 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_23 : " & Str(m_Score - 3220), Font2, Brashtext2, Startpoint2_23)
+        If m_GameTime >= (461 + Suu20) And m_GameTime <= (1000 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_24 : " & Str(m_Score - 3542), Font2, Brashtext2, Startpoint2_24)
 
         ' The third column repeats them again, 300 px to the right.
-        If m_GameTime >= (241 + Suu20) And m_GameTime <= (1110 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_25 : " & Str(m_Score), Font2, Brashtext2, Startpoint2_25)
-        If m_GameTime >= (261 + Suu20) And m_GameTime <= (1100 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_26 : " & Str(m_Score - 322), Font2, Brashtext2, Startpoint2_26)
-        If m_GameTime >= (281 + Suu20) And m_GameTime <= (1090 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_27 : " & Str(m_Score - 644), Font2, Brashtext2, Startpoint2_27)
-        If m_GameTime >= (301 + Suu20) And m_GameTime <= (1080 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_28 : " & Str(m_Score - 966), Font2, Brashtext2, Startpoint2_28)
-        If m_GameTime >= (321 + Suu20) And m_GameTime <= (1070 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_29 : " & Str(m_Score - 1288), Font2, Brashtext2, Startpoint2_29)
-        If m_GameTime >= (341 + Suu20) And m_GameTime <= (1060 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_30 : " & Str(m_Score - 1610), Font2, Brashtext2, Startpoint2_30)
-        If m_GameTime >= (361 + Suu20) And m_GameTime <= (1050 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_31 : " & Str(m_Score - 1932), Font2, Brashtext2, Startpoint2_31)
-        If m_GameTime >= (381 + Suu20) And m_GameTime <= (1040 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_32 : " & Str(m_Score - 2254), Font2, Brashtext2, Startpoint2_32)
-        If m_GameTime >= (401 + Suu20) And m_GameTime <= (1030 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_33 : " & Str(m_Score - 2576), Font2, Brashtext2, Startpoint2_33)
-        If m_GameTime >= (421 + Suu20) And m_GameTime <= (1020 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_34 : " & Str(m_Score - 2898), Font2, Brashtext2, Startpoint2_34)
-        If m_GameTime >= (441 + Suu20) And m_GameTime <= (1010 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_35 : " & Str(m_Score - 3220), Font2, Brashtext2, Startpoint2_35)
-        If m_GameTime >= (461 + Suu20) And m_GameTime <= (1000 - Suu19 + Suu20) Then Graphics.FromImage(CanvasWork).DrawString("SC_NO_36 : " & Str(m_Score - 3542), Font2, Brashtext2, Startpoint2_36)
+        If m_GameTime >= (241 + Suu20) And m_GameTime <= (1110 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_25 : " & Str(m_Score), Font2, Brashtext2, Startpoint2_25)
+        If m_GameTime >= (261 + Suu20) And m_GameTime <= (1100 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_26 : " & Str(m_Score - 322), Font2, Brashtext2, Startpoint2_26)
+        If m_GameTime >= (281 + Suu20) And m_GameTime <= (1090 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_27 : " & Str(m_Score - 644), Font2, Brashtext2, Startpoint2_27)
+        If m_GameTime >= (301 + Suu20) And m_GameTime <= (1080 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_28 : " & Str(m_Score - 966), Font2, Brashtext2, Startpoint2_28)
+        If m_GameTime >= (321 + Suu20) And m_GameTime <= (1070 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_29 : " & Str(m_Score - 1288), Font2, Brashtext2, Startpoint2_29)
+        If m_GameTime >= (341 + Suu20) And m_GameTime <= (1060 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_30 : " & Str(m_Score - 1610), Font2, Brashtext2, Startpoint2_30)
+        If m_GameTime >= (361 + Suu20) And m_GameTime <= (1050 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_31 : " & Str(m_Score - 1932), Font2, Brashtext2, Startpoint2_31)
+        If m_GameTime >= (381 + Suu20) And m_GameTime <= (1040 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_32 : " & Str(m_Score - 2254), Font2, Brashtext2, Startpoint2_32)
+        If m_GameTime >= (401 + Suu20) And m_GameTime <= (1030 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_33 : " & Str(m_Score - 2576), Font2, Brashtext2, Startpoint2_33)
+        If m_GameTime >= (421 + Suu20) And m_GameTime <= (1020 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_34 : " & Str(m_Score - 2898), Font2, Brashtext2, Startpoint2_34)
+        If m_GameTime >= (441 + Suu20) And m_GameTime <= (1010 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_35 : " & Str(m_Score - 3220), Font2, Brashtext2, Startpoint2_35)
+        If m_GameTime >= (461 + Suu20) And m_GameTime <= (1000 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_36 : " & Str(m_Score - 3542), Font2, Brashtext2, Startpoint2_36)
 
         ' Each banner occupies the 200 ticks after its start value. EiroStage runs from 301 to 500
         ' and CGOA from 551 to 750, both overlapping the score text; they are drawn after it, so
@@ -171,6 +172,7 @@ Partial Public Class Form1
         Draw_Text_2dCg1_1_1(CanvasWork, PicText_EndEnemyRoll_1_1.Image, 5300)
         ' This runs from 5551 to 5750, the last item of the roll.
         Draw_Text_2dCg1_1_1(CanvasWork, PicText_CGCA_1_1.Image, 550 + 5000)
+        g_Base.Dispose()
     End Sub
     ''' <summary>
     ''' This shows from 4821 to 5020, starting 20 ticks after the game clear banner ends at 4800.
@@ -195,21 +197,23 @@ Partial Public Class Form1
         ' The guard keeps the source row 80(m_Back_No-1) within five 80 px rows, so the strip
         ' image must be at least 400 px tall.
         If m_Back_No < 1 Or m_Back_No > 5 Then Exit Sub
+        Dim g_Base As Graphics = Graphics.FromImage(CanvasWork)
 
         ' The grow phase starts after the game start banner ends at 420. With n from 0 to 39, the
         ' size is 6n by 2n, centred on (320+WG, 360); at tick 500 it is 234 by 78.
         If m_GameTime >= 461 And m_GameTime <= 500 Then
-            Graphics.FromImage(CanvasWork).DrawImage(PicText_StageNo_1_1.Image, New Rectangle(New Point(320 + WG - 3 * (m_GameTime - 461), 360 - (m_GameTime - 461)), New Size(6 * (m_GameTime - 461), 2 * (m_GameTime - 461))), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
+            g_Base.DrawImage(PicText_StageNo_1_1.Image, New Rectangle(New Point(320 + WG - 3 * (m_GameTime - 461), 360 - (m_GameTime - 461)), New Size(6 * (m_GameTime - 461), 2 * (m_GameTime - 461))), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
         End If
         If m_GameTime >= 501 And m_GameTime <= 570 Then
             ' This hold is centred on (B270/2 + WG, B480/2). It lines up with the grow and shrink
             ' phases only when B270 is 640 and B480 is 720.
-            Graphics.FromImage(CanvasWork).DrawImage(PicText_StageNo_1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + WG, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
+            g_Base.DrawImage(PicText_StageNo_1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + WG, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
         End If
         If m_GameTime >= 571 And m_GameTime <= 610 Then
             ' The image shrinks toward the same centre, from 240 by 80 down to 6 by 2 at tick 610.
-            Graphics.FromImage(CanvasWork).DrawImage(PicText_StageNo_1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + WG + 3 * (m_GameTime - 571), (B480 - 80) / 2 + (m_GameTime - 571)), New Size(240 - 6 * (m_GameTime - 571), 80 - 2 * (m_GameTime - 571))), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
+            g_Base.DrawImage(PicText_StageNo_1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + WG + 3 * (m_GameTime - 571), (B480 - 80) / 2 + (m_GameTime - 571)), New Size(240 - 6 * (m_GameTime - 571), 80 - 2 * (m_GameTime - 571))), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
         End If
+        g_Base.Dispose()
     End Sub
     ''' <summary>
     ''' The banner shows from 221 to 420 on stages 1 to 5.
@@ -223,6 +227,7 @@ Partial Public Class Form1
     ''' in, Suu200+37 to Suu200+163 hold, and Suu200+164 to Suu200+200 spin out.
     ''' </summary>
     Private Sub Draw_Text_2dCg1_1_1(ByVal CanvasWork As Bitmap, ByVal ImageCg As Image, ByVal Suu200 As Integer)
+        Dim g_Base As Graphics = Graphics.FromImage(CanvasWork)
         Dim g As Graphics
         If m_GameTime >= (1 + Suu200) And m_GameTime <= (36 + Suu200) Then
             Dim m As New Drawing2D.Matrix()
@@ -242,7 +247,7 @@ Partial Public Class Form1
         If m_GameTime >= (37 + Suu200) And m_GameTime <= (163 + Suu200) Then
 
             '通常の描画
-            Graphics.FromImage(CanvasWork).DrawImage(ImageCg, 200 + WG, 320, 240, 80)
+            g_Base.DrawImage(ImageCg, 200 + WG, 320, 240, 80)
         End If
 
         If m_GameTime >= (164 + Suu200) And m_GameTime <= (200 + Suu200) Then
@@ -256,12 +261,14 @@ Partial Public Class Form1
             g.DrawImage(ImageCg, CSng(200 + WG + 3.3 * ((m_GameTime) - (164 + Suu200))), CSng(320 + 1.1 * ((m_GameTime) - (164 + Suu200))), CSng(240 - 6.6 * ((m_GameTime) - (164 + Suu200))), CSng(80 - 2.2 * ((m_GameTime) - (164 + Suu200))))
             g.Dispose()
         End If
+        g_Base.Dispose()
     End Sub
     ''' <summary>
     ''' Same as Draw_Text_2dCg1_1_1, but SuuY moves both the image and the pivot down, so the spin
     ''' stays centred on the shifted banner.
     ''' </summary>
     Private Sub Draw_Text_2dCg1_1_2(ByVal CanvasWork As Bitmap, ByVal ImageCg As Image, ByVal SuuY As Integer, ByVal Suu200 As Integer)
+        Dim g_Base As Graphics = Graphics.FromImage(CanvasWork)
         Dim g As Graphics
         If m_GameTime >= (1 + Suu200) And m_GameTime <= (36 + Suu200) Then
             Dim m As New Drawing2D.Matrix()
@@ -274,7 +281,7 @@ Partial Public Class Form1
             g.Dispose()
         End If
         If m_GameTime >= (37 + Suu200) And m_GameTime <= (163 + Suu200) Then
-            Graphics.FromImage(CanvasWork).DrawImage(ImageCg, 200 + WG, 320 + SuuY, 240, 80)
+            g_Base.DrawImage(ImageCg, 200 + WG, 320 + SuuY, 240, 80)
         End If
         If m_GameTime >= (164 + Suu200) And m_GameTime <= (200 + Suu200) Then
             Dim m As New Drawing2D.Matrix()
@@ -285,6 +292,7 @@ Partial Public Class Form1
             g.DrawImage(ImageCg, CSng(200 + WG + 3.3 * ((m_GameTime) - (164 + Suu200))), CSng(320 + 1.1 * ((m_GameTime) - (164 + Suu200)) + SuuY), CSng(240 - 6.6 * ((m_GameTime) - (164 + Suu200))), CSng(80 - 2.2 * ((m_GameTime) - (164 + Suu200))))
             g.Dispose()
         End If
+        g_Base.Dispose()
     End Sub
 #End Region
 End Class

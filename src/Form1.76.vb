@@ -6,50 +6,56 @@ Partial Public Class Form1
     ''' images. The marker position follows m_Boss_Game_On, which Z/X (or O/P) change.
     ''' </summary>
     Private Sub DisplayGameSelect1_1_1(ByVal CanvasWork As Bitmap)
+        Dim g_Base As Graphics = Graphics.FromImage(CanvasWork)
 
         If m_GameTime >= -599 And m_GameTime <= 0 Then
             If m_GameTime >= -599 And m_GameTime <= -300 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicGameSelect0_0.Image, WG, 0, B270, B480)
+                g_Base.DrawImage(PicGameSelect0_0.Image, WG, 0, B270, B480)
             End If
             If m_GameTime >= -299 And m_GameTime <= 0 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicGameSelect0_1.Image, WG, 0, B270, B480)
+                g_Base.DrawImage(PicGameSelect0_1.Image, WG, 0, B270, B480)
             End If
             If m_Boss_Game_On = 0 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicGameSelect0_2.Image, WG + 337, 573, 58, 46)
+                g_Base.DrawImage(PicGameSelect0_2.Image, WG + 337, 573, 58, 46)
             End If
             If m_Boss_Game_On = 1 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicGameSelect0_2.Image, WG + 408, 638, 58, 46)
+                g_Base.DrawImage(PicGameSelect0_2.Image, WG + 408, 638, 58, 46)
             End If
         End If
 
+        g_Base.Dispose()
     End Sub
 
     ''' <summary>
     ''' Two images, 100 frames each, across -799..-600.
     ''' </summary>
     Private Sub DisplayPlay_Text00(ByVal CanvasWork As Bitmap)
+        Dim g_Base As Graphics = Graphics.FromImage(CanvasWork)
 
         If m_GameTime >= -799 And m_GameTime <= -700 Then
-            Graphics.FromImage(CanvasWork).DrawImage(PicPlay_Text_0_0.Image, WG, 0, B270, B480)
+            g_Base.DrawImage(PicPlay_Text_0_0.Image, WG, 0, B270, B480)
         End If
         If m_GameTime >= -699 And m_GameTime <= -600 Then
-            Graphics.FromImage(CanvasWork).DrawImage(PicPlay_Text_0_1.Image, WG, 0, B270, B480)
+            g_Base.DrawImage(PicPlay_Text_0_1.Image, WG, 0, B270, B480)
         End If
 
+        g_Base.Dispose()
     End Sub
 
     ''' <summary>
     ''' Two images, 100 frames each, across -999..-800.
     ''' </summary>
     Private Sub DisplayStart_Text00(ByVal CanvasWork As Bitmap)
+        Dim g_Base As Graphics = Graphics.FromImage(CanvasWork)
 
         If m_GameTime >= -999 And m_GameTime <= -900 Then
-            Graphics.FromImage(CanvasWork).DrawImage(PicStart_Text_0_0.Image, WG, 0, B270, B480)
+            g_Base.DrawImage(PicStart_Text_0_0.Image, WG, 0, B270, B480)
         End If
         If m_GameTime >= -899 And m_GameTime <= -800 Then
-            Graphics.FromImage(CanvasWork).DrawImage(PicStart_Text_0_1.Image, WG, 0, B270, B480)
+            g_Base.DrawImage(PicStart_Text_0_1.Image, WG, 0, B270, B480)
         End If
 
+        g_Base.Dispose()
     End Sub
 
     ''' <summary>
@@ -57,9 +63,10 @@ Partial Public Class Form1
     ''' 10 * k degrees, so at k = 36 the image has made exactly 360 degrees and is upright again.
     ''' </summary>
     Private Sub DislayTitle1_2(ByVal CanvasWork As Bitmap, ByVal Img00 As Image)
+        Dim g_Base As Graphics = Graphics.FromImage(CanvasWork)
 
         If m_GameTime >= -1200 And m_GameTime <= -1000 Then
-            Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, B1280, B480)
+            g_Base.FillRectangle(Brushes.Black, 0, 0, B1280, B480)
         End If
         If m_GameTime >= -1200 And m_GameTime <= -1164 Then
             Dim matrix1 As New Drawing2D.Matrix
@@ -73,14 +80,16 @@ Partial Public Class Form1
                 ' the same reason. At k = 36, x = 318.6, y = 0, and the width and height have
                 ' shrunk by 637.2 and 720.
                 .DrawImage(Img00, CInt(0 + 8.85 * (m_GameTime + 1200)), CInt(-360 + 10 * (m_GameTime + 1200)), CInt(B1280 - 17.7 * (m_GameTime + 1200)), B480 * 2 - 20 * (m_GameTime + 1200))
+                .Dispose()
             End With
             matrix1.Dispose()
         End If
         ' After the spin, the title is drawn still in the centre strip until -1000.
         If m_GameTime >= -1163 And m_GameTime <= -1000 Then
-            Graphics.FromImage(CanvasWork).DrawImage(Img00, WG, 0, B270, B480)
+            g_Base.DrawImage(Img00, WG, 0, B270, B480)
         End If
 
+        g_Base.Dispose()
     End Sub
 
     ''' <summary>
@@ -89,13 +98,16 @@ Partial Public Class Form1
     ''' nothing is scaled.
     ''' </summary>
     Private Sub DisplayTitle00_Kabegami00(ByVal CanvasWork As Bitmap, ByVal Img00 As Image)
+        Dim g_Base As Graphics = Graphics.FromImage(CanvasWork)
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img00, New Rectangle(New Point(0, 0), New Size(WG, B480)), New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(Img00, New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+        g_Base.DrawImage(Img00, New Rectangle(New Point(0, 0), New Size(WG, B480)), New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+        g_Base.DrawImage(Img00, New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
 
+        g_Base.Dispose()
     End Sub
 
     Private Sub DisplayKabegami0_0(ByVal CanvasWork As Bitmap)
+        Dim g_Base As Graphics = Graphics.FromImage(CanvasWork)
 
         ' On screen 0 the sides always get either the wallpaper or two black 320-pixel bars at x 0
         ' and 960.
@@ -103,8 +115,8 @@ Partial Public Class Form1
             If m_Kabegami00_On = 1 Then
                 DisplayTitle00_Kabegami00(CanvasWork, PicKabegami00.Image)
             Else
-                Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, 320, B480)
-                Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 960, 0, 320, B480)
+                g_Base.FillRectangle(Brushes.Black, 0, 0, 320, B480)
+                g_Base.FillRectangle(Brushes.Black, 960, 0, 320, B480)
             End If
         End If
 
@@ -116,6 +128,7 @@ Partial Public Class Form1
             End If
         End If
 
+        g_Base.Dispose()
     End Sub
 
     ''' <summary>
