@@ -18,6 +18,7 @@ Partial Public Class Form1
 		' 3100.
 		Dim MyFont11 As New Font("Geneva", 11, FontStyle.Bold)
 		Dim MyFont12 As New Font("Geneva", 12, FontStyle.Bold)
+		MyFont12.Dispose()
 		Dim MyBrush As New SolidBrush(Cl_01)
 		Dim MyPoint As Point
 		'--
@@ -130,6 +131,8 @@ Partial Public Class Form1
 			MyPoint = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
 			g_Base.DrawString("(c)2026  EXAMPLE STUDIO", MyFont11, MyBrush, MyPoint)
 		End If
+		MyBrush.Dispose()
+		MyFont11.Dispose()
 		g_Base.Dispose()
 	End Sub
 	'Å°CGÅ°

@@ -63,11 +63,14 @@ Partial Public Class Form1
             If m_Jiki_No = 3 Then g_Base.DrawString("3P SCORE RANKING", Font1, Brashtext1, Startpoint1)
             If m_Jiki_No = 4 Then g_Base.DrawString("4P SCORE RANKING", Font1, Brashtext1, Startpoint1)
         End If
+        Brashtext1.Dispose()
+        Font1.Dispose()
 
 
         ' 文字列を表示するフォントを指定する
         Dim Font2 As Font = New Font("Geneva", 8, FontStyle.Bold)
         Dim Font22 As Font = New Font("Geneva", 20, FontStyle.Bold)
+        Font22.Dispose()
         ' 文字列を表示するブラシを作成する
         Dim Brashtext2 As SolidBrush = New SolidBrush(Color.Yellow)
         '座標を指定する
@@ -154,6 +157,8 @@ Partial Public Class Form1
         If m_GameTime >= (421 + Suu20) And m_GameTime <= (1020 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_34 : " & Str(m_Score - 2898), Font2, Brashtext2, Startpoint2_34)
         If m_GameTime >= (441 + Suu20) And m_GameTime <= (1010 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_35 : " & Str(m_Score - 3220), Font2, Brashtext2, Startpoint2_35)
         If m_GameTime >= (461 + Suu20) And m_GameTime <= (1000 - Suu19 + Suu20) Then g_Base.DrawString("SC_NO_36 : " & Str(m_Score - 3542), Font2, Brashtext2, Startpoint2_36)
+        Brashtext2.Dispose()
+        Font2.Dispose()
 
         ' Each banner occupies the 200 ticks after its start value. EiroStage runs from 301 to 500
         ' and CGOA from 551 to 750, both overlapping the score text; they are drawn after it, so

@@ -29,20 +29,25 @@ Partial Public Class Form1
         Dim GPen2 As New Pen(Cl1, 10)
         '円
         g_Base.DrawEllipse(GPen2, 30 + S_WG, 40 + DY1, 80, 80)
+        GPen2.Dispose()
         '針
         g_Base.DrawLine(GPen1, 70 + S_WG, 80 + DY1, CInt(70 + S_WG + 50 * Math.Cos((270) * Math.PI / 180 + (3.6 * (ch_Jiki1_1_BonBon_Cnt) * Math.PI) / (180))), CInt(80 + DY1 + 50 * Math.Sin((270) * Math.PI / 180 + (3.6 * (ch_Jiki1_1_BonBon_Cnt) * Math.PI) / (180))))
+        GPen1.Dispose()
 
         Dim BFont1 As New Font("Geneva", 12, FontStyle.Bold)
         Dim BBrush1 As New SolidBrush(Cl1)
         Dim BPoint1 As New Point(130 + S_WG, 50 + DY1)
         '文字
         g_Base.DrawString("JIKI LIFE", BFont1, BBrush1, BPoint1)
+        BBrush1.Dispose()
+        BFont1.Dispose()
 
         ' Orange background for the life bar, 120 px long from x 130 to 250. The coloured bar is
         ' drawn over it.
         Dim GPen3 As New Pen(Color.DarkOrange, 16)
         '直線
         g_Base.DrawLine(GPen3, 130 + S_WG, 80 + DY1, 130 + S_WG + 120, 80 + DY1)
+        GPen3.Dispose()
 
         Dim GPen4 As New Pen(Cl1, 16)
         ' From 0 to 100 the bar shrinks 1.2 px per count, from the full 120 px down to nothing. At
@@ -57,6 +62,7 @@ Partial Public Class Form1
             '直線
             g_Base.DrawLine(GPen4, 130 + S_WG, 80 + DY1, CInt(130 + S_WG + 1.2 * (ch_Jiki1_1_BonBon_Cnt - 101)), 80 + DY1)
         End If
+        GPen4.Dispose()
 
 
         Dim BFont2 As New Font("Geneva", 12, FontStyle.Bold)
@@ -64,23 +70,29 @@ Partial Public Class Form1
         Dim BPoint2 As New Point(330 + S_WG, 50 + DY1)
         '文字
         g_Base.DrawString("GAME TIME", BFont2, BBrush2, BPoint2)
+        BBrush2.Dispose()
+        BFont2.Dispose()
 
         ' The blue track runs from x 320 to 530, so it starts 10 px left of the progress line.
         Dim GPen27 As New Pen(Color.Blue, 12)
         '直線
         g_Base.DrawLine(GPen27, 320 + S_WG, 80 + DY1, 330 + S_WG + 200, 80 + DY1)
+        GPen27.Dispose()
 
         ' Progress grows 0.03 px per tick. At 201 it is 6 px long, it reaches the 200 px track end
         ' near tick 6,667, and later ticks run past the track.
         Dim GPen5 As New Pen(Cl1, 4)
         '直線
         g_Base.DrawLine(GPen5, 330 + S_WG, 80 + DY1, CInt(330 + S_WG + 0.03 * m_GameTime), 80 + DY1)
+        GPen5.Dispose()
 
         Dim BFont3 As New Font("Geneva", 10, FontStyle.Bold)
         Dim BBrush3 As New SolidBrush(Cl1)
         Dim BPoint3 As New Point(330 + S_WG, 90 + DY1)
         '文字
         g_Base.DrawString("PROCESS", BFont3, BBrush3, BPoint3)
+        BBrush3.Dispose()
+        BFont3.Dispose()
 
 
         Dim BFont4 As New Font("Geneva", 10, FontStyle.Bold)
@@ -89,6 +101,8 @@ Partial Public Class Form1
 
         ' Str puts a space before a non-negative number, so 5 reads as "SHOT :  5".
         g_Base.DrawString("SHOT : " + Str(ch_Jiki1_1_Shot1_1_Py_St), BFont4, BBrush4, BPoint4)
+        BBrush4.Dispose()
+        BFont4.Dispose()
 
         ' The shot gauge grows 6 px per step from 0 to 30, up to 180 px. From 31 to 60 it falls
         ' back from 180 to 6 px. Outside 0 to 60 no bar is drawn.
@@ -101,6 +115,7 @@ Partial Public Class Form1
         If ch_Jiki1_1_Shot1_1_Py_St >= 31 And ch_Jiki1_1_Shot1_1_Py_St <= 60 Then
             g_Base.DrawLine(GPen6, 20 + S_WG, B480 - 40, 20 + S_WG + 180 - 6 * (ch_Jiki1_1_Shot1_1_Py_St - 31), B480 - 40)
         End If
+        GPen6.Dispose()
 
 
         Dim BFont5 As New Font("Geneva", 12, FontStyle.Bold)
@@ -124,6 +139,9 @@ Partial Public Class Form1
                 g_Base.DrawLine(GPen7, 420 + S_WG, B480 - 40, 420 + S_WG + 180 - 18 * (ch_Teki1_1_BonBon_Cnt(i) - 11), B480 - 40)
             End If
         Next i
+        GPen7.Dispose()
+        BBrush5.Dispose()
+        BFont5.Dispose()
 
         g_Base.Dispose()
     End Sub
@@ -163,6 +181,8 @@ Partial Public Class Form1
             Dim BPoint4 As New Point(52 + S_WG, 41)
 
             g_Base.DrawString("JIKI SUU : ▲ * " + Str(m_Jiki_Suu), BFont4, BBrush4, BPoint4)
+            BBrush4.Dispose()
+            BFont4.Dispose()
         End If
         If (m_Jiki_No = 2) Then
             Dim BFont4 As New Font("Geneva", 6, FontStyle.Bold)
@@ -170,6 +190,8 @@ Partial Public Class Form1
             Dim BPoint4 As New Point(52 + S_WG, 41)
 
             g_Base.DrawString("JIKI SUU : ▲ * " + Str(m_Jiki_Suu), BFont4, BBrush4, BPoint4)
+            BBrush4.Dispose()
+            BFont4.Dispose()
         End If
         If (m_Jiki_No = 3) Then
             Dim BFont4 As New Font("Geneva", 6, FontStyle.Bold)
@@ -177,6 +199,8 @@ Partial Public Class Form1
             Dim BPoint4 As New Point(52 + S_WG, 41)
 
             g_Base.DrawString("JIKI SUU : ▲ * " + Str(m_Jiki_Suu), BFont4, BBrush4, BPoint4)
+            BBrush4.Dispose()
+            BFont4.Dispose()
         End If
         If (m_Jiki_No = 4) Then
             Dim BFont4 As New Font("Geneva", 6, FontStyle.Bold)
@@ -184,6 +208,8 @@ Partial Public Class Form1
             Dim BPoint4 As New Point(52 + S_WG, 41)
 
             g_Base.DrawString("JIKI SUU : ▲ * " + Str(m_Jiki_Suu), BFont4, BBrush4, BPoint4)
+            BBrush4.Dispose()
+            BFont4.Dispose()
         End If
         g_Base.Dispose()
     End Sub
@@ -247,6 +273,8 @@ Partial Public Class Form1
                         If (m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6) Then
                             g_Base.DrawString("JIKI SUU : ", BFont4, BBrush4, BPoint4)
                         End If
+                        BBrush4.Dispose()
+                        BFont4.Dispose()
                     End If
                     If (m_Jiki_No = 2) Then
                         Dim BFont4 As New Font("Geneva", 6, FontStyle.Bold)
@@ -255,6 +283,8 @@ Partial Public Class Form1
                         If (m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6) Then
                             g_Base.DrawString("JIKI SUU : ", BFont4, BBrush4, BPoint4)
                         End If
+                        BBrush4.Dispose()
+                        BFont4.Dispose()
                     End If
                     If (m_Jiki_No = 3) Then
                         Dim BFont4 As New Font("Geneva", 6, FontStyle.Bold)
@@ -263,6 +293,8 @@ Partial Public Class Form1
                         If (m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6) Then
                             g_Base.DrawString("JIKI SUU : ", BFont4, BBrush4, BPoint4)
                         End If
+                        BBrush4.Dispose()
+                        BFont4.Dispose()
                     End If
                     If (m_Jiki_No = 4) Then
                         Dim BFont4 As New Font("Geneva", 6, FontStyle.Bold)
@@ -271,6 +303,8 @@ Partial Public Class Form1
                         If (m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6) Then
                             g_Base.DrawString("JIKI SUU : ", BFont4, BBrush4, BPoint4)
                         End If
+                        BBrush4.Dispose()
+                        BFont4.Dispose()
                     End If
                 End If
             End If
@@ -305,11 +339,14 @@ Partial Public Class Form1
                     Dim BPoint1 As New Point(52 + S_WG, 13)
 
                     g_Base.DrawString("1P SCORE : " + Str(m_Score_p1), BFont1, BBrush1, BPoint1)
+                    BBrush1.Dispose()
 
                     Dim BBrush7 As New SolidBrush(Color.Yellow)
                     Dim BPoint7 As New Point(52 + S_WG, 22)
 
                     g_Base.DrawString("1P HISCORE : " + Str(m_HiScore_p1), BFont1, BBrush7, BPoint7)
+                    BBrush7.Dispose()
+                    BFont1.Dispose()
 
 
                     Dim BFont2 As New Font("Geneva", 6, FontStyle.Bold)
@@ -317,11 +354,14 @@ Partial Public Class Form1
                     Dim BPoint2 As New Point(52 + S_WG + 100, 13)
 
                     g_Base.DrawString("2P SCORE : " + Str(m_Score_p2), BFont2, BBrush2, BPoint2)
+                    BBrush2.Dispose()
 
                     Dim BBrush8 As New SolidBrush(Color.OrangeRed)
                     Dim BPoint8 As New Point(52 + S_WG + 100, 22)
 
                     g_Base.DrawString("2P HISCORE : " + Str(m_HiScore_p2), BFont2, BBrush8, BPoint8)
+                    BBrush8.Dispose()
+                    BFont2.Dispose()
 
 
                     Dim BFont3 As New Font("Geneva", 6, FontStyle.Bold)
@@ -329,11 +369,14 @@ Partial Public Class Form1
                     Dim BPoint3 As New Point(52 + S_WG + 200, 13)
 
                     g_Base.DrawString("3P SCORE : " + Str(m_Score_p3), BFont3, BBrush3, BPoint3)
+                    BBrush3.Dispose()
 
                     Dim BBrush9 As New SolidBrush(Color.Cyan)
                     Dim BPoint9 As New Point(52 + S_WG + 200, 22)
 
                     g_Base.DrawString("3P HISCORE : " + Str(m_HiScore_p3), BFont3, BBrush9, BPoint9)
+                    BBrush9.Dispose()
+                    BFont3.Dispose()
 
 
                     Dim BFont4 As New Font("Geneva", 6, FontStyle.Bold)
@@ -341,11 +384,14 @@ Partial Public Class Form1
                     Dim BPoint4 As New Point(52 + S_WG + 300, 13)
 
                     g_Base.DrawString("4P SCORE : " + Str(m_Score_p4), BFont4, BBrush4, BPoint4)
+                    BBrush4.Dispose()
 
                     Dim BBrush10 As New SolidBrush(Color.LightBlue)
                     Dim BPoint10 As New Point(52 + S_WG + 300, 22)
 
                     g_Base.DrawString("4P HISCORE : " + Str(m_HiScore_p4), BFont4, BBrush10, BPoint10)
+                    BBrush10.Dispose()
+                    BFont4.Dispose()
 
 
                 End If
