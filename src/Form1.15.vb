@@ -241,30 +241,28 @@ Partial Public Class Form1
                             Call Teki1_1_Kaihei9_10(i3)
 
                             '***************************
-                            Dim g187c As System.Drawing.Graphics = Graphics.FromImage(CanvasWork)
-                            g187c.DrawImage(Me.PicSt1_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i3) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(i3)), CInt(ch_Teki1_1_Py(i3) - 15 + 30 - 20 + 2 * ch_Teki1_1_Rt1_3(i3)), 40, 50)
+                            g_Base.DrawImage(Me.PicSt1_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i3) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(i3)), CInt(ch_Teki1_1_Py(i3) - 15 + 30 - 20 + 2 * ch_Teki1_1_Rt1_3(i3)), 40, 50)
                             ' The side pieces move 0.3 px outward per unit of ch_Teki1_1_Rt1_2 and
                             ' 2 px down per unit of ch_Teki1_1_Rt1_3.
-                            g187c.DrawImage(Me.PicSt1_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i3) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(i3)), CInt(ch_Teki1_1_Py(i3) - 15 + 30 - 20 + 2 * ch_Teki1_1_Rt1_3(i3)), 40, 50)
+                            g_Base.DrawImage(Me.PicSt1_Sfs0_1.Image, CInt(ch_Teki1_1_Px(i3) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(i3)), CInt(ch_Teki1_1_Py(i3) - 15 + 30 - 20 + 2 * ch_Teki1_1_Rt1_3(i3)), 40, 50)
 
-                            g187c.DrawImage(Me.PicSt1_Sfs0_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(i3) - 1 + 0, ch_Teki1_1_Py(i3) - 15 + 8 - (8 * ch_Teki1_1_BkfCnt1_1(i3))), New Size(32, 8 * ch_Teki1_1_BkfCnt1_1(i3))), New Rectangle(New Point(0, 0), New Size(32, 76)), GraphicsUnit.Pixel)
-                            g187c.DrawImage(Me.PicSt1_Hou0_0.Image, ch_Teki1_1_Px(i3) - 10 + 0, ch_Teki1_1_Py(i3) - 15 + 0, 50, 60)
+                            g_Base.DrawImage(Me.PicSt1_Sfs0_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(i3) - 1 + 0, ch_Teki1_1_Py(i3) - 15 + 8 - (8 * ch_Teki1_1_BkfCnt1_1(i3))), New Size(32, 8 * ch_Teki1_1_BkfCnt1_1(i3))), New Rectangle(New Point(0, 0), New Size(32, 76)), GraphicsUnit.Pixel)
+                            g_Base.DrawImage(Me.PicSt1_Hou0_0.Image, ch_Teki1_1_Px(i3) - 10 + 0, ch_Teki1_1_Py(i3) - 15 + 0, 50, 60)
 
 
                             ' The side turrets spread three times as fast as the side pieces (0.9
                             ' against 0.3 per unit of Rt1_2) and stay at Py-40.
-                            g187c.DrawImage(Me.PicSt1_Hou0_0.Image, CInt(ch_Teki1_1_Px(i3) - 10 - 25 - 0.9 * ch_Teki1_1_Rt1_2(i3)), ch_Teki1_1_Py(i3) - 15 - 25 + 0, 50, 60)
-                            g187c.DrawImage(Me.PicSt1_Hou0_0.Image, CInt(ch_Teki1_1_Px(i3) - 10 + 25 + 0.9 * ch_Teki1_1_Rt1_2(i3)), ch_Teki1_1_Py(i3) - 15 - 25 + 0, 50, 60)
+                            g_Base.DrawImage(Me.PicSt1_Hou0_0.Image, CInt(ch_Teki1_1_Px(i3) - 10 - 25 - 0.9 * ch_Teki1_1_Rt1_2(i3)), ch_Teki1_1_Py(i3) - 15 - 25 + 0, 50, 60)
+                            g_Base.DrawImage(Me.PicSt1_Hou0_0.Image, CInt(ch_Teki1_1_Px(i3) - 10 + 25 + 0.9 * ch_Teki1_1_Rt1_2(i3)), ch_Teki1_1_Py(i3) - 15 - 25 + 0, 50, 60)
 
                             ' The outer pods move outward by 0.9*Rt1_2 + 2.5*Rt1_3 and up 7 px per
                             ' unit of Rt1_3. The 20 px flame starts 20 px into the 60-wide pod, so
                             ' it is centred. Its bottom stays 29 px below the pod's top while it
                             ' grows 14 px per step of ch_Teki1_1_BkfCnt1_1.
-                            g187c.DrawImage(Me.PicSt1_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i3) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(i3) - 2.5 * ch_Teki1_1_Rt1_3(i3) + 17 + 3), CInt(ch_Teki1_1_Py(i3) - 15 - 25 - 38 + 70 + 0 - 7 * ch_Teki1_1_Rt1_3(i3) + 16 + 13 - 14 * ch_Teki1_1_BkfCnt1_1(i3)), 20, 14 * ch_Teki1_1_BkfCnt1_1(i3))
-                            g187c.DrawImage(Me.PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i3) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(i3) - 2.5 * ch_Teki1_1_Rt1_3(i3)), CInt(ch_Teki1_1_Py(i3) - 15 - 25 - 38 + 70 + 0 - 7 * ch_Teki1_1_Rt1_3(i3)), 60, 120)
-                            g187c.DrawImage(Me.PicSt1_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i3) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(i3) + 2.5 * ch_Teki1_1_Rt1_3(i3) + 17 + 3), CInt(ch_Teki1_1_Py(i3) - 15 - 25 - 38 + 70 + 0 - 7 * ch_Teki1_1_Rt1_3(i3) + 16 + 13 - 14 * ch_Teki1_1_BkfCnt1_1(i3)), 20, 14 * ch_Teki1_1_BkfCnt1_1(i3))
-                            g187c.DrawImage(Me.PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i3) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(i3) + 2.5 * ch_Teki1_1_Rt1_3(i3)), CInt(ch_Teki1_1_Py(i3) - 15 - 25 - 38 + 70 + 0 - 7 * ch_Teki1_1_Rt1_3(i3)), 60, 120)
-                            g187c.Dispose()
+                            g_Base.DrawImage(Me.PicSt1_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i3) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(i3) - 2.5 * ch_Teki1_1_Rt1_3(i3) + 17 + 3), CInt(ch_Teki1_1_Py(i3) - 15 - 25 - 38 + 70 + 0 - 7 * ch_Teki1_1_Rt1_3(i3) + 16 + 13 - 14 * ch_Teki1_1_BkfCnt1_1(i3)), 20, 14 * ch_Teki1_1_BkfCnt1_1(i3))
+                            g_Base.DrawImage(Me.PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i3) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(i3) - 2.5 * ch_Teki1_1_Rt1_3(i3)), CInt(ch_Teki1_1_Py(i3) - 15 - 25 - 38 + 70 + 0 - 7 * ch_Teki1_1_Rt1_3(i3)), 60, 120)
+                            g_Base.DrawImage(Me.PicSt1_Sfs0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i3) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(i3) + 2.5 * ch_Teki1_1_Rt1_3(i3) + 17 + 3), CInt(ch_Teki1_1_Py(i3) - 15 - 25 - 38 + 70 + 0 - 7 * ch_Teki1_1_Rt1_3(i3) + 16 + 13 - 14 * ch_Teki1_1_BkfCnt1_1(i3)), 20, 14 * ch_Teki1_1_BkfCnt1_1(i3))
+                            g_Base.DrawImage(Me.PicSt1_Sfs0_2.Image, CInt(ch_Teki1_1_Px(i3) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(i3) + 2.5 * ch_Teki1_1_Rt1_3(i3)), CInt(ch_Teki1_1_Py(i3) - 15 - 25 - 38 + 70 + 0 - 7 * ch_Teki1_1_Rt1_3(i3)), 60, 120)
                             '***************************
 
                         End If

@@ -187,8 +187,7 @@ Partial Public Class Form1
                             ' cell whose left edge is 80, 160, 240 or 400. Classes 48-55 and 56-64
                             ' use the same cell but take it from different images.
                             If i1 >= 0 And i1 <= 15 Then
-                                Using g As Graphics = Graphics.FromImage(CanvasWork)
-                                g.DrawImage(
+                                g_Base.DrawImage(
                                      PicZbak5b_y.Image,
                                 New Rectangle(
                                     New Point(
@@ -199,7 +198,6 @@ Partial Public Class Form1
                                 New Point(80, 0),
                                 New Size(80, 80)),
                                     GraphicsUnit.Pixel)
-                                End Using
                             End If
                             If i1 >= 16 And i1 <= 31 Then
                                 g_Base.DrawImage(

@@ -191,41 +191,39 @@ Partial Public Class Form1
 			' Eight 320x360 tiles build two stacked copies of the 640x720 source, one from Py -
 			' 720 and one from Py. As Py grows, the upper copy fills the gap opened above the
 			' lower one.
-			Using g As Graphics = Graphics.FromImage(CanvasWork)
-			g.DrawImage(
+			g_Base.DrawImage(
 			Img,
 			New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py - 720), New Size(320, 360)),
 			New Rectangle(New Point(0, 0), New Size(320, 360)), GraphicsUnit.Pixel)
-			g.DrawImage(
+			g_Base.DrawImage(
 			Img,
 			New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py - 720), New Size(320, 360)),
 			New Rectangle(New Point(320, 0), New Size(320, 360)), GraphicsUnit.Pixel)
-			g.DrawImage(
+			g_Base.DrawImage(
 			Img,
 			New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py - 360), New Size(320, 360)),
 			New Rectangle(New Point(0, 360), New Size(320, 360)), GraphicsUnit.Pixel)
-			g.DrawImage(
+			g_Base.DrawImage(
 			Img,
 			New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py - 360), New Size(320, 360)),
 			New Rectangle(New Point(320, 360), New Size(320, 360)), GraphicsUnit.Pixel)
 
-			g.DrawImage(
+			g_Base.DrawImage(
 			Img,
 			New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py), New Size(320, 360)),
 			New Rectangle(New Point(0, 0), New Size(320, 360)), GraphicsUnit.Pixel)
-			g.DrawImage(
+			g_Base.DrawImage(
 			Img,
 			New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py), New Size(320, 360)),
 			New Rectangle(New Point(320, 0), New Size(320, 360)), GraphicsUnit.Pixel)
-			g.DrawImage(
+			g_Base.DrawImage(
 			Img,
 			New Rectangle(New Point(ch_Back0_0_0_Px, ch_Back0_0_0_Py + 360), New Size(320, 360)),
 			New Rectangle(New Point(0, 360), New Size(320, 360)), GraphicsUnit.Pixel)
-			g.DrawImage(
+			g_Base.DrawImage(
 			Img,
 			New Rectangle(New Point(ch_Back0_0_0_Px + 320, ch_Back0_0_0_Py + 360), New Size(320, 360)),
 			New Rectangle(New Point(320, 360), New Size(320, 360)), GraphicsUnit.Pixel)
-			End Using
 #Enable Warning BC42016 ' 暗黙的な型変換です。'Integer' から 'Single' への変換です。
 		Else
 			' When off, only the rectangle at x = WG, B270 wide and B480 tall, is blacked. The
