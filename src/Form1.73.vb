@@ -169,7 +169,7 @@ Partial Public Class Form1
 			If m_GameTime >= 71 + Suu200 And m_GameTime <= 90 + Suu200 Then
 				Dim gra As Graphics
 				Dim matrix As New System.Drawing.Drawing2D.Matrix
-				matrix.RotateAt(+18 * (m_GameTime - (164 + Suu200)), New Point(640, 360))
+				matrix.RotateAt(+18 * (m_GameTime - (71 + Suu200)), New Point(640, 360))
 				gra = Graphics.FromImage(CanvasWork)
 				gra.Transform = matrix
 				matrix.Dispose()
@@ -191,7 +191,7 @@ Partial Public Class Form1
 			If m_GameTime >= 71 + Suu200 And m_GameTime <= 90 + Suu200 Then
 				Dim gra As Graphics
 				Dim matrix As New System.Drawing.Drawing2D.Matrix
-				matrix.RotateAt(+18 * (m_GameTime - (164 + Suu200)), New Point(640, 360))
+				matrix.RotateAt(+18 * (m_GameTime - (71 + Suu200)), New Point(640, 360))
 				gra = Graphics.FromImage(CanvasWork)
 				gra.Transform = matrix
 				matrix.Dispose()
@@ -209,7 +209,7 @@ Partial Public Class Form1
 			If m_GameTime >= 71 + Suu200 And m_GameTime <= 90 + Suu200 Then
 				Dim gra As Graphics
 				Dim matrix As New System.Drawing.Drawing2D.Matrix
-				matrix.RotateAt(+18 * (m_GameTime - (164 + Suu200)), New Point(640, 360))
+				matrix.RotateAt(+18 * (m_GameTime - (71 + Suu200)), New Point(640, 360))
 				gra = Graphics.FromImage(CanvasWork)
 				gra.Transform = matrix
 				matrix.Dispose()
@@ -227,7 +227,7 @@ Partial Public Class Form1
 			If m_GameTime >= 71 + Suu200 And m_GameTime <= 90 + Suu200 Then
 				Dim gra As Graphics
 				Dim matrix As New System.Drawing.Drawing2D.Matrix
-				matrix.RotateAt(+18 * (m_GameTime - (164 + Suu200)), New Point(640, 360))
+				matrix.RotateAt(+18 * (m_GameTime - (71 + Suu200)), New Point(640, 360))
 				gra = Graphics.FromImage(CanvasWork)
 				gra.Transform = matrix
 				matrix.Dispose()

@@ -119,4 +119,27 @@ Public Class PlayTests
             f.Close()
         End Try
     End Sub
+
+    <Fact>
+    Sub TheEndingShipCloseUpEndsItsTurnNearlyUpright()
+        Dim f = Game.Start()
+        Try
+            f.StageEiroToolStripMenuItem.PerformClick()
+            Game.Tick(f, 3)
+            Dim red As New Bitmap(640, 640)
+            Using g = Graphics.FromImage(red)
+                g.Clear(Color.Red)
+            End Using
+            f.PicCdCg01_CFR02.Image = red
+            ' t = 90 of the first art slot: the 608 px close-up of ship 1 stands at 342 degrees,
+            ' one frame before it is drawn upright at full size.
+            f.m_GameTime = 1289
+            Game.Tick(f)
+            Dim pixel = Function(x As Integer) CType(f.BackgroundImage, Bitmap).GetPixel(x, 560).ToArgb()
+            Assert.Equal(Color.Red.ToArgb(), pixel(940))
+            Assert.NotEqual(Color.Red.ToArgb(), pixel(340))
+        Finally
+            f.Close()
+        End Try
+    End Sub
 End Class
