@@ -788,7 +788,7 @@ Partial Class Form1
         Me.PicSt1_Fbs1_5.Name = "PicSt1_Fbs1_5"
         Me.PicSt1_Fbs1_5.Size = New System.Drawing.Size(19, 14)
         Me.PicSt1_Fbs1_5.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PicSt1_Fbs1_5.TabIndex = ch_Jiki1_1_Bakuhatuen1_1_0_MAX
+        Me.PicSt1_Fbs1_5.TabIndex = 128
         Me.PicSt1_Fbs1_5.TabStop = False
         Me.PicSt1_Fbs1_5.Visible = False
         '

@@ -852,7 +852,7 @@ Partial Class Form1
         Me.PicSt2_Sfs2_5_Val00.Name = "PicSt2_Sfs2_5_Val00"
         Me.PicSt2_Sfs2_5_Val00.Size = New System.Drawing.Size(13, 11)
         Me.PicSt2_Sfs2_5_Val00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PicSt2_Sfs2_5_Val00.TabIndex = ch_Jiki1_1_Shot1_1_MAX
+        Me.PicSt2_Sfs2_5_Val00.TabIndex = 299
         Me.PicSt2_Sfs2_5_Val00.TabStop = False
         Me.PicSt2_Sfs2_5_Val00.Visible = False
         '
@@ -1111,7 +1111,7 @@ Partial Class Form1
         '
         'PicSt2_Fbs0_6_Val01
         '
-        Me.PicSt2_Fbs0_6_Val01.Location = New System.Drawing.Point(-1, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt2_Fbs0_6_Val01.Location = New System.Drawing.Point(-1, 128)
         Me.PicSt2_Fbs0_6_Val01.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
         Me.PicSt2_Fbs0_6_Val01.Name = "PicSt2_Fbs0_6_Val01"
         Me.PicSt2_Fbs0_6_Val01.Size = New System.Drawing.Size(19, 12)
@@ -1122,7 +1122,7 @@ Partial Class Form1
         '
         'PicSt2_Fbs0_6_Val02
         '
-        Me.PicSt2_Fbs0_6_Val02.Location = New System.Drawing.Point(23, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt2_Fbs0_6_Val02.Location = New System.Drawing.Point(23, 128)
         Me.PicSt2_Fbs0_6_Val02.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
         Me.PicSt2_Fbs0_6_Val02.Name = "PicSt2_Fbs0_6_Val02"
         Me.PicSt2_Fbs0_6_Val02.Size = New System.Drawing.Size(17, 12)

@@ -6,7 +6,7 @@ Partial Public Class Form1
     'コード エディターを使用して変更しないでください。
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponentPart6()
-        Me.PicSt2_Fbs0_5_Val03.Location = New System.Drawing.Point(45, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt2_Fbs0_5_Val03.Location = New System.Drawing.Point(45, 128)
         Me.PicSt2_Fbs0_5_Val03.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
         Me.PicSt2_Fbs0_5_Val03.Name = "PicSt2_Fbs0_5_Val03"
         Me.PicSt2_Fbs0_5_Val03.Size = New System.Drawing.Size(16, 12)
@@ -17,7 +17,7 @@ Partial Public Class Form1
         '
         'PicSt2_Fbs0_6_Val03
         '
-        Me.PicSt2_Fbs0_6_Val03.Location = New System.Drawing.Point(68, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt2_Fbs0_6_Val03.Location = New System.Drawing.Point(68, 128)
         Me.PicSt2_Fbs0_6_Val03.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
         Me.PicSt2_Fbs0_6_Val03.Name = "PicSt2_Fbs0_6_Val03"
         Me.PicSt2_Fbs0_6_Val03.Size = New System.Drawing.Size(16, 12)
@@ -28,7 +28,7 @@ Partial Public Class Form1
         '
         'PicGameSelect0_0
         '
-        Me.PicGameSelect0_0.Location = New System.Drawing.Point(91, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicGameSelect0_0.Location = New System.Drawing.Point(91, 128)
         Me.PicGameSelect0_0.Margin = New System.Windows.Forms.Padding(4)
         Me.PicGameSelect0_0.Name = "PicGameSelect0_0"
         Me.PicGameSelect0_0.Size = New System.Drawing.Size(16, 12)
@@ -39,7 +39,7 @@ Partial Public Class Form1
         '
         'PicGameSelect0_1
         '
-        Me.PicGameSelect0_1.Location = New System.Drawing.Point(111, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicGameSelect0_1.Location = New System.Drawing.Point(111, 128)
         Me.PicGameSelect0_1.Margin = New System.Windows.Forms.Padding(4)
         Me.PicGameSelect0_1.Name = "PicGameSelect0_1"
         Me.PicGameSelect0_1.Size = New System.Drawing.Size(15, 12)
@@ -50,7 +50,7 @@ Partial Public Class Form1
         '
         'PicGameSelect0_2
         '
-        Me.PicGameSelect0_2.Location = New System.Drawing.Point(133, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicGameSelect0_2.Location = New System.Drawing.Point(133, 128)
         Me.PicGameSelect0_2.Margin = New System.Windows.Forms.Padding(4)
         Me.PicGameSelect0_2.Name = "PicGameSelect0_2"
         Me.PicGameSelect0_2.Size = New System.Drawing.Size(13, 12)
@@ -61,7 +61,7 @@ Partial Public Class Form1
         '
         'PicSt3_Huch_0_0
         '
-        Me.PicSt3_Huch_0_0.Location = New System.Drawing.Point(152, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Huch_0_0.Location = New System.Drawing.Point(152, 128)
         Me.PicSt3_Huch_0_0.Name = "PicSt3_Huch_0_0"
         Me.PicSt3_Huch_0_0.Size = New System.Drawing.Size(12, 12)
         Me.PicSt3_Huch_0_0.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -71,7 +71,7 @@ Partial Public Class Form1
         '
         'PicSt3_Huch_0_1
         '
-        Me.PicSt3_Huch_0_1.Location = New System.Drawing.Point(171, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Huch_0_1.Location = New System.Drawing.Point(171, 128)
         Me.PicSt3_Huch_0_1.Name = "PicSt3_Huch_0_1"
         Me.PicSt3_Huch_0_1.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Huch_0_1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -81,7 +81,7 @@ Partial Public Class Form1
         '
         'PicSt3_Huch_0_2
         '
-        Me.PicSt3_Huch_0_2.Location = New System.Drawing.Point(189, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Huch_0_2.Location = New System.Drawing.Point(189, 128)
         Me.PicSt3_Huch_0_2.Name = "PicSt3_Huch_0_2"
         Me.PicSt3_Huch_0_2.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Huch_0_2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -91,7 +91,7 @@ Partial Public Class Form1
         '
         'PicSt3_Huch_0_3
         '
-        Me.PicSt3_Huch_0_3.Location = New System.Drawing.Point(208, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Huch_0_3.Location = New System.Drawing.Point(208, 128)
         Me.PicSt3_Huch_0_3.Name = "PicSt3_Huch_0_3"
         Me.PicSt3_Huch_0_3.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Huch_0_3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -101,7 +101,7 @@ Partial Public Class Form1
         '
         'PicSt3_Huch_0_4
         '
-        Me.PicSt3_Huch_0_4.Location = New System.Drawing.Point(227, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Huch_0_4.Location = New System.Drawing.Point(227, 128)
         Me.PicSt3_Huch_0_4.Name = "PicSt3_Huch_0_4"
         Me.PicSt3_Huch_0_4.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Huch_0_4.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -111,7 +111,7 @@ Partial Public Class Form1
         '
         'PicSt3_Huch_0_4_Val00
         '
-        Me.PicSt3_Huch_0_4_Val00.Location = New System.Drawing.Point(245, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Huch_0_4_Val00.Location = New System.Drawing.Point(245, 128)
         Me.PicSt3_Huch_0_4_Val00.Name = "PicSt3_Huch_0_4_Val00"
         Me.PicSt3_Huch_0_4_Val00.Size = New System.Drawing.Size(12, 12)
         Me.PicSt3_Huch_0_4_Val00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -121,7 +121,7 @@ Partial Public Class Form1
         '
         'PicSt3_Hou0_1
         '
-        Me.PicSt3_Hou0_1.Location = New System.Drawing.Point(264, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Hou0_1.Location = New System.Drawing.Point(264, 128)
         Me.PicSt3_Hou0_1.Name = "PicSt3_Hou0_1"
         Me.PicSt3_Hou0_1.Size = New System.Drawing.Size(12, 12)
         Me.PicSt3_Hou0_1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -131,7 +131,7 @@ Partial Public Class Form1
         '
         'PicSt3_Hou0_2
         '
-        Me.PicSt3_Hou0_2.Location = New System.Drawing.Point(283, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Hou0_2.Location = New System.Drawing.Point(283, 128)
         Me.PicSt3_Hou0_2.Name = "PicSt3_Hou0_2"
         Me.PicSt3_Hou0_2.Size = New System.Drawing.Size(12, 12)
         Me.PicSt3_Hou0_2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -141,7 +141,7 @@ Partial Public Class Form1
         '
         'PicSt3_Hou0_3
         '
-        Me.PicSt3_Hou0_3.Location = New System.Drawing.Point(300, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Hou0_3.Location = New System.Drawing.Point(300, 128)
         Me.PicSt3_Hou0_3.Name = "PicSt3_Hou0_3"
         Me.PicSt3_Hou0_3.Size = New System.Drawing.Size(12, 12)
         Me.PicSt3_Hou0_3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -151,7 +151,7 @@ Partial Public Class Form1
         '
         'PicSt3_Hou0_0_Bkf00
         '
-        Me.PicSt3_Hou0_0_Bkf00.Location = New System.Drawing.Point(317, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Hou0_0_Bkf00.Location = New System.Drawing.Point(317, 128)
         Me.PicSt3_Hou0_0_Bkf00.Name = "PicSt3_Hou0_0_Bkf00"
         Me.PicSt3_Hou0_0_Bkf00.Size = New System.Drawing.Size(12, 12)
         Me.PicSt3_Hou0_0_Bkf00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -161,7 +161,7 @@ Partial Public Class Form1
         '
         'PicSt3_Hou0_1_Val00
         '
-        Me.PicSt3_Hou0_1_Val00.Location = New System.Drawing.Point(336, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Hou0_1_Val00.Location = New System.Drawing.Point(336, 128)
         Me.PicSt3_Hou0_1_Val00.Name = "PicSt3_Hou0_1_Val00"
         Me.PicSt3_Hou0_1_Val00.Size = New System.Drawing.Size(12, 12)
         Me.PicSt3_Hou0_1_Val00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -171,7 +171,7 @@ Partial Public Class Form1
         '
         'PicSt3_Hou0_0_Val00
         '
-        Me.PicSt3_Hou0_0_Val00.Location = New System.Drawing.Point(355, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Hou0_0_Val00.Location = New System.Drawing.Point(355, 128)
         Me.PicSt3_Hou0_0_Val00.Name = "PicSt3_Hou0_0_Val00"
         Me.PicSt3_Hou0_0_Val00.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Hou0_0_Val00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -181,7 +181,7 @@ Partial Public Class Form1
         '
         'PicSt3_Hou0_0_Val01
         '
-        Me.PicSt3_Hou0_0_Val01.Location = New System.Drawing.Point(373, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Hou0_0_Val01.Location = New System.Drawing.Point(373, 128)
         Me.PicSt3_Hou0_0_Val01.Name = "PicSt3_Hou0_0_Val01"
         Me.PicSt3_Hou0_0_Val01.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Hou0_0_Val01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -191,7 +191,7 @@ Partial Public Class Form1
         '
         'PicSt3_Hou0_2_Val00
         '
-        Me.PicSt3_Hou0_2_Val00.Location = New System.Drawing.Point(395, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Hou0_2_Val00.Location = New System.Drawing.Point(395, 128)
         Me.PicSt3_Hou0_2_Val00.Name = "PicSt3_Hou0_2_Val00"
         Me.PicSt3_Hou0_2_Val00.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Hou0_2_Val00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -201,7 +201,7 @@ Partial Public Class Form1
         '
         'PicSt3_Hou0_3_Bkf00
         '
-        Me.PicSt3_Hou0_3_Bkf00.Location = New System.Drawing.Point(413, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Hou0_3_Bkf00.Location = New System.Drawing.Point(413, 128)
         Me.PicSt3_Hou0_3_Bkf00.Name = "PicSt3_Hou0_3_Bkf00"
         Me.PicSt3_Hou0_3_Bkf00.Size = New System.Drawing.Size(15, 12)
         Me.PicSt3_Hou0_3_Bkf00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -211,7 +211,7 @@ Partial Public Class Form1
         '
         'PicSt3_Hou2_1
         '
-        Me.PicSt3_Hou2_1.Location = New System.Drawing.Point(435, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Hou2_1.Location = New System.Drawing.Point(435, 128)
         Me.PicSt3_Hou2_1.Name = "PicSt3_Hou2_1"
         Me.PicSt3_Hou2_1.Size = New System.Drawing.Size(15, 12)
         Me.PicSt3_Hou2_1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -221,7 +221,7 @@ Partial Public Class Form1
         '
         'PicSt3_Hou2_2
         '
-        Me.PicSt3_Hou2_2.Location = New System.Drawing.Point(455, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Hou2_2.Location = New System.Drawing.Point(455, 128)
         Me.PicSt3_Hou2_2.Name = "PicSt3_Hou2_2"
         Me.PicSt3_Hou2_2.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Hou2_2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -231,7 +231,7 @@ Partial Public Class Form1
         '
         'PicSt3_Hou2_3
         '
-        Me.PicSt3_Hou2_3.Location = New System.Drawing.Point(475, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Hou2_3.Location = New System.Drawing.Point(475, 128)
         Me.PicSt3_Hou2_3.Name = "PicSt3_Hou2_3"
         Me.PicSt3_Hou2_3.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Hou2_3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -241,7 +241,7 @@ Partial Public Class Form1
         '
         'PicSt3_Hou2_4
         '
-        Me.PicSt3_Hou2_4.Location = New System.Drawing.Point(495, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Hou2_4.Location = New System.Drawing.Point(495, 128)
         Me.PicSt3_Hou2_4.Name = "PicSt3_Hou2_4"
         Me.PicSt3_Hou2_4.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Hou2_4.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -251,7 +251,7 @@ Partial Public Class Form1
         '
         'PicSt3_Hou2_4_Bkf00
         '
-        Me.PicSt3_Hou2_4_Bkf00.Location = New System.Drawing.Point(515, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Hou2_4_Bkf00.Location = New System.Drawing.Point(515, 128)
         Me.PicSt3_Hou2_4_Bkf00.Name = "PicSt3_Hou2_4_Bkf00"
         Me.PicSt3_Hou2_4_Bkf00.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Hou2_4_Bkf00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -261,7 +261,7 @@ Partial Public Class Form1
         '
         'PicSt3_Hou2_1_Val00
         '
-        Me.PicSt3_Hou2_1_Val00.Location = New System.Drawing.Point(535, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Hou2_1_Val00.Location = New System.Drawing.Point(535, 128)
         Me.PicSt3_Hou2_1_Val00.Name = "PicSt3_Hou2_1_Val00"
         Me.PicSt3_Hou2_1_Val00.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Hou2_1_Val00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -271,7 +271,7 @@ Partial Public Class Form1
         '
         'PicSt3_Hou2_0_Val00
         '
-        Me.PicSt3_Hou2_0_Val00.Location = New System.Drawing.Point(555, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Hou2_0_Val00.Location = New System.Drawing.Point(555, 128)
         Me.PicSt3_Hou2_0_Val00.Name = "PicSt3_Hou2_0_Val00"
         Me.PicSt3_Hou2_0_Val00.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Hou2_0_Val00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -281,7 +281,7 @@ Partial Public Class Form1
         '
         'PicSt3_Hou2_0_Val01
         '
-        Me.PicSt3_Hou2_0_Val01.Location = New System.Drawing.Point(575, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Hou2_0_Val01.Location = New System.Drawing.Point(575, 128)
         Me.PicSt3_Hou2_0_Val01.Name = "PicSt3_Hou2_0_Val01"
         Me.PicSt3_Hou2_0_Val01.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Hou2_0_Val01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -291,7 +291,7 @@ Partial Public Class Form1
         '
         'PicSt3_Hou2_4_Val00
         '
-        Me.PicSt3_Hou2_4_Val00.Location = New System.Drawing.Point(595, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Hou2_4_Val00.Location = New System.Drawing.Point(595, 128)
         Me.PicSt3_Hou2_4_Val00.Name = "PicSt3_Hou2_4_Val00"
         Me.PicSt3_Hou2_4_Val00.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Hou2_4_Val00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -301,7 +301,7 @@ Partial Public Class Form1
         '
         'PicSt3_HouDai0_0
         '
-        Me.PicSt3_HouDai0_0.Location = New System.Drawing.Point(613, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_HouDai0_0.Location = New System.Drawing.Point(613, 128)
         Me.PicSt3_HouDai0_0.Name = "PicSt3_HouDai0_0"
         Me.PicSt3_HouDai0_0.Size = New System.Drawing.Size(15, 12)
         Me.PicSt3_HouDai0_0.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -311,7 +311,7 @@ Partial Public Class Form1
         '
         'PicSt3_HouDai0_1
         '
-        Me.PicSt3_HouDai0_1.Location = New System.Drawing.Point(635, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_HouDai0_1.Location = New System.Drawing.Point(635, 128)
         Me.PicSt3_HouDai0_1.Name = "PicSt3_HouDai0_1"
         Me.PicSt3_HouDai0_1.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_HouDai0_1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -321,7 +321,7 @@ Partial Public Class Form1
         '
         'PicSt3_HouDai0_2
         '
-        Me.PicSt3_HouDai0_2.Location = New System.Drawing.Point(653, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_HouDai0_2.Location = New System.Drawing.Point(653, 128)
         Me.PicSt3_HouDai0_2.Name = "PicSt3_HouDai0_2"
         Me.PicSt3_HouDai0_2.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_HouDai0_2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -331,7 +331,7 @@ Partial Public Class Form1
         '
         'PicSt3_HouDai0_0_Bkf00
         '
-        Me.PicSt3_HouDai0_0_Bkf00.Location = New System.Drawing.Point(672, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_HouDai0_0_Bkf00.Location = New System.Drawing.Point(672, 128)
         Me.PicSt3_HouDai0_0_Bkf00.Name = "PicSt3_HouDai0_0_Bkf00"
         Me.PicSt3_HouDai0_0_Bkf00.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_HouDai0_0_Bkf00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -341,7 +341,7 @@ Partial Public Class Form1
         '
         'PicSt3_HouDai0_1_Bkf00
         '
-        Me.PicSt3_HouDai0_1_Bkf00.Location = New System.Drawing.Point(691, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_HouDai0_1_Bkf00.Location = New System.Drawing.Point(691, 128)
         Me.PicSt3_HouDai0_1_Bkf00.Name = "PicSt3_HouDai0_1_Bkf00"
         Me.PicSt3_HouDai0_1_Bkf00.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_HouDai0_1_Bkf00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -351,7 +351,7 @@ Partial Public Class Form1
         '
         'PicSt3_HouDai0_2_Val00
         '
-        Me.PicSt3_HouDai0_2_Val00.Location = New System.Drawing.Point(709, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_HouDai0_2_Val00.Location = New System.Drawing.Point(709, 128)
         Me.PicSt3_HouDai0_2_Val00.Name = "PicSt3_HouDai0_2_Val00"
         Me.PicSt3_HouDai0_2_Val00.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_HouDai0_2_Val00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -361,7 +361,7 @@ Partial Public Class Form1
         '
         'PicSt3_HouDai0_1_Val00
         '
-        Me.PicSt3_HouDai0_1_Val00.Location = New System.Drawing.Point(729, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_HouDai0_1_Val00.Location = New System.Drawing.Point(729, 128)
         Me.PicSt3_HouDai0_1_Val00.Name = "PicSt3_HouDai0_1_Val00"
         Me.PicSt3_HouDai0_1_Val00.Size = New System.Drawing.Size(12, 12)
         Me.PicSt3_HouDai0_1_Val00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -371,7 +371,7 @@ Partial Public Class Form1
         '
         'PicSt3_HouDai0_1_Val01
         '
-        Me.PicSt3_HouDai0_1_Val01.Location = New System.Drawing.Point(747, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_HouDai0_1_Val01.Location = New System.Drawing.Point(747, 128)
         Me.PicSt3_HouDai0_1_Val01.Name = "PicSt3_HouDai0_1_Val01"
         Me.PicSt3_HouDai0_1_Val01.Size = New System.Drawing.Size(12, 12)
         Me.PicSt3_HouDai0_1_Val01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -381,7 +381,7 @@ Partial Public Class Form1
         '
         'PicSt3_HouDai0_1_Val02
         '
-        Me.PicSt3_HouDai0_1_Val02.Location = New System.Drawing.Point(765, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_HouDai0_1_Val02.Location = New System.Drawing.Point(765, 128)
         Me.PicSt3_HouDai0_1_Val02.Name = "PicSt3_HouDai0_1_Val02"
         Me.PicSt3_HouDai0_1_Val02.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_HouDai0_1_Val02.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -391,7 +391,7 @@ Partial Public Class Form1
         '
         'PicSt3_HouDai0_3
         '
-        Me.PicSt3_HouDai0_3.Location = New System.Drawing.Point(784, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_HouDai0_3.Location = New System.Drawing.Point(784, 128)
         Me.PicSt3_HouDai0_3.Name = "PicSt3_HouDai0_3"
         Me.PicSt3_HouDai0_3.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_HouDai0_3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -401,7 +401,7 @@ Partial Public Class Form1
         '
         'PicSt3_HouDai0_4
         '
-        Me.PicSt3_HouDai0_4.Location = New System.Drawing.Point(803, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_HouDai0_4.Location = New System.Drawing.Point(803, 128)
         Me.PicSt3_HouDai0_4.Name = "PicSt3_HouDai0_4"
         Me.PicSt3_HouDai0_4.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_HouDai0_4.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -411,7 +411,7 @@ Partial Public Class Form1
         '
         'PicSt3_HouDai0_5
         '
-        Me.PicSt3_HouDai0_5.Location = New System.Drawing.Point(821, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_HouDai0_5.Location = New System.Drawing.Point(821, 128)
         Me.PicSt3_HouDai0_5.Name = "PicSt3_HouDai0_5"
         Me.PicSt3_HouDai0_5.Size = New System.Drawing.Size(11, 12)
         Me.PicSt3_HouDai0_5.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -421,7 +421,7 @@ Partial Public Class Form1
         '
         'PicSt3_HouDai0_6
         '
-        Me.PicSt3_HouDai0_6.Location = New System.Drawing.Point(839, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_HouDai0_6.Location = New System.Drawing.Point(839, 128)
         Me.PicSt3_HouDai0_6.Name = "PicSt3_HouDai0_6"
         Me.PicSt3_HouDai0_6.Size = New System.Drawing.Size(12, 12)
         Me.PicSt3_HouDai0_6.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -431,7 +431,7 @@ Partial Public Class Form1
         '
         'PicSt3_HouDai0_7
         '
-        Me.PicSt3_HouDai0_7.Location = New System.Drawing.Point(857, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_HouDai0_7.Location = New System.Drawing.Point(857, 128)
         Me.PicSt3_HouDai0_7.Name = "PicSt3_HouDai0_7"
         Me.PicSt3_HouDai0_7.Size = New System.Drawing.Size(12, 12)
         Me.PicSt3_HouDai0_7.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -441,7 +441,7 @@ Partial Public Class Form1
         '
         'PicSt3_HouDai0_7_Val00
         '
-        Me.PicSt3_HouDai0_7_Val00.Location = New System.Drawing.Point(875, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_HouDai0_7_Val00.Location = New System.Drawing.Point(875, 128)
         Me.PicSt3_HouDai0_7_Val00.Name = "PicSt3_HouDai0_7_Val00"
         Me.PicSt3_HouDai0_7_Val00.Size = New System.Drawing.Size(12, 12)
         Me.PicSt3_HouDai0_7_Val00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -451,7 +451,7 @@ Partial Public Class Form1
         '
         'PicSt3_HouDai0_3_Val00
         '
-        Me.PicSt3_HouDai0_3_Val00.Location = New System.Drawing.Point(893, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_HouDai0_3_Val00.Location = New System.Drawing.Point(893, 128)
         Me.PicSt3_HouDai0_3_Val00.Name = "PicSt3_HouDai0_3_Val00"
         Me.PicSt3_HouDai0_3_Val00.Size = New System.Drawing.Size(12, 12)
         Me.PicSt3_HouDai0_3_Val00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -461,7 +461,7 @@ Partial Public Class Form1
         '
         'PicSt3_Robo0_0
         '
-        Me.PicSt3_Robo0_0.Location = New System.Drawing.Point(911, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Robo0_0.Location = New System.Drawing.Point(911, 128)
         Me.PicSt3_Robo0_0.Name = "PicSt3_Robo0_0"
         Me.PicSt3_Robo0_0.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Robo0_0.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -471,7 +471,7 @@ Partial Public Class Form1
         '
         'PicSt3_Robo0_1
         '
-        Me.PicSt3_Robo0_1.Location = New System.Drawing.Point(931, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Robo0_1.Location = New System.Drawing.Point(931, 128)
         Me.PicSt3_Robo0_1.Name = "PicSt3_Robo0_1"
         Me.PicSt3_Robo0_1.Size = New System.Drawing.Size(12, 12)
         Me.PicSt3_Robo0_1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -481,7 +481,7 @@ Partial Public Class Form1
         '
         'PicSt3_Robo0_2
         '
-        Me.PicSt3_Robo0_2.Location = New System.Drawing.Point(948, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Robo0_2.Location = New System.Drawing.Point(948, 128)
         Me.PicSt3_Robo0_2.Name = "PicSt3_Robo0_2"
         Me.PicSt3_Robo0_2.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Robo0_2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -491,7 +491,7 @@ Partial Public Class Form1
         '
         'PicSt3_Robo0_3
         '
-        Me.PicSt3_Robo0_3.Location = New System.Drawing.Point(967, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Robo0_3.Location = New System.Drawing.Point(967, 128)
         Me.PicSt3_Robo0_3.Name = "PicSt3_Robo0_3"
         Me.PicSt3_Robo0_3.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Robo0_3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -501,7 +501,7 @@ Partial Public Class Form1
         '
         'PicSt3_Robo0_4
         '
-        Me.PicSt3_Robo0_4.Location = New System.Drawing.Point(987, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Robo0_4.Location = New System.Drawing.Point(987, 128)
         Me.PicSt3_Robo0_4.Name = "PicSt3_Robo0_4"
         Me.PicSt3_Robo0_4.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Robo0_4.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -511,7 +511,7 @@ Partial Public Class Form1
         '
         'PicSt3_Robo0_5
         '
-        Me.PicSt3_Robo0_5.Location = New System.Drawing.Point(1005, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Robo0_5.Location = New System.Drawing.Point(1005, 128)
         Me.PicSt3_Robo0_5.Name = "PicSt3_Robo0_5"
         Me.PicSt3_Robo0_5.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Robo0_5.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -521,7 +521,7 @@ Partial Public Class Form1
         '
         'PicSt3_Robo0_6
         '
-        Me.PicSt3_Robo0_6.Location = New System.Drawing.Point(1027, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Robo0_6.Location = New System.Drawing.Point(1027, 128)
         Me.PicSt3_Robo0_6.Name = "PicSt3_Robo0_6"
         Me.PicSt3_Robo0_6.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Robo0_6.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -531,7 +531,7 @@ Partial Public Class Form1
         '
         'PicSt3_Robo0_7
         '
-        Me.PicSt3_Robo0_7.Location = New System.Drawing.Point(1045, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Robo0_7.Location = New System.Drawing.Point(1045, 128)
         Me.PicSt3_Robo0_7.Name = "PicSt3_Robo0_7"
         Me.PicSt3_Robo0_7.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Robo0_7.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -541,7 +541,7 @@ Partial Public Class Form1
         '
         'PicSt3_Robo0_8
         '
-        Me.PicSt3_Robo0_8.Location = New System.Drawing.Point(1065, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Robo0_8.Location = New System.Drawing.Point(1065, 128)
         Me.PicSt3_Robo0_8.Name = "PicSt3_Robo0_8"
         Me.PicSt3_Robo0_8.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Robo0_8.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -551,7 +551,7 @@ Partial Public Class Form1
         '
         'PicSt3_Robo0_9
         '
-        Me.PicSt3_Robo0_9.Location = New System.Drawing.Point(1084, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Robo0_9.Location = New System.Drawing.Point(1084, 128)
         Me.PicSt3_Robo0_9.Name = "PicSt3_Robo0_9"
         Me.PicSt3_Robo0_9.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Robo0_9.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -561,7 +561,7 @@ Partial Public Class Form1
         '
         'PicSt3_Robo0_10
         '
-        Me.PicSt3_Robo0_10.Location = New System.Drawing.Point(1104, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Robo0_10.Location = New System.Drawing.Point(1104, 128)
         Me.PicSt3_Robo0_10.Name = "PicSt3_Robo0_10"
         Me.PicSt3_Robo0_10.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Robo0_10.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -571,7 +571,7 @@ Partial Public Class Form1
         '
         'PicSt3_Robo0_11
         '
-        Me.PicSt3_Robo0_11.Location = New System.Drawing.Point(1123, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Robo0_11.Location = New System.Drawing.Point(1123, 128)
         Me.PicSt3_Robo0_11.Name = "PicSt3_Robo0_11"
         Me.PicSt3_Robo0_11.Size = New System.Drawing.Size(11, 12)
         Me.PicSt3_Robo0_11.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -581,7 +581,7 @@ Partial Public Class Form1
         '
         'PicSt3_Robo0_12
         '
-        Me.PicSt3_Robo0_12.Location = New System.Drawing.Point(1140, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Robo0_12.Location = New System.Drawing.Point(1140, 128)
         Me.PicSt3_Robo0_12.Name = "PicSt3_Robo0_12"
         Me.PicSt3_Robo0_12.Size = New System.Drawing.Size(15, 12)
         Me.PicSt3_Robo0_12.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -591,7 +591,7 @@ Partial Public Class Form1
         '
         'PicSt3_Robo0_13
         '
-        Me.PicSt3_Robo0_13.Location = New System.Drawing.Point(1161, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Robo0_13.Location = New System.Drawing.Point(1161, 128)
         Me.PicSt3_Robo0_13.Name = "PicSt3_Robo0_13"
         Me.PicSt3_Robo0_13.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Robo0_13.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -601,7 +601,7 @@ Partial Public Class Form1
         '
         'PicSt3_Robo0_7_Bkf00
         '
-        Me.PicSt3_Robo0_7_Bkf00.Location = New System.Drawing.Point(1181, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Robo0_7_Bkf00.Location = New System.Drawing.Point(1181, 128)
         Me.PicSt3_Robo0_7_Bkf00.Name = "PicSt3_Robo0_7_Bkf00"
         Me.PicSt3_Robo0_7_Bkf00.Size = New System.Drawing.Size(11, 12)
         Me.PicSt3_Robo0_7_Bkf00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -611,7 +611,7 @@ Partial Public Class Form1
         '
         'PicSt3_Robo0_8_Bkf00
         '
-        Me.PicSt3_Robo0_8_Bkf00.Location = New System.Drawing.Point(1197, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Robo0_8_Bkf00.Location = New System.Drawing.Point(1197, 128)
         Me.PicSt3_Robo0_8_Bkf00.Name = "PicSt3_Robo0_8_Bkf00"
         Me.PicSt3_Robo0_8_Bkf00.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Robo0_8_Bkf00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -621,7 +621,7 @@ Partial Public Class Form1
         '
         'PicSt3_Robo0_11_Val00
         '
-        Me.PicSt3_Robo0_11_Val00.Location = New System.Drawing.Point(1219, ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Me.PicSt3_Robo0_11_Val00.Location = New System.Drawing.Point(1219, 128)
         Me.PicSt3_Robo0_11_Val00.Name = "PicSt3_Robo0_11_Val00"
         Me.PicSt3_Robo0_11_Val00.Size = New System.Drawing.Size(13, 12)
         Me.PicSt3_Robo0_11_Val00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -633,7 +633,7 @@ Partial Public Class Form1
         '
         Me.PicSt3_Robo0_11_Val01.Location = New System.Drawing.Point(-1, 147)
         Me.PicSt3_Robo0_11_Val01.Name = "PicSt3_Robo0_11_Val01"
-        Me.PicSt3_Robo0_11_Val01.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 11)
+        Me.PicSt3_Robo0_11_Val01.Size = New System.Drawing.Size(19, 11)
         Me.PicSt3_Robo0_11_Val01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt3_Robo0_11_Val01.TabIndex = 387
         Me.PicSt3_Robo0_11_Val01.TabStop = False
