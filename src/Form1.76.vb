@@ -62,7 +62,7 @@ Partial Public Class Form1
     ''' Title intro. k = m_GameTime + 1200 runs from 0 to 36 over the spin frames. The rotation is
     ''' 10 * k degrees, so at k = 36 the image has made exactly 360 degrees and is upright again.
     ''' </summary>
-    Private Sub DislayTitle1_2(ByVal CanvasWork As Bitmap, ByVal Img00 As Image)
+    Private Sub DisplayTitle1_2(ByVal CanvasWork As Bitmap, ByVal Img00 As Image)
         Dim g_Base As Graphics = Graphics.FromImage(CanvasWork)
 
         If m_GameTime >= -1200 And m_GameTime <= -1000 Then
@@ -442,7 +442,7 @@ Partial Public Class Form1
         Call DisplayGameSelect1_1_1(CanvasWork)
         Call DisplayPlay_Text00(CanvasWork)
         Call DisplayStart_Text00(CanvasWork)
-        Call DislayTitle1_2(CanvasWork, PicTitle00.Image)
+        Call DisplayTitle1_2(CanvasWork, PicTitle00.Image)
         Call DisplayKabegami0_0(CanvasWork)
         ' The frame is shown before any movement this tick, so movement and stage changes appear
         ' on the next frame.
