@@ -217,7 +217,7 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If ti1_1 >= ch_Teki1_1_C_V1_Val0_0_0_MAX And ti1_1 <= 21 Or ti1_1 >= 25 And ti1_1 <= 27 Or ti1_1 >= 44 And ti1_1 <= 48 Then
+                        If ti1_1 >= 19 And ti1_1 <= 21 Or ti1_1 >= 25 And ti1_1 <= 27 Or ti1_1 >= 44 And ti1_1 <= 48 Then
                             If m_Back_No >= 1 Then
                                 ' This mirrors the group above with the same counters, but Mr1_1
                                 ' falls by 1 per frame and the base angle is 240 degrees.
@@ -796,7 +796,7 @@ Partial Public Class Form1
                     End If
                 End If
 
-                If ti1_1 = 18 Or ti1_1 = ch_Teki1_1_C_V1_Val0_0_0_MAX Or ti1_1 >= 24 And _
+                If ti1_1 = 18 Or ti1_1 = 19 Or ti1_1 >= 24 And _
                                 ti1_1 <= 27 Then
                     If m_Back_No = 4 Then
                         If ch_Teki1_1_Mrt1_1(ti1_1) >= 0 And ch_Teki1_1_Mrt1_1(ti1_1) <= 120 Then
@@ -915,7 +915,7 @@ Partial Public Class Form1
                     End If
                 End If
 
-                If ti1_1 >= 15 And ti1_1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                If ti1_1 >= 15 And ti1_1 <= 19 Then
                     If m_Back_No >= 1 Then
                         ' This mirrors the slots above on the same 320-frame cycle, but Mr1_1
                         ' falls by 1 per frame and the base angle is 240 degrees.

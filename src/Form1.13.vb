@@ -170,9 +170,9 @@ Partial Public Class Form1
         End If
 
         ' The 30-wide flame at +45 is centred on the 120-wide Fbs0_5. Its height grows by
-        ' ch_Teki1_1_C_V1_Val0_0_0_MAX px per BkfCnt step, upward from a fixed bottom.
+        ' 19 px per BkfCnt step, upward from a fixed bottom.
         g0.DrawImage(PicSt2_Fbs0_5_Bkf00.Image, _
-        ch_Teki1_1_Px(ti1_1) - 45 - 60 - ch_Teki1_1_Rt1_2(ti1_1) - 2 * ch_Teki1_1_Rt1_3(ti1_1) + 45, ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 14 - 193 + 70 - ch_Teki1_1_C_V1_Val0_0_0_MAX * ch_Teki1_1_BkfCnt1_1(ti1_1), 30, ch_Teki1_1_C_V1_Val0_0_0_MAX * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        ch_Teki1_1_Px(ti1_1) - 45 - 60 - ch_Teki1_1_Rt1_2(ti1_1) - 2 * ch_Teki1_1_Rt1_3(ti1_1) + 45, ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 14 - 193 + 70 - 19 * ch_Teki1_1_BkfCnt1_1(ti1_1), 30, 19 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 
         ' This pair spreads by 2 * Rt1_3, not 3 * Rt1_3, and ignores Rt1_4, so it trails the pods
         ' as they open.
@@ -181,7 +181,7 @@ Partial Public Class Form1
 
 
         g0.DrawImage(PicSt2_Fbs0_5_Bkf00.Image, _
-        ch_Teki1_1_Px(ti1_1) - 45 + 60 + ch_Teki1_1_Rt1_2(ti1_1) + 2 * ch_Teki1_1_Rt1_3(ti1_1) + 45, ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 14 - 193 + 70 - ch_Teki1_1_C_V1_Val0_0_0_MAX * ch_Teki1_1_BkfCnt1_1(ti1_1), 30, ch_Teki1_1_C_V1_Val0_0_0_MAX * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        ch_Teki1_1_Px(ti1_1) - 45 + 60 + ch_Teki1_1_Rt1_2(ti1_1) + 2 * ch_Teki1_1_Rt1_3(ti1_1) + 45, ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 14 - 193 + 70 - 19 * ch_Teki1_1_BkfCnt1_1(ti1_1), 30, 19 * ch_Teki1_1_BkfCnt1_1(ti1_1))
         g0.DrawImage(PicSt2_Fbs0_5.Image, _
         ch_Teki1_1_Px(ti1_1) - 45 + 60 + ch_Teki1_1_Rt1_2(ti1_1) + 2 * ch_Teki1_1_Rt1_3(ti1_1), ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 14 - 193, 120, 240)
         g0.Dispose()

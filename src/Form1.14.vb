@@ -53,16 +53,14 @@ Partial Public Class Form1
 	                                         ch_Teki1_1_Py(ti1_1) - 15,
 	                                         50, 60)
 
-	' The constant 19 raises every upper-body part by the same amount, so changing it moves the
-	' whole upper set together.
 	g_Base.DrawImage(PicSt3_Sfs0_0.Image,
 	                                         CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1)),
-	                                         ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX,
+	                                         ch_Teki1_1_Py(ti1_1) - 15 - 19,
 	                                         50, 60)
 
 	g_Base.DrawImage(PicSt3_Sfs0_0.Image,
 	                                         CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1)),
-	                                         ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX,
+	                                         ch_Teki1_1_Py(ti1_1) - 15 - 19,
 	                                         50, 60)
 
 	' The flame grows upward from a fixed base. Its height is 10 * BkfCnt and its top is raised by
@@ -86,56 +84,56 @@ Partial Public Class Form1
 	g_Base.DrawImage(PicSt3_Fbs0_3.Image,
 	                                         CInt(ch_Teki1_1_Px(ti1_1) - 35 - 50 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
 	                                         - 3.3 * ch_Teki1_1_Rt1_3(ti1_1)),
-	                                         ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30,
+	                                         ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30,
 	                                         100, 60)
 
 	g_Base.DrawImage(PicSt3_Fbs0_4.Image,
 	                                         CInt(ch_Teki1_1_Px(ti1_1) - 35 + 50 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
 	                                         + 3.3 * ch_Teki1_1_Rt1_3(ti1_1)),
-	                                         ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30,
+	                                         ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30,
 	                                         100, 60)
 
 	g_Base.DrawImage(PicSt3_Fbs0_10.Image,
 	                                         CInt(ch_Teki1_1_Px(ti1_1) - 35 - 50 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
 	                                         - 3.3 * ch_Teki1_1_Rt1_3(ti1_1) - 55),
-	                                         ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 232,
+	                                         ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 232,
 	                                         102, 240)
 
 	g_Base.DrawImage(PicSt3_Fbs0_11.Image,
 	                                         CInt(ch_Teki1_1_Px(ti1_1) - 35 + 50 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
 	                                         + 3.3 * ch_Teki1_1_Rt1_3(ti1_1) + 55),
-	                                         ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 232,
+	                                         ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 232,
 	                                         102, 240)
 
 	g_Base.DrawImage(PicSt3_Fbs0_5.Image,
 	                                         CInt(ch_Teki1_1_Px(ti1_1) - 20 - 35 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
 	                                         - 3.3 * ch_Teki1_1_Rt1_3(ti1_1) - 60),
-	                                         ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26,
+	                                         ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 26,
 	                                         70, 180)
 
 	g_Base.DrawImage(PicSt3_Fbs0_5.Image,
 	                                         CInt(ch_Teki1_1_Px(ti1_1) - 20 + 35 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
 	                                         + 3.3 * ch_Teki1_1_Rt1_3(ti1_1) + 60),
-	                                         ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26,
+	                                         ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 26,
 	                                         70, 180)
 
 	g_Base.DrawImage(PicSt3_Fbs0_6.Image,
 	                                         CInt(ch_Teki1_1_Px(ti1_1) - 20 - 35 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
 	                                         - 3.3 * ch_Teki1_1_Rt1_3(ti1_1) - 60 - 25),
-	                                         ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 + 133,
+	                                         ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 26 + 133,
 	                                         120, 80)
 
 	g_Base.DrawImage(PicSt3_Fbs0_6.Image,
 	                                         CInt(ch_Teki1_1_Px(ti1_1) - 20 + 35 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
 	                                         + 3.3 * ch_Teki1_1_Rt1_3(ti1_1) + 60 - 25),
-	                                         ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 + 133,
+	                                         ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 26 + 133,
 	                                         120, 80)
 
 	'--------------------------------------------------------------------------------
 	'Teki Right Arm (Connection Right Side)
 	g_Base.DrawImage(PicSt3_Fbs0_7.Image,
 	                                         CInt(ch_Teki1_1_Px(ti1_1) - 30 - 45 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) - 13),
-	                                         ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101,
+	                                         ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 101,
 	                                         90, 180)
 
 	Dim g2_Rad2 As Graphics
@@ -147,7 +145,7 @@ Partial Public Class Form1
  ' its top plus 30. Keep these offsets matched to the DrawImage rectangle or the part will swing
  ' off its joint.
  Dim pt2 As New Point(ch_Teki1_1_Px(ti1_1) - 30 - 45 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
-                        - 13 + 20 + 25, ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101 + 67 + 30)
+                        - 13 + 20 + 25, ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 101 + 67 + 30)
 	
  	' Matrix.RotateAt takes degrees, so Rt1_10 = 20 turns this arm by -30 degrees. The left arm at
  	' 216 uses +1.5, which mirrors the swing, so keep both factors equal in size.
@@ -162,7 +160,7 @@ Partial Public Class Form1
   g2_Rad2.DrawImage(PicSt3_Fbs0_12.Image,
                     CInt(ch_Teki1_1_Px(ti1_1) - 30 - 45 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
                     - 13 + 20),
-                    ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101 + 67,
+                    ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 101 + 67,
                     50, 60)
 
 
@@ -174,7 +172,7 @@ Partial Public Class Form1
    g2_Rad2.DrawImage(PicSt3_Fbs0_13.Image,
                      CInt(ch_Teki1_1_Px(ti1_1) - 30 - 45 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
                      - 13 + 20 + 8),
-                     ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101 + 67 + 36 - Rnd.Next(12),
+                     ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 101 + 67 + 36 - Rnd.Next(12),
                      34, 50)
 	Else
     ' The Else branch must keep the same offsets as the jitter branch minus the random term, or
@@ -182,7 +180,7 @@ Partial Public Class Form1
     g2_Rad2.DrawImage(PicSt3_Fbs0_13.Image,
                       CInt(ch_Teki1_1_Px(ti1_1) - 30 - 45 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
                       - 13 + 20 + 8),
-                      ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101 + 67 + 36,
+                      ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 101 + 67 + 36,
                       34, 50)
 	End If
    
@@ -192,7 +190,7 @@ Partial Public Class Form1
     'Left Arm (Connection Left Side) Main
    g_Base.DrawImage(PicSt3_Fbs0_7.Image,
                                             CInt(ch_Teki1_1_Px(ti1_1) - 30 + 45 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) + 13),
-                                            ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101,
+                                            ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 101,
                                             90, 180)
 
 	Dim g5_Rad1 As Graphics
@@ -201,7 +199,7 @@ Partial Public Class Form1
 		System.Drawing.Drawing2D.Matrix
 
     Dim pt5 As New Point(ch_Teki1_1_Px(ti1_1) - 30 + 45 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
-                         + 13 + 20 + 25, ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101 + 67 + 30)
+                         + 13 + 20 + 25, ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 101 + 67 + 30)
 	
 	' This is the same pivot scheme as the other arm, mirrored in x.
 	mx5.RotateAt(1.5 * ch_Teki1_1_Rt1_10(ti1_1), pt5)
@@ -212,7 +210,7 @@ Partial Public Class Form1
    g5_Rad1.DrawImage(PicSt3_Fbs0_12.Image,
                      CInt(ch_Teki1_1_Px(ti1_1) - 30 + 45 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
                      + 13 + 20),
-                     ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101 + 67,
+                     ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 101 + 67,
                      50, 60)
 
 	 
@@ -223,13 +221,13 @@ Partial Public Class Form1
    g5_Rad1.DrawImage(PicSt3_Fbs0_13.Image,
                      CInt(ch_Teki1_1_Px(ti1_1) - 30 + 45 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
                      + 13 + 20 + 8),
-                     ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101 + 67 + 36 - Rnd.Next(12),
+                     ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 101 + 67 + 36 - Rnd.Next(12),
                      34, 50)
 	Else
    g5_Rad1.DrawImage(PicSt3_Fbs0_13.Image,
                      CInt(ch_Teki1_1_Px(ti1_1) - 30 + 45 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
                      + 13 + 20 + 8),
-                     ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101 + 67 + 36,
+                     ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 101 + 67 + 36,
                      34, 50)
 	End If
    		                
@@ -238,25 +236,25 @@ Partial Public Class Form1
    g_Base.DrawImage(PicSt3_Fbs0_6_Bkf00.Image,
                                             CInt(ch_Teki1_1_Px(ti1_1) - 30 - 45 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
                                             - 13 - 15 + 16 + 44 - 4.4 * ch_Teki1_1_BkfCnt1_1(ti1_1)),
-                                            ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101 - 56 + 18 - 17 * ch_Teki1_1_BkfCnt1_1(ti1_1),
+                                            ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 101 - 56 + 18 - 17 * ch_Teki1_1_BkfCnt1_1(ti1_1),
                                             CInt(8.8 * ch_Teki1_1_BkfCnt1_1(ti1_1)), 17 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 
    g_Base.DrawImage(PicSt3_Fbs0_6.Image,
                                             CInt(ch_Teki1_1_Px(ti1_1) - 30 - 45 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
                                             - 13 - 15),
-                                            ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101 - 56,
+                                            ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 101 - 56,
                                             120, 80)
 
    g_Base.DrawImage(PicSt3_Fbs0_6_Bkf00.Image,
                                             CInt(ch_Teki1_1_Px(ti1_1) - 30 + 45 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
                                             + 13 - 15 + 16 + 44 - 4.4 * ch_Teki1_1_BkfCnt1_1(ti1_1)),
-                                            ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101 - 56 + 18 - 17 * ch_Teki1_1_BkfCnt1_1(ti1_1),
+                                            ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 101 - 56 + 18 - 17 * ch_Teki1_1_BkfCnt1_1(ti1_1),
                                             CInt(8.8 * ch_Teki1_1_BkfCnt1_1(ti1_1)), 17 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 
    g_Base.DrawImage(PicSt3_Fbs0_6.Image,
                                             CInt(ch_Teki1_1_Px(ti1_1) - 30 + 45 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
                                             + 13 - 15),
-                                            ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101 - 56,
+                                            ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 101 - 56,
                                             120, 80)
 	
 	'--------------------------------------------------------------------------------
@@ -264,7 +262,7 @@ Partial Public Class Form1
    g_Base.DrawImage(PicSt3_Fbs0_8.Image,
                                             CInt(ch_Teki1_1_Px(ti1_1) - 75 - 90 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
                                             - 3.3 * ch_Teki1_1_Rt1_3(ti1_1) - 60 - 10),
-                                            ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 - 27,
+                                            ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 26 - 27,
                                             180, 90)
 
 	Dim g_Leg_Lft As Graphics
@@ -276,7 +274,7 @@ Partial Public Class Form1
 	' 30. The knee part, 66 wide at +12, also centres on that x.
 	Dim pt_Leg_Lft As New Point(ch_Teki1_1_Px(ti1_1) - 75 - 90 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
 		- 3.3 * ch_Teki1_1_Rt1_3(ti1_1) - 60 - 10 + 45 + 45,
-		   ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 - 27 + 39 + 30)
+		   ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 26 - 27 + 39 + 30)
 	
 	' The left leg turns with +1.5 and the right leg at 329 with -1.5, the opposite of the arms on
 	' the same side.
@@ -288,7 +286,7 @@ Partial Public Class Form1
    g_Leg_Lft.DrawImage(PicSt3_Fbs0_14.Image,
                        CInt(ch_Teki1_1_Px(ti1_1) - 75 - 90 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
                        - 3.3 * ch_Teki1_1_Rt1_3(ti1_1) - 60 - 10 + 45),
-                       ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 - 27 + 39,
+                       ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 26 - 27 + 39,
                        90, 60)
 	 
 	'Leg Thigh Foot Knee (Left Leg)
@@ -298,13 +296,13 @@ Partial Public Class Form1
    g_Leg_Lft.DrawImage(PicSt3_Fbs0_15.Image,
                        CInt(ch_Teki1_1_Px(ti1_1) - 75 - 90 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
                        - 3.3 * ch_Teki1_1_Rt1_3(ti1_1) - 60 - 10 + 45 + 12),
-                       ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 - 27 + 39 + 42 - Rnd.Next(12),
+                       ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 26 - 27 + 39 + 42 - Rnd.Next(12),
                        66, 76)
 	Else
    g_Leg_Lft.DrawImage(PicSt3_Fbs0_15.Image,
                        CInt(ch_Teki1_1_Px(ti1_1) - 75 - 90 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
                        - 3.3 * ch_Teki1_1_Rt1_3(ti1_1) - 60 - 10 + 45 + 12),
-                       ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 - 27 + 39 + 42,
+                       ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 26 - 27 + 39 + 42,
                        66, 76)
 	End If
    
@@ -313,7 +311,7 @@ Partial Public Class Form1
    g_Base.DrawImage(PicSt3_Fbs0_9.Image,
                                             CInt(ch_Teki1_1_Px(ti1_1) - 75 + 90 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
                                             + 3.3 * ch_Teki1_1_Rt1_3(ti1_1) + 60 + 10),
-                                            ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 - 27,
+                                            ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 26 - 27,
                                             180, 90)
 
 	Dim g_Leg_Rgt As Graphics
@@ -323,7 +321,7 @@ Partial Public Class Form1
 
 	Dim pt_Leg_Rgt As New Point(ch_Teki1_1_Px(ti1_1) - 75 + 90 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
 		+ 3.3 * ch_Teki1_1_Rt1_3(ti1_1) + 60 + 10 + 45 + 45,
-		   ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 - 27 + 39 + 30)
+		   ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 26 - 27 + 39 + 30)
 	
 	mx_Leg_Rgt.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(ti1_1), pt_Leg_Rgt)
 	g_Leg_Rgt = Graphics.FromImage(CanvasWork)
@@ -333,7 +331,7 @@ Partial Public Class Form1
    g_Leg_Rgt.DrawImage(PicSt3_Fbs0_14.Image,
                        CInt(ch_Teki1_1_Px(ti1_1) - 75 + 90 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
                        + 3.3 * ch_Teki1_1_Rt1_3(ti1_1) + 60 + 10 + 45),
-                       ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 - 27 + 39,
+                       ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 26 - 27 + 39,
                        90, 60)
 	 
 	'Leg Thigh Foot Knee (Right Leg)
@@ -342,13 +340,13 @@ Partial Public Class Form1
         g_Leg_Rgt.DrawImage(PicSt3_Fbs0_15.Image,
                             CInt(ch_Teki1_1_Px(ti1_1) - 75 + 90 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
                             + 3.3 * ch_Teki1_1_Rt1_3(ti1_1) + 60 + 10 + 45 + 12),
-                            ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 - 27 + 39 + 42 - Rnd.Next(12),
+                            ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 26 - 27 + 39 + 42 - Rnd.Next(12),
                             66, 76)
 	Else
         g_Leg_Rgt.DrawImage(PicSt3_Fbs0_15.Image,
                             CInt(ch_Teki1_1_Px(ti1_1) - 75 + 90 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
                             + 3.3 * ch_Teki1_1_Rt1_3(ti1_1) + 60 + 10 + 45 + 12),
-                            ch_Teki1_1_Py(ti1_1) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 - 27 + 39 + 42,
+                            ch_Teki1_1_Py(ti1_1) - 15 - 19 - 30 - 26 - 27 + 39 + 42,
                             66, 76)
 	End If
                 

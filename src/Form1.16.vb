@@ -1030,12 +1030,12 @@ Partial Public Class Form1
                         ' The pivot is the centre of the 160 x 324 Sfs2_8 (its x plus 80, top plus
                         ' 162). The flame drawn first is 9.8 pixels per count wide, placed at that
                         ' x plus 80 - 4.9 * count, so it stays centred. Its height is
-                        ' ch_Teki1_1_C_V1_Val0_0_0_MAX per count, above a lower edge fixed 41
+                        ' 19 per count, above a lower edge fixed 41
                         ' pixels below Sfs2_8's top.
                         g7_8.Transform = gm7_8 '回転・移動情報をセット
 
                         '画像をキャンバスに描画
-                        g7_8.DrawImage(PicSt2_Sfs2_8_Bkf00.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 - 80 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 31 + 49 - 4.9 * ch_Teki1_1_BkfCnt1_1(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121 + 41 - ch_Teki1_1_C_V1_Val0_0_0_MAX * ch_Teki1_1_BkfCnt1_1(Teki_No), CInt(9.8 * ch_Teki1_1_BkfCnt1_1(Teki_No)), ch_Teki1_1_C_V1_Val0_0_0_MAX * ch_Teki1_1_BkfCnt1_1(Teki_No))
+                        g7_8.DrawImage(PicSt2_Sfs2_8_Bkf00.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 - 80 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 31 + 49 - 4.9 * ch_Teki1_1_BkfCnt1_1(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121 + 41 - 19 * ch_Teki1_1_BkfCnt1_1(Teki_No), CInt(9.8 * ch_Teki1_1_BkfCnt1_1(Teki_No)), 19 * ch_Teki1_1_BkfCnt1_1(Teki_No))
                         ' Sfs2_8 spreads by 1.5 * Rt1_2 only; Rt1_3 and Rt1_4 do not move it.
                         g7_8.DrawImage(PicSt2_Sfs2_8.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 - 80 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121, 160, 324)
 
@@ -1089,7 +1089,7 @@ Partial Public Class Form1
                         g7_10.Transform = gm7_10 '回転・移動情報をセット
 
                         '画像をキャンバスに描画
-                        g7_10.DrawImage(PicSt2_Sfs2_8_Bkf00.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 + 80 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 31 + 49 - 4.9 * ch_Teki1_1_BkfCnt1_1(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121 + 41 - ch_Teki1_1_C_V1_Val0_0_0_MAX * ch_Teki1_1_BkfCnt1_1(Teki_No), CInt(9.8 * ch_Teki1_1_BkfCnt1_1(Teki_No)), ch_Teki1_1_C_V1_Val0_0_0_MAX * ch_Teki1_1_BkfCnt1_1(Teki_No))
+                        g7_10.DrawImage(PicSt2_Sfs2_8_Bkf00.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 + 80 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 31 + 49 - 4.9 * ch_Teki1_1_BkfCnt1_1(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121 + 41 - 19 * ch_Teki1_1_BkfCnt1_1(Teki_No), CInt(9.8 * ch_Teki1_1_BkfCnt1_1(Teki_No)), 19 * ch_Teki1_1_BkfCnt1_1(Teki_No))
                         g7_10.DrawImage(PicSt2_Sfs2_8.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 + 80 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No)), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121, 160, 324)
 
                         '画像をキャンバスに描画 「砲身横から生えるもの」

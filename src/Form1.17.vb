@@ -126,18 +126,14 @@ Partial Public Class Form1
 
             'フッチオン１０体格闘　標準
             '****************★★★★★★★★★★★★★★★★★★
-            If I >= 10 And I <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+            If I >= 10 And I <= 19 Then
 
                 '開閉
                 Teki1_1_Kaihei2_6(I)
 
-                ' ch_Teki1_1_C_V1_Val0_0_0_MAX is the upper slot bound of this block. Further down
-                ' it is also a pixel offset and a stretch factor, for the cannon base y, the robot
-                ' shoulders, arms and sensor beams. Changing it moves those parts as well as
-                ' changing which slots get the cannon. If it reaches 20 or more, those slots draw
-                ' this cannon on top of their own block. Slots 10 to 12 skip Kaihei9_10 and get
-                ' the muzzle image at 115 instead of the raised base pieces at 152.
-                If I >= 13 And I <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                ' Slots 10 to 12 skip Kaihei9_10 and get the muzzle image at 115 instead of the
+                ' raised base pieces at 152.
+                If I >= 13 And I <= 19 Then
                     Teki1_1_Kaihei9_10(I)
                 End If
 
@@ -194,12 +190,12 @@ Partial Public Class Form1
 
 
                 'チェーンキャノンベース
-                g_Base.DrawImage(PicSt3_Hou0_2.Image, ch_Teki1_1_Px(I) - 38, ch_Teki1_1_Py(I) - 15 + ch_Teki1_1_C_V1_Val0_0_0_MAX, 106, 36)
+                g_Base.DrawImage(PicSt3_Hou0_2.Image, ch_Teki1_1_Px(I) - 38, ch_Teki1_1_Py(I) - 15 + 19, 106, 36)
 
                 ' Only slots 13 up to the bound get the raised base. Its exhaust is anchored at
                 ' Py-29 and stretches upward 9 px per count, and the piece drawn next covers that
                 ' anchor.
-                If I >= 13 And I <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                If I >= 13 And I <= 19 Then
                     'チェーンキャノンベース　オプション　ch_Teki1_1_Status
                     g_Base.DrawImage(PicSt3_Hou0_3_Bkf00.Image, ch_Teki1_1_Px(I) - 9, ch_Teki1_1_Py(I) - 15 - 28 + 14 - 9 * ch_Teki1_1_BkfCnt1_1(I), 48, 9 * ch_Teki1_1_BkfCnt1_1(I))
                     g_Base.DrawImage(PicSt3_Hou0_3.Image, ch_Teki1_1_Px(I) - 15, ch_Teki1_1_Py(I) - 15 - 28, 60, 34)
@@ -575,14 +571,11 @@ Partial Public Class Form1
 
                 g_Base.DrawImage(PicSt3_Robo0_0.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15, 50, 60)
 
-                ' The vertical position is offset by ch_Teki1_1_C_V1_Val0_0_0_MAX, as are the side
-                ' pieces, effects, arms and sensors below. Changing that value moves the upper
-                ' body against the legs and head.
-                g_Base.DrawImage(PicSt3_Robo0_4.Image, CInt(ch_Teki1_1_Px(I) - 15 - 30 - 0.5 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 60, 60)
-                g_Base.DrawImage(PicSt3_Robo0_4.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.5 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 60, 60)
+                g_Base.DrawImage(PicSt3_Robo0_4.Image, CInt(ch_Teki1_1_Px(I) - 15 - 30 - 0.5 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 - 19, 60, 60)
+                g_Base.DrawImage(PicSt3_Robo0_4.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.5 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 - 19, 60, 60)
 
-                g_Base.DrawImage(PicSt3_Robo0_9.Image, CInt(ch_Teki1_1_Px(I) - 22 - 37 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 39), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20, 74, 156)
-                g_Base.DrawImage(PicSt3_Robo0_10.Image, CInt(ch_Teki1_1_Px(I) - 22 + 37 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 39), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20, 74, 156)
+                g_Base.DrawImage(PicSt3_Robo0_9.Image, CInt(ch_Teki1_1_Px(I) - 22 - 37 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 39), ch_Teki1_1_Py(I) - 15 - 19 - 45 + 20, 74, 156)
+                g_Base.DrawImage(PicSt3_Robo0_10.Image, CInt(ch_Teki1_1_Px(I) - 22 + 37 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 39), ch_Teki1_1_Py(I) - 15 - 19 - 45 + 20, 74, 156)
 
 
                 '回転エフェクト
@@ -590,19 +583,19 @@ Partial Public Class Form1
                 ' The pivot is the top centre of the 64x180 effect image. The right one at 477
                 ' also pivots on its top centre and uses the same angle, so both turn the same
                 ' way.
-                imageAttributesGouLeft.RotateAt(-1.1 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 17 - 32 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 39 - 17 + 32, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20 + 95))
+                imageAttributesGouLeft.RotateAt(-1.1 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 17 - 32 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 39 - 17 + 32, ch_Teki1_1_Py(I) - 15 - 19 - 45 + 20 + 95))
                 Dim gGouLeft As Graphics = Graphics.FromImage(CanvasWork)
                 gGouLeft.Transform = imageAttributesGouLeft 'Matrix
                 imageAttributesGouLeft.Dispose()
-                gGouLeft.DrawImage(PicSt3_Robo0_11.Image, CInt(ch_Teki1_1_Px(I) - 17 - 32 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 39 - 17), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20 + 95, 64, 180)
+                gGouLeft.DrawImage(PicSt3_Robo0_11.Image, CInt(ch_Teki1_1_Px(I) - 17 - 32 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 39 - 17), ch_Teki1_1_Py(I) - 15 - 19 - 45 + 20 + 95, 64, 180)
                 gGouLeft.Dispose()
                 '回転エフェクト
                 Dim imageAttributesGouRight As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
-                imageAttributesGouRight.RotateAt(-1.1 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 17 + 32 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 39 + 17 + 32, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20 + 95))
+                imageAttributesGouRight.RotateAt(-1.1 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 17 + 32 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 39 + 17 + 32, ch_Teki1_1_Py(I) - 15 - 19 - 45 + 20 + 95))
                 Dim gGouRight As Graphics = Graphics.FromImage(CanvasWork)
                 gGouRight.Transform = imageAttributesGouRight 'Matrix
                 imageAttributesGouRight.Dispose()
-                gGouRight.DrawImage(PicSt3_Robo0_11.Image, CInt(ch_Teki1_1_Px(I) - 17 + 32 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 39 + 17), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20 + 95, 64, 180)
+                gGouRight.DrawImage(PicSt3_Robo0_11.Image, CInt(ch_Teki1_1_Px(I) - 17 + 32 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 39 + 17), ch_Teki1_1_Py(I) - 15 - 19 - 45 + 20 + 95, 64, 180)
                 gGouRight.Dispose()
 
                 '腕左右  Robo0_5  Robo0_6
@@ -610,20 +603,20 @@ Partial Public Class Form1
                 ' Each arm hinges on its inner edge at mid height, Py-25 minus the bound value.
                 ' The left 200-px arm turns about its right end and the right arm about its left
                 ' end, both with the same angle.
-                imageAttributesUdeLeft.RotateAt(1.1 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 85 - 100 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) + 200, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 35))
+                imageAttributesUdeLeft.RotateAt(1.1 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 85 - 100 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) + 200, ch_Teki1_1_Py(I) - 15 - 19 - 45 + 35))
                 Dim gUdeLeft As Graphics = Graphics.FromImage(CanvasWork)
                 gUdeLeft.Transform = imageAttributesUdeLeft 'Matrix
                 imageAttributesUdeLeft.Dispose()
-                gUdeLeft.DrawImage(PicSt3_Robo0_5.Image, CInt(ch_Teki1_1_Px(I) - 85 - 100 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I)), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45, 50 + 50 + 50 + 50, 25 + 25 + 20)
+                gUdeLeft.DrawImage(PicSt3_Robo0_5.Image, CInt(ch_Teki1_1_Px(I) - 85 - 100 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I)), ch_Teki1_1_Py(I) - 15 - 19 - 45, 50 + 50 + 50 + 50, 25 + 25 + 20)
                 gUdeLeft.Dispose()
 
                 '腕左右  Robo0_5  Robo0_6
                 Dim imageAttributesUdeRight As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
-                imageAttributesUdeRight.RotateAt(1.1 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 85 + 100 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 35))
+                imageAttributesUdeRight.RotateAt(1.1 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 85 + 100 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I), ch_Teki1_1_Py(I) - 15 - 19 - 45 + 35))
                 Dim gUdeRight As Graphics = Graphics.FromImage(CanvasWork)
                 gUdeRight.Transform = imageAttributesUdeRight 'Matrix
                 imageAttributesUdeRight.Dispose()
-                gUdeRight.DrawImage(PicSt3_Robo0_6.Image, CInt(ch_Teki1_1_Px(I) - 85 + 100 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I)), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45, 50 + 50 + 50 + 50, 25 + 25 + 20)
+                gUdeRight.DrawImage(PicSt3_Robo0_6.Image, CInt(ch_Teki1_1_Px(I) - 85 + 100 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I)), ch_Teki1_1_Py(I) - 15 - 19 - 45, 50 + 50 + 50 + 50, 25 + 25 + 20)
                 gUdeRight.Dispose()
 
                 '頭側面
@@ -645,16 +638,15 @@ Partial Public Class Form1
                 Dim imageAttributesSens_Bullet As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' The pivot is the sensor's horizontal centre, 45 px in from its left edge, and 94
                 ' px below its top. The beam exhaust drawn next is 5.4*BkfCnt1_1 wide, centred on
-                ' that x. Its height is ch_Teki1_1_C_V1_Val0_0_0_MAX times the count, growing
-                ' upward from Py-84 minus that value.
-                imageAttributesSens_Bullet.RotateAt(1.2 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 45, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 94))
+                ' that x. Its height is 19 times the count, growing upward from Py-84 minus 19.
+                imageAttributesSens_Bullet.RotateAt(1.2 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 45, ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 94))
                 Dim g_Sens_Bullet As Graphics = Graphics.FromImage(CanvasWork)
                 g_Sens_Bullet.Transform = imageAttributesSens_Bullet 'Matrix
                 imageAttributesSens_Bullet.Dispose()
                 'センサーピーム　0_0
                 '****************★★★★★★★★★★★★★
-                g_Sens_Bullet.DrawImage(PicSt3_Robo0_8_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 18 + 27 - ch_Teki1_1_BkfCnt1_1(I) * 2.7), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX * (ch_Teki1_1_BkfCnt1_1(I)), CInt(2.7 * 2 * (ch_Teki1_1_BkfCnt1_1(I))), ch_Teki1_1_C_V1_Val0_0_0_MAX * (ch_Teki1_1_BkfCnt1_1(I)))
-                g_Sens_Bullet.DrawImage(PicSt3_Robo0_8.Image, CInt(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I)), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59, 30 + 30 + 30, 50 + 50 + 50 + 50)
+                g_Sens_Bullet.DrawImage(PicSt3_Robo0_8_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 18 + 27 - ch_Teki1_1_BkfCnt1_1(I) * 2.7), ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 35 - 19 * (ch_Teki1_1_BkfCnt1_1(I)), CInt(2.7 * 2 * (ch_Teki1_1_BkfCnt1_1(I))), 19 * (ch_Teki1_1_BkfCnt1_1(I)))
+                g_Sens_Bullet.DrawImage(PicSt3_Robo0_8.Image, CInt(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I)), ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59, 30 + 30 + 30, 50 + 50 + 50 + 50)
                 g_Sens_Bullet.Dispose()
 
                 '脚　上下   タワー先端左右に稼働
@@ -663,19 +655,19 @@ Partial Public Class Form1
                 ' Same pivot as the sensor but the opposite angle, so this part and the sensor
                 ' counter-rotate about one point. The 50-px part at +20 and the 24-px flame at +33
                 ' are both centred on that pivot.
-                imageAttributes_L.RotateAt(-1.2 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 45, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 94))
+                imageAttributes_L.RotateAt(-1.2 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 45, ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 94))
                 Dim g_L As Graphics = Graphics.FromImage(CanvasWork)
                 g_L.Transform = imageAttributes_L 'Matrix
                 imageAttributes_L.Dispose()
 
-                g_L.DrawImage(PicSt3_Robo0_12.Image, CInt(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 20), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 72, 25 + 25, 30 + 30)
+                g_L.DrawImage(PicSt3_Robo0_12.Image, CInt(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 20), ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 72, 25 + 25, 30 + 30)
 
                 'センサー３D
                 'ミサイル同調ON
                 If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
-                    g_L.DrawImage(PicSt3_Robo0_13.Image, CInt(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 20 + 13), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 72 + 25 - Rnd.Next(12), 12 + 12, 35 + 35)
+                    g_L.DrawImage(PicSt3_Robo0_13.Image, CInt(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 20 + 13), ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 72 + 25 - Rnd.Next(12), 12 + 12, 35 + 35)
                 Else
-                    g_L.DrawImage(PicSt3_Robo0_13.Image, CInt(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 20 + 13), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 72 + 25, 12 + 12, 35 + 35)
+                    g_L.DrawImage(PicSt3_Robo0_13.Image, CInt(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 20 + 13), ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 72 + 25, 12 + 12, 35 + 35)
                 End If
                 g_L.Dispose()
 
@@ -683,32 +675,32 @@ Partial Public Class Form1
                 Dim imageAttributesSens_BulletR As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' The right sensor uses the same layout from Px+15 plus the spread, with the same
                 ' angle sign as the left sensor.
-                imageAttributesSens_BulletR.RotateAt(1.2 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 45, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 94))
+                imageAttributesSens_BulletR.RotateAt(1.2 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 45, ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 94))
                 Dim g_Sens_BulletR As Graphics = Graphics.FromImage(CanvasWork)
                 g_Sens_BulletR.Transform = imageAttributesSens_BulletR 'Matrix
                 imageAttributesSens_BulletR.Dispose()
                 'センサーピーム　0_0
-                g_Sens_BulletR.DrawImage(PicSt3_Robo0_8_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 18 + 27 - ch_Teki1_1_BkfCnt1_1(I) * 2.7), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX * (ch_Teki1_1_BkfCnt1_1(I)), CInt(2.7 * 2 * (ch_Teki1_1_BkfCnt1_1(I))), ch_Teki1_1_C_V1_Val0_0_0_MAX * (ch_Teki1_1_BkfCnt1_1(I)))
-                g_Sens_BulletR.DrawImage(PicSt3_Robo0_8.Image, CInt(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I)), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59, 30 + 30 + 30, 50 + 50 + 50 + 50)
+                g_Sens_BulletR.DrawImage(PicSt3_Robo0_8_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 18 + 27 - ch_Teki1_1_BkfCnt1_1(I) * 2.7), ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 35 - 19 * (ch_Teki1_1_BkfCnt1_1(I)), CInt(2.7 * 2 * (ch_Teki1_1_BkfCnt1_1(I))), 19 * (ch_Teki1_1_BkfCnt1_1(I)))
+                g_Sens_BulletR.DrawImage(PicSt3_Robo0_8.Image, CInt(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I)), ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59, 30 + 30 + 30, 50 + 50 + 50 + 50)
                 g_Sens_BulletR.Dispose()
 
                 '脚　上下   タワー先端左右に稼働
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★★★
                 Dim imageAttributes_R As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' Counter-rotates against the right sensor, as 519 does on the left.
-                imageAttributes_R.RotateAt(-1.2 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 45, ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 94))
+                imageAttributes_R.RotateAt(-1.2 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 45, ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 94))
                 Dim gR As Graphics = Graphics.FromImage(CanvasWork)
                 gR.Transform = imageAttributes_R 'Matrix
                 imageAttributes_R.Dispose()
 
-                gR.DrawImage(PicSt3_Robo0_12.Image, CInt(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 20), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 72, 25 + 25, 30 + 30)
+                gR.DrawImage(PicSt3_Robo0_12.Image, CInt(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 20), ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 72, 25 + 25, 30 + 30)
 
                 'センサー３D
                 'ミサイル同調ON
                 If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
-                    gR.DrawImage(PicSt3_Robo0_13.Image, CInt(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 20 + 13), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 72 + 25 - Rnd.Next(12), 12 + 12, 35 + 35)
+                    gR.DrawImage(PicSt3_Robo0_13.Image, CInt(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 20 + 13), ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 72 + 25 - Rnd.Next(12), 12 + 12, 35 + 35)
                 Else
-                    gR.DrawImage(PicSt3_Robo0_13.Image, CInt(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 20 + 13), ch_Teki1_1_Py(I) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 72 + 25, 12 + 12, 35 + 35)
+                    gR.DrawImage(PicSt3_Robo0_13.Image, CInt(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 20 + 13), ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 72 + 25, 12 + 12, 35 + 35)
                 End If
                 gR.Dispose()
 

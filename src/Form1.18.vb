@@ -74,7 +74,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_Bakuhatuen1_1_0_y(i0, i1) =
                                 ch_Teki1_1_Py(i0) + 15
                             End If
-                            If i0 >= 15 And i0 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If i0 >= 15 And i0 <= 19 Then
                                 ch_Teki1_1_Bakuhatuen1_1_0_x(i0, i1) =
                                 ch_Teki1_1_Px(i0) + 15 - ch_Back1_0_0_Obj00_Rt1_2
                                 ch_Teki1_1_Bakuhatuen1_1_0_y(i0, i1) =
@@ -88,7 +88,7 @@ Partial Public Class Form1
                             End If
                         ElseIf m_Back_No = 3 Then
 
-                            If i0 >= 10 And i0 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If i0 >= 10 And i0 <= 19 Then
 
                                 ch_Teki1_1_Bakuhatuen1_1_0_x(i0, i1) =
                             ch_Teki1_1_Px(i0) + 15 + ch_Back1_0_0_Obj00_Rt1_2
@@ -434,10 +434,7 @@ Partial Public Class Form1
                     PutTeki1_1p(18, (B270 - 30) / 2 - 380 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1300 Then
-                    ' Slot 19 is passed through ch_Teki1_1_C_V1_Val0_0_0_MAX. That constant also
-                    ' closes the 15-19 and 10-19 slot ranges in the explosion spawn, so changing
-                    ' it affects both places.
-                    PutTeki1_1p(ch_Teki1_1_C_V1_Val0_0_0_MAX,
+                    PutTeki1_1p(19,
                                (B270 - 30) / 2 + 380 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1350 Then
@@ -476,7 +473,7 @@ Partial Public Class Form1
                     PutTeki1_1p(18, (B270 - 30) / 2 - 700 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1300 Then
-                    PutTeki1_1p(ch_Teki1_1_C_V1_Val0_0_0_MAX,
+                    PutTeki1_1p(19,
                                (B270 - 30) / 2 + 700 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1350 Then

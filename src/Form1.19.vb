@@ -47,9 +47,7 @@ Partial Public Class Form1
 			
 			If m_GameTime = 1600 Then
 				PutTeki1_1p(18, CInt((B270 - 30) / 2 + WG - 230), -300, 4, 4)
-				' ch_Teki1_1_C_V1_Val0_0_0_MAX is 19, so this is slot 19 in the 18/19 pair.
-				' Changing that constant moves this enemy to another slot.
-				PutTeki1_1p(ch_Teki1_1_C_V1_Val0_0_0_MAX, CInt((B270 - 30) / 2 + WG + 230), -300, 4, 4)
+				PutTeki1_1p(19, CInt((B270 - 30) / 2 + WG + 230), -300, 4, 4)
 			End If
 			
 			If m_GameTime = 1700 Then
@@ -172,8 +170,8 @@ Partial Public Class Form1
 			' check is independent of its position.
 			If m_GameTime = 1050 Then PutTeki1_1p(17, CInt((B270 - 30) / 2 + WG + 150), -300, 4, 4)
 			If m_GameTime = 1100 Then PutTeki1_1p(18, CInt((B270 - 30) / 2 + WG + 150 - 80), -300, 4, 4)
-			' Slot 19 via the constant, which pairs with slots 17 and 18 on the right-hand side.
-			If m_GameTime = 1100 Then PutTeki1_1p(ch_Teki1_1_C_V1_Val0_0_0_MAX, CInt((B270 - 30) / 2 + WG + 150 + 100), -300, 4, 4)
+			' Slot 19 pairs with slots 17 and 18 on the right-hand side.
+			If m_GameTime = 1100 Then PutTeki1_1p(19, CInt((B270 - 30) / 2 + WG + 150 + 100), -300, 4, 4)
 			
 			If m_GameTime = 1200 Then PutTeki1_1p(20, CInt((B270 - 30) / 2 + WG), -300, 4, 4)
 			If m_GameTime = 1250 Then PutTeki1_1p(21, CInt((B270 - 30) / 2 + WG - 240), -300, 4, 4)
@@ -283,8 +281,8 @@ Partial Public Class Form1
 				If m_GameTime = 1400 Then PutTeki1_1p(18, CInt((B270 - 30) / 2 - 380 + WG), 300, 4, 4)
 				
 				
-				' Slot 19 via the constant, mirroring slot 16 on the opposite side.
-				If m_GameTime = 1300 Then PutTeki1_1p(ch_Teki1_1_C_V1_Val0_0_0_MAX, CInt((B270 - 30) / 2 + 380 + WG), 300, 4, 4)
+				' Slot 19 mirrors slot 16 on the opposite side.
+				If m_GameTime = 1300 Then PutTeki1_1p(19, CInt((B270 - 30) / 2 + 380 + WG), 300, 4, 4)
 				If m_GameTime = 1350 Then PutTeki1_1p(20, CInt((B270 - 30) / 2 + 380 + WG), 300, 4, 4)
 				If m_GameTime = 1400 Then PutTeki1_1p(21, CInt((B270 - 30) / 2 + 380 + WG), 300, 4, 4)
 				
@@ -305,7 +303,7 @@ Partial Public Class Form1
 				If m_GameTime = 1400 Then PutTeki1_1p(18, CInt((B270 - 30) / 2 - 700 + WG), 300, 4, 4)
 				
 				
-				If m_GameTime = 1300 Then PutTeki1_1p(ch_Teki1_1_C_V1_Val0_0_0_MAX, CInt((B270 - 30) / 2 + 700 + WG), 300, 4, 4)
+				If m_GameTime = 1300 Then PutTeki1_1p(19, CInt((B270 - 30) / 2 + 700 + WG), 300, 4, 4)
 				If m_GameTime = 1350 Then PutTeki1_1p(20, CInt((B270 - 30) / 2 + 700 + WG), 300, 4, 4)
 				If m_GameTime = 1400 Then PutTeki1_1p(21, CInt((B270 - 30) / 2 + 700 + WG), 300, 4, 4)
 				

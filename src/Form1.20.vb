@@ -362,7 +362,6 @@ Partial Public Class Form1
         '新しくオブジェクトを出現させる
         '配列を初期化する
         For ie0 As Integer = 0 To 64
-            ' This column bound is fixed at 39 and does not follow the V1 MAX.
             For ie1 As Integer = 0 To 39
                 'Values Val0 0 方向のみ
                 ch_Teki1_1_C_V2_Val0_0_0_x(ie0, ie1) = B270 + 2550

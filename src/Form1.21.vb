@@ -13,10 +13,10 @@ Partial Public Class Form1
 		If ch_Teki1_1_C_V2_Val0_0_0_active(Kazu0, Kazu1) = 0 Then
 			'-----1|---------------------------------------------------------------------------|
 			If m_Back_No = 1 Then
-				' Slots 0..MAX (0..19) form the left fan and 20..39 the mirrored right fan. With
+				' Slots 0..19 form the left fan and 20..39 the mirrored right fan. With
 				' Rt1_2 = Rt1_3 = 0, the left start is Px-15, the right is Px+45, and y is Py+112.
 				If Kazu0 >= 28 And Kazu0 <= 30 Then
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_C_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(Kazu0) - 2.5 * ch_Teki1_1_Rt1_3(Kazu0) + 30
 						ch_Teki1_1_C_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 25 - 38 + 70 - 7 * ch_Teki1_1_Rt1_3(Kazu0) + 120
 					End If
@@ -26,7 +26,7 @@ Partial Public Class Form1
 					End If
 				End If
 				If Kazu0 >= 31 And Kazu0 <= 37 Then
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_C_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(Kazu0) - 2.5 * ch_Teki1_1_Rt1_3(Kazu0) + 30
 						' Here y uses Rt1_4 while x still uses Rt1_3.
 						ch_Teki1_1_C_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 25 - 38 + 70 - 7 * ch_Teki1_1_Rt1_4(Kazu0) + 120
@@ -37,7 +37,7 @@ Partial Public Class Form1
 					End If
 				End If
 				If Kazu0 >= 41 And Kazu0 <= 43 Then
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_C_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 20 - 35 - 0.8 * ch_Teki1_1_Rt1_2(Kazu0) - 2.2 * ch_Teki1_1_Rt1_3(Kazu0) + 35
 						ch_Teki1_1_C_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 51 + 140
 					End If
@@ -50,7 +50,7 @@ Partial Public Class Form1
 			'----------------------------------------------------------------------------------|
 			If m_Back_No = 2 Then
 				If Kazu0 = 15 Then
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_C_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(Kazu0) - 2.5 * ch_Teki1_1_Rt1_3(Kazu0) + 30
 						ch_Teki1_1_C_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 25 - 38 + 70 - 7 * ch_Teki1_1_Rt1_3(Kazu0) + 120
 					End If
@@ -60,7 +60,7 @@ Partial Public Class Form1
 					End If
 				End If
 				If Kazu0 >= 37 And Kazu0 <= 40 Then
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_C_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 10 - 25 - 0.3 * ch_Teki1_1_Rt1_2(Kazu0) + 25
 						ch_Teki1_1_C_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 + 16 + 60
 					End If
@@ -70,7 +70,7 @@ Partial Public Class Form1
 					End If
 				End If
 				If Kazu0 = 56 Then
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						' These start points are fixed at Px+3 and Px+27, 24 apart, with y at
 						' Py+160, and are not offset by Rt1_2.
 						ch_Teki1_1_C_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 20 + 35 - 12
@@ -85,7 +85,7 @@ Partial Public Class Form1
 			'-----3|---------------------------------------------------------------------------|
 			If m_Back_No = 3 Then
 				If Kazu0 >= 41 And Kazu0 <= 44 Then
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_C_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 5 - 20 - 0.2 * ch_Teki1_1_Rt1_2(Kazu0) + 20
 						ch_Teki1_1_C_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 + 38 + 48
 					End If
@@ -95,15 +95,14 @@ Partial Public Class Form1
 					End If
 				End If
 				If Kazu0 = 56 Then
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_C_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 30 - 45 - 1.2 * ch_Teki1_1_Rt1_2(Kazu0) - 13 + 45
-						' MAX is part of this y offset, so changing the fan size also moves the
-						' start point: Py-15-19-30-101+180 = Py+15.
-						ch_Teki1_1_C_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101 + 180
+						' Start point: Py-15-19-30-101+180 = Py+15.
+						ch_Teki1_1_C_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 30 - 101 + 180
 					End If
 					If Kazu1 >= 20 And Kazu1 <= 39 Then
 						ch_Teki1_1_C_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 30 + 45 + 1.2 * ch_Teki1_1_Rt1_2(Kazu0) + 13 + 45
-						ch_Teki1_1_C_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101 + 180
+						ch_Teki1_1_C_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 30 - 101 + 180
 					End If
 				End If
 			End If
@@ -148,11 +147,10 @@ Partial Public Class Form1
 			' And binds tighter than Or, so this reads as 28..37 or 41..43.
 			If Kazu0 >= 28 And Kazu0 <= 37 Or Kazu0 >= 41 And Kazu0 <= 43 Then
 				Dim i0 As Integer
-				For i0 = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i0 = 0 To 19
 					SetPtn5Teki1_1_C_V2_Val0_0_0(Kazu0, i0)
 				Next i0
-				' 5*5*2*2-5 = 95 = 5*19, the firing tick of the last pair, so one wave spans 95
-				' calls. Changing the spacing of 5 or MAX means changing this limit too.
+				' 5*5*2*2-5 = 95 = 5*19, the firing tick of the last pair, so one wave spans 95 calls.
 				If ch_Teki1_1_C_V2_Val0_0_0_cnt(Kazu0) >= 5 * 5 * 2 * 2 - 5 Then
 					ch_Teki1_1_C_V2_Val0_0_0_cnt(Kazu0) = 0
 				End If
@@ -162,7 +160,7 @@ Partial Public Class Form1
 		If m_Back_No = 2 Then
 			If Kazu0 = 15 Or Kazu0 >= 37 And Kazu0 <= 40 Or Kazu0 = 56 Then
 				Dim i0 As Integer
-				For i0 = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i0 = 0 To 19
 					SetPtn5Teki1_1_C_V2_Val0_0_0(Kazu0, i0)
 				Next i0
 				If ch_Teki1_1_C_V2_Val0_0_0_cnt(Kazu0) >= 5 * 5 * 2 * 2 - 5 Then
@@ -174,7 +172,7 @@ Partial Public Class Form1
 		If m_Back_No = 3 Then
 			If Kazu0 >= 41 And Kazu0 <= 44 Or Kazu0 = 56 Then
 				Dim i0 As Integer
-				For i0 = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i0 = 0 To 19
 					SetPtn5Teki1_1_C_V2_Val0_0_0(Kazu0, i0)
 				Next i0
 				If ch_Teki1_1_C_V2_Val0_0_0_cnt(Kazu0) >= 5 * 5 * 2 * 2 - 5 Then
@@ -242,7 +240,7 @@ Partial Public Class Form1
 					'-----1|---------------------------------------------------------------------------|
 					If m_Back_No = 1 Then
 						If i0 >= 28 And i0 <= 30 Then
-							If i1 >= 0 And i1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+							If i1 >= 0 And i1 <= 19 Then
 								Move_Ptn_No1_Teki1_1_C_V2_Val0_0_0(i0, i1, 90, 1 * 0.8, 1 * 0.8)
 							End If
 							If i1 >= 20 And i1 <= 39 Then
@@ -250,7 +248,7 @@ Partial Public Class Form1
 							End If
 						End If
 						If i0 >= 31 And i0 <= 37 Then
-							If i1 >= 0 And i1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+							If i1 >= 0 And i1 <= 19 Then
 								Move_Ptn_No1_Teki1_1_C_V2_Val0_0_0(i0, i1, 90, 1 * 0.7 + 0.5, 1 * 0.7 + 0.5)
 							End If
 							If i1 >= 20 And i1 <= 39 Then
@@ -258,7 +256,7 @@ Partial Public Class Form1
 							End If
 						End If
 						If i0 >= 41 And i0 <= 43 Then
-							If i1 >= 0 And i1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+							If i1 >= 0 And i1 <= 19 Then
 								Move_Ptn_No1_Teki1_1_C_V2_Val0_0_0(i0, i1, 90, 1 * 0.7 * 2, 1 * 0.7 * 2)
 							End If
 							If i1 >= 20 And i1 <= 39 Then
@@ -269,7 +267,7 @@ Partial Public Class Form1
 					'-----2|---------------------------------------------------------------------------|
 					If m_Back_No = 2 Then
 						If i0 = 15 Then
-							If i1 >= 0 And i1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+							If i1 >= 0 And i1 <= 19 Then
 								Move_Ptn_No1_Teki1_1_C_V2_Val0_0_0(i0, i1, 90, -1 * 0.8, -1 * 0.8)
 							End If
 							If i1 >= 20 And i1 <= 39 Then
@@ -277,7 +275,7 @@ Partial Public Class Form1
 							End If
 						End If
 						If i0 >= 37 And i0 <= 40 Then
-							If i1 >= 0 And i1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+							If i1 >= 0 And i1 <= 19 Then
 								Move_Ptn_No1_Teki1_1_C_V2_Val0_0_0(i0, i1, 90, 1 * 0.8, 1 * 0.8)
 							End If
 							If i1 >= 20 And i1 <= 39 Then
@@ -285,7 +283,7 @@ Partial Public Class Form1
 							End If
 						End If
 						If i0 = 56 Then
-							If i1 >= 0 And i1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+							If i1 >= 0 And i1 <= 19 Then
 								' The zigzag mover sends the left half between 135 and 45 degrees
 								' and the right half between 45 and 135, so the halves swing
 								' opposite ways. At 135 degrees and speed 12, a tick moves about
@@ -300,7 +298,7 @@ Partial Public Class Form1
 					'-----3|---------------------------------------------------------------------------|
 					If m_Back_No = 3 Then
 						If i0 >= 41 And i0 <= 44 Then
-							If i1 >= 0 And i1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+							If i1 >= 0 And i1 <= 19 Then
 								Move_Ptn_No1_Teki1_1_C_V2_Val0_0_0(i0, i1, 90, 1 * 0.8, 1 * 0.8)
 							End If
 							If i1 >= 20 And i1 <= 39 Then
@@ -308,7 +306,7 @@ Partial Public Class Form1
 							End If
 						End If
 						If i0 = 56 Then
-							If i1 >= 0 And i1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+							If i1 >= 0 And i1 <= 19 Then
 								Move_Ptn_No1_Teki1_1_C_V2_Val0_0_0(i0, i1, 90, -1 * 1.2, -1 * 1.2)
 							End If
 							If i1 >= 20 And i1 <= 39 Then

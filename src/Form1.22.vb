@@ -178,14 +178,12 @@ Partial Public Class Form1
 
             If m_Back_No = 2 Then
                 If Kazu0 >= 37 And Kazu0 <= 40 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Left-hand spawn point. The constants reduce to x = Px - 35 - 1.5*Rt1_2
                         ' and y = Py + 19.
                         ch_Teki1_1_C_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 35 - 50 - 1.5 * ch_Teki1_1_Rt1_2(Kazu0) + 50
                         ch_Teki1_1_C_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 55 - 83 + 172
                     End If
-                    ' This block runs after the left-hand one. If MAX is 20 or more, a slot in
-                    ' both ranges gets the right-hand position.
                     If Kazu1 >= 20 And Kazu1 <= 39 Then
                         ' Right-hand spawn point, x = Px + 65 + 1.5*Rt1_2. With Rt1_2 = 0 the two
                         ' sides start 100 px apart.
@@ -197,7 +195,7 @@ Partial Public Class Form1
 
             If m_Back_No = 3 Then
                 If Kazu0 >= 41 And Kazu0 <= 45 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Reduces to x = Px - 15 - 0.8*Rt1_2 - 3.1*Rt1_3 and y = Py + 54. The
                         ' right-hand twin below mirrors this about Px + 15, so with both Rt values
                         ' at 0 the two sides start 60 px apart.
@@ -266,7 +264,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
             If Kazu0 >= 37 And Kazu0 <= 40 Then
 
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
 
                     SetPtn5Teki1_1_C_V2_Val1_0_0(Kazu0, i)
 
@@ -283,7 +281,7 @@ Partial Public Class Form1
         If m_Back_No = 3 Then
             If Kazu0 >= 41 And Kazu0 <= 45 Then
 
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn5Teki1_1_C_V2_Val1_0_0(Kazu0, i)
                 Next
 
@@ -347,7 +345,7 @@ Partial Public Class Form1
 
                     If m_Back_No = 2 Then
                         If ie0 >= 37 And ie0 <= 40 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 ' The left and right sides turn by opposite amounts, so the two
                                 ' streams curve as mirror images.
                                 Move_Ptn_No1_Teki1_1_C_V2_Val1_0_0(ie0, ie1, 90, -0.8, -0.8)
@@ -360,7 +358,7 @@ Partial Public Class Form1
 
                     If m_Back_No = 3 Then
                         If ie0 >= 41 And ie0 <= 45 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_C_V2_Val1_0_0(ie0, ie1, 90, 1.5, 1.5)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then

@@ -19,7 +19,7 @@ Partial Public Class Form1
             ' Stage 1 fires for groups 0-27 and 31-37. Groups 28-30 are skipped here, as they are
             ' on every stage that lists ranges.
             If (Kazu0 >= 0 And Kazu0 <= 27) Or (Kazu0 >= 31 And Kazu0 <= 37) Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn5Teki1_1_C_V3_Val0_0_0(Kazu0, i)
                 Next i
 
@@ -31,7 +31,7 @@ Partial Public Class Form1
 
         If (m_Back_No = 2) Then
             If (Kazu0 >= 0 And Kazu0 <= 27) Or (Kazu0 >= 31 And Kazu0 <= 36) Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn5Teki1_1_C_V3_Val0_0_0(Kazu0, i)
                 Next i
 
@@ -42,7 +42,7 @@ Partial Public Class Form1
         If (m_Back_No = 3) Then
             ' Stage 3 is the only stage with one unbroken range of groups.
             If (Kazu0 >= 0 And Kazu0 <= 35) Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn5Teki1_1_C_V3_Val0_0_0(Kazu0, i)
                 Next i
 
@@ -69,7 +69,7 @@ Partial Public Class Form1
                     ' The first line sets the heading for slots 0-19 (centre arm). The next two
                     ' lines set slots 20-39 and 40-59, offset by +8 and -8 degrees. Example: Mr1_1
                     ' = 30 gives 30, 38 and 22 degrees, converted to radians.
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (0 + ch_Teki1_1_Mr1_1(Kazu0)) * Math.PI / 180
+                    If (Kazu1 >= 0 And Kazu1 <= 19) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (0 + ch_Teki1_1_Mr1_1(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 20 And Kazu1 <= 39) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (8 + ch_Teki1_1_Mr1_1(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 40 And Kazu1 <= 59) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (-8 + ch_Teki1_1_Mr1_1(Kazu0)) * Math.PI / 180
                 End If
@@ -80,7 +80,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 + 46 + 66 * Math.Sin((90 + ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     End If
 
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If (Kazu1 >= 0 And Kazu1 <= 19) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 20 And Kazu1 <= 39) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (98 + ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 40 And Kazu1 <= 59) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (82 + ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                 End If
@@ -91,7 +91,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 + 46 + 66 * Math.Sin((270 + ch_Teki1_1_Mr1_1(Kazu0)) * Math.PI / 180)
                     End If
 
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (270 + ch_Teki1_1_Mr1_1(Kazu0)) * Math.PI / 180
+                    If (Kazu1 >= 0 And Kazu1 <= 19) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (270 + ch_Teki1_1_Mr1_1(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 20 And Kazu1 <= 39) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (278 + ch_Teki1_1_Mr1_1(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 40 And Kazu1 <= 59) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (262 + ch_Teki1_1_Mr1_1(Kazu0)) * Math.PI / 180
                 End If
@@ -104,7 +104,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 + 66 + 322
                     End If
 
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.2 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If (Kazu1 >= 0 And Kazu1 <= 19) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.2 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 20 And Kazu1 <= 39) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (98 + 1.2 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 40 And Kazu1 <= 59) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (82 + 1.2 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                 End If
@@ -119,7 +119,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 + 49 + 72 * Math.Sin((0 + ch_Teki1_1_Mr1_1(Kazu0)) * Math.PI / 180)
                     End If
 
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (0 + ch_Teki1_1_Mr1_1(Kazu0)) * Math.PI / 180
+                    If (Kazu1 >= 0 And Kazu1 <= 19) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (0 + ch_Teki1_1_Mr1_1(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 20 And Kazu1 <= 39) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (20 + ch_Teki1_1_Mr1_1(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 40 And Kazu1 <= 59) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (-20 + ch_Teki1_1_Mr1_1(Kazu0)) * Math.PI / 180
                 End If
@@ -130,7 +130,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 + 49 + 72 * Math.Sin((90 + ch_Teki1_1_Mr1_1(Kazu0)) * Math.PI / 180)
                     End If
 
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + ch_Teki1_1_Mr1_1(Kazu0)) * Math.PI / 180
+                    If (Kazu1 >= 0 And Kazu1 <= 19) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + ch_Teki1_1_Mr1_1(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 20 And Kazu1 <= 39) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (110 + ch_Teki1_1_Mr1_1(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 40 And Kazu1 <= 59) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (70 + ch_Teki1_1_Mr1_1(Kazu0)) * Math.PI / 180
                 End If
@@ -143,7 +143,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15 + 75 * Math.Sin((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     End If
 
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If (Kazu1 >= 0 And Kazu1 <= 19) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 20 And Kazu1 <= 39) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (98 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 40 And Kazu1 <= 59) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (82 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                 End If
@@ -154,7 +154,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15 + 69 * Math.Sin((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     End If
 
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If (Kazu1 >= 0 And Kazu1 <= 19) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 20 And Kazu1 <= 39) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (100 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 40 And Kazu1 <= 59) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (80 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                 End If
@@ -165,7 +165,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 + 46 + 66 * Math.Sin((270 + ch_Teki1_1_Mr1_1(Kazu0)) * Math.PI / 180)
                     End If
 
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (270 + ch_Teki1_1_Mr1_1(Kazu0)) * Math.PI / 180
+                    If (Kazu1 >= 0 And Kazu1 <= 19) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (270 + ch_Teki1_1_Mr1_1(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 20 And Kazu1 <= 39) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (278 + ch_Teki1_1_Mr1_1(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 40 And Kazu1 <= 59) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (262 + ch_Teki1_1_Mr1_1(Kazu0)) * Math.PI / 180
                 End If
@@ -178,7 +178,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15 + 46 * Math.Sin((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     End If
 
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If (Kazu1 >= 0 And Kazu1 <= 19) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 20 And Kazu1 <= 39) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (100 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 40 And Kazu1 <= 59) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (80 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                 End If
@@ -192,7 +192,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15 + 46 * Math.Sin((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     End If
 
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If (Kazu1 >= 0 And Kazu1 <= 19) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 20 And Kazu1 <= 39) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (100 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 40 And Kazu1 <= 59) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (80 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                 End If
@@ -203,21 +203,18 @@ Partial Public Class Form1
                         ch_Teki1_1_C_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15 + 90 * Math.Sin((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     End If
 
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If (Kazu1 >= 0 And Kazu1 <= 19) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 20 And Kazu1 <= 39) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (110 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 40 And Kazu1 <= 59) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (70 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                 End If
 
-                ' The upper bound is the slot constant (19), so this block covers groups 13-19.
-                ' Raising the constant would make it overlap the 20-24 block, and the later
-                ' block's values would win.
-                If (Kazu0 >= 13 And Kazu0 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                If (Kazu0 >= 13 And Kazu0 <= 19) Then
                     If (Kazu1 >= 0 And Kazu1 <= 59) Then
                         ch_Teki1_1_C_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 + 90 * Math.Cos((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                         ch_Teki1_1_C_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15 + 90 * Math.Sin((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     End If
 
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If (Kazu1 >= 0 And Kazu1 <= 19) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 20 And Kazu1 <= 39) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (105 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 40 And Kazu1 <= 59) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (75 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                 End If
@@ -228,7 +225,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15 + 106 * Math.Sin((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     End If
 
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If (Kazu1 >= 0 And Kazu1 <= 19) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 20 And Kazu1 <= 39) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (100 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 40 And Kazu1 <= 59) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (80 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                 End If
@@ -239,7 +236,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15 + 79 * Math.Sin((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     End If
 
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If (Kazu1 >= 0 And Kazu1 <= 19) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 20 And Kazu1 <= 39) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (100 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If (Kazu1 >= 40 And Kazu1 <= 59) Then ch_Teki1_1_C_V3_Val0_0_0_dr(Kazu0, Kazu1) = (80 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                 End If

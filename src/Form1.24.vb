@@ -212,10 +212,7 @@ Partial Public Class Form1
                             g.DrawImage(PicSt3_Huch_0_4_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V3_Val0_0_0_x(i1, i2) - (32 / 2), ch_Teki1_1_C_V3_Val0_0_0_y(i1, i2) - (36 / 2)), New Size(32, 36)), New Rectangle(New Point(0, 0), New Size(32, 36)), GraphicsUnit.Pixel)
                         End If
 
-                        ' The upper bound is the constant (19), so this covers rows 10–19.
-                        ' Changing the constant moves this range and can make it overlap rows
-                        ' 20–24.
-                        If i1 >= 10 And i1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                        If i1 >= 10 And i1 <= 19 Then
                             g.DrawImage(PicSt3_Hou0_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V3_Val0_0_0_x(i1, i2) - (56 / 2), ch_Teki1_1_C_V3_Val0_0_0_y(i1, i2) - (56 / 2)), New Size(56, 56)), New Rectangle(New Point(0, 0), New Size(56, 56)), GraphicsUnit.Pixel)
                         End If
 

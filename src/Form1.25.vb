@@ -26,10 +26,8 @@ Partial Public Class Form1
 						ch_Teki1_1_C_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 43 - 47 + 9.4 * ch_Teki1_1_Rt1_3(Kazu0) + 160
 					End If
 					' Each stream is one 20-slot block with its own direction. At 90 degrees, with
-					' y growing downward on the form, a bullet moves straight down. The blocks
-					' don't overlap while MAX is 19; if they did, the later block would overwrite
-					' the angle.
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					' y growing downward on the form, a bullet moves straight down.
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						' Example with Rt1_10 = 0: 90 degrees gives a per-frame step of (0, 13),
 						' 98 gives about (-1.81, 12.87), and 106 gives about (-3.58, 12.50).
 						ch_Teki1_1_C_L_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
@@ -46,7 +44,7 @@ Partial Public Class Form1
 						ch_Teki1_1_C_L_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 5 - 20 - 0.3 * ch_Teki1_1_Rt1_2(Kazu0) + 20
 						ch_Teki1_1_C_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 + 30 - 20 + 2 * ch_Teki1_1_Rt1_3(Kazu0) + 50
 					End If
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_C_L_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
 					End If
 					If Kazu1 >= 20 And Kazu1 <= 39 Then
@@ -63,7 +61,7 @@ Partial Public Class Form1
 						ch_Teki1_1_C_L_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 10 + 25 + 56 * Math.Cos((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
 						ch_Teki1_1_C_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 + 66 + 120 + 30 + 56 * Math.Sin((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
 					End If
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						' Rt1_10 turns the aim by 1.5 degrees per unit here; a value of 10 gives
 						' +15 degrees.
 						ch_Teki1_1_C_L_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
@@ -80,7 +78,7 @@ Partial Public Class Form1
 						ch_Teki1_1_C_L_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(Kazu0) + 25
 						ch_Teki1_1_C_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 + 31 + 27 - 30 + 3 * ch_Teki1_1_Rt1_3(Kazu0) + 60
 					End If
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_C_L_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
 					End If
 					If Kazu1 >= 20 And Kazu1 <= 39 Then
@@ -99,7 +97,7 @@ Partial Public Class Form1
 						ch_Teki1_1_C_L_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(Kazu0) - 3.3 * ch_Teki1_1_Rt1_3(Kazu0) - 4.6 * ch_Teki1_1_Rt1_4(Kazu0) + 30
 						ch_Teki1_1_C_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 47 + 29 + 240
 					End If
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_C_L_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
 					End If
 					If Kazu1 >= 20 And Kazu1 <= 39 Then
@@ -114,7 +112,7 @@ Partial Public Class Form1
 						ch_Teki1_1_C_L_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 - 40 - 1.5 * ch_Teki1_1_Rt1_2(Kazu0) - 5.7 * ch_Teki1_1_Rt1_3(Kazu0) + 15 + 25 + 83 * Math.Cos((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
 						ch_Teki1_1_C_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 55 - 83 + 63 + 71 + 30 + 83 * Math.Sin((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
 					End If
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_C_L_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
 					End If
 					If Kazu1 >= 20 And Kazu1 <= 39 Then
@@ -132,7 +130,7 @@ Partial Public Class Form1
 						ch_Teki1_1_C_L_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 15 - 30 - ch_Teki1_1_Rt1_2(Kazu0) - 3 * ch_Teki1_1_Rt1_3(Kazu0) + 5 + 25
 						ch_Teki1_1_C_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 23 - 44 + 91 + 300
 					End If
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_C_L_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
 					End If
 					If Kazu1 >= 20 And Kazu1 <= 39 Then
@@ -151,7 +149,7 @@ Partial Public Class Form1
 						ch_Teki1_1_C_L_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 10 - 25 - 1.1 * ch_Teki1_1_Rt1_2(Kazu0) + 25
 						ch_Teki1_1_C_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 + 60
 					End If
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						' On stage 3 these parts fan at 98, 106 and 114 degrees, all angled one
 						' way from straight down.
 						ch_Teki1_1_C_L_V3_Val0_0_0_dr(Kazu0, Kazu1) = (98 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
@@ -169,7 +167,7 @@ Partial Public Class Form1
 						ch_Teki1_1_C_L_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(Kazu0) + 25 + 15 + 41 * Math.Cos((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
 						ch_Teki1_1_C_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 5 + 20 + 41 * Math.Sin((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
 					End If
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_C_L_V3_Val0_0_0_dr(Kazu0, Kazu1) = (98 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
 					End If
 					If Kazu1 >= 20 And Kazu1 <= 39 Then
@@ -184,7 +182,7 @@ Partial Public Class Form1
 						ch_Teki1_1_C_L_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 - 40 - 2.2 * ch_Teki1_1_Rt1_2(Kazu0) + 25 + 15 + 41 * Math.Cos((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
 						ch_Teki1_1_C_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 65 - 50 + 60 + 20 + 41 * Math.Sin((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
 					End If
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_C_L_V3_Val0_0_0_dr(Kazu0, Kazu1) = (98 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
 					End If
 					If Kazu1 >= 20 And Kazu1 <= 39 Then
@@ -199,7 +197,7 @@ Partial Public Class Form1
 						ch_Teki1_1_C_L_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(Kazu0) - 3.1 * ch_Teki1_1_Rt1_3(Kazu0) + 15 + 15 + 38 * Math.Cos((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
 						ch_Teki1_1_C_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 14 - 37 + 48 + 18 + 38 * Math.Sin((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
 					End If
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_C_L_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
 					End If
 					If Kazu1 >= 20 And Kazu1 <= 39 Then
@@ -214,7 +212,7 @@ Partial Public Class Form1
 						ch_Teki1_1_C_L_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 10 - 25 - 0.1 * ch_Teki1_1_Rt1_2(Kazu0) + 25
 						ch_Teki1_1_C_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 + 16 + 23 + 60
 					End If
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_C_L_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
 					End If
 					If Kazu1 >= 20 And Kazu1 <= 39 Then
@@ -252,9 +250,7 @@ Partial Public Class Form1
 		' step, one shot per stream every 5 calls, and slot 19 fires at count 95.
 		If ch_Teki1_1_C_L_V3_Val0_0_0_cnt(Kazu0) = 5 * i Then
 			PutTeki1_1_C_L_V3_Val0_0_0(Kazu0, i)
-			' Streams are laid out in slot blocks 0-19, 20-39 and 40-59. This holds only while
-			' ch_Teki1_1_C_V1_Val0_0_0_MAX is 19, or slots 20+i and 40+i would run into the next
-			' block.
+			' Streams are laid out in slot blocks 0-19, 20-39 and 40-59.
 			PutTeki1_1_C_L_V3_Val0_0_0(Kazu0, 20 + i)
 			PutTeki1_1_C_L_V3_Val0_0_0(Kazu0, 40 + i)
 		End If
@@ -290,7 +286,7 @@ Partial Public Class Form1
 			If (Kazu0 >= 8 And Kazu0 <= 15) Or _
 			   (Kazu0 >= 28 And Kazu0 <= 37) Or _
 				Kazu0 = 56 Then
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					Call SetPtn5Teki1_1_C_L_V3_Val0_0_0(Kazu0, i)
 				Next
 				' 5*18+5 = 95, the count at which slot 19 fires. The reset must follow the loop.
@@ -306,7 +302,7 @@ Partial Public Class Form1
 			If Kazu0 = 15 Or _
 			   (Kazu0 >= 37 And Kazu0 <= 40) Or _
 				Kazu0 = 56 Then
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					Call SetPtn5Teki1_1_C_L_V3_Val0_0_0(Kazu0, i)
 				Next
 				If ch_Teki1_1_C_L_V3_Val0_0_0_cnt(Kazu0) >= 5 * 18 + 5 Then
@@ -320,7 +316,7 @@ Partial Public Class Form1
 			   (Kazu0 >= 28 And Kazu0 <= 35) Or _
 			   (Kazu0 >= 41 And Kazu0 <= 45) Or _
 				Kazu0 = 56 Then
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					Call SetPtn5Teki1_1_C_L_V3_Val0_0_0(Kazu0, i)
 				Next
 				If ch_Teki1_1_C_L_V3_Val0_0_0_cnt(Kazu0) >= 5 * 18 + 5 Then

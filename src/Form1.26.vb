@@ -273,10 +273,9 @@ Partial Public Class Form1
                         ch_Teki1_1_C_L_V3_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 + 75 * Math.Cos((120 + ch_Teki1_1_Rt1_10(Kazu0)) * pai / 180)
                         ch_Teki1_1_C_L_V3_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15 + 75 * Math.Sin((120 + ch_Teki1_1_Rt1_10(Kazu0)) * pai / 180)
                     End If
-                    ' Every slot from 0 to the MAX value first takes the base heading, and then
-                    ' 20-39 and 40-59 overwrite it. That gives three fans of 20 slots. With Rt1_10
+                    ' Slots 0-19, 20-39 and 40-59 make three fans of 20 slots. With Rt1_10
                     ' = 0 the fans point at 110, 120 and 130 degrees.
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_L_V3_Val1_0_0_dr(Kazu0, Kazu1) = (110 + ch_Teki1_1_Rt1_10(Kazu0)) * pai / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_L_V3_Val1_0_0_dr(Kazu0, Kazu1) = (110 + ch_Teki1_1_Rt1_10(Kazu0)) * pai / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_L_V3_Val1_0_0_dr(Kazu0, Kazu1) = (120 + ch_Teki1_1_Rt1_10(Kazu0)) * pai / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_C_L_V3_Val1_0_0_dr(Kazu0, Kazu1) = (130 + ch_Teki1_1_Rt1_10(Kazu0)) * pai / 180
                 End If
@@ -288,7 +287,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_L_V3_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 10 - 26 + 25 + 56 * Math.Cos((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * pai / 180)
                         ch_Teki1_1_C_L_V3_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 + 66 - 2 + 30 + 56 * Math.Sin((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * pai / 180)
                     End If
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_L_V3_Val1_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * pai / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_L_V3_Val1_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * pai / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_L_V3_Val1_0_0_dr(Kazu0, Kazu1) = (98 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * pai / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_C_L_V3_Val1_0_0_dr(Kazu0, Kazu1) = (106 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * pai / 180
                 End If
@@ -299,7 +298,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_L_V3_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 - 21
                         ch_Teki1_1_C_L_V3_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 72 + 225
                     End If
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_L_V3_Val1_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * pai / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_L_V3_Val1_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * pai / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_L_V3_Val1_0_0_dr(Kazu0, Kazu1) = (100 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * pai / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_C_L_V3_Val1_0_0_dr(Kazu0, Kazu1) = (110 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * pai / 180
                 End If
@@ -314,7 +313,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_L_V3_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 23 - 44 + 91 + 300 * Math.Sin((90 + 2 * ch_Teki1_1_Rt1_4(Kazu0)) * pai / 180)
                     End If
 
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_L_V3_Val1_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0) + 2 * ch_Teki1_1_Rt1_4(Kazu0)) * pai / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_L_V3_Val1_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0) + 2 * ch_Teki1_1_Rt1_4(Kazu0)) * pai / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_L_V3_Val1_0_0_dr(Kazu0, Kazu1) = (98 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0) + 2 * ch_Teki1_1_Rt1_4(Kazu0)) * pai / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_C_L_V3_Val1_0_0_dr(Kazu0, Kazu1) = (106 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0) + 2 * ch_Teki1_1_Rt1_4(Kazu0)) * pai / 180
                 End If
@@ -329,7 +328,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_L_V3_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 14 - 37 - 60 + 51 + 50 + 30 + 61 * Math.Sin((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * pai / 180)
                     End If
 
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_L_V3_Val1_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * pai / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_L_V3_Val1_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * pai / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_L_V3_Val1_0_0_dr(Kazu0, Kazu1) = (98 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * pai / 180
                     ' Here the third fan sits below the base (82 against 90 and 98). With Rt1_10 =
                     ' 0 the fans point at 90, 98 and 82 degrees, not in rising order.

@@ -13,7 +13,7 @@ Partial Public Class Form1
 
         If (m_Back_No = 1) Then
             If (Kazu0 >= 11 And Kazu0 <= 15) Or (Kazu0 >= 31 And Kazu0 <= 37) Or (Kazu0 >= 41 And Kazu0 <= 43) Then
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     Call SetPtn5Teki1_1_C_L_V3_Val1_0_0(Kazu0, i)
                 Next
                 If (ch_Teki1_1_C_L_V3_Val1_0_0_cnt(Kazu0) >= 95) Then ch_Teki1_1_C_L_V3_Val1_0_0_cnt(Kazu0) = 0
@@ -22,7 +22,7 @@ Partial Public Class Form1
 
         If (m_Back_No = 2) Then
             If (Kazu0 = 56) Then
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     Call SetPtn5Teki1_1_C_L_V3_Val1_0_0(Kazu0, i)
                 Next
                 If (ch_Teki1_1_C_L_V3_Val1_0_0_cnt(Kazu0) >= 95) Then ch_Teki1_1_C_L_V3_Val1_0_0_cnt(Kazu0) = 0
@@ -31,7 +31,7 @@ Partial Public Class Form1
 
         If (m_Back_No = 3) Then
             If (Kazu0 = 44 Or Kazu0 = 45) Then
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     Call SetPtn5Teki1_1_C_L_V3_Val1_0_0(Kazu0, i)
                 Next
                 If (ch_Teki1_1_C_L_V3_Val1_0_0_cnt(Kazu0) >= 95) Then ch_Teki1_1_C_L_V3_Val1_0_0_cnt(Kazu0) = 0
@@ -236,7 +236,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_L_V3_Val2_0_0_x(Kazu0, Kazu1) = (ch_Teki1_1_Px(Kazu0) - 15 - 30 - ch_Teki1_1_Rt1_2(Kazu0) - 3 * ch_Teki1_1_Rt1_3(Kazu0) + 5 + 25) + 300 * Cos((90 + 4 * ch_Teki1_1_Rt1_4(Kazu0)) * PI / 180.0)
                         ch_Teki1_1_C_L_V3_Val2_0_0_y(Kazu0, Kazu1) = (ch_Teki1_1_Py(Kazu0) - 15 - 23 - 44 + 91) + 300 * Sin((90 + 4 * ch_Teki1_1_Rt1_4(Kazu0)) * PI / 180.0)
                     End If
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                    If (Kazu1 >= 0 And Kazu1 <= 19) Then
                         ' Slots 0-19, 20-39 and 40-59 get base headings of 90, 98 and 106 degrees,
                         ' which makes three streams 8 degrees apart. For example, Rt1_10 = 2 and
                         ' Rt1_4 = 1 give the first stream 90 + 3 + 4 = 97 degrees.
@@ -293,7 +293,7 @@ Partial Public Class Form1
 
         If (m_Back_No = 2) Then
             If (Kazu0 = 56) Then
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     Call SetPtn5Teki1_1_C_L_V3_Val2_0_0(Kazu0, i)
                 Next
                 ' At 95 the last index (19) has just fired, so the cycle restarts on the next

@@ -21,7 +21,7 @@ Partial Public Class Form1
                     ' Slots 0-19, 20-39 and 40-59 are the three arms of the fan, set 8 degrees
                     ' apart here (90, 98 and 106, less the turn). With ch_Teki1_1_Rt1_10 = 10 the
                     ' arms point at 80, 88 and 96 degrees.
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (98 - ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (106 - ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                 End If
@@ -30,7 +30,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_R_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 5 + 20 + 0.3 * ch_Teki1_1_Rt1_2(Kazu0) + 20
                         ch_Teki1_1_C_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 + 30 - 20 + 2 * ch_Teki1_1_Rt1_3(Kazu0) + 50
                     End If
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (98 - ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (106 - ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                 End If
@@ -43,7 +43,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_R_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 10 + 25 + 56 * Math.Cos((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                         ch_Teki1_1_C_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 + 66 + 47 + 30 + 56 * Math.Sin((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     End If
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (98 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (106 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                 End If
@@ -52,7 +52,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_R_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(Kazu0) + 25
                         ch_Teki1_1_C_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 + 31 + 27 - 30 + 3 * ch_Teki1_1_Rt1_3(Kazu0) + 60
                     End If
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (98 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (106 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                 End If
@@ -64,7 +64,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_R_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(Kazu0) + 3.3 * ch_Teki1_1_Rt1_3(Kazu0) + 4.6 * ch_Teki1_1_Rt1_4(Kazu0) + 30
                         ch_Teki1_1_C_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 47 + 29 + 240
                     End If
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (98 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (106 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                 End If
@@ -73,7 +73,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_R_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 + 40 + 1.5 * ch_Teki1_1_Rt1_2(Kazu0) + 5.7 * ch_Teki1_1_Rt1_3(Kazu0) + 15 + 25 + 83 * Math.Cos((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                         ch_Teki1_1_C_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 55 - 83 + 63 + 71 + 30 + 83 * Math.Sin((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     End If
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (98 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     ' The third arm uses 82 rather than 106, so the arms sit at 82, 90 and 98, one
                     ' on each side of the first arm.
@@ -84,7 +84,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_R_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 15 + 30 + ch_Teki1_1_Rt1_2(Kazu0) + 3 * ch_Teki1_1_Rt1_3(Kazu0) + 5 + 25
                         ch_Teki1_1_C_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 23 - 44 + 91 + 300
                     End If
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (98 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (82 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                 End If
@@ -98,7 +98,7 @@ Partial Public Class Form1
                     End If
                     ' On this stage the arms step the other way, at 82, 74 and 66 degrees less the
                     ' turn.
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (82 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (82 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (74 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (66 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                 End If
@@ -107,7 +107,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_R_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(Kazu0) + 25 + 15 + 41 * Math.Cos((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                         ch_Teki1_1_C_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 5 + 20 + 41 * Math.Sin((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     End If
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (82 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (82 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (74 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (66 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                 End If
@@ -116,7 +116,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_R_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(Kazu0) + 25 + 15 + 41 * Math.Cos((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                         ch_Teki1_1_C_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 65 - 50 + 60 + 20 + 41 * Math.Sin((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     End If
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (82 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (82 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (74 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (66 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                 End If
@@ -125,7 +125,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_R_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(Kazu0) + 3.1 * ch_Teki1_1_Rt1_3(Kazu0) + 15 + 15 + 38 * Math.Cos((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                         ch_Teki1_1_C_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 14 - 37 + 48 + 18 + 38 * Math.Sin((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     End If
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (98 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (82 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                 End If
@@ -134,7 +134,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_R_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 10 + 25 + 0.1 * ch_Teki1_1_Rt1_2(Kazu0) + 25
                         ch_Teki1_1_C_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 + 16 + 23 + 60
                     End If
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (98 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_C_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (82 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                 End If

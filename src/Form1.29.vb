@@ -228,7 +228,7 @@ Partial Public Class Form1
 
 					' The next two blocks overwrite slots 20 to 59, so this block must stay before
 					' them. The three groups fly at the muzzle angle +10, 0 and -10 degrees.
-					If (Kazu1 >= 0) And (Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+					If (Kazu1 >= 0) And (Kazu1 <= 19) Then
 						ch_Teki1_1_C_R_V3_Val1_0_0_dr(Kazu0, Kazu1) = (70 + ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
 					End If
 					If (Kazu1 >= 20) And (Kazu1 <= 39) Then
@@ -250,7 +250,7 @@ Partial Public Class Form1
 
 					' The groups fly at the muzzle angle, +8 and +16 degrees, so this spread fans
 					' out to one side only.
-					If (Kazu1 >= 0) And (Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+					If (Kazu1 >= 0) And (Kazu1 <= 19) Then
 						ch_Teki1_1_C_R_V3_Val1_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
 					End If
 					If (Kazu1 >= 20) And (Kazu1 <= 39) Then
@@ -270,7 +270,7 @@ Partial Public Class Form1
 						ch_Teki1_1_C_R_V3_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 72 + 225
 					End If
 
-					If (Kazu1 >= 0) And (Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+					If (Kazu1 >= 0) And (Kazu1 <= 19) Then
 						ch_Teki1_1_C_R_V3_Val1_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
 					End If
 					If (Kazu1 >= 20) And (Kazu1 <= 39) Then
@@ -295,7 +295,7 @@ Partial Public Class Form1
 
 					' The -2 * Rt1_4 term matches the arm angle above, so the spread turns
 					' together with the muzzle.
-					If (Kazu1 >= 0) And (Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+					If (Kazu1 >= 0) And (Kazu1 <= 19) Then
 						ch_Teki1_1_C_R_V3_Val1_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0) - 2 * ch_Teki1_1_Rt1_4(Kazu0)) * Math.PI / 180
 					End If
 					If (Kazu1 >= 20) And (Kazu1 <= 39) Then
@@ -319,7 +319,7 @@ Partial Public Class Form1
 
 					' Here the outer groups sit at +8 and -8 degrees, centred on the muzzle angle,
 					' unlike the one-sided spread of stage 1 rows 31 to 37.
-					If (Kazu1 >= 0) And (Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+					If (Kazu1 >= 0) And (Kazu1 <= 19) Then
 						ch_Teki1_1_C_R_V3_Val1_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
 					End If
 					If (Kazu1 >= 20) And (Kazu1 <= 39) Then

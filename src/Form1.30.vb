@@ -29,7 +29,7 @@ Partial Public Class Form1
             ' row spawned here but not listed there would move and hit the ship while staying
             ' invisible.
             If (Kazu0 >= 11 And Kazu0 <= 15) Or (Kazu0 >= 31 And Kazu0 <= 37) Or (Kazu0 >= 41 And Kazu0 <= 43) Then
-                For J = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For J = 0 To 19
                     SetPtn5Teki1_1_C_R_V3_Val1_0_0(Kazu0, J)
                 Next
                 If ch_Teki1_1_C_R_V3_Val1_0_0_cnt(Kazu0) >= 95 Then
@@ -40,7 +40,7 @@ Partial Public Class Form1
 
         If m_Back_No = 2 Then
             If Kazu0 = 56 Then
-                For J = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For J = 0 To 19
                     SetPtn5Teki1_1_C_R_V3_Val1_0_0(Kazu0, J)
                 Next
                 If ch_Teki1_1_C_R_V3_Val1_0_0_cnt(Kazu0) >= 95 Then
@@ -51,7 +51,7 @@ Partial Public Class Form1
 
         If m_Back_No = 3 Then
             If Kazu0 = 44 Or Kazu0 = 45 Then
-                For J = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For J = 0 To 19
                     SetPtn5Teki1_1_C_R_V3_Val1_0_0(Kazu0, J)
                 Next
                 If ch_Teki1_1_C_R_V3_Val1_0_0_cnt(Kazu0) >= 95 Then
@@ -292,17 +292,17 @@ Partial Public Class Form1
                         ch_Teki1_1_C_R_V3_Val2_0_0_x(Kazu0, Kazu1) = (ch_Teki1_1_Px(Kazu0) - 15) + 30 + ch_Teki1_1_Rt1_2(Kazu0) + 3 * ch_Teki1_1_Rt1_3(Kazu0) + 5 + 25 + 300 * System.Math.Cos((90 - 4 * ch_Teki1_1_Rt1_4(Kazu0)) * System.Math.PI / 180)
                         ch_Teki1_1_C_R_V3_Val2_0_0_y(Kazu0, Kazu1) = (ch_Teki1_1_Py(Kazu0) - 15) - 23 - 44 + 91 + 300 * System.Math.Sin((90 - 4 * ch_Teki1_1_Rt1_4(Kazu0)) * System.Math.PI / 180)
                     End If
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' The three bands of 20 slots (0 to 19, 20 to 39, 40 to 59) form three
                         ' fans with base headings of 90, 98 and 106 degrees. Each base is reduced
                         ' by 1.5 * Rt1_10 and 4 * Rt1_4. For example, with both at 0 the fans fly
                         ' 8 degrees apart.
                         ch_Teki1_1_C_R_V3_Val2_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0) - 4 * ch_Teki1_1_Rt1_4(Kazu0)) * System.Math.PI / 180
                     End If
-                    If Kazu1 >= 20 And Kazu1 <= 20 + ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 20 And Kazu1 <= 20 + 19 Then
                         ch_Teki1_1_C_R_V3_Val2_0_0_dr(Kazu0, Kazu1) = (98 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0) - 4 * ch_Teki1_1_Rt1_4(Kazu0)) * System.Math.PI / 180
                     End If
-                    If Kazu1 >= 40 And Kazu1 <= 40 + ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 40 And Kazu1 <= 40 + 19 Then
                         ch_Teki1_1_C_R_V3_Val2_0_0_dr(Kazu0, Kazu1) = (106 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0) - 4 * ch_Teki1_1_Rt1_4(Kazu0)) * System.Math.PI / 180
                     End If
                 End If
@@ -362,7 +362,7 @@ Partial Public Class Form1
 
         If m_Back_No = 2 Then
             If Kazu0 = 56 Then
-                For J = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For J = 0 To 19
                     SetPtn5Teki1_1_C_R_V3_Val2_0_0(Kazu0, J)
                 Next
                 ' The wrap at 95 matches the tick of the last slot (5 * 19), so the spawn pattern

@@ -26,12 +26,9 @@ Partial Public Class Form1
 						ch_Teki1_1_C_V4_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 10 + 25 + 2.3 * ch_Teki1_1_Rt1_2(Kazu0) + 25
 						ch_Teki1_1_C_V4_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 53 + 120
 					End If
-					' Order matters here. This sets every slot up to the MAX limit to 90 degrees
-					' plus the Rt1_10 shift, and the three blocks below then overwrite lanes 20 to
-					' 79. Slots 0 to 19 keep this heading, as far as the limit reaches them. If
-					' the limit reaches past 19 and this block is moved after the others, it would
-					' overwrite those lanes.
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					' Slots 0 to 19 head at 90 degrees plus the Rt1_10 shift; the three blocks below set
+					' lanes 20 to 79.
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						' Headings are in radians with y pointing down, so 90 degrees moves
 						' straight down, 100 leans left and 80 leans right. Rt1_10 shifts the
 						' lanes by 1.5 degrees per unit.
@@ -90,7 +87,7 @@ Partial Public Class Form1
 		ch_Teki1_1_C_V4_Val0_0_0_cnt(Kazu0) = ch_Teki1_1_C_V4_Val0_0_0_cnt(Kazu0) + 1
 		If m_Back_No = 1 Then
 			If Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn5Teki1_1_C_V4_Val0_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_C_V4_Val0_0_0_cnt(Kazu0) >= 95 Then
@@ -228,7 +225,7 @@ Partial Public Class Form1
 						ch_Teki1_1_C_L_V4_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 60 - 75 - 2.3 * ch_Teki1_1_Rt1_2(Kazu0) - 2.2 * ch_Teki1_1_Rt1_3(Kazu0) - 2.9 * ch_Teki1_1_Rt1_4(Kazu0) + 75 + 31
 						ch_Teki1_1_C_L_V4_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 53 - 67 + 95 + 172
 					End If
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_C_L_V4_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180.0#
 					End If
 					If Kazu1 >= 20 And Kazu1 <= 39 Then
@@ -250,7 +247,7 @@ Partial Public Class Form1
 						ch_Teki1_1_C_L_V4_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 45 - 60 - ch_Teki1_1_Rt1_2(Kazu0) - 2 * ch_Teki1_1_Rt1_3(Kazu0) + 60 + 18
 						ch_Teki1_1_C_L_V4_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 23 - 44 + 14 - 193 + 240
 					End If
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_C_L_V4_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180.0#
 					End If
 					' Stage 2 fans the four lanes at 90, 95, 100 and 105 degrees, turning further
@@ -304,7 +301,7 @@ Partial Public Class Form1
 		ch_Teki1_1_C_L_V4_Val0_0_0_cnt(Kazu0) = ch_Teki1_1_C_L_V4_Val0_0_0_cnt(Kazu0) + 1
 		If m_Back_No = 1 Then
 			If Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn5Teki1_1_C_L_V4_Val0_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_C_L_V4_Val0_0_0_cnt(Kazu0) >= 95 Then
@@ -315,7 +312,7 @@ Partial Public Class Form1
 		' Stage 2 reuses the five-tick schedule and the 95-tick cycle.
 		If m_Back_No = 2 Then
 			If Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn5Teki1_1_C_L_V4_Val0_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_C_L_V4_Val0_0_0_cnt(Kazu0) >= 95 Then

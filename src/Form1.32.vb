@@ -18,7 +18,7 @@ Partial Public Class Form1
                         ' Works out to Py - 21, the same height as the right-hand stage 2 stream.
                         ch_Teki1_1_C_L_V4_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 23 - 44 + 14 - (8 * 17 + 5 * 10 + 7) + 240
                     End If
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Order matters here. This band sets every slot up to the max, then the
                         ' three bands below overwrite 20..79, so only 0..19 keep the 90 degree
                         ' base. Each unit of Rt1_10 adds 1.5 degrees. With Rt1_10 = 4 the four
@@ -88,7 +88,7 @@ Partial Public Class Form1
 
         If m_Back_No = 2 Then
             If Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
+                For i = 0 To 19 Step 1
                     SetPtn5Teki1_1_C_L_V4_Val1_0_0(Kazu0, i)
                 Next
                 ' The counter is raised before this loop, so inside it the counter runs 1..95. It
@@ -250,7 +250,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_R_V4_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 60 + 75 + 2.3 * ch_Teki1_1_Rt1_2(Kazu0) + 2.2 * ch_Teki1_1_Rt1_3(Kazu0) + 2.9 * ch_Teki1_1_Rt1_4(Kazu0) + 75 - 31
                         ch_Teki1_1_C_R_V4_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 53 - 67 + 95 + 172
                     End If
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' On stage 1 bands 0..39 leave the +31 muzzle at 90 and 80 degrees,
                         ' turning toward +x as Rt1_10 grows. Bands 40..79 leave the -31 muzzle at
                         ' 90 and 100 degrees, turning toward -x. Bands above 19 are overwritten
@@ -284,7 +284,7 @@ Partial Public Class Form1
                     ' Mirror of the left-hand stage 2 streams around 90 degrees: 90, 85, 80 and
                     ' 75, minus 1.5 per unit of Rt1_10. Angles below 90 move toward +x, so this
                     ' fan opens the other way.
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_C_R_V4_Val0_0_0_dr(Kazu0, Kazu1) = (90 - (1.5 * ch_Teki1_1_Rt1_10(Kazu0))) * Math.PI / 180
                     End If
                     If Kazu1 >= 20 And Kazu1 <= 39 Then
@@ -341,7 +341,7 @@ Partial Public Class Form1
         ' Put differ.
         If m_Back_No = 1 Then
             If Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
+                For i = 0 To 19 Step 1
                     SetPtn5Teki1_1_C_R_V4_Val0_0_0(Kazu0, i)
                 Next
                 ' Same cycle as stage 2. The counter runs 1..95, volleys go at i = 1..19, and
@@ -354,7 +354,7 @@ Partial Public Class Form1
 
         If m_Back_No = 2 Then
             If Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
+                For i = 0 To 19 Step 1
                     SetPtn5Teki1_1_C_R_V4_Val0_0_0(Kazu0, i)
                 Next
                 If ch_Teki1_1_C_R_V4_Val0_0_0_cnt(Kazu0) >= 5 * 19 Then

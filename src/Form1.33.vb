@@ -20,7 +20,7 @@ Partial Public Class Form1
                     ' The range checks below overwrite this value for slots 20–79, so their order
                     ' matters. The last matching range wins. Example: with Rt1_10 = 10, slot 5
                     ' gets 90 - 15 = 75 degrees, about 1.309 radians.
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then _
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then _
                     ch_Teki1_1_C_R_V4_Val1_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
                     ' Each group of 20 slots starts 5 degrees lower than the group before: 90, 85,
                     ' 80, 75, all minus 1.5 * Rt1_10.
@@ -89,7 +89,7 @@ Partial Public Class Form1
 
         If m_Back_No = 2 Then
             If Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn5Teki1_1_C_R_V4_Val1_0_0(Kazu0, i)
                 Next i
                 ' The reset comes after the loop, so a volley matching count 95 still fires before
@@ -262,7 +262,7 @@ Partial Public Class Form1
                     ch_Teki1_1_C_V5_Val0_0_0_x(Kazu0, Kazu1) = (ch_Teki1_1_Px(Kazu0) + 15) + 166 * System.Math.Cos(System.Math.PI / 2)
                     If Kazu1 >= 0 And Kazu1 <= 99 Then _
                     ch_Teki1_1_C_V5_Val0_0_0_y(Kazu0, Kazu1) = (ch_Teki1_1_Py(Kazu0) + 15) + 166 * System.Math.Sin(System.Math.PI / 2)
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then _
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then _
                     ch_Teki1_1_C_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
                     ' The five groups fan out around 90 degrees: 90, 98, 82, 106, 74, which is ±8
                     ' and ±16.
@@ -285,7 +285,7 @@ Partial Public Class Form1
                     ch_Teki1_1_C_V5_Val0_0_0_x(Kazu0, Kazu1) = (ch_Teki1_1_Px(Kazu0) + 15) + 98 * System.Math.Cos(System.Math.PI / 2)
                     If Kazu1 >= 0 And Kazu1 <= 99 Then _
                     ch_Teki1_1_C_V5_Val0_0_0_y(Kazu0, Kazu1) = (ch_Teki1_1_Py(Kazu0) + 15) + 98 * System.Math.Sin(System.Math.PI / 2)
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then _
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then _
                     ch_Teki1_1_C_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
                     ' Stage 2 fans wider: 90, 100, 80, 110, 70, which is ±10 and ±20.
                     If Kazu1 >= 20 And Kazu1 <= 39 Then _
@@ -346,7 +346,7 @@ Partial Public Class Form1
 
         If m_Back_No = 1 Then
             If Kazu0 >= 41 And Kazu0 <= 43 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn5Teki1_1_C_V5_Val0_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_C_V5_Val0_0_0_cnt(Kazu0) >= 95 Then _
@@ -357,7 +357,7 @@ Partial Public Class Form1
 
         If m_Back_No = 2 Then
             If Kazu0 >= 28 And Kazu0 <= 30 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn5Teki1_1_C_V5_Val0_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_C_V5_Val0_0_0_cnt(Kazu0) >= 95 Then _

@@ -24,7 +24,7 @@ Partial Public Class Form1
 					End If
 					' The five bands fly at base + 0, 8, 16, 24 and 32 degrees, so a volley is a
 					' 32-degree fan that turns 1.5 degrees per Rt1_10 step along with the muzzle.
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (135 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
+					If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (135 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
 					If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (143 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
 					If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_C_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (151 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
 					If Kazu1 >= 60 And Kazu1 <= 79 Then ch_Teki1_1_C_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (159 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
@@ -39,7 +39,7 @@ Partial Public Class Form1
 						ch_Teki1_1_C_L_V5_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 + 72 * Math.Cos((135 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180)
 						ch_Teki1_1_C_L_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15 + 72 * Math.Sin((135 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180)
 					End If
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (115 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
+					If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (115 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
 					If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (123 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
 					If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_C_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (131 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
 					If Kazu1 >= 60 And Kazu1 <= 79 Then ch_Teki1_1_C_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (139 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
@@ -53,7 +53,7 @@ Partial Public Class Form1
 						' The constants sum to +37, so y = Py + 37 + 80*sin(...).
 						ch_Teki1_1_C_L_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 47 + 29 + 39 + 32 + 30 + 80 * Math.Sin((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180)
 					End If
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
+					If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
 					If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (98 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
 					If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_C_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (106 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
 					If Kazu1 >= 60 And Kazu1 <= 79 Then ch_Teki1_1_C_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (114 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
@@ -67,7 +67,7 @@ Partial Public Class Form1
 						' The constants sum to +210, so bullets start 210 px below Py.
 						ch_Teki1_1_C_L_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 55 - 83 + 63 + 300
 					End If
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
+					If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
 					If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (98 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
 					If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_C_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (106 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
 					If Kazu1 >= 60 And Kazu1 <= 79 Then ch_Teki1_1_C_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (114 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
@@ -127,7 +127,7 @@ Partial Public Class Form1
 		
 		If m_Back_No = 1 Then
 			If Kazu0 = 15 Then
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					SetPtn5Teki1_1_C_L_V5_Val0_0_0(Kazu0, i)
 				Next 
 				' Wrapping at 95 makes the cycle 95 calls long and ends it on the last volley (i =
@@ -139,7 +139,7 @@ Partial Public Class Form1
 			' These turret rows must match the rows that PutTeki1_1_C_L_V5_Val0_0_0 and the draw
 			' routine handle for stage 2.
 			If (Kazu0 >= 11 And Kazu0 <= 15) Or (Kazu0 >= 37 And Kazu0 <= 40) Then
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					SetPtn5Teki1_1_C_L_V5_Val0_0_0(Kazu0, i)
 				Next 
 				If ch_Teki1_1_C_L_V5_Val0_0_0_cnt(Kazu0) >= 95 Then ch_Teki1_1_C_L_V5_Val0_0_0_cnt(Kazu0) = 0

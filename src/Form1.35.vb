@@ -18,7 +18,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_R_V5_Val0_0_0_x(Kazu0, Kazu1) = (ch_Teki1_1_Px(Kazu0) + 15) + 92 * Math.Cos(1.5 * ch_Teki1_1_Rt1_10(Kazu0) * Math.PI / 180)
                         ch_Teki1_1_C_R_V5_Val0_0_0_y(Kazu0, Kazu1) = (ch_Teki1_1_Py(Kazu0) + 15) + 92 * Math.Sin(1.5 * ch_Teki1_1_Rt1_10(Kazu0) * Math.PI / 180)
                     End If
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Slots 0-19 aim at 45 - 1.5 * Rt1_10 degrees, and each later group of 20
                         ' aims 8 degrees lower. With Rt1_10 = 10 the five directions are 30, 22,
                         ' 14, 6 and -2 degrees.
@@ -46,7 +46,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_R_V5_Val0_0_0_x(Kazu0, Kazu1) = (ch_Teki1_1_Px(Kazu0) + 15) + 72 * Math.Cos(((45) + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                         ch_Teki1_1_C_R_V5_Val0_0_0_y(Kazu0, Kazu1) = (ch_Teki1_1_Py(Kazu0) + 15) + 72 * Math.Sin(((45) + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     End If
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_C_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (65 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     End If
                     If Kazu1 >= 20 And Kazu1 <= 39 Then
@@ -70,7 +70,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_R_V5_Val0_0_0_x(Kazu0, Kazu1) = (ch_Teki1_1_Px(Kazu0) - 65 + 80) + 0.4 * ch_Teki1_1_Rt1_2(Kazu0) + 3.3 * ch_Teki1_1_Rt1_3(Kazu0) + 4.6 * ch_Teki1_1_Rt1_4(Kazu0) + 38 + 40 + 40 + 80 * Math.Cos(((90) - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                         ch_Teki1_1_C_R_V5_Val0_0_0_y(Kazu0, Kazu1) = (ch_Teki1_1_Py(Kazu0) - 15 - 31 - 47 + 29 + 39 + 32 + 30) + 80 * Math.Sin(((90) - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     End If
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' The first group's direction equals the start angle, so these shells fly
                         ' straight out from the centre. Later groups lean 8 degrees less each.
                         ch_Teki1_1_C_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = ((90) - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
@@ -95,7 +95,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_R_V5_Val0_0_0_x(Kazu0, Kazu1) = (ch_Teki1_1_Px(Kazu0) - 25 + 40) + 1.5 * ch_Teki1_1_Rt1_2(Kazu0) + 5.7 * ch_Teki1_1_Rt1_3(Kazu0) + 40
                         ch_Teki1_1_C_R_V5_Val0_0_0_y(Kazu0, Kazu1) = (ch_Teki1_1_Py(Kazu0) - 15 - 55 - 83 + 63 + 300)
                     End If
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_C_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = ((90) - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     End If
                     If Kazu1 >= 20 And Kazu1 <= 39 Then
@@ -166,7 +166,7 @@ Partial Public Class Form1
         ch_Teki1_1_C_R_V5_Val0_0_0_cnt(Kazu0) += 1
         If m_Back_No = 1 Then
             If Kazu0 = 15 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn5Teki1_1_C_R_V5_Val0_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_C_R_V5_Val0_0_0_cnt(Kazu0) >= 95 Then ch_Teki1_1_C_R_V5_Val0_0_0_cnt(Kazu0) = 0
@@ -177,7 +177,7 @@ Partial Public Class Form1
             ' position and angle only for these and for turret 15 on stage 1. For any other turret
             ' the slot keeps the position and angle of its last use.
             If (Kazu0 >= 11 And Kazu0 <= 15) Or (Kazu0 >= 37 And Kazu0 <= 40) Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn5Teki1_1_C_R_V5_Val0_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_C_R_V5_Val0_0_0_cnt(Kazu0) >= 95 Then ch_Teki1_1_C_R_V5_Val0_0_0_cnt(Kazu0) = 0

@@ -21,7 +21,7 @@ Partial Public Class Form1
                     ch_Teki1_1_Arm_L_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 29 - 43 - 35 + 35 + 101 + 200 * Math.Sin((90 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180)
                     ' The band decides the angle: 90, 100, 80, 110 and 70 degrees, all turned by
                     ' the enemy's rotation. A slot above 99 keeps its old angle.
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (100 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (80 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
                     If Kazu1 >= 60 And Kazu1 <= 79 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (110 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
@@ -32,7 +32,7 @@ Partial Public Class Form1
                     ' Only the firing angle follows the rotation.
                     ch_Teki1_1_Arm_L_V5_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 60 - 75 - 2.3 * ch_Teki1_1_Rt1_2(Kazu0) - 2.2 * ch_Teki1_1_Rt1_3(Kazu0) - 2.9 * ch_Teki1_1_Rt1_4(Kazu0) + 50 + 25
                     ch_Teki1_1_Arm_L_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 53 - 67 + 95 + 173 + 200
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (100 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (80 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
                     If Kazu1 >= 60 And Kazu1 <= 79 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (110 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
@@ -45,7 +45,7 @@ Partial Public Class Form1
                 If Kazu0 >= 41 And Kazu0 <= 48 Then
                     ch_Teki1_1_Arm_L_V5_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(Kazu0) - 3.1 * ch_Teki1_1_Rt1_3(Kazu0) - 2.3 * ch_Teki1_1_Rt1_4(Kazu0) - 26 - 32 + 30 + 180 * Math.Cos((90 - 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180)
                     ch_Teki1_1_Arm_L_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 32 - 34 - 27 + 32 + 98 + 180 * Math.Sin((90 - 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180)
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (100 - 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (80 - 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
                     If Kazu1 >= 60 And Kazu1 <= 79 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (110 - 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
@@ -54,7 +54,7 @@ Partial Public Class Form1
                 If Kazu0 = 56 Then
                     ch_Teki1_1_Arm_L_V5_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 45 - 60 - ch_Teki1_1_Rt1_2(Kazu0) - 3 * ch_Teki1_1_Rt1_3(Kazu0) - 2 * ch_Teki1_1_Rt1_4(Kazu0) - 7.1 * ch_Teki1_1_Rt1_5(Kazu0) + 60 + 18
                     ch_Teki1_1_Arm_L_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 23 - 44 + 14 - 57 + 200
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
                     ' Here the five bands step evenly from 90 down to 70 degrees. The fan leans to
                     ' one side instead of spreading around 90.
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (85 - 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
@@ -67,10 +67,8 @@ Partial Public Class Form1
 				
                 If Kazu0 >= 36 And Kazu0 <= 40 Then
                     ch_Teki1_1_Arm_L_V5_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 17 - 32 - 0.5 * ch_Teki1_1_Rt1_2(Kazu0) - 2.2 * ch_Teki1_1_Rt1_3(Kazu0) - 39 - 17 + 32 + 180 * Math.Cos((90 - 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180)
-                    ' The MAX constant is used here as a plain 19 px offset, so changing it also
-                    ' moves this spawn point.
-                    ch_Teki1_1_Arm_L_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20 + 95 + 180 * Math.Sin((90 - 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180)
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
+                    ch_Teki1_1_Arm_L_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 45 + 20 + 95 + 180 * Math.Sin((90 - 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180)
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (100 - 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (80 - 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
                     If Kazu1 >= 60 And Kazu1 <= 79 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (110 - 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
@@ -82,7 +80,7 @@ Partial Public Class Form1
                     ' turns the opposite way to the others.
                     ch_Teki1_1_Arm_L_V5_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(Kazu0) - 3.1 * ch_Teki1_1_Rt1_3(Kazu0) - 12 - 27 + 30 + 180 * Math.Cos((90 + 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180)
                     ch_Teki1_1_Arm_L_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 14 - 37 + 44 + 66 + 180 * Math.Sin((90 + 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180)
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (100 + 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (80 + 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
                     If Kazu1 >= 60 And Kazu1 <= 79 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (110 + 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
@@ -91,8 +89,8 @@ Partial Public Class Form1
 				
                 If Kazu0 = 56 Then
                     ch_Teki1_1_Arm_L_V5_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 20 - 35 - 1.2 * ch_Teki1_1_Rt1_2(Kazu0) - 3.3 * ch_Teki1_1_Rt1_3(Kazu0) - 60 - 25 + 60
-                    ch_Teki1_1_Arm_L_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 + 133 + 80
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
+                    ch_Teki1_1_Arm_L_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 30 - 26 + 133 + 80
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (100 + 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (80 + 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
                     If Kazu1 >= 60 And Kazu1 <= 79 Then ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(Kazu0, Kazu1) = (110 + 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180
@@ -155,7 +153,7 @@ Partial Public Class Form1
         If m_Back_No = 1 Then
             If (Kazu0 >= 38 And Kazu0 <= 40) Or Kazu0 = 56 Then
                 Dim i As Short
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn5Teki1_1_Arm_L_V5_Val0_0_0(Kazu0, i)
                 Next i
                 ' Slot 19 fires at 95, and the reset comes after the loop so that volley still
@@ -168,7 +166,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
             If (Kazu0 >= 41 And Kazu0 <= 48) Or Kazu0 = 56 Then
                 Dim i As Short
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn5Teki1_1_Arm_L_V5_Val0_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_Arm_L_V5_Val0_0_0_cnt(Kazu0) >= 95 Then
@@ -181,7 +179,7 @@ Partial Public Class Form1
             ' stage 1 and overlap the 36-40 group of stage 3.
             If (Kazu0 >= 36 And Kazu0 <= 40) Or Kazu0 = 45 Or Kazu0 = 56 Then
                 Dim i As Short
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn5Teki1_1_Arm_L_V5_Val0_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_Arm_L_V5_Val0_0_0_cnt(Kazu0) >= 95 Then

@@ -229,7 +229,7 @@ Partial Public Class Form1
 					' 105 and 110 degrees. Every group is turned a further 1.3 degrees per unit of
 					' Rt1_10. For example, Rt1_10 = 10 gives 103 degrees for slots 0-19. The group
 					' bounds must match the 20/40/60/80 offsets used in SetPtn5.
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_Arm_L_V5_Val1_0_0_dr(Kazu0, Kazu1) = (90 + 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+					If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_Arm_L_V5_Val1_0_0_dr(Kazu0, Kazu1) = (90 + 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
 					If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_Arm_L_V5_Val1_0_0_dr(Kazu0, Kazu1) = (95 + 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
 					If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_Arm_L_V5_Val1_0_0_dr(Kazu0, Kazu1) = (100 + 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
 					If Kazu1 >= 60 And Kazu1 <= 79 Then ch_Teki1_1_Arm_L_V5_Val1_0_0_dr(Kazu0, Kazu1) = (105 + 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
@@ -301,7 +301,7 @@ Partial Public Class Form1
 			
 			If Kazu0 = 56 Then
 				
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					SetPtn5Teki1_1_Arm_L_V5_Val1_0_0(Kazu0, i)
 				Next i
 				

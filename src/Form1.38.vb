@@ -23,7 +23,7 @@ Partial Public Class Form1
 					ch_Teki1_1_Arm_R_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 29 - 43 - 35 + 35 + 101 + 200 * System.Math.Sin((90 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180))
 					' Each group of 20 adds its own offset to the base angle (0, +10, -10, +20,
 					' -20 degrees), forming a five-way fan that turns with Rt1_10.
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
+					If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
 					If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (100 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
 					If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (80 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
 					If Kazu1 >= 60 And Kazu1 <= 79 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (110 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
@@ -34,7 +34,7 @@ Partial Public Class Form1
 					' turns with Rt1_10.
 					ch_Teki1_1_Arm_R_V5_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 60 + 75 + 2.3 * ch_Teki1_1_Rt1_2(Kazu0) + 2.2 * ch_Teki1_1_Rt1_3(Kazu0) + 2.9 * ch_Teki1_1_Rt1_4(Kazu0) + 50 + 25
 					ch_Teki1_1_Arm_R_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 53 - 67 + 95 + 173 + 200
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
+					If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
 					If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (100 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
 					If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (80 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
 					If Kazu1 >= 60 And Kazu1 <= 79 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (110 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
@@ -45,7 +45,7 @@ Partial Public Class Form1
 				If Kazu0 >= 41 And Kazu0 <= 48 Then
 					ch_Teki1_1_Arm_R_V5_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(Kazu0) + 3.1 * ch_Teki1_1_Rt1_3(Kazu0) + 2.3 * ch_Teki1_1_Rt1_4(Kazu0) + 26 + 32 + 30 + 180 * System.Math.Cos((90 - 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180))
 					ch_Teki1_1_Arm_R_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 32 - 34 - 27 + 32 + 98 + 180 * System.Math.Sin((90 - 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180))
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
+					If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
 					If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (100 - 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
 					If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (80 - 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
 					If Kazu1 >= 60 And Kazu1 <= 79 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (110 - 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
@@ -57,7 +57,7 @@ Partial Public Class Form1
 					' Here the angles grow with Rt1_10 and the groups run from 90 to 110 degrees
 					' in steps of 5. The fan therefore lies on one side of the base direction and
 					' turns the other way.
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
+					If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
 					If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (95 + 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
 					If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (100 + 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
 					If Kazu1 >= 60 And Kazu1 <= 79 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (105 + 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
@@ -67,8 +67,8 @@ Partial Public Class Form1
 			If m_Back_No = 3 Then
 				If Kazu0 >= 36 And Kazu0 <= 40 Then
 					ch_Teki1_1_Arm_R_V5_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 17 + 32 + 0.5 * ch_Teki1_1_Rt1_2(Kazu0) + 2.2 * ch_Teki1_1_Rt1_3(Kazu0) + 39 + 17 + 32 + 180 * System.Math.Cos((90 - 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180))
-					ch_Teki1_1_Arm_R_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20 + 95 + 180 * System.Math.Sin((90 - 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180))
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
+					ch_Teki1_1_Arm_R_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 45 + 20 + 95 + 180 * System.Math.Sin((90 - 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180))
+					If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
 					If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (100 - 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
 					If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (80 - 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
 					If Kazu1 >= 60 And Kazu1 <= 79 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (110 - 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
@@ -79,7 +79,7 @@ Partial Public Class Form1
 					' Rt1_10.
 					ch_Teki1_1_Arm_R_V5_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(Kazu0) + 3.1 * ch_Teki1_1_Rt1_3(Kazu0) + 12 + 27 + 30 + 180 * System.Math.Cos((90 + 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180))
 					ch_Teki1_1_Arm_R_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 14 - 37 + 44 + 66 + 180 * System.Math.Sin((90 + 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180))
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
+					If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
 					If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (100 + 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
 					If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (80 + 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
 					If Kazu1 >= 60 And Kazu1 <= 79 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (110 + 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
@@ -87,8 +87,8 @@ Partial Public Class Form1
 				End If
 				If Kazu0 = 56 Then
 					ch_Teki1_1_Arm_R_V5_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 20 + 35 + 1.2 * ch_Teki1_1_Rt1_2(Kazu0) + 3.3 * ch_Teki1_1_Rt1_3(Kazu0) + 60 - 25 + 60
-					ch_Teki1_1_Arm_R_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 + 133 + 80
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
+					ch_Teki1_1_Arm_R_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 30 - 26 + 133 + 80
+					If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
 					If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (100 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
 					If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (80 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
 					If Kazu1 >= 60 And Kazu1 <= 79 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = (110 - 0.9 * ch_Teki1_1_Rt1_10(Kazu0)) * (Math.PI / 180)
@@ -143,7 +143,7 @@ Partial Public Class Form1
 
 		If m_Back_No = 1 Then
 			If Kazu0 >= 38 And Kazu0 <= 40 Or Kazu0 = 56 Then
-				For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i As Integer = 0 To 19
 					SetPtn5Teki1_1_Arm_R_V5_Val0_0_0(Kazu0, i)
 				Next i
 				' The reset comes after the loop so the volley at 95 still fires, making one cycle
@@ -154,7 +154,7 @@ Partial Public Class Form1
 		End If
 		If m_Back_No = 2 Then
 			If Kazu0 >= 41 And Kazu0 <= 48 Or Kazu0 = 56 Then
-				For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i As Integer = 0 To 19
 					SetPtn5Teki1_1_Arm_R_V5_Val0_0_0(Kazu0, i)
 				Next i
 				If ch_Teki1_1_Arm_R_V5_Val0_0_0_cnt(Kazu0) >= 95 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_cnt(Kazu0) = 0
@@ -162,7 +162,7 @@ Partial Public Class Form1
 		End If
 		If m_Back_No = 3 Then
 			If Kazu0 >= 36 And Kazu0 <= 40 Or Kazu0 = 45 Or Kazu0 = 56 Then
-				For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i As Integer = 0 To 19
 					SetPtn5Teki1_1_Arm_R_V5_Val0_0_0(Kazu0, i)
 				Next i
 				If ch_Teki1_1_Arm_R_V5_Val0_0_0_cnt(Kazu0) >= 95 Then ch_Teki1_1_Arm_R_V5_Val0_0_0_cnt(Kazu0) = 0

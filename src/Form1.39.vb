@@ -170,7 +170,7 @@ Partial Public Class Form1
                     ' Each 20-slot band gets its own base angle: 90, 85, 80, 75 or 70 degrees. All
                     ' of them are shifted by 1.3 degrees per unit of Rt1_10 and stored in radians.
                     ' Example: Rt1_10 = 10 gives 77 degrees for slots 0 to 19.
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_Arm_R_V5_Val1_0_0_dr(Kazu0, Kazu1) = (90.0 - 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180.0
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_Arm_R_V5_Val1_0_0_dr(Kazu0, Kazu1) = (90.0 - 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180.0
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_Arm_R_V5_Val1_0_0_dr(Kazu0, Kazu1) = (85.0 - 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180.0
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_Arm_R_V5_Val1_0_0_dr(Kazu0, Kazu1) = (80.0 - 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180.0
                     If Kazu1 >= 60 And Kazu1 <= 79 Then ch_Teki1_1_Arm_R_V5_Val1_0_0_dr(Kazu0, Kazu1) = (75.0 - 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180.0
@@ -228,7 +228,7 @@ Partial Public Class Form1
 
         If m_Back_No = 2 Then
             If Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn5Teki1_1_Arm_R_V5_Val1_0_0(Kazu0, i)
                 Next i
                 ' The counter is raised first, the volley loop runs next, and the reset comes

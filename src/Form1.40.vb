@@ -23,7 +23,7 @@ Partial Public Class Form1
                         ch_Teki1_1_Hou_L_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 60 - 75 - 2.3 * ch_Teki1_1_Rt1_2(Kazu0) - 2.2 * ch_Teki1_1_Rt1_3(Kazu0) - 2.9 * ch_Teki1_1_Rt1_4(Kazu0) + 40 + 35 + 86 * Math.Cos((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                         ch_Teki1_1_Hou_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 53 - 67 + 95 + 24 + 30 + 86 * Math.Sin((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     End If
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Base heading in radians, 90 + 1.5 * Rt1_10 degrees. With Rt1_10 = 10
                         ' this is 105 degrees.
                         ch_Teki1_1_Hou_L_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
@@ -48,7 +48,7 @@ Partial Public Class Form1
                         ch_Teki1_1_Hou_L_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 45 - 60 - ch_Teki1_1_Rt1_2(Kazu0) - 3 * ch_Teki1_1_Rt1_3(Kazu0) - 2 * ch_Teki1_1_Rt1_4(Kazu0) - 7.1 * ch_Teki1_1_Rt1_5(Kazu0) + 20 + 40 + 88 * Math.Cos((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                         ch_Teki1_1_Hou_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 23 - 44 + 14 - 57 + 26 + 30 + 88 * Math.Sin((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     End If
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_Hou_L_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     End If
                     If Kazu1 >= 20 And Kazu1 <= 39 Then
@@ -65,9 +65,9 @@ Partial Public Class Form1
                 If Kazu0 = 56 Then
                     If Kazu1 >= 0 And Kazu1 <= 59 Then
                         ch_Teki1_1_Hou_L_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 75 - 90 - 1.2 * ch_Teki1_1_Rt1_2(Kazu0) - 3.3 * ch_Teki1_1_Rt1_3(Kazu0) - 60 - 10 + 45 + 45 + 86 * Math.Cos((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
-                        ch_Teki1_1_Hou_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 - 27 + 39 + 30 + 86 * Math.Sin((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
+                        ch_Teki1_1_Hou_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 30 - 26 - 27 + 39 + 30 + 86 * Math.Sin((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     End If
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_Hou_L_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     End If
                     If Kazu1 >= 20 And Kazu1 <= 39 Then
@@ -98,8 +98,7 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' Fires column i of the fan when the wave counter reaches 5 * i. For example, cnt = 15 gives i
-    ''' = 3 and starts slots 3, 23 and 43. 40 + i stays within the 0 to 59 range that Move scans
-    ''' only while MAX is at most 19.
+    ''' = 3 and starts slots 3, 23 and 43.
     ''' </summary>
     Private Sub SetPtn5Teki1_1_Hou_L_V3_Val0_0_0(ByVal Kazu0 As Integer, ByVal i As Integer)
         If ch_Teki1_1_Hou_L_V3_Val0_0_0_cnt(Kazu0) = 5 * i Then
@@ -126,7 +125,7 @@ Partial Public Class Form1
         ch_Teki1_1_Hou_L_V3_Val0_0_0_cnt(Kazu0) += 1
         If m_Back_No = 1 Then
             If Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn5Teki1_1_Hou_L_V3_Val0_0_0(Kazu0, i)
                 Next
                 ' At 95 the counter wraps to 0 after that frame's checks, so 5 * i = 95 still
@@ -139,7 +138,7 @@ Partial Public Class Form1
 
         If m_Back_No = 2 Then
             If Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn5Teki1_1_Hou_L_V3_Val0_0_0(Kazu0, i)
                 Next
                 If ch_Teki1_1_Hou_L_V3_Val0_0_0_cnt(Kazu0) >= 95 Then
@@ -150,7 +149,7 @@ Partial Public Class Form1
 
         If m_Back_No = 3 Then
             If Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn5Teki1_1_Hou_L_V3_Val0_0_0(Kazu0, i)
                 Next
                 If ch_Teki1_1_Hou_L_V3_Val0_0_0_cnt(Kazu0) >= 95 Then
@@ -348,9 +347,9 @@ Partial Public Class Form1
                 If Kazu0 = 56 Then
                     If Kazu1 >= 0 And Kazu1 <= 59 Then
                         ch_Teki1_1_Hou_L_V3_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 30 - 45 - 1.2 * ch_Teki1_1_Rt1_2(Kazu0) - 13 + 20 + 25 + 54 * Math.Cos((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
-                        ch_Teki1_1_Hou_L_V3_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101 + 67 + 30 + 54 * Math.Sin((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
+                        ch_Teki1_1_Hou_L_V3_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 30 - 101 + 67 + 30 + 54 * Math.Sin((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     End If
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' With Rt1_10 = 10 the base heading is 75 degrees, and the overrides below
                         ' give 100 and 50 degrees. They must stay after this line.
                         ch_Teki1_1_Hou_L_V3_Val1_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
@@ -393,15 +392,15 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Uses the same MAX and the same 95-frame cycle as the first set, so both fans stay in step on
-    ''' stage 3.
+    ''' Uses the same 20 columns and the same 95-frame cycle as the first set, so both fans stay in
+    ''' step on stage 3.
     ''' </summary>
     Private Sub SetTeki1_1_Hou_L_V3_Val1_0_0(ByVal Kazu0 As Integer)
         ch_Teki1_1_Hou_L_V3_Val1_0_0_cnt(Kazu0) += 1
 
         If m_Back_No = 3 Then
             If Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn5Teki1_1_Hou_L_V3_Val1_0_0(Kazu0, i)
                 Next
                 If ch_Teki1_1_Hou_L_V3_Val1_0_0_cnt(Kazu0) >= 95 Then

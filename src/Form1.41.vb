@@ -95,10 +95,8 @@ Partial Public Class Form1
                         ch_Teki1_1_Hou_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 53 - 67 + 95 + 24 + 30 + 86 * Math.Sin((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     End If
 
-                    ' Order matters: the two range checks below run afterwards and overwrite slots
-                    ' 20..59 if the MAX range reaches them. Slots 20..39 end 25° to one side of
-                    ' the centre angle and 40..59 end 25° to the other.
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_Hou_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    ' Slots 20..39 end 25° to one side of the centre angle and 40..59 end 25° to the other.
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_Hou_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_Hou_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (115 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_Hou_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (65 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
 
@@ -116,7 +114,7 @@ Partial Public Class Form1
                         ch_Teki1_1_Hou_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 23 - 44 + 14 - 57 + 26 + 30 + 88 * Math.Sin((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     End If
 
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_Hou_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_Hou_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_Hou_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (115 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_Hou_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (65 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
 
@@ -129,12 +127,12 @@ Partial Public Class Form1
                 If Kazu0 = 56 Then
 
                     If Kazu1 >= 0 And Kazu1 <= 59 Then
-                        ' The constants sum to +175 for x and -29 - MAX for y.
+                        ' The constants sum to +175 for x and -48 for y.
                         ch_Teki1_1_Hou_R_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 75 + 90 + 1.2 * ch_Teki1_1_Rt1_2(Kazu0) + 3.3 * ch_Teki1_1_Rt1_3(Kazu0) + 60 + 10 + 45 + 45 + 86 * Math.Cos((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
-                        ch_Teki1_1_Hou_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 - 27 + 39 + 30 + 86 * Math.Sin((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
+                        ch_Teki1_1_Hou_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 30 - 26 - 27 + 39 + 30 + 86 * Math.Sin((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     End If
 
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_Hou_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_Hou_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     ' On stage 3 the two side groups are swapped compared with stages 1 and 2.
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_Hou_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (65 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_Hou_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (115 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
@@ -195,7 +193,7 @@ Partial Public Class Form1
 
             If Kazu0 = 56 Then
 
-                For ie1 As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For ie1 As Integer = 0 To 19
                     SetPtn5Teki1_1_Hou_R_V3_Val0_0_0(Kazu0, ie1)
                 Next
 
@@ -211,7 +209,7 @@ Partial Public Class Form1
 
             If Kazu0 = 56 Then
 
-                For ie1 As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For ie1 As Integer = 0 To 19
                     SetPtn5Teki1_1_Hou_R_V3_Val0_0_0(Kazu0, ie1)
                 Next
 
@@ -224,7 +222,7 @@ Partial Public Class Form1
 
             If Kazu0 = 56 Then
 
-                For ie1 As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For ie1 As Integer = 0 To 19
                     SetPtn5Teki1_1_Hou_R_V3_Val0_0_0(Kazu0, ie1)
                 Next
 
@@ -444,15 +442,14 @@ Partial Public Class Form1
 
                     If Kazu1 >= 0 And Kazu1 <= 59 Then
                         ' Mirrors the Val0 group: the angle is 90 + 1.5*Rt1_10, so it turns the
-                        ' opposite way, on radius 54. The constants sum to +73 for x and -49 - MAX
-                        ' for y.
+                        ' opposite way, on radius 54. The constants sum to +73 for x and -68 for y.
                         ch_Teki1_1_Hou_R_V3_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 30 + 45 + 1.2 * ch_Teki1_1_Rt1_2(Kazu0) + 13 + 20 + 25 + 54 * Math.Cos((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
-                        ch_Teki1_1_Hou_R_V3_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101 + 67 + 30 + 54 * Math.Sin((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
+                        ch_Teki1_1_Hou_R_V3_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 30 - 101 + 67 + 30 + 54 * Math.Sin((90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     End If
 
                     ' As in Val0, the later range checks override this one for slots 20..59. Here
                     ' 20..39 aim 25° lower and 40..59 aim 25° higher.
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_Hou_R_V3_Val1_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_Hou_R_V3_Val1_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_Hou_R_V3_Val1_0_0_dr(Kazu0, Kazu1) = (65 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     If Kazu1 >= 40 And Kazu1 <= 59 Then ch_Teki1_1_Hou_R_V3_Val1_0_0_dr(Kazu0, Kazu1) = (115 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
 
@@ -503,7 +500,7 @@ Partial Public Class Form1
 
             If Kazu0 = 56 Then
 
-                For ie1 As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For ie1 As Integer = 0 To 19
                     SetPtn5Teki1_1_Hou_R_V3_Val1_0_0(Kazu0, ie1)
                 Next
 

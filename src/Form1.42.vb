@@ -170,7 +170,7 @@ Partial Public Class Form1
 			If m_Back_No = 1 Then
 				
 				If Kazu0 >= 38 And Kazu0 <= 40 Then
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						' Both muzzles sit on one circle of radius 240 at opposite angles, turning
 						' 0.9° per unit of Rt1_10. With the Rt terms at 0 and Rt1_10 = 0: left x =
 						' Px - 225, right x = Px + 255, both at y = Py - 72.
@@ -187,7 +187,7 @@ Partial Public Class Form1
 				End If
 				
 				If Kazu0 >= 41 And Kazu0 <= 43 Then
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						' With the Rt terms at 0: left x = Px - 55, right x = Px + 85, y = Py -
 						' 72.
 						ch_Teki1_1_YW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 20 - 35 - 0.8 * ch_Teki1_1_Rt1_2(Kazu0) - 2.2 * ch_Teki1_1_Rt1_3(Kazu0)
@@ -205,7 +205,7 @@ Partial Public Class Form1
 			
 			If m_Back_No = 2 Then
 				If Kazu0 = 15 Then
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						' With the Rt terms at 0: left x = Px - 183, right x = Px + 213, y = Py +
 						' 15.
 						ch_Teki1_1_YW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 65 - 80 - 0.4 * ch_Teki1_1_Rt1_2(Kazu0) - 3.3 * ch_Teki1_1_Rt1_3(Kazu0) - 4.6 * ch_Teki1_1_Rt1_4(Kazu0) - 38
@@ -220,7 +220,7 @@ Partial Public Class Form1
 					End If
 				End If
 				If Kazu0 >= 41 And Kazu0 <= 48 Then
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						' Radius 200, turning 1.3° per unit of Rt1_10. With everything at 0: left
 						' x = Px - 185, right x = Px + 215, y = Py - 68.
 						ch_Teki1_1_YW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 85 - 100 - 0.4 * ch_Teki1_1_Rt1_2(Kazu0) - 3.1 * ch_Teki1_1_Rt1_3(Kazu0) - 2.3 * ch_Teki1_1_Rt1_4(Kazu0) + 200 + 200 * Math.Cos((180 + 1.3 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
@@ -237,7 +237,7 @@ Partial Public Class Form1
 			End If
 			If m_Back_No = 3 Then
 				If Kazu0 >= 28 And Kazu0 <= 30 Then
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_YW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(Kazu0)
 						ch_Teki1_1_YW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 65 + 80
 					End If
@@ -250,7 +250,7 @@ Partial Public Class Form1
 					End If
 				End If
 				If Kazu0 >= 31 And Kazu0 <= 35 Then
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_YW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 - 40 - 2.2 * ch_Teki1_1_Rt1_2(Kazu0)
 						ch_Teki1_1_YW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 65 - 50 + 80
 					End If
@@ -263,25 +263,24 @@ Partial Public Class Form1
 					End If
 				End If
 				If Kazu0 >= 36 And Kazu0 <= 40 Then
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_YW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 85 - 100 - 0.5 * ch_Teki1_1_Rt1_2(Kazu0) - 2.2 * ch_Teki1_1_Rt1_3(Kazu0) + 200 + 200 * Math.Cos((180 + 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
-						' The constant ch_Teki1_1_C_V1_Val0_0_0_MAX (19) also works as a y offset
-						' here, so changing it moves these muzzles: y = Py - 44 + 200·sin(angle).
-						ch_Teki1_1_YW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 35 + 200 * Math.Sin((180 + 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
+						' Here y = Py - 44 + 200·sin(angle).
+						ch_Teki1_1_YW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 45 + 35 + 200 * Math.Sin((180 + 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
 						' For rows 36 to 40, dr equals the muzzle's angle on the circle, so each
 						' shot leaves radially outward instead of at 270°.
 						ch_Teki1_1_YW_V2_Val0_0_0_dr(Kazu0, Kazu1) = (180 + 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
 					End If
 					If Kazu1 >= 20 And Kazu1 <= 39 Then
 						ch_Teki1_1_YW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 85 + 100 + 0.5 * ch_Teki1_1_Rt1_2(Kazu0) + 2.2 * ch_Teki1_1_Rt1_3(Kazu0) + 200 * Math.Cos((0 + 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
-						ch_Teki1_1_YW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 35 + 200 * Math.Sin((0 + 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
+						ch_Teki1_1_YW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 45 + 35 + 200 * Math.Sin((0 + 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
 						ch_Teki1_1_YW_V2_Val0_0_0_dr(Kazu0, Kazu1) = (1.1 * ch_Teki1_1_Rt1_10(Kazu0) + 0) * Math.PI / 180
 					End If
 					
 				End If
 				
 				If Kazu0 >= 41 And Kazu0 <= 43 Then
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_YW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(Kazu0) - 3.1 * ch_Teki1_1_Rt1_3(Kazu0) + 30 - 26
 						ch_Teki1_1_YW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 14 - 37 + 18
 					End If
@@ -294,7 +293,7 @@ Partial Public Class Form1
 					End If
 				End If
 				If Kazu0 = 44 Or Kazu0 = 45 Then
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_YW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 75 - 90 - 0.8 * ch_Teki1_1_Rt1_2(Kazu0) - 3.1 * ch_Teki1_1_Rt1_3(Kazu0) - 3.2 * ch_Teki1_1_Rt1_4(Kazu0) - 4.9 * ch_Teki1_1_Rt1_5(Kazu0) + 90 - 76
 						ch_Teki1_1_YW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 14 - 37 - 60 + 51 + 21
 					End If
@@ -358,7 +357,7 @@ Partial Public Class Form1
 		If m_Back_No = 1 Then
 			If Kazu0 >= 38 And Kazu0 <= 43 Then
 				Dim i As Integer
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					SetPtn5Teki1_1_YW_V2_Val0_0_0(Kazu0, i)
 				Next 
 				' cnt runs from 1 to 76 and then restarts, so it only equals 5·i for i = 1 to 15:
@@ -374,7 +373,7 @@ Partial Public Class Form1
 			' PutTeki1_1_YW_V2_Val0_0_0 places in stage 2.
 			If Kazu0 = 15 Or Kazu0 >= 41 And Kazu0 <= 48 Then
 				Dim i As Integer
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					SetPtn5Teki1_1_YW_V2_Val0_0_0(Kazu0, i)
 				Next 
 				If ch_Teki1_1_YW_V2_Val0_0_0_cnt(Kazu0) >= 5 * 15 + 1 Then
@@ -388,7 +387,7 @@ Partial Public Class Form1
 			' placed in PutTeki1_1_YW_V2_Val0_0_0.
 			If Kazu0 >= 28 And Kazu0 <= 44 Or Kazu0 = 45 Then
 				Dim i As Integer
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					SetPtn5Teki1_1_YW_V2_Val0_0_0(Kazu0, i)
 				Next 
 				If ch_Teki1_1_YW_V2_Val0_0_0_cnt(Kazu0) >= 5 * 15 + 1 Then

@@ -18,51 +18,51 @@ Partial Public Class Form1
                             ' Each pattern row gives the start heading in degrees, then the
                             ' per-frame turn for frames 4 to 23, then the per-frame turn for
                             ' frames 24 to 400. The wing at 20 to 39 uses the mirrored values.
-                            If ir >= 0 And ir <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 180, -5.5, -0.9)
+                            If ir >= 0 And ir <= 19 Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 180, -5.5, -0.9)
                             If ir >= 20 And ir <= 39 Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 000, +5.5, +0.9)
                         End If
                         If i = 41 Then
-                            If ir >= 0 And ir <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 220, -6.5, -0.9)
+                            If ir >= 0 And ir <= 19 Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 220, -6.5, -0.9)
                             If ir >= 20 And ir <= 39 Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 320, +6.5, +0.9)
                         End If
                         If i = 42 Then
-                            If ir >= 0 And ir <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 220, +6.5, +1.6)
+                            If ir >= 0 And ir <= 19 Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 220, +6.5, +1.6)
                             If ir >= 20 And ir <= 39 Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 320, +6.5, +0.9)
                         End If
                         If i = 43 Then
-                            If ir >= 0 And ir <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 220, -6.5, -0.9)
+                            If ir >= 0 And ir <= 19 Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 220, -6.5, -0.9)
                             If ir >= 20 And ir <= 39 Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 320, -6.5, -1.6)
                         End If
                     End If
                     If m_Back_No = 2 Then
                         If i = 15 Or (i >= 41 And i <= 48) Then
-                            If ir >= 0 And ir <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 180, -5.5, -0.9)
+                            If ir >= 0 And ir <= 19 Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 180, -5.5, -0.9)
                             If ir >= 20 And ir <= 39 Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 000, +5.5, +0.9)
                         End If
                     End If
                     If m_Back_No = 3 Then
                         If i = 28 Or i = 31 Or (i >= 36 And i <= 40) Then
-                            If ir >= 0 And ir <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 180, -5.5, -0.9)
+                            If ir >= 0 And ir <= 19 Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 180, -5.5, -0.9)
                             If ir >= 20 And ir <= 39 Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 000, +5.5, +0.9)
                         End If
                         If i = 29 Or i = 32 Or i = 34 Then
-                            If ir >= 0 And ir <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 180, +7.5, +1.9)
+                            If ir >= 0 And ir <= 19 Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 180, +7.5, +1.9)
                             If ir >= 20 And ir <= 39 Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 000, +7.5, +1.9)
                         End If
                         If i = 30 Or i = 33 Or i = 35 Then
-                            If ir >= 0 And ir <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 180, -7.5, -1.9)
+                            If ir >= 0 And ir <= 19 Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 180, -7.5, -1.9)
                             If ir >= 20 And ir <= 39 Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 000, -7.5, -1.9)
                         End If
                         If i = 41 Or i = 44 Or i = 45 Then
-                            If ir >= 0 And ir <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 220, -6.5, -0.9)
+                            If ir >= 0 And ir <= 19 Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 220, -6.5, -0.9)
                             If ir >= 20 And ir <= 39 Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 320, +6.5, +0.9)
                         End If
                         If i = 42 Then
-                            If ir >= 0 And ir <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 220, +6.5, +1.6)
+                            If ir >= 0 And ir <= 19 Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 220, +6.5, +1.6)
                             If ir >= 20 And ir <= 39 Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 320, +6.5, +0.9)
                         End If
                         If i = 43 Then
-                            If ir >= 0 And ir <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 220, -6.5, -0.9)
+                            If ir >= 0 And ir <= 19 Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 220, -6.5, -0.9)
                             If ir >= 20 And ir <= 39 Then Call Move_Ptn_No1_Teki1_1_YW_V2_Val0_0_0(i, ir, 320, -6.5, -1.6)
                         End If
                     End If
@@ -224,9 +224,8 @@ Partial Public Class Form1
 		If ch_Teki1_1_YW_BW_V2_Val0_0_0_active(Kazu0, Kazu1) = 0 Then
             If m_Back_No = 1 Then
                 If Kazu0 >= 38 And Kazu0 <= 40 Then
-                    ' Slots 0 to MAX make up one wing and slots 20 to 39 the mirrored wing. The
-                    ' two wings stay separate only while MAX is below 20.
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    ' Slots 0 to 19 make up one wing and slots 20 to 39 the mirrored wing.
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' The left wing sits on a circle of radius 120 at 190 + Rt1_10 degrees.
                         ' Its base works out to Px - 105 - 120 + 240 = Px + 15, minus the Rt1
                         ' terms. The right wing uses 350 degrees and the same Px + 15 base plus
@@ -247,7 +246,7 @@ Partial Public Class Form1
             End If
             If m_Back_No = 2 Then
                 If Kazu0 >= 41 And Kazu0 <= 48 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Stage 2 uses radius 130 and 1.3 times Rt1_10. The base is again Px - 185
                         ' + 200 = Px + 15, and y is based on Py - 68.
                         ch_Teki1_1_YW_BW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - (85) - (100) - ((0.4) * ch_Teki1_1_Rt1_2(Kazu0)) - ((3.1) * ch_Teki1_1_Rt1_3(Kazu0)) - ((2.3) * ch_Teki1_1_Rt1_4(Kazu0)) + 200 + (130) * Math.Cos((190 + ((1.3) * ch_Teki1_1_Rt1_10(Kazu0))) * Math.PI / 180)
@@ -263,17 +262,17 @@ Partial Public Class Form1
             If m_Back_No = 3 Then
                 If Kazu0 >= 36 And Kazu0 <= 40 Then
 
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
-                        ' For stage 3 the base is Px + 15, and y is based on Py - 25 - MAX.
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
+                        ' For stage 3 the base is Px + 15, and y is based on Py - 44.
                         ch_Teki1_1_YW_BW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - (85) - (100) - ((0.5) * ch_Teki1_1_Rt1_2(Kazu0)) - ((2.2) * ch_Teki1_1_Rt1_3(Kazu0)) + 200 + (130) * Math.Cos((190 + ((1.1) * ch_Teki1_1_Rt1_10(Kazu0))) * Math.PI / 180)
-                        ch_Teki1_1_YW_BW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - (15) - ch_Teki1_1_C_V1_Val0_0_0_MAX - (45) + 35 + (130) * Math.Sin((190 + ((1.1) * ch_Teki1_1_Rt1_10(Kazu0))) * Math.PI / 180)
+                        ch_Teki1_1_YW_BW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - (15) - 19 - (45) + 35 + (130) * Math.Sin((190 + ((1.1) * ch_Teki1_1_Rt1_10(Kazu0))) * Math.PI / 180)
                         ' On stage 3 the craft's heading points outward along the same angle it
                         ' was placed at on the ring.
                         ch_Teki1_1_YW_BW_V2_Val0_0_0_dr(Kazu0, Kazu1) = ((190 + ((1.1) * ch_Teki1_1_Rt1_10(Kazu0))) * Math.PI / 180)
                     End If
                     If Kazu1 >= 20 And Kazu1 <= 39 Then
                         ch_Teki1_1_YW_BW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - (85) + (100) + ((+0.5) * ch_Teki1_1_Rt1_2(Kazu0)) + ((2.2) * ch_Teki1_1_Rt1_3(Kazu0)) + (130) * Math.Cos((350 + ((1.1) * ch_Teki1_1_Rt1_10(Kazu0))) * Math.PI / 180)
-                        ch_Teki1_1_YW_BW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - (15) - ch_Teki1_1_C_V1_Val0_0_0_MAX - (45) + 35 + (130) * Math.Sin((350 + ((1.1) * ch_Teki1_1_Rt1_10(Kazu0))) * Math.PI / 180)
+                        ch_Teki1_1_YW_BW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - (15) - 19 - (45) + 35 + (130) * Math.Sin((350 + ((1.1) * ch_Teki1_1_Rt1_10(Kazu0))) * Math.PI / 180)
                         ch_Teki1_1_YW_BW_V2_Val0_0_0_dr(Kazu0, Kazu1) = ((350 + ((1.1) * ch_Teki1_1_Rt1_10(Kazu0))) * Math.PI / 180)
                     End If
                 End If
@@ -321,12 +320,11 @@ Partial Public Class Form1
         If m_Back_No = 1 Then
 
             If Kazu0 >= 38 And Kazu0 <= 40 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     Call SetPtn5Teki1_1_YW_BW_V2_Val0_0_0(Kazu0, i)
                 Next i
                 ' The count is at least 1 when SetPtn5 checks it, so the pair for i = 0 never
-                ' matches; with the reset at 76, only i up to 15 can match (i = 15 at count 75),
-                ' whatever MAX is.
+                ' matches; with the reset at 76, only i up to 15 can match (i = 15 at count 75).
                 If ch_Teki1_1_YW_BW_V2_Val0_0_0_cnt(Kazu0) >= 5 * 15 + 1 Then ch_Teki1_1_YW_BW_V2_Val0_0_0_cnt(Kazu0) = 0
 
             End If
@@ -334,7 +332,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
 			
 			If Kazu0 >= 41 And Kazu0 <= 48 Then
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					Call SetPtn5Teki1_1_YW_BW_V2_Val0_0_0(Kazu0, i)
 				Next i 
 				If ch_Teki1_1_YW_BW_V2_Val0_0_0_cnt(Kazu0) >= 5 * 15 + 1 Then ch_Teki1_1_YW_BW_V2_Val0_0_0_cnt(Kazu0) = 0
@@ -344,7 +342,7 @@ Partial Public Class Form1
 		If m_Back_No = 3 Then
 			
 			If Kazu0 >= 36 And Kazu0 <= 40 Then
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					Call SetPtn5Teki1_1_YW_BW_V2_Val0_0_0(Kazu0, i)
 				Next i 
 				If ch_Teki1_1_YW_BW_V2_Val0_0_0_cnt(Kazu0) >= 5 * 15 + 1 Then ch_Teki1_1_YW_BW_V2_Val0_0_0_cnt(Kazu0) = 0

@@ -23,11 +23,11 @@ Partial Public Class Form1
             For j = 0 To 39
                 If ch_Teki1_1_YW_BW_V2_Val0_0_0_active(i, j) = 1 Then
                     If m_Back_No = 1 Then
-                        ' Indices 0 to MAX (19) and 20 to 39 get the same pattern with the sign of
+                        ' Indices 0 to 19 and 20 to 39 get the same pattern with the sign of
                         ' the last two arguments flipped, which makes the two halves of the 40
                         ' mirror each other.
                         If i >= 38 And i <= 40 Then
-                            If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j >= 0 And j <= 19 Then
                                 Move_Ptn_No1_Teki1_1_YW_BW_V2_Val0_0_0(i, j, 250, -8.0, -0.9)       '1番目移動パターンNo.1
                             End If
                             If j >= 20 And j <= 39 Then
@@ -37,7 +37,7 @@ Partial Public Class Form1
                     End If
                     If m_Back_No = 2 Then
                         If i >= 41 And i <= 48 Then
-                            If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j >= 0 And j <= 19 Then
                                 Move_Ptn_No1_Teki1_1_YW_BW_V2_Val0_0_0(i, j, 250, -8.0, -0.9)       '1番目移動パターンNo.1
                             End If
                             If j >= 20 And j <= 39 Then
@@ -47,7 +47,7 @@ Partial Public Class Form1
                     End If
                     If m_Back_No = 3 Then
                         If i >= 36 And i <= 40 Then
-                            If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j >= 0 And j <= 19 Then
                                 Move_Ptn_No1_Teki1_1_YW_BW_V2_Val0_0_0(i, j, 250, -8.0, -0.9)       '1番目移動パターンNo.1
                             End If
                             If j >= 20 And j <= 39 Then

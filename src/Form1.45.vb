@@ -108,10 +108,8 @@ Partial Public Class Form1
                         If i1 >= 0 And i1 <= 9 Then
                             CanvasG.DrawImage(Me.PicSt2_Huch_0_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i1, i2) - 8), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i1, i2) - 21)), New Size(16, 42)), New Rectangle(New Point(0, 0), New Size(16, 42)), GraphicsUnit.Pixel)
                         End If
-                        ' The upper bound is ch_Teki1_1_C_V1_Val0_0_0_MAX, which is 19, and the
-                        ' next range starts at 20. Raising the constant past 19 makes slots 20 and
-                        ' up draw both sprites.
-                        If i1 >= 10 And i1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                        ' The upper bound is 19, and the next range starts at 20.
+                        If i1 >= 10 And i1 <= 19 Then
                             CanvasG.DrawImage(Me.PicSt2_Hou0_0_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i1, i2) - 9), CInt(ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i1, i2) - 18)), New Size(18, 36)), New Rectangle(New Point(0, 0), New Size(18, 36)), GraphicsUnit.Pixel)
                         End If
                         If i1 >= 20 And i1 <= 24 Then

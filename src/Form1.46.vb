@@ -54,9 +54,7 @@ Partial Public Class Form1
 			If m_Back_No = 3 Then
 				If (Kazu0 >= 36) And (Kazu0 <= 40) Then
 					ch_Teki1_1_V18_108_En_L_Val0_0_0_x(Kazu0, Kazu1) = (ch_Teki1_1_Px(Kazu0) - 17 - 32) - 0.5 * ch_Teki1_1_Rt1_2(Kazu0) - 2.2 * ch_Teki1_1_Rt1_3(Kazu0) - 39 - 17 + 32 + 180 * Math.Cos((90 - 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
-					' The constant MAX is used here as a position offset, so changing it also
-					' moves these spawn points.
-					ch_Teki1_1_V18_108_En_L_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20 + 95 + 180 * Math.Sin((90 - 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
+					ch_Teki1_1_V18_108_En_L_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 45 + 20 + 95 + 180 * Math.Sin((90 - 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
 				End If
 				If (Kazu0 = 44) Or (Kazu0 = 45) Then
 					ch_Teki1_1_V18_108_En_L_Val0_0_0_x(Kazu0, Kazu1) = (ch_Teki1_1_Px(Kazu0) - 41 - 56) - 0.8 * ch_Teki1_1_Rt1_2(Kazu0) - 3.1 * ch_Teki1_1_Rt1_3(Kazu0) - 3.2 * ch_Teki1_1_Rt1_4(Kazu0) - 70
@@ -64,7 +62,7 @@ Partial Public Class Form1
 				End If
 				If Kazu0 = 56 Then
 					ch_Teki1_1_V18_108_En_L_Val0_0_0_x(Kazu0, Kazu1) = (ch_Teki1_1_Px(Kazu0) - 20 - 35) - 1.2 * ch_Teki1_1_Rt1_2(Kazu0) - 3.3 * ch_Teki1_1_Rt1_3(Kazu0) - 60 - 25 + 60
-					ch_Teki1_1_V18_108_En_L_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 + 133 + 80
+					ch_Teki1_1_V18_108_En_L_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 30 - 26 + 133 + 80
 				End If
 			End If
 			' ##################

@@ -278,9 +278,7 @@ Partial Public Class Form1
                 If Kazu0 >= 36 And Kazu0 <= 40 Then
                     ' Same circle form, with radius 180 and 1.1 degrees per unit.
                     ch_Teki1_1_V18_108_En_R_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 17 + 32 + 0.5 * ch_Teki1_1_Rt1_2(Kazu0) + 2.2 * ch_Teki1_1_Rt1_3(Kazu0) + 39 + 17 + 32 + 180 * System.Math.Cos((90 - 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
-                    ' The y offset here also subtracts ch_Teki1_1_C_V1_Val0_0_0_MAX, so changing
-                    ' that value moves these launch points.
-                    ch_Teki1_1_V18_108_En_R_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 + 20 + 95 + 180 * System.Math.Sin((90 - 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
+                    ch_Teki1_1_V18_108_En_R_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 45 + 20 + 95 + 180 * System.Math.Sin((90 - 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                 End If
                 If Kazu0 = 44 Or Kazu0 = 45 Then
                     ch_Teki1_1_V18_108_En_R_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 41 + 56 + 0.8 * ch_Teki1_1_Rt1_2(Kazu0) + 3.1 * ch_Teki1_1_Rt1_3(Kazu0) + 3.2 * ch_Teki1_1_Rt1_4(Kazu0) + 70 + 112
@@ -288,7 +286,7 @@ Partial Public Class Form1
                 End If
                 If Kazu0 = 56 Then
                     ch_Teki1_1_V18_108_En_R_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 20 + 35 + 1.2 * ch_Teki1_1_Rt1_2(Kazu0) + 3.3 * ch_Teki1_1_Rt1_3(Kazu0) + 60 - 25 + 60
-                    ch_Teki1_1_V18_108_En_R_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 + 133 + 80
+                    ch_Teki1_1_V18_108_En_R_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 30 - 26 + 133 + 80
                 End If
             End If
 

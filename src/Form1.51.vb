@@ -89,9 +89,7 @@ Partial Public Class Form1
 						.ch_Teki1_1_V36_Val0_0_0_y(Kazu0, Kazu1) = .ch_Teki1_1_Py(Kazu0) + 15 + 34.0 * Math.Sin((180.0 + 1.5 * .ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180.0)
 						If Kazu0 = 8000 Then .ch_Teki1_1_V36_Val0_0_0_dr(Kazu0, Kazu1) = 360.0 * Math.PI / 180.0 - 10 * Kazu1 * Math.PI / 180.0 + (180.0 + 1.5 * .ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180.0
 						If Kazu0 = 16 Or Kazu0 = 18 Or Kazu0 = 20 Or Kazu0 = 22 Or Kazu0 = 24 Or Kazu0 = 26 Then .ch_Teki1_1_V36_Val0_0_0_dr(Kazu0, Kazu1) = 360.0 * Math.PI / 180.0 + 10 * Kazu1 * Math.PI / 180.0 + (180.0 + 1.5 * .ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180.0
-						' The constant ch_Teki1_1_C_V1_Val0_0_0_MAX (19) is used here as an enemy
-						' index. Changing it changes which enemy sweeps this way.
-						If Kazu0 = 17 Or Kazu0 = ch_Teki1_1_C_V1_Val0_0_0_MAX Or Kazu0 = 21 Or Kazu0 = 23 Or Kazu0 = 25 Or Kazu0 = 27 Then .ch_Teki1_1_V36_Val0_0_0_dr(Kazu0, Kazu1) = 360.0 * Math.PI / 180.0 - 10 * Kazu1 * Math.PI / 180.0 + (180.0 + 1.5 * .ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180.0
+						If Kazu0 = 17 Or Kazu0 = 19 Or Kazu0 = 21 Or Kazu0 = 23 Or Kazu0 = 25 Or Kazu0 = 27 Then .ch_Teki1_1_V36_Val0_0_0_dr(Kazu0, Kazu1) = 360.0 * Math.PI / 180.0 - 10 * Kazu1 * Math.PI / 180.0 + (180.0 + 1.5 * .ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180.0
 					End If
 					If Kazu0 >= 28 And Kazu0 <= 30 Then
 						.ch_Teki1_1_V36_Val0_0_0_x(Kazu0, Kazu1) = .ch_Teki1_1_Px(Kazu0) - 10 - 25 - 0.4 * .ch_Teki1_1_Rt1_2(Kazu0) + 25.0
@@ -111,14 +109,13 @@ Partial Public Class Form1
 				End If
 				'
 				If .m_Back_No = 3 Then
-					' The same constant sets the upper enemy index of this group and is also added
-					' into the y offset below: -15 + 19 + 36 = +40.
-					If Kazu0 >= 10 And Kazu0 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					' y offset: -15 + 19 + 36 = +40.
+					If Kazu0 >= 10 And Kazu0 <= 19 Then
 						.ch_Teki1_1_V36_Val0_0_0_x(Kazu0, Kazu1) = .ch_Teki1_1_Px(Kazu0) - 38
-						.ch_Teki1_1_V36_Val0_0_0_y(Kazu0, Kazu1) = .ch_Teki1_1_Py(Kazu0) - 15 + ch_Teki1_1_C_V1_Val0_0_0_MAX + 36
+						.ch_Teki1_1_V36_Val0_0_0_y(Kazu0, Kazu1) = .ch_Teki1_1_Py(Kazu0) - 15 + 19 + 36
 						If Kazu0 = 10 Or Kazu0 = 13 Then .ch_Teki1_1_V36_Val0_0_0_dr(Kazu0, Kazu1) = 270.0 * Math.PI / 180.0 - 10 * Kazu1 * Math.PI / 180.0 + 180.0 * Math.PI / 180.0
 						If Kazu0 = 11 Or (Kazu0 >= 14 And Kazu0 <= 16) Then .ch_Teki1_1_V36_Val0_0_0_dr(Kazu0, Kazu1) = 270.0 * Math.PI / 180.0 + 10 * Kazu1 * Math.PI / 180.0 + 180.0 * Math.PI / 180.0
-						If Kazu0 = 12 Or (Kazu0 >= 17 And Kazu0 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then .ch_Teki1_1_V36_Val0_0_0_dr(Kazu0, Kazu1) = 270.0 * Math.PI / 180.0 - 10 * Kazu1 * Math.PI / 180.0 + 180.0 * Math.PI / 180.0
+						If Kazu0 = 12 Or (Kazu0 >= 17 And Kazu0 <= 19) Then .ch_Teki1_1_V36_Val0_0_0_dr(Kazu0, Kazu1) = 270.0 * Math.PI / 180.0 - 10 * Kazu1 * Math.PI / 180.0 + 180.0 * Math.PI / 180.0
 					End If
 					If Kazu0 >= 25 And Kazu0 <= 27 Then
 						.ch_Teki1_1_V36_Val0_0_0_x(Kazu0, Kazu1) = .ch_Teki1_1_Px(Kazu0) + 15 + 34.0 * Math.Cos((180.0 + 1.5 * .ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180.0)
@@ -153,9 +150,9 @@ Partial Public Class Form1
 					End If
 					If Kazu0 = 56 Then
 						.ch_Teki1_1_V36_Val0_0_0_x(Kazu0, Kazu1) = .ch_Teki1_1_Px(Kazu0) - 75 - 90 - 1.2 * .ch_Teki1_1_Rt1_2(Kazu0) - 3.3 * .ch_Teki1_1_Rt1_3(Kazu0) - 60.0 - 10.0 + 90.0 - 69.0
-						' The constants add up to -46 in y, including the -19 from the constant.
+						' The constants add up to -46 in y.
 						' In x they add up to -214.
-						.ch_Teki1_1_V36_Val0_0_0_y(Kazu0, Kazu1) = .ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 - 27 + 71
+						.ch_Teki1_1_V36_Val0_0_0_y(Kazu0, Kazu1) = .ch_Teki1_1_Py(Kazu0) - 15 - 19 - 30 - 26 - 27 + 71
 						.ch_Teki1_1_V36_Val0_0_0_dr(Kazu0, Kazu1) = 270.0 * Math.PI / 180.0 - 10 * Kazu1 * Math.PI / 180.0 + 180.0 * Math.PI / 180.0
 					End If
 				End If
@@ -229,7 +226,7 @@ Partial Public Class Form1
 			If .m_Back_No = 3 Then
 				' Must match the stage 3 branches in PutTeki1_1_V36_Val0_0_0 (10-19, 25-35, 41-45,
 				' 56).
-				If (Kazu0 >= 10 And Kazu0 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Or (Kazu0 >= 25 And Kazu0 <= 35) Or (Kazu0 >= 41 And Kazu0 <= 45) Or (Kazu0 = 56) Then
+				If (Kazu0 >= 10 And Kazu0 <= 19) Or (Kazu0 >= 25 And Kazu0 <= 35) Or (Kazu0 >= 41 And Kazu0 <= 45) Or (Kazu0 = 56) Then
 					.ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) += 1
 					For ie1 As Integer = 0 To 35 'ソース制約(1<=Val<=999)
 						.Put_Ptn_Teki1_1_V36_Val0_0_0(Kazu0, ie1)

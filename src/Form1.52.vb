@@ -139,9 +139,8 @@ Partial Public Class Form1
                     If Kazu0 = 16 Or Kazu0 = 18 Or Kazu0 = 20 Or Kazu0 = 22 Or Kazu0 = 24 Or Kazu0 = 26 Then
                         ch_Teki1_1_V36_Val0_0_1_dr(Kazu0, Kazu1) = (3 * Math.PI) + (10 * Kazu1) * Math.PI / 180 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0) * Math.PI / 180
                     End If
-                    ' ch_Teki1_1_C_V1_Val0_0_0_MAX is 19, so this test covers the odd indexes from
-                    ' 17 to 27.
-                    If Kazu0 = 17 Or Kazu0 = ch_Teki1_1_C_V1_Val0_0_0_MAX Or Kazu0 = 21 Or Kazu0 = 23 Or Kazu0 = 25 Or Kazu0 = 27 Then
+                    ' This test covers the odd indexes from 17 to 27.
+                    If Kazu0 = 17 Or Kazu0 = 19 Or Kazu0 = 21 Or Kazu0 = 23 Or Kazu0 = 25 Or Kazu0 = 27 Then
                         ch_Teki1_1_V36_Val0_0_1_dr(Kazu0, Kazu1) = (3 * Math.PI) - (10 * Kazu1) * Math.PI / 180 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0) * Math.PI / 180
                     End If
                 End If
@@ -165,11 +164,10 @@ Partial Public Class Form1
                 End If
             End If
             If m_Back_No = 3 Then '------------------------------------3面用
-                ' The upper bound is the constant 19, so this group covers enemies 10 to 19.
-                If Kazu0 >= 10 And Kazu0 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then '等５９２②
+                If Kazu0 >= 10 And Kazu0 <= 19 Then '等５９２②
                     ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 38 + 106
-                    ' The constant adds 19 here, so the net offsets are x +68 and y +40.
-                    ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 + ch_Teki1_1_C_V1_Val0_0_0_MAX + 36
+                    ' The net offsets are x +68 and y +40.
+                    ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 + 19 + 36
                     If Kazu0 = 10 Or Kazu0 = 13 Then
                         ch_Teki1_1_V36_Val0_0_1_dr(Kazu0, Kazu1) = ((3 * Math.PI / 2) + (10 * Kazu1) * Math.PI / 180) + Math.PI
                     End If
@@ -177,7 +175,7 @@ Partial Public Class Form1
                     If Kazu0 = 11 Or Kazu0 >= 14 And Kazu0 <= 16 Then
                         ch_Teki1_1_V36_Val0_0_1_dr(Kazu0, Kazu1) = ((3 * Math.PI / 2) + (10 * Kazu1) * Math.PI / 180) + Math.PI
                     End If
-                    If Kazu0 = 12 Or Kazu0 >= 17 And Kazu0 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu0 = 12 Or Kazu0 >= 17 And Kazu0 <= 19 Then
                         ch_Teki1_1_V36_Val0_0_1_dr(Kazu0, Kazu1) = ((3 * Math.PI / 2) - (10 * Kazu1) * Math.PI / 180) + Math.PI
                     End If
                 End If
@@ -235,9 +233,9 @@ Partial Public Class Form1
                     ch_Teki1_1_V36_Val0_0_1_dr(Kazu0, Kazu1) = ((3 * Math.PI / 2) + (10 * Kazu1) * Math.PI / 180) + Math.PI
                 End If
                 If Kazu0 = 56 Then '----------------------その他()
-                    ' The constant subtracts 19 in y, so the net offsets are x +244 and y −46.
+                    ' The net offsets are x +244 and y −46.
                     ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 75 + 90 + (1.2 * ch_Teki1_1_Rt1_2(Kazu0)) + (3.3 * ch_Teki1_1_Rt1_3(Kazu0)) + 60 + 10 + 90 + 69
-                    ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 - 27 + 71
+                    ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 30 - 26 - 27 + 71
                     ch_Teki1_1_V36_Val0_0_1_dr(Kazu0, Kazu1) = ((3 * Math.PI / 2) + (10 * Kazu1) * Math.PI / 180) + Math.PI
                 End If
             End If

@@ -219,9 +219,7 @@ Partial Public Class Form1
         'ステージ3 
         If m_Back_No = 3 Then
             '輸送機0
-            For f As Integer = 10 To ch_Teki1_1_C_V1_Val0_0_0_MAX
-                ' The outer range ends at ch_Teki1_1_C_V1_Val0_0_0_MAX, so changing that constant
-                ' from 19 changes which slots are drawn as transport 0.
+            For f As Integer = 10 To 19
                 For count As Integer = 0 To 35
 
                     If ch_Teki1_1_V36_Val0_0_0_active(f, count) = 1 Then

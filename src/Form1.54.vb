@@ -143,9 +143,7 @@ Partial Public Class Form1
 		End If
 		
 		If (m_Back_No = 3) Then
-			' If ch_Teki1_1_C_V1_Val0_0_0_MAX reaches 25 or more, rows here are also covered by
-			' the loops below and get both sprites, the later one drawn on top.
-			For Kazu0 = 10 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+			For Kazu0 = 10 To 19
 				For Kazu1 = 0 To 35
 					If (ch_Teki1_1_V36_Val0_0_1_active(Kazu0, Kazu1) = 1) Then
 						MyMat = New System.Drawing.Drawing2D.Matrix()
@@ -252,7 +250,7 @@ Partial Public Class Form1
 					ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 29 - 43 - 35 - 97 + 148 + 112 * Math.Sin((90 + 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180)
 					' The two range checks below run after this one, so for slots 20 to 59 they
 					' overwrite this angle.
-					If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+					If (Kazu1 >= 0 And Kazu1 <= 19) Then
 						ch_Teki1_1_Setuno_L_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
 					End If
 					' Slots 20 to 39 fly 8 degrees to one side of the barrel, and slots 40 to 59
@@ -271,7 +269,7 @@ Partial Public Class Form1
 					' factor.
 					ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 65 - 80 - 1.5 * ch_Teki1_1_Rt1_2(Kazu0) + 80 + 162 * Math.Cos((90 + 1.6 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180)
 					ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 32 - 34 - 27 - 121 + 137 + 25 + 162 * Math.Sin((90 + 1.6 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180)
-					If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+					If (Kazu1 >= 0 And Kazu1 <= 19) Then
 						ch_Teki1_1_Setuno_L_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.6 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
 					End If
 					If (Kazu1 >= 20 And Kazu1 <= 39) Then
@@ -285,10 +283,9 @@ Partial Public Class Form1
 			If (m_Back_No = 3) Then
 				If (((Kazu0 >= 36) And (Kazu0 <= 40))) Then
 					' This is the same scheme with a 106 px barrel and a 1.2 turn factor.
-					' ch_Teki1_1_C_V1_Val0_0_0_MAX enters the y offset as a plain number.
 					ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(Kazu0) - 2.2 * ch_Teki1_1_Rt1_3(Kazu0) - 0.7 * ch_Teki1_1_Rt1_4(Kazu0) + 45 + 106 * Math.Cos((90 + 1.2 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180)
-					ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 94 + 106 * Math.Sin((90 + 1.2 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180)
-					If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+					ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 45 - 59 + 94 + 106 * Math.Sin((90 + 1.2 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180)
+					If (Kazu1 >= 0 And Kazu1 <= 19) Then
 						ch_Teki1_1_Setuno_L_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.2 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
 					End If
 					If (Kazu1 >= 20 And Kazu1 <= 39) Then

@@ -12,7 +12,7 @@ Partial Public Class Form1
         ch_Teki1_1_Setuno_L_V3_Val0_0_0_cnt(Kazu0) += 1
         If m_Back_No = 1 Then
             If Kazu0 >= 38 And Kazu0 <= 40 Then
-                For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For j As Integer = 0 To 19
                     SetPtn5Teki1_1_Setuno_L_V3_Val0_0_0(Kazu0, j)
                 Next
                 ' Once the count reaches 95 it restarts the volley cycle. SetPtn5 has already been
@@ -24,7 +24,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 2 Then
             If Kazu0 >= 41 And Kazu0 <= 48 Then
-                For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For j As Integer = 0 To 19
                     SetPtn5Teki1_1_Setuno_L_V3_Val0_0_0(Kazu0, j)
                 Next
                 If ch_Teki1_1_Setuno_L_V3_Val0_0_0_cnt(Kazu0) >= 95 Then
@@ -34,7 +34,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 3 Then
             If Kazu0 >= 36 And Kazu0 <= 40 Then
-                For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For j As Integer = 0 To 19
                     SetPtn5Teki1_1_Setuno_L_V3_Val0_0_0(Kazu0, j)
                 Next
                 If ch_Teki1_1_Setuno_L_V3_Val0_0_0_cnt(Kazu0) >= 95 Then
@@ -176,7 +176,7 @@ Partial Public Class Form1
                     ' 2.5*Rt1_3, Py - 71 + 112 = Py + 41.
                     ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 40 + 55 + 0.6 * ch_Teki1_1_Rt1_2(Kazu0) + 2.5 * ch_Teki1_1_Rt1_3(Kazu0) + 55 + 112 * Math.Cos((90 + 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 29 - 43 - 35 - 97 + 148 + 112 * Math.Sin((90 + 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                    If (Kazu1 >= 0 And Kazu1 <= 19) Then
                         ' The two checks below run after this one and overwrite the base angle.
                         ' Slots 20-39 end 8° one side of it and slots 40-59 end 8° the other side,
                         ' which gives the three-way spread.
@@ -196,7 +196,7 @@ Partial Public Class Form1
                     ' is Px + 95 + 1.5*Rt1_2, Py - 67 + 162.
                     ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 65 + 80 + 1.5 * ch_Teki1_1_Rt1_2(Kazu0) + 80 + 162 * Math.Cos((90 + 1.6 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 32 - 34 - 27 - 121 + 137 + 25 + 162 * Math.Sin((90 + 1.6 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                    If (Kazu1 >= 0 And Kazu1 <= 19) Then
                         ch_Teki1_1_Setuno_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.6 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     End If
                     If (Kazu1 >= 20 And Kazu1 <= 39) Then
@@ -209,12 +209,10 @@ Partial Public Class Form1
             End If
             If m_Back_No = 3 Then
                 If Kazu0 >= 36 And Kazu0 <= 40 Then
-                    ' Stage 3 uses radius 106 and 1.2° per Rt1_10 step. The y offset below also
-                    ' subtracts ch_Teki1_1_C_V1_Val0_0_0_MAX, so changing that limit moves the
-                    ' muzzle.
+                    ' Stage 3 uses radius 106 and 1.2° per Rt1_10 step.
                     ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(Kazu0) + 2.2 * ch_Teki1_1_Rt1_3(Kazu0) + 0.7 * ch_Teki1_1_Rt1_4(Kazu0) + 45 + 106 * Math.Cos((90 + 1.2 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
-                    ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 94 + 106 * Math.Sin((90 + 1.2 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                    ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 45 - 59 + 94 + 106 * Math.Sin((90 + 1.2 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
+                    If (Kazu1 >= 0 And Kazu1 <= 19) Then
                         ch_Teki1_1_Setuno_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.2 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     End If
                     If (Kazu1 >= 20 And Kazu1 <= 39) Then
@@ -261,7 +259,7 @@ Partial Public Class Form1
         ch_Teki1_1_Setuno_R_V3_Val0_0_0_cnt(Kazu0) += 1
         If m_Back_No = 1 Then
             If Kazu0 >= 38 And Kazu0 <= 40 Then
-                For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For j As Integer = 0 To 19
                     SetPtn5Teki1_1_Setuno_R_V3_Val0_0_0(Kazu0, j)
                 Next
                 If ch_Teki1_1_Setuno_R_V3_Val0_0_0_cnt(Kazu0) >= 95 Then
@@ -271,7 +269,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 2 Then
             If Kazu0 >= 41 And Kazu0 <= 48 Then
-                For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For j As Integer = 0 To 19
                     SetPtn5Teki1_1_Setuno_R_V3_Val0_0_0(Kazu0, j)
                 Next
                 If ch_Teki1_1_Setuno_R_V3_Val0_0_0_cnt(Kazu0) >= 95 Then
@@ -281,7 +279,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 3 Then
             If Kazu0 >= 36 And Kazu0 <= 40 Then
-                For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For j As Integer = 0 To 19
                     SetPtn5Teki1_1_Setuno_R_V3_Val0_0_0(Kazu0, j)
                 Next
                 If ch_Teki1_1_Setuno_R_V3_Val0_0_0_cnt(Kazu0) >= 95 Then

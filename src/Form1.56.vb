@@ -21,10 +21,8 @@ Partial Public Class Form1
                     ' 14.
                     ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 32 - 34 - 27 - 121 + 137 + 25 + 53 * System.Math.Sin((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * 3.141592653589793 / 180)
                     ' Kazu1 picks the direction: this band flies at the barrel angle, 20–39 eight
-                    ' degrees more, 40–59 eight degrees less. If ch_Teki1_1_C_V1_Val0_0_0_MAX
-                    ' reaches 20 or more, the later bands overwrite this one, so their order
-                    ' matters.
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                    ' degrees more, 40–59 eight degrees less.
+                    If (Kazu1 >= 0 And Kazu1 <= 19) Then
                         ' Angle in radians. 90° points straight down the screen because y grows
                         ' downward, and each Rt1_10 unit turns it by 1.5°.
                         ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * 3.141592653589793 / 180
@@ -42,10 +40,9 @@ Partial Public Class Form1
                     ' Stage 3 uses a radius of 63 and 1.2° per Rt1_10 unit, and the x offset also
                     ' takes in Rt1_3 and Rt1_4.
                     ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(Kazu0) - 2.2 * ch_Teki1_1_Rt1_3(Kazu0) - 0.7 * ch_Teki1_1_Rt1_4(Kazu0) + 45 + 63 * System.Math.Cos((90 - 1.2 * ch_Teki1_1_Rt1_10(Kazu0)) * 3.141592653589793 / 180)
-                    ' The start height includes ch_Teki1_1_C_V1_Val0_0_0_MAX, so changing that
-                    ' bound also moves the muzzle: Py - 25 - MAX + 63·sin.
-                    ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 94 + 63 * System.Math.Sin((90 - 1.2 * ch_Teki1_1_Rt1_10(Kazu0)) * 3.141592653589793 / 180)
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                    ' The start height is Py - 44 + 63·sin.
+                    ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 45 - 59 + 94 + 63 * System.Math.Sin((90 - 1.2 * ch_Teki1_1_Rt1_10(Kazu0)) * 3.141592653589793 / 180)
+                    If (Kazu1 >= 0 And Kazu1 <= 19) Then
                         ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.2 * ch_Teki1_1_Rt1_10(Kazu0)) * 3.141592653589793 / 180
                     End If
                     If (Kazu1 >= 20 And Kazu1 <= 39) Then
@@ -104,12 +101,12 @@ Partial Public Class Form1
         If (m_Back_No = 2) Then
             If (Kazu0 >= 41 And Kazu0 <= 48) Then
 
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     SetPtn5Teki1_1_Setuno_Hou_L_V3_Val0_0_0(Kazu0, i)
                 Next i
 
                 ' Wraps after 95, so the pattern repeats every 95 calls. Volleys fall on multiples
-                ' of 5 up to 5*MAX.
+                ' of 5 up to 95.
                 If (ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_cnt(Kazu0) >= 95) Then
                     ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_cnt(Kazu0) = 0
                 End If
@@ -119,7 +116,7 @@ Partial Public Class Form1
         If (m_Back_No = 3) Then
             If (Kazu0 >= 36 And Kazu0 <= 40) Then
 
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     SetPtn5Teki1_1_Setuno_Hou_L_V3_Val0_0_0(Kazu0, i)
                 Next i
 
@@ -249,7 +246,7 @@ Partial Public Class Form1
                     ' + 15.
                     ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 65 + 80 + 1.5 * ch_Teki1_1_Rt1_2(Kazu0) + 80 + 53 * System.Math.Cos((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * 3.141592653589793 / 180)
                     ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 32 - 34 - 27 - 121 + 137 + 25 + 53 * System.Math.Sin((90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * 3.141592653589793 / 180)
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                    If (Kazu1 >= 0 And Kazu1 <= 19) Then
                         ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * 3.141592653589793 / 180
                     End If
                     If (Kazu1 >= 20 And Kazu1 <= 39) Then
@@ -265,8 +262,8 @@ Partial Public Class Form1
                     ' Likewise Px + 60 + k against Px - 30 - k, with k = 0.5·Rt1_2 + 2.2·Rt1_3 +
                     ' 0.7·Rt1_4, centred on Px + 15.
                     ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(Kazu0) + 2.2 * ch_Teki1_1_Rt1_3(Kazu0) + 0.7 * ch_Teki1_1_Rt1_4(Kazu0) + 45 + 63 * System.Math.Cos((90 - 1.2 * ch_Teki1_1_Rt1_10(Kazu0)) * 3.141592653589793 / 180)
-                    ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 94 + 63 * System.Math.Sin((90 - 1.2 * ch_Teki1_1_Rt1_10(Kazu0)) * 3.141592653589793 / 180)
-                    If (Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                    ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 45 - 59 + 94 + 63 * System.Math.Sin((90 - 1.2 * ch_Teki1_1_Rt1_10(Kazu0)) * 3.141592653589793 / 180)
+                    If (Kazu1 >= 0 And Kazu1 <= 19) Then
                         ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 - 1.2 * ch_Teki1_1_Rt1_10(Kazu0)) * 3.141592653589793 / 180
                     End If
                     If (Kazu1 >= 20 And Kazu1 <= 39) Then
@@ -319,7 +316,7 @@ Partial Public Class Form1
         If (m_Back_No = 2) Then
             If (Kazu0 >= 41 And Kazu0 <= 48) Then
 
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     SetPtn5Teki1_1_Setuno_Hou_R_V3_Val0_0_0(Kazu0, i)
                 Next i
 
@@ -332,7 +329,7 @@ Partial Public Class Form1
         If (m_Back_No = 3) Then
             If (Kazu0 >= 36 And Kazu0 <= 40) Then
 
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     SetPtn5Teki1_1_Setuno_Hou_R_V3_Val0_0_0(Kazu0, i)
                 Next i
 

@@ -38,7 +38,7 @@ Partial Public Class Form1
         If ch_Teki1_1_BW_Setuno_V2_Val0_0_0_active(Kazu0, Kazu1) = 0 Then
             If m_Back_No = 1 Then
                 If Kazu0 >= 38 And Kazu0 <= 40 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Left bullet of the pair. Base x is Px - 40, pushed further left by Rt1_2
                         ' and Rt1_3, plus a point on an arc of radius 162 by 148. With Rt1_10 = 0
                         ' the angle is 280°, giving about +28 in x and -146 in y.
@@ -57,7 +57,7 @@ Partial Public Class Form1
             End If
             If m_Back_No = 2 Then
                 If Kazu0 >= 41 And Kazu0 <= 48 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Base x is Px - 65. Rt1_10 sweeps the arc faster here, 1.6° per unit
                         ' instead of 1.1°.
                         ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(Kazu0, Kazu1) = (ch_Teki1_1_Px(Kazu0) - 65 - 80) - 1.5 * ch_Teki1_1_Rt1_2(Kazu0) + 80 + 162 * Math.Cos((280 + 1.6 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
@@ -71,7 +71,7 @@ Partial Public Class Form1
                     End If
                 End If
                 If Kazu0 = 56 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' No arc for this enemy. The left bullet is at Px - 90 minus the offsets,
                         ' and its partner is at Px + 120 plus the same offsets.
                         ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(Kazu0, Kazu1) = (ch_Teki1_1_Px(Kazu0) - 45 - 60) - ch_Teki1_1_Rt1_2(Kazu0) - 2 * ch_Teki1_1_Rt1_3(Kazu0) + 60 - 45
@@ -88,17 +88,16 @@ Partial Public Class Form1
 
             If m_Back_No = 3 Then
                 If Kazu0 = 56 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Base x is Px - 43 for the left bullet and Px + 73 for its partner.
                         ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(Kazu0, Kazu1) = (ch_Teki1_1_Px(Kazu0) - 30 - 45) - 1.2 * ch_Teki1_1_Rt1_2(Kazu0) - 13 - 15 + 60
-                        ' This works out to Py - 221, with the value of MAX (19) counted as one of
-                        ' the terms. Changing MAX therefore moves this spawn point too.
-                        ch_Teki1_1_BW_Setuno_V2_Val0_0_0_y(Kazu0, Kazu1) = (ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101 - 56)
+                        ' This works out to Py - 221.
+                        ch_Teki1_1_BW_Setuno_V2_Val0_0_0_y(Kazu0, Kazu1) = (ch_Teki1_1_Py(Kazu0) - 15 - 19 - 30 - 101 - 56)
                     End If
 
                     If Kazu1 >= 20 And Kazu1 <= 39 Then
                         ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(Kazu0, Kazu1) = (ch_Teki1_1_Px(Kazu0) - 30 + 45) + 1.2 * ch_Teki1_1_Rt1_2(Kazu0) + 13 - 15 + 60
-                        ch_Teki1_1_BW_Setuno_V2_Val0_0_0_y(Kazu0, Kazu1) = (ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 101 - 56)
+                        ch_Teki1_1_BW_Setuno_V2_Val0_0_0_y(Kazu0, Kazu1) = (ch_Teki1_1_Py(Kazu0) - 15 - 19 - 30 - 101 - 56)
                     End If
                 End If
             End If
@@ -144,11 +143,11 @@ Partial Public Class Form1
             ' The enemy ranges per stage must match those in Put, Move and Draw. Otherwise bullets
             ' are spawned without a position, without steering, or without being drawn.
             If Kazu0 >= 38 And Kazu0 <= 40 Then
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     SetPtn4Teki1_1_BW_Setuno_V2_Val0_0_0(Kazu0, i)
                 Next
                 '範囲
-                If ch_Teki1_1_BW_Setuno_V2_Val0_0_0_cnt(Kazu0) >= 4 * ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                If ch_Teki1_1_BW_Setuno_V2_Val0_0_0_cnt(Kazu0) >= 4 * 19 Then
                     ' 4 * 19 = 76. Pair 19 fires on the call that reaches 76, just before the
                     ' clock drops back to 0, so one volley cycle is 76 calls.
                     ch_Teki1_1_BW_Setuno_V2_Val0_0_0_cnt(Kazu0) = 0
@@ -159,11 +158,11 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
             ' And binds tighter than Or, so this reads (41 to 48) Or 56.
             If Kazu0 >= 41 And Kazu0 <= 48 Or Kazu0 = 56 Then
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     SetPtn4Teki1_1_BW_Setuno_V2_Val0_0_0(Kazu0, i)
                 Next
                 '範囲
-                If ch_Teki1_1_BW_Setuno_V2_Val0_0_0_cnt(Kazu0) >= 4 * ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                If ch_Teki1_1_BW_Setuno_V2_Val0_0_0_cnt(Kazu0) >= 4 * 19 Then
                     ch_Teki1_1_BW_Setuno_V2_Val0_0_0_cnt(Kazu0) = 0
                 End If
             End If
@@ -171,11 +170,11 @@ Partial Public Class Form1
 
         If m_Back_No = 3 Then
             If Kazu0 = 56 Then
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     SetPtn4Teki1_1_BW_Setuno_V2_Val0_0_0(Kazu0, i)
                 Next
                 '範囲
-                If ch_Teki1_1_BW_Setuno_V2_Val0_0_0_cnt(Kazu0) >= 4 * ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                If ch_Teki1_1_BW_Setuno_V2_Val0_0_0_cnt(Kazu0) >= 4 * 19 Then
                     ch_Teki1_1_BW_Setuno_V2_Val0_0_0_cnt(Kazu0) = 0
                 End If
             End If
@@ -216,7 +215,7 @@ Partial Public Class Form1
 
                     If m_Back_No = 1 Then
                         If i >= 38 And i <= 40 Then
-                            If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j >= 0 And j <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_Setuno_V2_Val0_0_0(i, j, 250, -8, -0.9)
                             End If
 
@@ -228,7 +227,7 @@ Partial Public Class Form1
 
                     If m_Back_No = 2 Then
                         If i >= 41 And i <= 48 Then
-                            If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j >= 0 And j <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_Setuno_V2_Val0_0_0(i, j, 250, -8, -0.9)
                             End If
 
@@ -238,7 +237,7 @@ Partial Public Class Form1
                         End If
 
                         If i = 56 Then
-                            If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j >= 0 And j <= 19 Then
                                 ' 240 - 20 * 7.5 = 90° and 300 + 150 = 450°, so these streams also
                                 ' end the fast turn heading straight down.
                                 Move_Ptn_No1_Teki1_1_BW_Setuno_V2_Val0_0_0(i, j, 240, -7.5, -0.9)
@@ -252,7 +251,7 @@ Partial Public Class Form1
 
                     If m_Back_No = 3 Then
                         If i = 56 Then
-                            If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j >= 0 And j <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_Setuno_V2_Val0_0_0(i, j, 250, -8, -0.9)
                             End If
 

@@ -26,7 +26,7 @@ Partial Public Class Form1
             '敵の種類 = 35
             If m_Back_No = 1 Then
                 If Kazu0 >= 38 And Kazu0 <= 40 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' The -55 and +55 cancel: x = Px - 40 - 0.6*Rt2 - 2.5*Rt3 + 162*cos((260 +
                         ' 1.1*Rt10) deg).
                         ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(Kazu0, Kazu1) =
@@ -53,7 +53,7 @@ Partial Public Class Form1
             If m_Back_No = 2 Then
                 '敵の種類 = 41
                 If Kazu0 >= 41 And Kazu0 <= 48 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Reduces to Px - 65 - 1.5*Rt2 + 162*cos((260 + 1.6*Rt10) deg).
                         ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(Kazu0, Kazu1) =
                         ch_Teki1_1_Px(Kazu0) - 65 - 80 - 1.5 * ch_Teki1_1_Rt1_2(Kazu0) + 80 +
@@ -77,7 +77,7 @@ Partial Public Class Form1
                 End If
                 '敵の種類 = 56
                 If Kazu0 = 56 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Fixed offsets with no circular term: x = Px - 103 - Rt2 - 2*Rt3.
                         ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 45 - 60 - ch_Teki1_1_Rt1_2(Kazu0) - 2 * ch_Teki1_1_Rt1_3(Kazu0) + 60 - 58
                         ' The constants sum to -218, so both wings spawn at Py - 218.
@@ -94,13 +94,13 @@ Partial Public Class Form1
             If m_Back_No = 3 Then
                 '敵の種類 = 37
                 If Kazu0 >= 36 And Kazu0 <= 40 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(Kazu0, Kazu1) =
                         ch_Teki1_1_Px(Kazu0) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(Kazu0) -
                         2.2 * ch_Teki1_1_Rt1_3(Kazu0) - 0.7 * ch_Teki1_1_Rt1_4(Kazu0) + 45 +
                         94 * System.Math.Cos(((260 + 1.2 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI) / 180)
-                        ' With MAX = 19 the constants sum to -44: y = Py - 44 + 94*sin(...).
-                        ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 94 +
+                        ' The constants sum to -44: y = Py - 44 + 94*sin(...).
+                        ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 45 - 59 + 94 +
                         94 * System.Math.Sin(((260 + 1.2 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI) / 180)
                     End If
                     If Kazu1 >= 20 And Kazu1 <= 39 Then
@@ -109,7 +109,7 @@ Partial Public Class Form1
                         ch_Teki1_1_Px(Kazu0) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(Kazu0) +
                         2.2 * ch_Teki1_1_Rt1_3(Kazu0) + 0.7 * ch_Teki1_1_Rt1_4(Kazu0) + 45 +
                         94 * System.Math.Cos(((280 + 1.2 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI) / 180)
-                        ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 45 - 59 + 94 +
+                        ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 45 - 59 + 94 +
                         94 * System.Math.Sin(((280 + 1.2 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI) / 180)
                     End If
                 End If
@@ -181,7 +181,7 @@ Partial Public Class Form1
             If Kazu0 >= 38 And Kazu0 <= 40 Then
                 ' The loop runs before the wrap below, so the pair with 4 * i = 76 (i = 19) still
                 ' fires before the counter returns to 0.
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     SetPtn4Teki1_1_BW_Setuno_V2_Val1_0_0(Kazu0, i)
                 Next
                 If ch_Teki1_1_BW_Setuno_V2_Val1_0_0_cnt(Kazu0) >= 76 Then
@@ -193,7 +193,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
             ' And binds tighter than Or, so this reads as (41 to 48) or 56.
             If Kazu0 >= 41 And Kazu0 <= 48 Or Kazu0 = 56 Then
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     SetPtn4Teki1_1_BW_Setuno_V2_Val1_0_0(Kazu0, i)
                 Next
                 If ch_Teki1_1_BW_Setuno_V2_Val1_0_0_cnt(Kazu0) >= 76 Then
@@ -205,7 +205,7 @@ Partial Public Class Form1
         ' 敵の種類 = 37
         If m_Back_No = 3 Then
             If Kazu0 >= 36 And Kazu0 <= 40 Then
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     SetPtn4Teki1_1_BW_Setuno_V2_Val1_0_0(Kazu0, i)
                 Next
                 If ch_Teki1_1_BW_Setuno_V2_Val1_0_0_cnt(Kazu0) >= 76 Then
@@ -259,7 +259,7 @@ Partial Public Class Form1
                     '敵の種類 = 35
                     If m_Back_No = 1 Then
                         If ie0 >= 38 And ie0 <= 40 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_Setuno_V2_Val1_0_0(ie0, ie1, 250, -8, -0.9)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then
@@ -270,7 +270,7 @@ Partial Public Class Form1
                     '敵の種類 = 41
                     If m_Back_No = 2 Then
                         If ie0 >= 41 And ie0 <= 48 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_Setuno_V2_Val1_0_0(ie0, ie1, 250, -8, -0.9)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then
@@ -279,7 +279,7 @@ Partial Public Class Form1
                         End If
                         '敵の種類 = 56
                         If ie0 = 56 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_Setuno_V2_Val1_0_0(ie0, ie1, 240, -7.5, -0.9)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then
@@ -290,7 +290,7 @@ Partial Public Class Form1
                     '敵の種類 = 37
                     If m_Back_No = 3 Then
                         If ie0 >= 36 And ie0 <= 40 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_Setuno_V2_Val1_0_0(ie0, ie1, 250, -8, -0.9)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then

@@ -5,7 +5,7 @@ Imports System.Math
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
     ''' <summary>
-    ''' Arms bullet slot Kazu1 of enemy Kazu0. Slots 0..MAX are left-hand shots and slots 20..39 are
+    ''' Arms bullet slot Kazu1 of enemy Kazu0. Slots 0..19 are left-hand shots and slots 20..39 are
     ''' their right-hand partners. A slot that is still in flight is not touched, so that shot is
     ''' skipped for this cycle.
     ''' </summary>
@@ -15,7 +15,7 @@ Partial Public Class Form1
 
             If m_Back_No = 1 Then
                 If Kazu0 >= 38 And Kazu0 <= 40 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' With every Rt1 term at 0 the left point is Px - 134, Py - 227 and the
                         ' right point is Px + 164 at the same height. The Rt1 terms enter with
                         ' opposite signs, so they move the two points further apart.
@@ -31,7 +31,7 @@ Partial Public Class Form1
 
             If m_Back_No = 2 Then
                 If Kazu0 >= 41 And Kazu0 <= 48 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' The angles 233° and 307° sit 37° either side of 270°, so the two spawn
                         ' points mirror each other on circles of radius 130. Each unit of Rt1_10
                         ' turns both points by 1.6°. With Rt1_10 and Rt1_2 at 0, the circle
@@ -45,7 +45,7 @@ Partial Public Class Form1
                     End If
                 End If
                 If Kazu0 = 56 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' With every Rt1 term at 0, left x = Px - 96, right x = Px + 126, and y =
                         ' Py - 121 for both. The Rt1 terms widen the gap by equal amounts on each
                         ' side.
@@ -122,7 +122,7 @@ Partial Public Class Form1
 
         If m_Back_No = 1 Then
             If Kazu0 >= 38 And Kazu0 <= 40 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn4Teki1_1_BW_Setuno_V2_Val2_0_0(Kazu0, i)
                 Next i
                 ' The counter wraps at 76 (4 * 19), so only i up to 19 can ever match. Pair 19
@@ -134,7 +134,7 @@ Partial Public Class Form1
 
         If m_Back_No = 2 Then
             If Kazu0 >= 41 And Kazu0 <= 48 Or Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn4Teki1_1_BW_Setuno_V2_Val2_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_BW_Setuno_V2_Val2_0_0_cnt(Kazu0) >= 4 * 19 Then ch_Teki1_1_BW_Setuno_V2_Val2_0_0_cnt(Kazu0) = 0
@@ -187,7 +187,7 @@ Partial Public Class Form1
 
                     If m_Back_No = 1 Then
                         If i >= 38 And i <= 40 Then
-                            If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j >= 0 And j <= 19 Then
                                 ' The left and right calls are mirror images about the vertical.
                                 ' They start 30° either side of 270° and then turn in opposite
                                 ' directions.
@@ -201,7 +201,7 @@ Partial Public Class Form1
 
                     If m_Back_No = 2 Then
                         If i >= 41 And i <= 48 Or i = 56 Then
-                            If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j >= 0 And j <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_Setuno_V2_Val2_0_0(i, j, 240, -7.5R, -0.9R)
                             End If
                             If j >= 20 And j <= 39 Then
@@ -374,7 +374,7 @@ Partial Public Class Form1
 
             If m_Back_No = 2 Then
                 If Kazu0 >= 41 And Kazu0 <= 48 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_BW_Setuno_V2_Val3_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + (-65 - 80) - 1.5R * ch_Teki1_1_Rt1_2(Kazu0) + 80.0R + 130.0R * Cos((233.0R + 1.6R * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180.0R)
                         ch_Teki1_1_BW_Setuno_V2_Val3_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 121 + 137 + (-15 - 32 - 34 - 27 + 25) + 130.0R * Sin((233.0R + 1.6R * ch_Teki1_1_Rt1_10(Kazu0)) * PI / 180.0R)
                     End If
@@ -384,7 +384,7 @@ Partial Public Class Form1
                     End If
                 End If
                 If Kazu0 = 56 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_BW_Setuno_V2_Val3_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + (-45 - 60 - ch_Teki1_1_Rt1_2(Kazu0) - 3 * ch_Teki1_1_Rt1_3(Kazu0) - 2 * ch_Teki1_1_Rt1_4(Kazu0)) - 7.1R * ch_Teki1_1_Rt1_5(Kazu0) + 60.0R - 58.0R
                         ch_Teki1_1_BW_Setuno_V2_Val3_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + (-15 - 23 - 44 + 14 - 57 + 33)
                     End If
@@ -442,7 +442,7 @@ Partial Public Class Form1
 
         If m_Back_No = 2 Then
             If Kazu0 >= 41 And Kazu0 <= 48 Or Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn4Teki1_1_BW_Setuno_V2_Val3_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_BW_Setuno_V2_Val3_0_0_cnt(Kazu0) >= 4 * 19 Then ch_Teki1_1_BW_Setuno_V2_Val3_0_0_cnt(Kazu0) = 0

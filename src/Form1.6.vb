@@ -22,7 +22,7 @@ Partial Public Class Form1
                     ' Each block of 20 slots is one stream, so the stream is m_Suu \ 20. For ships
                     ' 1, 3 and 4, stream 0 is centred at Px + 25 and later streams alternate 16
                     ' left and 16 right of it, all at Py - 2.
-                    If m_Suu >= 0 And m_Suu <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If m_Suu >= 0 And m_Suu <= 19 Then
                         ch_Jiki1_1_Shot1_1_Px(m_Suu) = ch_Jiki1_1_Px + 25
                         ch_Jiki1_1_Shot1_1_Py(m_Suu) = ch_Jiki1_1_Py - 2
                     End If
@@ -62,7 +62,7 @@ Partial Public Class Form1
                 If m_Jiki_No = 2 Then
                     ' Ship 2 uses the same X layout as the other ships but starts its front
                     ' streams at Py - 64 instead of Py - 2.
-                    If m_Suu >= 0 And m_Suu <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If m_Suu >= 0 And m_Suu <= 19 Then
                         ch_Jiki1_1_Shot1_1_Px(m_Suu) = ch_Jiki1_1_Px + 25
                         ch_Jiki1_1_Shot1_1_Py(m_Suu) = ch_Jiki1_1_Py - 64
                     End If
@@ -243,7 +243,7 @@ Partial Public Class Form1
                     ' cycle reads 1 and matches Jst001 = 0. Once it reaches 60 it drops to 0, so
                     ' the next call reads 1 again.
                     ch_Jiki1_1_Shot1_1_Py_St += 1
-                    For m_Suu = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                    For m_Suu = 0 To 19
                         Set_Ptn1_Jiki_No_1_Shot1_1(m_Suu)
                     Next m_Suu
                     If ch_Jiki1_1_Shot1_1_Py_St >= 60 Then
@@ -257,7 +257,7 @@ Partial Public Class Form1
             If ch_Jiki1_1_Shot1_1_Py_Ft = 1 Then
                 If ch_Jiki1_1_Shot1_1_No >= 1 And ch_Jiki1_1_Shot1_1_No <= 12 Then
                     ch_Jiki1_1_Shot1_1_Py_St += 1
-                    For m_Suu = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                    For m_Suu = 0 To 19
                         Set_Ptn1_Jiki_No_2_Shot1_1(m_Suu)
                     Next m_Suu
                     If ch_Jiki1_1_Shot1_1_Py_St >= 60 Then
@@ -271,7 +271,7 @@ Partial Public Class Form1
             If ch_Jiki1_1_Shot1_1_Py_Ft = 1 Then
                 If ch_Jiki1_1_Shot1_1_No >= 1 And ch_Jiki1_1_Shot1_1_No <= 12 Then
                     ch_Jiki1_1_Shot1_1_Py_St += 1
-                    For m_Suu = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                    For m_Suu = 0 To 19
                         Set_Ptn1_Jiki_No_3_Shot1_1(m_Suu)
                     Next m_Suu
                     If ch_Jiki1_1_Shot1_1_Py_St >= 60 Then

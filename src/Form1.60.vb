@@ -16,7 +16,7 @@ Partial Public Class Form1
                         ' On stage 2, columns 0–19 and 20–39 of these rows get mirrored patterns.
                         ' Steering runs before the move, so it takes effect in the same frame.
                         If (i >= 41 And i <= 48) Or i = 56 Then
-                            If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j >= 0 And j <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_Setuno_V2_Val3_0_0(i, j, 240, -7.5, -0.9)
                             End If
                             If j >= 20 And j <= 39 Then

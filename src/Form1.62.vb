@@ -56,7 +56,7 @@ Partial Public Class Form1
                             ' 290, 20 degrees either side of 270, so the two halves of one enemy's
                             ' shots leave on mirrored angles. The 240 and 300 pairs further down
                             ' are 30 degrees either side.
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val0_0_0(ie0, ie1, 250, -8, -0.9)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then
@@ -64,7 +64,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ie0 = 9 Or ie0 = 12 Or ie0 = 29 Or ie0 = 32 Or ie0 = 35 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val0_0_0(ie0, ie1, 250, 8, 0.9)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then
@@ -72,7 +72,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ie0 = 10 Or ie0 = 13 Or ie0 = 30 Or ie0 = 33 Or ie0 = 36 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val0_0_0(ie0, ie1, 250, -8, -0.9)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then
@@ -80,7 +80,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ie0 = 41 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val0_0_0(ie0, ie1, 240, -7.5, -0.9)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then
@@ -88,7 +88,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ie0 = 42 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val0_0_0(ie0, ie1, 240, 7.5, 0.9)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then
@@ -96,7 +96,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ie0 = 43 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val0_0_0(ie0, ie1, 240, -7.5, -0.9)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then
@@ -108,7 +108,7 @@ Partial Public Class Form1
                     '敵、茶色い鳥の後方
                     If m_Back_No = 2 Then
                         If ie0 = 3 Or ie0 = 15 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val0_0_0(ie0, ie1, 250, -8, -0.9)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then
@@ -116,7 +116,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ie0 = 4 Or ie0 = 6 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val0_0_0(ie0, ie1, 250, 8, 0.9)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then
@@ -124,7 +124,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ie0 = 5 Or ie0 = 7 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val0_0_0(ie0, ie1, 250, -8, -0.9)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then
@@ -132,7 +132,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ie0 = 8 Or (ie0 >= 28 And ie0 <= 30) Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val0_0_0(ie0, ie1, 240, -7.5, -0.9)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then
@@ -140,7 +140,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ie0 = 9 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val0_0_0(ie0, ie1, 240, 7.5, 0.9)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then
@@ -148,7 +148,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ie0 = 10 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val0_0_0(ie0, ie1, 240, -7.5, -0.9)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then
@@ -156,15 +156,15 @@ Partial Public Class Form1
                             End If
                         End If
                         If ie0 = 16 Or ie0 = 18 Or ie0 = 20 Or ie0 = 22 Or ie0 = 24 Or ie0 = 26 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val0_0_0(ie0, ie1, 250, 8, 0.9)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val0_0_0(ie0, ie1, 290, 8, 0.9)
                             End If
                         End If
-                        If ie0 = 17 Or ie0 = ch_Teki1_1_C_V1_Val0_0_0_MAX Or ie0 = 21 Or ie0 = 23 Or ie0 = 25 Or ie0 = 27 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                        If ie0 = 17 Or ie0 = 19 Or ie0 = 21 Or ie0 = 23 Or ie0 = 25 Or ie0 = 27 Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val0_0_0(ie0, ie1, 250, -8, -0.9)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then
@@ -172,7 +172,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ie0 >= 37 And ie0 <= 40 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val0_0_0(ie0, ie1, 250, -8, -0.9)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then
@@ -184,7 +184,7 @@ Partial Public Class Form1
                     '敵、黒鳥の後方
                     If m_Back_No = 3 Then
                         If ie0 = 10 Or ie0 = 13 Or ie0 = 20 Or (ie0 >= 25 And ie0 <= 27) Or ie0 = 28 Or ie0 = 31 Or ie0 = 41 Or ie0 = 44 Or ie0 = 45 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val0_0_0(ie0, ie1, 250, -8, -0.9)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then
@@ -193,16 +193,16 @@ Partial Public Class Form1
                         End If
                         If (ie0 >= 0 And ie0 <= 4) Or ie0 = 11 Or (ie0 >= 14 And ie0 <= 16) Or ie0 = 21 Or
                                         ie0 = 23 Or ie0 = 29 Or ie0 = 32 Or ie0 = 34 Or ie0 = 42 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val0_0_0(ie0, ie1, 250, 8, 0.9)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val0_0_0(ie0, ie1, 290, 8, 0.9)
                             End If
                         End If
-                        If (ie0 >= 5 And ie0 <= 9) Or ie0 = 12 Or ie0 >= 17 And ie0 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Or
+                        If (ie0 >= 5 And ie0 <= 9) Or ie0 = 12 Or ie0 >= 17 And ie0 <= 19 Or
                                         ie0 = 22 Or ie0 = 24 Or ie0 = 30 Or ie0 = 33 Or ie0 = 35 Or ie0 = 43 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val0_0_0(ie0, ie1, 250, -8, -0.9)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then
@@ -482,7 +482,7 @@ Partial Public Class Form1
                                 New Rectangle(New Point(0, 0), New Size(24, 42)), _
                                 GraphicsUnit.Pixel)
                         End If
-                        If ie0 >= 10 And ie0 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                        If ie0 >= 10 And ie0 <= 19 Then
                             g.DrawImage(PicSt3_Hou0_0_Val01.Image, _
                                 New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(ie0, ie1) - 11, _
                                 ch_Teki1_1_BW_V2_Val0_0_0_y(ie0, ie1) - 18), New Size(22, 36)), _

@@ -46,12 +46,12 @@ Partial Public Class Form1
         ' A slot still in flight is left alone, so a wave only refills slots that have left the
         ' screen or were never fired.
         If ch_Teki1_1_BW_V2_Val1_0_0_active(Kazu0, Kazu1) = 0 Then
-            ' Slots 0 to ch_Teki1_1_C_V1_Val0_0_0_MAX take the left muzzle and slots 20 to 39 take
+            ' Slots 0 to 19 take the left muzzle and slots 20 to 39 take
             ' the right. A slot in both ranges ends up on the right because that assignment comes
             ' second. If no branch matches, x and y keep their parked values.
             If m_Back_No = 1 Then
                 If Kazu0 >= 28 And Kazu0 <= 30 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' The Rt terms push the two muzzles apart: the left one subtracts them and
                         ' the right one adds them. With every Rt at 0, left x = Px - 45, right x =
                         ' Px + 75, and y = Py - 8.
@@ -64,7 +64,7 @@ Partial Public Class Form1
                     End If
                 End If
                 If Kazu0 >= 31 And Kazu0 <= 37 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_BW_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(Kazu0) - 2.5 * ch_Teki1_1_Rt1_3(Kazu0)
                         ch_Teki1_1_BW_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 25 - 38 + 70 - 7 * ch_Teki1_1_Rt1_4(Kazu0)
                     End If
@@ -76,7 +76,7 @@ Partial Public Class Form1
             End If
             If m_Back_No = 2 Then
                 If Kazu0 = 15 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' With every Rt at 0, left x = Px - 15, right x = Px + 45, and y = Py -
                         ' 64.
                         ch_Teki1_1_BW_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(Kazu0) - 3.3 * ch_Teki1_1_Rt1_3(Kazu0) - 4.6 * ch_Teki1_1_Rt1_4(Kazu0) + 30
@@ -88,7 +88,7 @@ Partial Public Class Form1
                     End If
                 End If
                 If Kazu0 >= 28 And Kazu0 <= 30 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Left x = Px - 64 and right x = Px + 94, so the muzzles are 158 pixels
                         ' apart. Both use y = Py - 33.
                         ch_Teki1_1_BW_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 64
@@ -100,7 +100,7 @@ Partial Public Class Form1
                     End If
                 End If
                 If Kazu0 >= 37 And Kazu0 <= 40 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' With every Rt at 0, left x = Px - 39, right x = Px + 69, and y = Py -
                         ' 90.
                         ch_Teki1_1_BW_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 - 40 - 1.5 * ch_Teki1_1_Rt1_2(Kazu0) - 5.7 * ch_Teki1_1_Rt1_3(Kazu0) + 40 - 14
@@ -114,7 +114,7 @@ Partial Public Class Form1
             End If
             If m_Back_No = 3 Then
                 If Kazu0 = 44 Or Kazu0 = 45 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' With every Rt at 0, left x = Px - 167, right x = Px + 197, and y = Py -
                         ' 186.
                         ch_Teki1_1_BW_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 41 - 56 - 0.8 * ch_Teki1_1_Rt1_2(Kazu0) - 3.1 * ch_Teki1_1_Rt1_3(Kazu0) - 3.2 * ch_Teki1_1_Rt1_4(Kazu0) - 70
@@ -177,7 +177,7 @@ Partial Public Class Form1
         If m_Back_No = 1 Then
             If Kazu0 >= 28 And Kazu0 <= 37 Then
                 Dim i As Integer
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn4Teki1_1_BW_V2_Val1_0_0(Kazu0, i)
                 Next i
                 ' 19 * 4 = 76 ties the cycle to the 4-count spacing, so slot pairs 1 to 19 each
@@ -190,7 +190,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
             If Kazu0 = 15 Or (Kazu0 >= 28 And Kazu0 <= 30) Or (Kazu0 >= 37 And Kazu0 <= 40) Then
                 Dim i As Integer
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn4Teki1_1_BW_V2_Val1_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_BW_V2_Val1_0_0_cnt(Kazu0) >= 19 * 4 Then
@@ -201,7 +201,7 @@ Partial Public Class Form1
         If m_Back_No = 3 Then
             If Kazu0 = 44 Or Kazu0 = 45 Then
                 Dim i As Integer
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn4Teki1_1_BW_V2_Val1_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_BW_V2_Val1_0_0_cnt(Kazu0) >= 19 * 4 Then
@@ -251,7 +251,7 @@ Partial Public Class Form1
                         ' mirrors them about 270. The sign of the turn rates for each emitter sets
                         ' which way each side curves.
                         If (i1 = 28 Or (i1 = 31 Or i1 = 34 Or i1 = 37)) Then
-                            If j1 >= 0 And j1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j1 >= 0 And j1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val1_0_0(i1, j1, 250, -8, -0.9)
                             End If
                             If j1 >= 20 And j1 <= 39 Then
@@ -259,7 +259,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If (i1 = 29 Or (i1 = 32 Or i1 = 35)) Then
-                            If j1 >= 0 And j1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j1 >= 0 And j1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val1_0_0(i1, j1, 250, 8, 0.9)
                             End If
                             If j1 >= 20 And j1 <= 39 Then
@@ -267,7 +267,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If (i1 = 30 Or (i1 = 33 Or i1 = 36)) Then
-                            If j1 >= 0 And j1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j1 >= 0 And j1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val1_0_0(i1, j1, 250, -8, -0.9)
                             End If
                             If j1 >= 20 And j1 <= 39 Then
@@ -277,7 +277,7 @@ Partial Public Class Form1
                     End If
                     If m_Back_No = 2 Then
                         If i1 = 15 Or (i1 >= 37 And i1 <= 40) Then
-                            If j1 >= 0 And j1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j1 >= 0 And j1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val1_0_0(i1, j1, 250, -8, -0.9)
                             End If
                             If j1 >= 20 And j1 <= 39 Then
@@ -285,7 +285,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If i1 >= 28 And i1 <= 30 Then
-                            If j1 >= 0 And j1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j1 >= 0 And j1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val1_0_0(i1, j1, 200, -5.5, -0.9)
                             End If
                             If j1 >= 20 And j1 <= 39 Then
@@ -295,7 +295,7 @@ Partial Public Class Form1
                     End If
                     If m_Back_No = 3 Then
                         If i1 = 44 Or i1 = 45 Then
-                            If j1 >= 0 And j1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j1 >= 0 And j1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_V2_Val1_0_0(i1, j1, 220, -6.5, -0.9)
                             End If
                             If j1 >= 20 And j1 <= 39 Then

@@ -24,7 +24,7 @@ Partial Public Class Form1
 					' Lower slots launch left of the anchor; slots 20–39 use mirrored x offsets to
 					' the right. With all Rt1_ terms at 0, stage 1 gives x = Px - 45 and Px + 75,
 					' both at y = Py + 16.
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						
 						'座標
 						ch_Teki1_1_BW_V2_Val2_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - (15 + 30) - (0.9 * ch_Teki1_1_Rt1_2(Kazu0)) - (2.5 * ch_Teki1_1_Rt1_3(Kazu0))
@@ -52,7 +52,7 @@ Partial Public Class Form1
 					
 					' With Rt1_ terms at 0, anchor 15 gives left x = Px - 91 and right x = Px +
 					' 121, both at y = Py - 25.
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						
 						'座標
 						ch_Teki1_1_BW_V2_Val2_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - (65 + 80) - (0.4 * ch_Teki1_1_Rt1_2(Kazu0)) - (3.3 * ch_Teki1_1_Rt1_3(Kazu0)) - (4.6 * ch_Teki1_1_Rt1_4(Kazu0)) - 38 + 92
@@ -75,7 +75,7 @@ Partial Public Class Form1
 					
 					' With Rt1_ terms at 0, anchors 37–40 give left x = Px - 65 and right x = Px +
 					' 95, at y = Py - 38.
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						
 						'座標
 						ch_Teki1_1_BW_V2_Val2_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - (25 + 40) - (1.5 * ch_Teki1_1_Rt1_2(Kazu0)) - (5.7 * ch_Teki1_1_Rt1_3(Kazu0))
@@ -102,7 +102,7 @@ Partial Public Class Form1
 					
 					' With Rt1_ terms at 0, stage 3 gives left x = Px - 123 and right x = Px +
 					' 153, at y = Py - 71.
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						
 						'座標
 						ch_Teki1_1_BW_V2_Val2_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - (75 + 90) - (0.8 * ch_Teki1_1_Rt1_2(Kazu0)) - (3.1 * ch_Teki1_1_Rt1_3(Kazu0)) - (3.2 * ch_Teki1_1_Rt1_4(Kazu0)) - (4.9 * ch_Teki1_1_Rt1_5(Kazu0)) + 90 - 48
@@ -201,7 +201,7 @@ Partial Public Class Form1
 			
 			If Kazu0 >= 28 And Kazu0 <= 30 Then
 				
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					'-----------------------------------------------------
 					SetPtn4Teki1_1_BW_V2_Val2_0_0(Kazu0, i)
 					'-----------------------------------------------------
@@ -219,7 +219,7 @@ Partial Public Class Form1
 			If Kazu0 = 15 Or (Kazu0 >= 37 And Kazu0 <= 40) Then
 				
 				
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					
 					SetPtn4Teki1_1_BW_V2_Val2_0_0(Kazu0, i)
 					
@@ -235,7 +235,7 @@ Partial Public Class Form1
 			
 			If Kazu0 = 44 Or Kazu0 = 45 Then
 				
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					
 					SetPtn4Teki1_1_BW_V2_Val2_0_0(Kazu0, i)
 					
@@ -316,7 +316,7 @@ Partial Public Class Form1
 						
 						If ie0 = 28 Then
 							
-							If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+							If ie1 >= 0 And ie1 <= 19 Then
 								
 								Call Move_Ptn_No1_Teki1_1_BW_V2_Val2_0_0(ie0, ie1, 220, -6.5, -0.9)
 								
@@ -334,7 +334,7 @@ Partial Public Class Form1
 						
 						If ie0 = 29 Then
 							
-							If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+							If ie1 >= 0 And ie1 <= 19 Then
 								
 								Call Move_Ptn_No1_Teki1_1_BW_V2_Val2_0_0(ie0, ie1, 220, 6.5, 1.6)
 								
@@ -351,7 +351,7 @@ Partial Public Class Form1
 						
 						If ie0 = 30 Then
 							
-							If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+							If ie1 >= 0 And ie1 <= 19 Then
 								
 								Call Move_Ptn_No1_Teki1_1_BW_V2_Val2_0_0(ie0, ie1, 220, -6.5, -0.9)
 								
@@ -373,7 +373,7 @@ Partial Public Class Form1
 						If ie0 = 15 Or (ie0 >= 37 And ie0 <= 40) Then
 							
 							
-							If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+							If ie1 >= 0 And ie1 <= 19 Then
 								
 								Call Move_Ptn_No1_Teki1_1_BW_V2_Val2_0_0(ie0, ie1, 250, -8, -0.9)
 								
@@ -395,7 +395,7 @@ Partial Public Class Form1
 						If ie0 = 44 Or ie0 = 45 Then
 							
 							
-							If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+							If ie1 >= 0 And ie1 <= 19 Then
 								
 								Call Move_Ptn_No1_Teki1_1_BW_V2_Val2_0_0(ie0, ie1, 250, -8, -0.9)
 								
@@ -695,10 +695,8 @@ Partial Public Class Form1
 					
 					'座標
 					ch_Teki1_1_BW_L_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - (75 + 90) - (1.2 * ch_Teki1_1_Rt1_2(Kazu0)) - (3.3 * ch_Teki1_1_Rt1_3(Kazu0)) - 60 - 10 + 90
-					' This offset includes ch_Teki1_1_C_V1_Val0_0_0_MAX, so changing that limit
-					' moves the stage 3 launch point: y = Py - (98 + MAX). With Rt1_ terms at 0, x
-					' = Px - 145.
-					ch_Teki1_1_BW_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - (15 + ch_Teki1_1_C_V1_Val0_0_0_MAX + 30 + 26 + 27)
+					' Stage 3 launch point: y = Py - 117. With Rt1_ terms at 0, x = Px - 145.
+					ch_Teki1_1_BW_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - (15 + 19 + 30 + 26 + 27)
 					
 				End If
 				
@@ -769,7 +767,7 @@ Partial Public Class Form1
 			
 			If Kazu0 = 56 Then
 				
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					'-----------------------------------------------------
 					SetPtn5Teki1_1_BW_L_V3_Val0_0_0(Kazu0, i)
 					'-----------------------------------------------------
@@ -785,7 +783,7 @@ Partial Public Class Form1
 			
 			If Kazu0 = 56 Then
 				
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					'-----------------------------------------------------
 					SetPtn5Teki1_1_BW_L_V3_Val0_0_0(Kazu0, i)
 					'-----------------------------------------------------

@@ -32,7 +32,7 @@ Partial Public Class Form1
                             ' at its own angle and turns -8° a frame for 20 frames, e.g. 250 - 160
                             ' = 90°, 242 - 160 = 82°, 258 - 160 = 98°. Then it keeps drifting
                             ' -0.6° a frame.
-                            If (j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then Move_Ptn_No1_Teki1_1_BW_L_V3_Val0_0_0(i, j, 250, -8, -0.6)
+                            If (j >= 0 And j <= 19) Then Move_Ptn_No1_Teki1_1_BW_L_V3_Val0_0_0(i, j, 250, -8, -0.6)
                             If (j >= 20 And j <= 39) Then Move_Ptn_No1_Teki1_1_BW_L_V3_Val0_0_0(i, j, 242, -8, -0.6)
                             If (j >= 40 And j <= 59) Then Move_Ptn_No1_Teki1_1_BW_L_V3_Val0_0_0(i, j, 258, -8, -0.6)
 
@@ -42,7 +42,7 @@ Partial Public Class Form1
                     If m_Back_No = 3 Then
                         If i = 56 Then '-----------★テキ別の位置修正をするパーツ★
 
-                            If (j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then Move_Ptn_No1_Teki1_1_BW_L_V3_Val0_0_0(i, j, 250, -8, -0.6)
+                            If (j >= 0 And j <= 19) Then Move_Ptn_No1_Teki1_1_BW_L_V3_Val0_0_0(i, j, 250, -8, -0.6)
                             If (j >= 20 And j <= 39) Then Move_Ptn_No1_Teki1_1_BW_L_V3_Val0_0_0(i, j, 242, -8, -0.6)
                             If (j >= 40 And j <= 59) Then Move_Ptn_No1_Teki1_1_BW_L_V3_Val0_0_0(i, j, 258, -8, -0.6)
 
@@ -192,7 +192,7 @@ Partial Public Class Form1
             If m_Back_No = 3 Then
                 If Kazu0 = 56 Then
                     ch_Teki1_1_BW_L_V3_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 75 - 90 - 1.2 * ch_Teki1_1_Rt1_2(Kazu0) - 3.3 * ch_Teki1_1_Rt1_3(Kazu0) - 60 - 10
-                    ch_Teki1_1_BW_L_V3_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 - 27 + 45
+                    ch_Teki1_1_BW_L_V3_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 30 - 26 - 27 + 45
 
                 End If
             End If
@@ -252,7 +252,7 @@ Partial Public Class Form1
 
             If Kazu0 = 56 Then '-----------★テキ別の位置修正をするパーツ★
 
-                For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For j As Integer = 0 To 19
                     SetPtn5Teki1_1_BW_L_V3_Val1_0_0(Kazu0, j)
                 Next j
 
@@ -266,7 +266,7 @@ Partial Public Class Form1
 
             If Kazu0 = 56 Then '-----------★テキ別の位置修正をするパーツ★
 
-                For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For j As Integer = 0 To 19
                     SetPtn5Teki1_1_BW_L_V3_Val1_0_0(Kazu0, j)
                 Next j
 
@@ -313,7 +313,7 @@ Partial Public Class Form1
 
                             ' Stage 1 arms: 220 - 6.5 × 20 = 90°, 228 - 130 = 98°, 212 - 130 =
                             ' 82°. After the turn, each arm drifts -0.6° a frame.
-                            If (j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then Move_Ptn_No1_Teki1_1_BW_L_V3_Val1_0_0(i, j, 220, -6.5, -0.6)
+                            If (j >= 0 And j <= 19) Then Move_Ptn_No1_Teki1_1_BW_L_V3_Val1_0_0(i, j, 220, -6.5, -0.6)
                             If (j >= 20 And j <= 39) Then Move_Ptn_No1_Teki1_1_BW_L_V3_Val1_0_0(i, j, 228, -6.5, -0.6)
                             If (j >= 40 And j <= 59) Then Move_Ptn_No1_Teki1_1_BW_L_V3_Val1_0_0(i, j, 212, -6.5, -0.6)
 
@@ -325,7 +325,7 @@ Partial Public Class Form1
 
                             ' Stage 3 arms: 180 - 4.5 × 20 = 90°, 190 - 90 = 100°, 170 - 90 = 80°.
                             ' After the turn, each arm drifts -1.1° a frame.
-                            If (j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then Move_Ptn_No1_Teki1_1_BW_L_V3_Val1_0_0(i, j, 180, -4.5, -1.1)
+                            If (j >= 0 And j <= 19) Then Move_Ptn_No1_Teki1_1_BW_L_V3_Val1_0_0(i, j, 180, -4.5, -1.1)
                             If (j >= 20 And j <= 39) Then Move_Ptn_No1_Teki1_1_BW_L_V3_Val1_0_0(i, j, 190, -4.5, -1.1)
                             If (j >= 40 And j <= 59) Then Move_Ptn_No1_Teki1_1_BW_L_V3_Val1_0_0(i, j, 170, -4.5, -1.1)
 
@@ -461,9 +461,8 @@ Partial Public Class Form1
             If m_Back_No = 3 Then
                 If Kazu0 = 56 Then
                     ch_Teki1_1_BW_R_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 75 + 90 + 1.2 * ch_Teki1_1_Rt1_2(Kazu0) + 3.3 * ch_Teki1_1_Rt1_3(Kazu0) + 60 + 10 + 90
-                    ' The y constant part is -98 px, and it also moves up by
-                    ' ch_Teki1_1_C_V1_Val0_0_0_MAX.
-                    ch_Teki1_1_BW_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 - 27
+                    ' The y constant part is -117 px.
+                    ch_Teki1_1_BW_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 30 - 26 - 27
 
                 End If
             End If
@@ -516,7 +515,7 @@ Partial Public Class Form1
 
             If Kazu0 = 56 Then '-----------★テキ別の位置修正をするパーツ★
 
-                For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For j As Integer = 0 To 19
                     SetPtn5Teki1_1_BW_R_V3_Val0_0_0(Kazu0, j)
                 Next j
 
@@ -528,7 +527,7 @@ Partial Public Class Form1
 
             If Kazu0 = 56 Then '-----------★テキ別の位置修正をするパーツ★
 
-                For j As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For j As Integer = 0 To 19
                     SetPtn5Teki1_1_BW_R_V3_Val0_0_0(Kazu0, j)
                 Next j
 

@@ -12,7 +12,7 @@ Partial Public Class Form1
 					If m_Back_No = 1 Then
 						'XY—¬‚ê’e
 						If ie0 = 56 Then
-							If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+							If ie1 >= 0 And ie1 <= 19 Then
 								' Each slot range gets its own base angle, 290, 298 or 282
 								' degrees, so the ranges fan out 8° apart.
 								Move_Ptn_No1_Teki1_1_BW_R_V3_Val0_0_0(ie0, ie1, 290, 8, 0.6)
@@ -28,7 +28,7 @@ Partial Public Class Form1
 					If m_Back_No = 3 Then
 						'XY—¬‚ê’e
 						If ie0 = 56 Then
-							If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+							If ie1 >= 0 And ie1 <= 19 Then
 								Move_Ptn_No1_Teki1_1_BW_R_V3_Val0_0_0(ie0, ie1, 290, 8, 0.6)
 							End If
 							If ie1 >= 20 And ie1 <= 39 Then
@@ -156,10 +156,9 @@ Partial Public Class Form1
 			' a free is the parked position.
 			If m_Back_No = 3 Then
 				If Kazu0 = 56 Then
-					' x works out to Px + 265 plus the weighted Rt1 terms. y works out to Py - MAX
-					' - 53.
+					' x works out to Px + 265 plus the weighted Rt1 terms. y works out to Py - 72.
 					ch_Teki1_1_BW_R_V3_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 75 + 90 + 1.2 * ch_Teki1_1_Rt1_2(Kazu0) + 3.3 * ch_Teki1_1_Rt1_3(Kazu0) + 60 + 10 + 180
-					ch_Teki1_1_BW_R_V3_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 26 - 27 + 45
+					ch_Teki1_1_BW_R_V3_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 30 - 26 - 27 + 45
 				End If
 			End If
 			' Speed is 10 px per frame on both axes. For row 56 on stages 1 and 3, the pattern
@@ -199,11 +198,11 @@ Partial Public Class Form1
 		ch_Teki1_1_BW_R_V3_Val1_0_0_cnt(Kazu0) += 1
 		If m_Back_No = 1 Then
 			If Kazu0 = 56 Then
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					SetPtn5Teki1_1_BW_R_V3_Val1_0_0(Kazu0, i)
 				Next
-				' This runs after spawning, so when MAX reaches 18, count 90 still puts index 18
-				' before the cycle restarts. One cycle is 90 calls.
+				' This runs after spawning, so count 90 still puts index 18 before the cycle
+				' restarts. One cycle is 90 calls.
 				If ch_Teki1_1_BW_R_V3_Val1_0_0_cnt(Kazu0) >= 90 Then
 					ch_Teki1_1_BW_R_V3_Val1_0_0_cnt(Kazu0) = 0
 				End If
@@ -211,7 +210,7 @@ Partial Public Class Form1
 		End If
 		If m_Back_No = 3 Then
 			If Kazu0 = 56 Then
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					SetPtn5Teki1_1_BW_R_V3_Val1_0_0(Kazu0, i)
 				Next
 				If ch_Teki1_1_BW_R_V3_Val1_0_0_cnt(Kazu0) >= 90 Then
@@ -253,7 +252,7 @@ Partial Public Class Form1
 					If m_Back_No = 1 Then
 						'XY—¬‚ê’e
 						If ie0 = 56 Then
-							If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+							If ie1 >= 0 And ie1 <= 19 Then
 								' The steering runs before the position step, so even a new
 								' bullet's first moving frame uses the pattern angle. On stage 1
 								' the three ranges start 8° apart (320, 328, 312) and turn 6.5°
@@ -272,7 +271,7 @@ Partial Public Class Form1
 					If m_Back_No = 3 Then
 						'XY—¬‚ê’e
 						If ie0 = 56 Then
-							If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+							If ie1 >= 0 And ie1 <= 19 Then
 								Move_Ptn_No1_Teki1_1_BW_R_V3_Val1_0_0(ie0, ie1, 360, 4.5, 1.1)
 							End If
 							If ie1 >= 20 And ie1 <= 39 Then
@@ -381,10 +380,9 @@ Partial Public Class Form1
 			End If
 			If m_Back_No = 3 Then
 				If Kazu0 = 56 Then
-					' x works out to Px - 140 minus the weighted Rt1 terms. y works out to Py -
-					' MAX - 277.
+					' x works out to Px - 140 minus the weighted Rt1 terms. y works out to Py - 296.
 					ch_Teki1_1_BW_L_V5_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 35 - 50 - 1.2 * ch_Teki1_1_Rt1_2(Kazu0) - 3.3 * ch_Teki1_1_Rt1_3(Kazu0) - 55
-					ch_Teki1_1_BW_L_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 232
+					ch_Teki1_1_BW_L_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 30 - 232
 				End If
 			End If
 			ch_Teki1_1_BW_L_V5_Val0_0_0_dx(Kazu0, Kazu1) = 10
@@ -421,7 +419,7 @@ Partial Public Class Form1
 		ch_Teki1_1_BW_L_V5_Val0_0_0_cnt(Kazu0) += 1
 		If m_Back_No = 1 Then
 			If Kazu0 = 56 Then
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					SetPtn5Teki1_1_BW_L_V5_Val0_0_0(Kazu0, i)
 				Next
 				If ch_Teki1_1_BW_L_V5_Val0_0_0_cnt(Kazu0) >= 90 Then
@@ -431,7 +429,7 @@ Partial Public Class Form1
 		End If
 		If m_Back_No = 3 Then
 			If Kazu0 = 56 Then
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					SetPtn5Teki1_1_BW_L_V5_Val0_0_0(Kazu0, i)
 				Next
 				If ch_Teki1_1_BW_L_V5_Val0_0_0_cnt(Kazu0) >= 90 Then

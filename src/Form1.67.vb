@@ -15,7 +15,7 @@ Partial Public Class Form1
                     If m_Back_No = 1 Then
 
                         If ie0 = 56 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 ' Mirror of the right-hand wave: the headings fan 204 to 236
                                 ' around 220, and the turn amounts are negated.
                                 Move_Ptn_No1_Teki1_1_BW_L_V5_Val0_0_0(ie0, ie1, 220, -6.5, -0.2)
@@ -40,7 +40,7 @@ Partial Public Class Form1
                     If m_Back_No = 3 Then
                         ' Stage 3 fans 234 to 266 around 250.
                         If ie0 = 56 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_L_V5_Val0_0_0(ie0, ie1, 250, -8.0, -0.2)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then
@@ -205,8 +205,8 @@ Partial Public Class Form1
                     ' The fixed terms add up to +172.
                     ch_Teki1_1_BW_R_V5_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 35 + 50 + 1.2 * ch_Teki1_1_Rt1_2(Kazu0) + 3.3 * ch_Teki1_1_Rt1_3(Kazu0) + 55 + 102
 
-                    ' The fixed terms add up to -277, less ch_Teki1_1_C_V1_Val0_0_0_MAX.
-                    ch_Teki1_1_BW_R_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 30 - 232
+                    ' The fixed terms add up to -296.
+                    ch_Teki1_1_BW_R_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 30 - 232
 
                 End If
 
@@ -242,8 +242,7 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' Fires one shot into each block of 20 (i, i+20 … i+80) when the row count equals 5*i.
-    ''' Example: i=3 fires at count 15. i+80 must stay within 0..99, so ch_Teki1_1_C_V1_Val0_0_0_MAX
-    ''' must not exceed 19.
+    ''' Example: i=3 fires at count 15. i+80 must stay within 0..99.
     ''' </summary>
     Private Sub SetPtn5Teki1_1_BW_R_V5_Val0_0_0(ByVal Kazu0 As Integer, ByVal i As Integer)
 
@@ -277,7 +276,7 @@ Partial Public Class Form1
             If Kazu0 = 56 Then
 
 
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn5Teki1_1_BW_R_V5_Val0_0_0(Kazu0, i)
                 Next
                 ' Wraps the count after 90 steps, so the volleys repeat every 90 calls.
@@ -295,7 +294,7 @@ Partial Public Class Form1
             If Kazu0 = 56 Then
 
 
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn5Teki1_1_BW_R_V5_Val0_0_0(Kazu0, i)
                 Next
                 If ch_Teki1_1_BW_R_V5_Val0_0_0_cnt(Kazu0) >= ai Then ch_Teki1_1_BW_R_V5_Val0_0_0_cnt(Kazu0) = 0
@@ -346,7 +345,7 @@ Partial Public Class Form1
                     If m_Back_No = 1 Then
 
                         If ie0 = 56 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 ' The five blocks of 20 shots start 8 degrees apart (304 to 336,
                                 ' centred on 320) and all curve the same way.
                                 Move_Ptn_No1_Teki1_1_BW_R_V5_Val0_0_0(ie0, ie1, 320, 6.5, 0.2)
@@ -372,7 +371,7 @@ Partial Public Class Form1
                         ' Stage 3 fans around 290 and turns faster at first, 8 instead of 6.5
                         ' degrees a step.
                         If ie0 = 56 Then
-                            If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ie1 >= 0 And ie1 <= 19 Then
                                 Move_Ptn_No1_Teki1_1_BW_R_V5_Val0_0_0(ie0, ie1, 290, 8.0, 0.2)
                             End If
                             If ie1 >= 20 And ie1 <= 39 Then
@@ -559,8 +558,7 @@ Partial Public Class Form1
 
     End Sub
     ''' <summary>
-    ''' Seven blocks here, so i+120 must stay within 0..139, which again holds
-    ''' ch_Teki1_1_C_V1_Val0_0_0_MAX to 19 or less.
+    ''' Seven blocks here, so i+120 must stay within 0..139.
     ''' </summary>
     Private Sub SetPtn5Teki1_1_BW_L_V7_Val0_0_0(ByVal Kazu0 As Integer, ByVal i As Integer)
 
@@ -595,7 +593,7 @@ Partial Public Class Form1
             If Kazu0 = 56 Then
 
 
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn5Teki1_1_BW_L_V7_Val0_0_0(Kazu0, i)
                 Next
                 If ch_Teki1_1_BW_L_V7_Val0_0_0_cnt(Kazu0) >= ai Then ch_Teki1_1_BW_L_V7_Val0_0_0_cnt(Kazu0) = 0

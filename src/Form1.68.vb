@@ -22,7 +22,7 @@ Partial Public Class Form1
 						'Br(青空)
 						'2016/2/22
 						If ie0 = 56 Then
-							If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+							If ie1 >= 0 And ie1 <= 19 Then
 								' The L wave starts near 250 degrees and turns the other way,
 								' mirroring the R wave.
 								Move_Ptn_No1_Teki1_1_BW_L_V7_Val0_0_0(ie0, ie1, 250, -8, -0.6)
@@ -190,7 +190,7 @@ Partial Public Class Form1
 			'2016/2/22
 			If Kazu0 = 56 Then
 				'==============================
-				For ie = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For ie = 0 To 19
 					SetPtn5Teki1_1_BW_R_V7_Val0_0_0(Kazu0, ie)
 				Next 
 				'==============================
@@ -232,7 +232,7 @@ Partial Public Class Form1
 					If m_Back_No = 1 Then
 						'Br(青空)
 						If ie0 = 56 Then
-							If ie1 >= 0 And ie1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+							If ie1 >= 0 And ie1 <= 19 Then
 								' Seven groups of 20 slots each get a starting heading spread 8
 								' degrees apart. These headings and turns mirror the L wave about
 								' 270 degrees (290 against 250, +8 and +0.6 against -8 and -0.6).

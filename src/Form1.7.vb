@@ -29,10 +29,9 @@ Partial Public Class Form1
                     ' per group of 20 slots. The centre is 270°, flanked by pairs at ±6°
                     ' (264°/276°), ±12° (258°/282°), ±20° (250°/290°) and ±30° (240°/300°).
                     If (ch_Jiki1_1_Shot1_1_No >= 1 And ch_Jiki1_1_Shot1_1_No <= 3) Then
-                        ' The first group ends at ch_Teki1_1_C_V1_Val0_0_0_MAX rather than at a
-                        ' literal. The later blocks are tested after this one, so a slot that
+                        ' The later blocks are tested after this one, so a slot that
                         ' falls in two ranges ends with the later block's angle.
-                        If i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                        If i >= 0 And i <= 19 Then
                             ch_Jiki1_1_Shot1_1_Dr(i) = 4.71238898038469
                         End If
                         If i >= 20 And i <= 39 Then
@@ -63,7 +62,7 @@ Partial Public Class Form1
                     ' Level 4 keeps the first seven directions of the fan. The two widest groups
                     ' (slots 140–179) become the curving pair.
                     If ch_Jiki1_1_Shot1_1_No = 4 Then
-                        If i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                        If i >= 0 And i <= 19 Then
                             ch_Jiki1_1_Shot1_1_Dr(i) = 4.71238898038469
                         End If
                         If i >= 20 And i <= 39 Then
@@ -131,7 +130,7 @@ Partial Public Class Form1
                     ' Level 5 keeps five fixed directions. Slots 100–139 get a faster curve, and
                     ' slots 140–179 keep the level 4 curve.
                     If ch_Jiki1_1_Shot1_1_No = 5 Then
-                        If i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                        If i >= 0 And i <= 19 Then
                             ch_Jiki1_1_Shot1_1_Dr(i) = 4.71238898038469
                         End If
                         If i >= 20 And i <= 39 Then
@@ -215,7 +214,7 @@ Partial Public Class Form1
                     ' Level 6 keeps only three fixed directions. Slots 60–99 get the sharpest turn
                     ' so far, and slots 100–179 repeat level 5's curves.
                     If ch_Jiki1_1_Shot1_1_No = 6 Then
-                        If i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                        If i >= 0 And i <= 19 Then
                             ch_Jiki1_1_Shot1_1_Dr(i) = 4.71238898038469
                         End If
                         If i >= 20 And i <= 39 Then
@@ -322,7 +321,7 @@ Partial Public Class Form1
                     ' Level 7 keeps only the first group straight. Slots 20–59 turn tightest of
                     ' all, and slots 60–179 repeat level 6's curves.
                     If ch_Jiki1_1_Shot1_1_No = 7 Then
-                        If i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                        If i >= 0 And i <= 19 Then
                             ch_Jiki1_1_Shot1_1_Dr(i) = 4.71238898038469
                         End If
                         If i >= 20 And i <= 39 Then
@@ -462,7 +461,7 @@ Partial Public Class Form1
                         ch_Jiki1_1_Shot1_1_Dx(i) = 20
                         ch_Jiki1_1_Shot1_1_Dy(i) = 20
                         If ch_Jiki1_1_Shot1_1_No = 1 Then
-                            If i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If i >= 0 And i <= 19 Then
                                 ch_Jiki1_1_Shot1_1_Dr(i) = 4.71238898038469
                             End If
                             If i >= 20 And i <= 39 Then
@@ -521,7 +520,7 @@ Partial Public Class Form1
                     If ch_Jiki1_1_Shot1_1_No = 4 Then
                         ch_Jiki1_1_Shot1_1_Dx(i) = 30
                         ch_Jiki1_1_Shot1_1_Dy(i) = 30
-                        If i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                        If i >= 0 And i <= 19 Then
                             ch_Jiki1_1_Shot1_1_Dr(i) = 4.71238898038469
                         End If
                         If i >= 20 And i <= 39 Then
@@ -586,7 +585,7 @@ Partial Public Class Form1
                     If ch_Jiki1_1_Shot1_1_No = 5 Then
                         ch_Jiki1_1_Shot1_1_Dx(i) = 30
                         ch_Jiki1_1_Shot1_1_Dy(i) = 30
-                        If i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                        If i >= 0 And i <= 19 Then
                             ch_Jiki1_1_Shot1_1_Dr(i) = 4.71238898038469
                         End If
                         If i >= 20 And i <= 39 Then
@@ -657,7 +656,7 @@ Partial Public Class Form1
                     If ch_Jiki1_1_Shot1_1_No = 6 Then
                         ch_Jiki1_1_Shot1_1_Dx(i) = 30
                         ch_Jiki1_1_Shot1_1_Dy(i) = 30
-                        If i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                        If i >= 0 And i <= 19 Then
                             ch_Jiki1_1_Shot1_1_Dr(i) = 4.71238898038469
                         End If
                         If i >= 20 And i <= 39 Then
@@ -739,13 +738,13 @@ Partial Public Class Form1
                             End If
                         End If
                     End If
-                    ' At level 7, only slots 0 to ch_Teki1_1_C_V1_Val0_0_0_MAX fly straight. The
+                    ' At level 7, only slots 0 to 19 fly straight. The
                     ' other eight groups launch in mirrored pairs at 150°/30°, 140°/40°, 130°/50°
                     ' and 120°/60°, hold for eight frames, and then aim.
                     If ch_Jiki1_1_Shot1_1_No = 7 Then
                         ch_Jiki1_1_Shot1_1_Dx(i) = 30
                         ch_Jiki1_1_Shot1_1_Dy(i) = 30
-                        If i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                        If i >= 0 And i <= 19 Then
                             ch_Jiki1_1_Shot1_1_Dr(i) = 4.71238898038469
                         End If
                         If i >= 20 And i <= 39 Then
@@ -856,7 +855,7 @@ Partial Public Class Form1
                     ch_Jiki1_1_Shot1_1_Dx(i) = 21
                     ch_Jiki1_1_Shot1_1_Dy(i) = 21
                     If ch_Jiki1_1_Shot1_1_No = 1 Then
-                        If i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                        If i >= 0 And i <= 19 Then
                             ch_Jiki1_1_Shot1_1_Dr(i) = 4.71238898038469
                         End If
                         If i >= 20 And i <= 39 Then
@@ -913,7 +912,7 @@ Partial Public Class Form1
                     ch_Jiki1_1_Shot1_1_Dx(i) = 20
                     ch_Jiki1_1_Shot1_1_Dy(i) = 20
                     If ch_Jiki1_1_Shot1_1_No = 1 Then
-                        If i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                        If i >= 0 And i <= 19 Then
                             ch_Jiki1_1_Shot1_1_Dr(i) = 4.71238898038469
                         End If
                         If i >= 20 And i <= 39 Then
@@ -1034,7 +1033,7 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If j >= 15 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                        If j >= 15 And j <= 19 Then
                             If ch_Teki1_1_Py(j) >= 190 And ch_Jiki1_1_Shot1_1_Px(i) + 30 >= ch_Teki1_1_Px(j) - ch_Back1_0_0_Obj00_Rt1_2 And ch_Jiki1_1_Shot1_1_Px(i) <= ch_Teki1_1_Px(j) + 30 - ch_Back1_0_0_Obj00_Rt1_2 And ch_Jiki1_1_Shot1_1_Py(i) + 30 >= ch_Teki1_1_Py(j) And ch_Jiki1_1_Shot1_1_Py(i) <= ch_Teki1_1_Py(j) + 60 Then
                                 If m_Laser_On = 0 Then
                                     ch_Teki1_1_BonBon(j) = 1
@@ -1080,7 +1079,7 @@ Partial Public Class Form1
 
                 ElseIf m_Back_No = 4 Then
                     ' Background 4 splits the range differently from background 2. Enemies 0–9 are
-                    ' unshifted, enemies from 10 up to ch_Teki1_1_C_V1_Val0_0_0_MAX are shifted
+                    ' unshifted, enemies from 10 up to 19 are shifted
                     ' right, and enemies 20–29 are shifted left.
                     Dim j As Integer
                     j = 0
@@ -1096,7 +1095,7 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If j >= 10 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                        If j >= 10 And j <= 19 Then
                             If ch_Teki1_1_Py(j) >= 190 And ch_Jiki1_1_Shot1_1_Px(i) + 30 >= ch_Teki1_1_Px(j) + ch_Back1_0_0_Obj00_Rt1_2 And ch_Jiki1_1_Shot1_1_Px(i) <= ch_Teki1_1_Px(j) + 30 + ch_Back1_0_0_Obj00_Rt1_2 And ch_Jiki1_1_Shot1_1_Py(i) + 30 >= ch_Teki1_1_Py(j) And ch_Jiki1_1_Shot1_1_Py(i) <= ch_Teki1_1_Py(j) + 60 Then
                                 If m_Laser_On = 0 Then
                                     ch_Teki1_1_BonBon(j) = 1

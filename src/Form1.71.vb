@@ -146,7 +146,7 @@ Partial Public Class Form1
             MoveTeki1_1_YW_V2_Val0_0_0()
 
             ' Starts at 10 but ends at the C_V1 maximum, so enemies 0 to 9 never fire V36 here.
-            For I As Integer = 10 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+            For I As Integer = 10 To 19
                 If (m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(I) >= 160 And ch_Teki1_1_Py(I) <= B480 - 100) Then
                     SetTeki1_1_V36_Val0_0_0(I)
                 End If

@@ -60,7 +60,7 @@ Partial Public Class Form1
                                         ch_Item1_1_x(ch_CNT_1, ch_CNT_2) = ch_Teki1_1_Px(ch_CNT_1) + 15 - ch_Back1_0_0_Obj00_Rt1_2
                                         ch_Item1_1_y(ch_CNT_1, ch_CNT_2) = ch_Teki1_1_Py(ch_CNT_1) + 15
                                     End If
-                                    If ch_CNT_1 >= 15 And ch_CNT_1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                                    If ch_CNT_1 >= 15 And ch_CNT_1 <= 19 Then
                                         ch_Item1_1_x(ch_CNT_1, ch_CNT_2) = ch_Teki1_1_Px(ch_CNT_1) + 15 - ch_Back1_0_0_Obj00_Rt1_2
                                         ch_Item1_1_y(ch_CNT_1, ch_CNT_2) = ch_Teki1_1_Py(ch_CNT_1) + 15
                                     End If
@@ -89,7 +89,7 @@ Partial Public Class Form1
                                 If ch_Item1_1_Active(ch_CNT_1, ch_CNT_2) = 0 And ch_Teki1_1_BonBon_Cnt(ch_CNT_1) = 18 Then
                                     ' In stage 3 the shift goes right for enemies 10..19 and left
                                     ' for 20..29. Enemies 0..9 and 30..56 get no shift.
-                                    If ch_CNT_1 >= 10 And ch_CNT_1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                                    If ch_CNT_1 >= 10 And ch_CNT_1 <= 19 Then
                                         ch_Item1_1_x(ch_CNT_1, ch_CNT_2) = ch_Teki1_1_Px(ch_CNT_1) + 15 + ch_Back1_0_0_Obj00_Rt1_2
                                         ch_Item1_1_y(ch_CNT_1, ch_CNT_2) = ch_Teki1_1_Py(ch_CNT_1) + 15
                                     End If

@@ -23,10 +23,10 @@ Partial Public Class Form1
                     G.Transform = MyMatrix
                     MyMatrix.Dispose()
                     If ch_Jiki1_1_Shot1_1_No = 1 Then
-                        ' Slots 0 to 19 use the first sprite, because the bound is 19. Slots 20 to
+                        ' Slots 0 to 19 use the first sprite. Slots 20 to
                         ' 59, 60 to 99 and 100 to 179 each take their own sprite. Under ship 1,
                         ' slots above 179 get no shot sprite.
-                        If i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                        If i >= 0 And i <= 19 Then
                             G.DrawImage(PicShot1_0.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) - 9), CInt(ch_Jiki1_1_Shot1_1_Py(i) - 20), 18, 40)
                         End If
                         If i >= 20 And i <= 59 Then
@@ -59,7 +59,7 @@ Partial Public Class Form1
                     G.Transform = MyMatrix
                     MyMatrix.Dispose()
                     If ch_Jiki1_1_Shot1_1_No = 1 Then
-                        If i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                        If i >= 0 And i <= 19 Then
                             G.DrawImage(PicShot2_0.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) - 16), CInt(ch_Jiki1_1_Shot1_1_Py(i) - 20), 32, 40)
                         End If
                         ' Under ship 2, slots 20 to 179 reuse the first sprite, drawn 16 wide from
@@ -85,7 +85,7 @@ Partial Public Class Form1
                     G.Transform = MyMatrix
                     MyMatrix.Dispose()
                     If ch_Jiki1_1_Shot1_1_No = 1 Then
-                        If i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                        If i >= 0 And i <= 19 Then
                             G.DrawImage(PicShot3_0.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) - 20), CInt(ch_Jiki1_1_Shot1_1_Py(i) - 24), 40, 48)
                         End If
                         ' Under ship 3 the second sprite runs up to the last slot, so every slot
@@ -111,7 +111,7 @@ Partial Public Class Form1
                     G.Transform = MyMatrix
                     MyMatrix.Dispose()
                     If ch_Jiki1_1_Shot1_1_No = 1 Then
-                        If i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                        If i >= 0 And i <= 19 Then
                             G.DrawImage(PicShot4_0.Image, CInt(ch_Jiki1_1_Shot1_1_Px(i) - 13), CInt(ch_Jiki1_1_Shot1_1_Py(i) - 19), 26, 38)
                         End If
                         If i >= 20 And i <= 179 Then
