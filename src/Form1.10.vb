@@ -14,11 +14,11 @@ Partial Public Class Form1
         ' converted with * Math.PI / 180 before Sin and Cos. Screen Y grows downward, so a
         ' positive Y step descends.
         If ch_Teki1_1_Active(ti1_1) = 1 Then
-            If ch_Teki1_1_Py(ti1_1) >= 30 And ch_Teki1_1_Py(ti1_1) <= B480 + 600 Then
+            If ch_Teki1_1_Py(ti1_1) >= 30 And ch_Teki1_1_Py(ti1_1) <= B720 + 600 Then
                 ' BkfCt1_1 runs 1 to 20 and is reset on reaching 20, which makes a 20-frame cycle.
                 ' Frames 1-10 add 1 to BkfCnt1_1 and frames 11-20 subtract 1. BkfCnt1_1 therefore
                 ' rises 10 above its start value and falls back, with no drift. The counter only
-                ' advances while Py is between 30 and B480 + 600, and outside that band both
+                ' advances while Py is between 30 and B720 + 600, and outside that band both
                 ' values hold. This method updates BkfCnt1_1 but never reads it for movement.
                 If ch_Teki1_1_BkfCt1_1(ti1_1) >= 0 And ch_Teki1_1_BkfCt1_1(ti1_1) <= 20 Then
                     ch_Teki1_1_BkfCt1_1(ti1_1) = ch_Teki1_1_BkfCt1_1(ti1_1) + 1
@@ -729,10 +729,10 @@ Partial Public Class Form1
 
             If m_Back_No = 4000 Then
                 If ti1_1 >= 0 And ti1_1 <= 3 Then
-                    ' The swing only advances while Py is between -460 and B480 + 160. Outside
+                    ' The swing only advances while Py is between -460 and B720 + 160. Outside
                     ' that band, Mr1_1 keeps its last value and the enemy keeps moving on that
                     ' heading.
-                    If ch_Teki1_1_Py(ti1_1) >= -460 And ch_Teki1_1_Py(ti1_1) <= B480 + 160 Then
+                    If ch_Teki1_1_Py(ti1_1) >= -460 And ch_Teki1_1_Py(ti1_1) <= B720 + 160 Then
                         If ch_Teki1_1_Mrt1_1(ti1_1) >= 0 And ch_Teki1_1_Mrt1_1(ti1_1) <= 121 Then
                             ch_Teki1_1_Mrt1_1(ti1_1) = ch_Teki1_1_Mrt1_1(ti1_1) + 1
                         End If
@@ -1009,7 +1009,7 @@ Partial Public Class Form1
                 End If
 
                 If ti1_1 >= 1000 And ti1_1 <= 2000 Then
-                    If ch_Teki1_1_Py(ti1_1) >= -460 And ch_Teki1_1_Py(ti1_1) <= B480 + 160 Then
+                    If ch_Teki1_1_Py(ti1_1) >= -460 And ch_Teki1_1_Py(ti1_1) <= B720 + 160 Then
                         If ch_Teki1_1_Mrt1_1(ti1_1) >= 0 And ch_Teki1_1_Mrt1_1(ti1_1) <= 121 Then
                             ch_Teki1_1_Mrt1_1(ti1_1) = ch_Teki1_1_Mrt1_1(ti1_1) + 1
                         End If
@@ -1170,14 +1170,14 @@ Partial Public Class Form1
             End If
 
             ' The test runs after the move, so a step that crosses any bound removes the enemy in
-            ' the same frame. Each bound is inclusive: Px <= WG - 730, Px >= WG + B270 + 700, Py
-            ' <= -2600 or Py >= B480 + 600 removes it. Any Py above -2600 is kept, so an enemy
+            ' the same frame. Each bound is inclusive: Px <= WG - 730, Px >= WG + B640 + 700, Py
+            ' <= -2600 or Py >= B720 + 600 removes it. Any Py above -2600 is kept, so an enemy
             ' placed far above the visible area survives while it descends.
-            If ch_Teki1_1_Px(ti1_1) <= WG - 730 Or ch_Teki1_1_Px(ti1_1) >= WG + B270 + 700 Or _
-                        ch_Teki1_1_Py(ti1_1) <= -2600 Or ch_Teki1_1_Py(ti1_1) >= B480 + 600 Then
-                ' `/` is floating-point division, so an odd B270 leaves a .5 here. That value is
+            If ch_Teki1_1_Px(ti1_1) <= WG - 730 Or ch_Teki1_1_Px(ti1_1) >= WG + B640 + 700 Or _
+                        ch_Teki1_1_Py(ti1_1) <= -2600 Or ch_Teki1_1_Py(ti1_1) >= B720 + 600 Then
+                ' `/` is floating-point division, so an odd B640 leaves a .5 here. That value is
                 ' converted when it is assigned.
-                ch_Teki1_1_Px(ti1_1) = (B270 - 30) / 2
+                ch_Teki1_1_Px(ti1_1) = (B640 - 30) / 2
                 ch_Teki1_1_Py(ti1_1) = Er6550
                 ch_Teki1_1_Active(ti1_1) = 0
 

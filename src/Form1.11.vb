@@ -318,11 +318,11 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' Rot1_2 rises 90 over ticks 1-90 and is back at its start by 180. It then falls 90 by 270 and
-    ''' is back again by 360, so one cycle is 361 calls. The active band Py 60..B480+60 moves with
-    ''' B480.
+    ''' is back again by 360, so one cycle is 361 calls. The active band Py 60..B720+60 moves with
+    ''' B720.
     ''' </summary>
     Private Sub Tama1_1_KakuDo2(ti1_1 As Integer)
-        If ch_Teki1_1_Py(ti1_1) >= 60 And ch_Teki1_1_Py(ti1_1) <= B480 + 60 Then
+        If ch_Teki1_1_Py(ti1_1) >= 60 And ch_Teki1_1_Py(ti1_1) <= B720 + 60 Then
 
             ch_Teki1_1_Rot1_1(ti1_1) += 1
             If ch_Teki1_1_Rot1_1(ti1_1) >= 1 And ch_Teki1_1_Rot1_1(ti1_1) <= 90 Then
@@ -347,7 +347,7 @@ Partial Public Class Form1
     ''' in that range, and a full turn takes 360 calls.
     ''' </summary>
     Private Sub Enkei1_1_KakuDo2(ti1_1 As Integer)
-        If ch_Teki1_1_Py(ti1_1) >= 60 And ch_Teki1_1_Py(ti1_1) <= B480 + 60 Then
+        If ch_Teki1_1_Py(ti1_1) >= 60 And ch_Teki1_1_Py(ti1_1) <= B720 + 60 Then
 
             ch_Teki1_1_Rot1_3(ti1_1) += 1
             If ch_Teki1_1_Rot1_3(ti1_1) >= 360 Then
@@ -368,9 +368,8 @@ Partial Public Class Form1
         ' Counting from 0, the 22nd call ends the explosion.
         If ch_Teki1_1_BonBon_Cnt(ti1_1) >= 22 Then
             ch_Teki1_1_Px(ti1_1) = 3550
-            ' "/" gives a Double, which Option Strict Off rounds to Integer to even. For B270 =
-            ' 271, 241 / 2 = 120.5 is stored as 120 before WG is added.
-            ch_Teki1_1_Py(ti1_1) = (B270 - 30) / 2 + WG 'Φ
+            ' With B640 = 640 this is 305 + WG.
+            ch_Teki1_1_Py(ti1_1) = (B640 - 30) / 2 + WG 'Φ
             ' These timers are cleared only for stages 1..7 and slots 0..9. Other slots and stages
             ' keep their values into the next spawn.
             If m_Back_No >= 1 And m_Back_No <= 7 Then

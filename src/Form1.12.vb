@@ -49,9 +49,9 @@ Partial Public Class Form1
         GrL = Graphics.FromImage(CanvasWork)
         GrL.Transform = MxL
         GrL.DrawImage(PicSt1_Fbs1_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 60 - 75 - 2.3 * ch_Teki1_1_Rt1_2(ti1_1) - 2.2 * ch_Teki1_1_Rt1_3(ti1_1) - 2.9 * ch_Teki1_1_Rt1_4(ti1_1) + 40), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67 + 95 + 24, 70, 60)
-        ' The flame jitters only while Py lies between 80 and B480 - 100. Rnd.Next(12) lifts it 0
+        ' The flame jitters only while Py lies between 80 and B720 - 100. Rnd.Next(12) lifts it 0
         ' to 11 px. Outside that band it is drawn steady.
-        If ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= B480 - 100 Then
+        If ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= B720 - 100 Then
             GrL.DrawImage(PicSt1_Fbs1_9.Image, CInt(ch_Teki1_1_Px(ti1_1) - 60 - 75 - 2.3 * ch_Teki1_1_Rt1_2(ti1_1) - 2.2 * ch_Teki1_1_Rt1_3(ti1_1) - 2.9 * ch_Teki1_1_Rt1_4(ti1_1) + 40 + 9), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67 + 95 + 24 + 40 - Rnd.Next(12), 52, 80)
         Else
             GrL.DrawImage(PicSt1_Fbs1_9.Image, CInt(ch_Teki1_1_Px(ti1_1) - 60 - 75 - 2.3 * ch_Teki1_1_Rt1_2(ti1_1) - 2.2 * ch_Teki1_1_Rt1_3(ti1_1) - 2.9 * ch_Teki1_1_Rt1_4(ti1_1) + 40 + 9), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67 + 95 + 24 + 40, 52, 80)
@@ -68,7 +68,7 @@ Partial Public Class Form1
         GrR = Graphics.FromImage(CanvasWork)
         GrR.Transform = MxR
         GrR.DrawImage(PicSt1_Fbs1_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 60 + 75 + 2.3 * ch_Teki1_1_Rt1_2(ti1_1) + 2.2 * ch_Teki1_1_Rt1_3(ti1_1) + 2.9 * ch_Teki1_1_Rt1_4(ti1_1) + 40), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67 + 95 + 24, 70, 60)
-        If ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= B480 - 100 Then
+        If ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= B720 - 100 Then
             GrR.DrawImage(PicSt1_Fbs1_9.Image, CInt(ch_Teki1_1_Px(ti1_1) - 60 + 75 + 2.3 * ch_Teki1_1_Rt1_2(ti1_1) + 2.2 * ch_Teki1_1_Rt1_3(ti1_1) + 2.9 * ch_Teki1_1_Rt1_4(ti1_1) + 40 + 9), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67 + 95 + 24 + 40 - Rnd.Next(12), 52, 80)
         Else
             GrR.DrawImage(PicSt1_Fbs1_9.Image, CInt(ch_Teki1_1_Px(ti1_1) - 60 + 75 + 2.3 * ch_Teki1_1_Rt1_2(ti1_1) + 2.2 * ch_Teki1_1_Rt1_3(ti1_1) + 2.9 * ch_Teki1_1_Rt1_4(ti1_1) + 40 + 9), ch_Teki1_1_Py(ti1_1) - 15 - 53 - 67 + 95 + 24 + 40, 52, 80)

@@ -130,10 +130,10 @@ Partial Public Class Form1
         g_1_5.DrawImage(PicSt2_Fbs0_7.Image, _
         CSng(ch_Teki1_1_Px(ti1_1) - 45 - 60 - ch_Teki1_1_Rt1_2(ti1_1) - 3 * ch_Teki1_1_Rt1_3(ti1_1) - 2 * ch_Teki1_1_Rt1_4(ti1_1) - 7.1 * ch_Teki1_1_Rt1_5(ti1_1) + 20), ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 14 - 57 + 26, 80, 60)
 
-        ' The flicker applies only while Py is between 80 and B480 - 100 inclusive. Only then is
+        ' The flicker applies only while Py is between 80 and B720 - 100 inclusive. Only then is
         ' Rnd.Next(12) called, lifting the flame 0 to 11 px, so each frame inside that band takes
         ' two values from Rnd.
-        If ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= B480 - 100 Then
+        If ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= B720 - 100 Then
             ' This draws on g_1_5, whose rotation M5 is still set, so the flame turns with the arm
             ' instead of staying upright.
             g_1_5.DrawImage(PicSt2_Fbs0_8.Image, _
@@ -160,7 +160,7 @@ Partial Public Class Form1
         M6.Dispose()
         g_1_10.DrawImage(PicSt2_Fbs0_7.Image, _
         CSng(ch_Teki1_1_Px(ti1_1) - 45 + 60 + ch_Teki1_1_Rt1_2(ti1_1) + 3 * ch_Teki1_1_Rt1_3(ti1_1) + 2 * ch_Teki1_1_Rt1_4(ti1_1) + 7.1 * ch_Teki1_1_Rt1_5(ti1_1) + 20), ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 14 - 57 + 26, 80, 60)
-        If ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= B480 - 100 Then
+        If ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= B720 - 100 Then
             g_1_10.DrawImage(PicSt2_Fbs0_8.Image, _
             CSng(ch_Teki1_1_Px(ti1_1) - 45 + 60 + ch_Teki1_1_Rt1_2(ti1_1) + 3 * ch_Teki1_1_Rt1_3(ti1_1) + 2 * ch_Teki1_1_Rt1_4(ti1_1) + 7.1 * ch_Teki1_1_Rt1_5(ti1_1) + 20 + 18), ch_Teki1_1_Py(ti1_1) - 15 - 23 - 44 + 14 - 57 + 26 + 46 - Rnd.Next(12), 44, 74)
         Else

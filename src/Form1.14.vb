@@ -165,9 +165,9 @@ Partial Public Class Form1
 
 
 	'Right Arm (Connection Right Side) Main Under
-	If (ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= (B480 - 100)) Then
+	If (ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= (B720 - 100)) Then
    ' Rnd.Next(12) returns 0 to 11, so the part jumps up by as much as 11 px. Each call draws a new
-   ' value, so every limb shakes on its own. The jitter happens only while Py is within 80 to B480
+   ' value, so every limb shakes on its own. The jitter happens only while Py is within 80 to B720
    ' - 100; outside that range the part sits still.
    g2_Rad2.DrawImage(PicSt3_Fbs0_13.Image,
                      CInt(ch_Teki1_1_Px(ti1_1) - 30 - 45 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _
@@ -215,7 +215,7 @@ Partial Public Class Form1
 
 	 
 	'Left Arm (Connection Left Side) Main Under
-	If (ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= (B480 - 100)) Then
+	If (ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= (B720 - 100)) Then
    ' The Else branch must match this position without Rnd.Next, or the limb will jump at the band
    ' edges.
    g5_Rad1.DrawImage(PicSt3_Fbs0_13.Image,
@@ -290,7 +290,7 @@ Partial Public Class Form1
                        90, 60)
 	 
 	'Leg Thigh Foot Knee (Left Leg)
-	If (ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= (B480 - 100)) Then
+	If (ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= (B720 - 100)) Then
    ' The knee is 66 wide at +12, so it centres on the pivot x. The jitter again only lifts the
    ' part, by 0 to 11 px.
    g_Leg_Lft.DrawImage(PicSt3_Fbs0_15.Image,
@@ -335,7 +335,7 @@ Partial Public Class Form1
                        90, 60)
 	 
 	'Leg Thigh Foot Knee (Right Leg)
-	If (ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= (B480 - 100)) Then
+	If (ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= (B720 - 100)) Then
         ' This follows the same rule as the left knee, with an independent random value.
         g_Leg_Rgt.DrawImage(PicSt3_Fbs0_15.Image,
                             CInt(ch_Teki1_1_Px(ti1_1) - 75 + 90 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) _

@@ -50,10 +50,10 @@ Partial Public Class Form1
                             g187.DrawImage(Me.PicSt1_Hou0_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(i3) - 3 + 0, ch_Teki1_1_Py(i3) - 15 + 8 - (8 * ch_Teki1_1_BkfCnt1_1(i3))), New Size(36, 8 * ch_Teki1_1_BkfCnt1_1(i3))), New Rectangle(New Point(0, 0), New Size(36, 76)), GraphicsUnit.Pixel)
                             g187.DrawImage(Me.PicSt1_Hou0_0.Image, ch_Teki1_1_Px(i3) - 10 + 0, ch_Teki1_1_Py(i3) - 15 + 0, 50, 60)
                             ' The flame is lifted by Rnd.Next(12) pixels each frame only while Py
-                            ' is from 80 to B480-100 inclusive; outside that band it stays at a
+                            ' is from 80 to B720-100 inclusive; outside that band it stays at a
                             ' fixed offset. Its top at Py+31 overlaps the body's bottom 14 px and
                             ' is drawn over it.
-                            If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B480 - 100) Then
+                            If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B720 - 100) Then
                                 g187.DrawImage(Me.PicSt1_Hou0_1.Image, ch_Teki1_1_Px(i3) + 0, ch_Teki1_1_Py(i3) - 15 + 46 - Rnd.Next(12), 30, 66)
                             Else
                                 g187.DrawImage(Me.PicSt1_Hou0_1.Image, ch_Teki1_1_Px(i3) + 0, ch_Teki1_1_Py(i3) - 15 + 46, 30, 66)
@@ -95,7 +95,7 @@ Partial Public Class Form1
                             ' turning by ch_Teki1_1_Rt1_10 about the same centre.
                             g187b.DrawImage(Me.PicSt1_Hou0_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(i3) - 3 + 0, ch_Teki1_1_Py(i3) - 15 + 8 - (8 * ch_Teki1_1_BkfCnt1_1(i3))), New Size(36, 8 * ch_Teki1_1_BkfCnt1_1(i3))), New Rectangle(New Point(0, 0), New Size(36, 76)), GraphicsUnit.Pixel)
                             g187b.DrawImage(Me.PicSt1_Hou0_0.Image, ch_Teki1_1_Px(i3) - 10 + 0, ch_Teki1_1_Py(i3) - 15 + 0, 50, 60)
-                            If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B480 - 100) Then
+                            If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B720 - 100) Then
                                 g187b.DrawImage(Me.PicSt1_Hou0_1.Image, ch_Teki1_1_Px(i3) + 0, ch_Teki1_1_Py(i3) - 15 + 46 - Rnd.Next(12), 30, 66)
                             Else
                                 g187b.DrawImage(Me.PicSt1_Hou0_1.Image, ch_Teki1_1_Px(i3) + 0, ch_Teki1_1_Py(i3) - 15 + 46, 30, 66)
@@ -141,7 +141,7 @@ Partial Public Class Form1
                             g187b.Transform = myMatrix187b
                             g187b.DrawImage(Me.PicSt1_Hou0_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(i3) - 3 + 0, ch_Teki1_1_Py(i3) - 15 + 8 - (8 * ch_Teki1_1_BkfCnt1_1(i3))), New Size(36, 8 * ch_Teki1_1_BkfCnt1_1(i3))), New Rectangle(New Point(0, 0), New Size(36, 76)), GraphicsUnit.Pixel)
                             g187b.DrawImage(Me.PicSt1_Hou0_0.Image, ch_Teki1_1_Px(i3) - 10 + 0, ch_Teki1_1_Py(i3) - 15 + 0, 50, 60)
-                            If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B480 - 100) Then
+                            If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B720 - 100) Then
                                 g187b.DrawImage(Me.PicSt1_Hou0_1.Image, ch_Teki1_1_Px(i3) + 0, ch_Teki1_1_Py(i3) - 15 + 46 - Rnd.Next(12), 30, 66)
                             Else
                                 g187b.DrawImage(Me.PicSt1_Hou0_1.Image, ch_Teki1_1_Px(i3) + 0, ch_Teki1_1_Py(i3) - 15 + 46, 30, 66)
@@ -156,7 +156,7 @@ Partial Public Class Form1
                                 ' at Py-33. With a count of 2 it is 10x22.
                                 g187b.DrawImage(Me.PicSt1_Hou0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i3) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i3) + 25 + 0 - 2.5 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(ch_Teki1_1_Py(i3) - 15 - 27 + 9 + 0 - 11 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(5 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(11 * ch_Teki1_1_BkfCnt1_1(i3)))
                                 g187b.DrawImage(Me.PicSt1_Hou0_0.Image, CInt(ch_Teki1_1_Px(i3) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i3)), CInt(ch_Teki1_1_Py(i3) - 15 - 27 + 0), 50, 60)
-                                If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B480 - 100) Then
+                                If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B720 - 100) Then
                                     g187b.DrawImage(Me.PicSt1_Hou0_5.Image, CInt(ch_Teki1_1_Px(i3) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i3) + 15 + 0), CInt(ch_Teki1_1_Py(i3) - 15 - 27 + 29 - Rnd.Next(12)), 20, 96)
                                 Else
                                     g187b.DrawImage(Me.PicSt1_Hou0_5.Image, CInt(ch_Teki1_1_Px(i3) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i3) + 15 + 0), CInt(ch_Teki1_1_Py(i3) - 15 - 27 + 29), 20, 96)
@@ -165,7 +165,7 @@ Partial Public Class Form1
                                 ' Px+40+0.5*Rt1_2, so the pair stays symmetric about Px+15.
                                 g187b.DrawImage(Me.PicSt1_Hou0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i3) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i3) + 25 + 0 - 2.5 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(ch_Teki1_1_Py(i3) - 15 - 27 + 9 + 0 - 11 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(5 * ch_Teki1_1_BkfCnt1_1(i3)), CInt(11 * ch_Teki1_1_BkfCnt1_1(i3)))
                                 g187b.DrawImage(Me.PicSt1_Hou0_0.Image, CInt(ch_Teki1_1_Px(i3) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i3)), CInt(ch_Teki1_1_Py(i3) - 15 - 27 + 0), 50, 60)
-                                If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B480 - 100) Then
+                                If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B720 - 100) Then
                                     g187b.DrawImage(Me.PicSt1_Hou0_6.Image, CInt(ch_Teki1_1_Px(i3) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i3) + 15 + 0), CInt(ch_Teki1_1_Py(i3) - 15 - 27 + 29 - Rnd.Next(12)), 20, 96)
                                 Else
                                     g187b.DrawImage(Me.PicSt1_Hou0_6.Image, CInt(ch_Teki1_1_Px(i3) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i3) + 15 + 0), CInt(ch_Teki1_1_Py(i3) - 15 - 27 + 29), 20, 96)
@@ -201,7 +201,7 @@ Partial Public Class Form1
                             g187.Transform = myMatrix187
                             g187.DrawImage(Me.PicSt1_Hou0_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(i3) - 3 + 0, ch_Teki1_1_Py(i3) - 15 + 8 - (8 * ch_Teki1_1_BkfCnt1_1(i3))), New Size(36, 8 * ch_Teki1_1_BkfCnt1_1(i3))), New Rectangle(New Point(0, 0), New Size(36, 76)), GraphicsUnit.Pixel)
                             g187.DrawImage(Me.PicSt1_Hou0_0.Image, ch_Teki1_1_Px(i3) - 10 + 0, ch_Teki1_1_Py(i3) - 15 + 0, 50, 60)
-                            If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B480 - 100) Then
+                            If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B720 - 100) Then
                                 g187.DrawImage(Me.PicSt1_Hou0_1.Image, ch_Teki1_1_Px(i3) + 0, ch_Teki1_1_Py(i3) - 15 + 46 - Rnd.Next(12), 30, 66)
                             Else
                                 g187.DrawImage(Me.PicSt1_Hou0_1.Image, ch_Teki1_1_Px(i3) + 0, ch_Teki1_1_Py(i3) - 15 + 46, 30, 66)
@@ -221,7 +221,7 @@ Partial Public Class Form1
                             g187.Transform = myMatrix187
                             g187.DrawImage(Me.PicSt1_Hou0_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(i3) - 3 + 0, ch_Teki1_1_Py(i3) - 15 + 8 - (8 * ch_Teki1_1_BkfCnt1_1(i3))), New Size(36, 8 * ch_Teki1_1_BkfCnt1_1(i3))), New Rectangle(New Point(0, 0), New Size(36, 76)), GraphicsUnit.Pixel)
                             g187.DrawImage(Me.PicSt1_Hou0_0.Image, ch_Teki1_1_Px(i3) - 10 + 0, ch_Teki1_1_Py(i3) - 15 + 0, 50, 60)
-                            If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B480 - 100) Then
+                            If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B720 - 100) Then
                                 g187.DrawImage(Me.PicSt1_Hou0_1.Image, ch_Teki1_1_Px(i3) + 0, ch_Teki1_1_Py(i3) - 15 + 46 - Rnd.Next(12), 30, 66)
                             Else
                                 g187.DrawImage(Me.PicSt1_Hou0_1.Image, ch_Teki1_1_Px(i3) + 0, ch_Teki1_1_Py(i3) - 15 + 46, 30, 66)
@@ -291,7 +291,7 @@ Partial Public Class Form1
                             g187jNo7.Transform = myMatrix187jNo7
                             myMatrix187jNo7.Dispose()
                             g187jNo7.DrawImage(Me.PicSt1_Hou0_0.Image, ch_Teki1_1_Px(i3) - 10 + 0, ch_Teki1_1_Py(i3) - 15 + 66 + 120 + 0, 50, 60)
-                            If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B480 - 100) Then
+                            If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B720 - 100) Then
                                 g187jNo7.DrawImage(Me.PicSt1_Sfs1_4.Image, ch_Teki1_1_Px(i3) - 10 + 12 + 0, ch_Teki1_1_Py(i3) - 15 + 66 + 120 + 41 - Rnd.Next(12), 26, 48)
                             Else
                                 g187jNo7.DrawImage(Me.PicSt1_Sfs1_4.Image, ch_Teki1_1_Px(i3) - 10 + 12 + 0, ch_Teki1_1_Py(i3) - 15 + 66 + 120 + 41, 26, 48)
@@ -309,7 +309,7 @@ Partial Public Class Form1
                             g187jNo8.Transform = myMatrix187jNo8
                             myMatrix187jNo8.Dispose()
                             g187jNo8.DrawImage(Me.PicSt1_Hou0_0.Image, ch_Teki1_1_Px(i3) - 10 + 0, ch_Teki1_1_Py(i3) - 15 + 66 + 47 + 0, 50, 60)
-                            If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B480 - 100) Then
+                            If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B720 - 100) Then
                                 g187jNo8.DrawImage(Me.PicSt1_Sfs1_4.Image, ch_Teki1_1_Px(i3) - 10 + 12 + 0, ch_Teki1_1_Py(i3) - 15 + 66 + 47 + 41 - Rnd.Next(12), 26, 48)
                             Else
                                 g187jNo8.DrawImage(Me.PicSt1_Sfs1_4.Image, ch_Teki1_1_Px(i3) - 10 + 12 + 0, ch_Teki1_1_Py(i3) - 15 + 66 + 47 + 41, 26, 48)
@@ -328,7 +328,7 @@ Partial Public Class Form1
                             g187jNo9.Transform = myMatrix187jNo9
                             myMatrix187jNo9.Dispose()
                             g187jNo9.DrawImage(Me.PicSt1_Hou0_0.Image, ch_Teki1_1_Px(i3) - 10 - 26 + 0, ch_Teki1_1_Py(i3) - 15 + 66 - 2 + 0, 50, 60)
-                            If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B480 - 100) Then
+                            If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B720 - 100) Then
                                 g187jNo9.DrawImage(Me.PicSt1_Sfs1_4.Image, ch_Teki1_1_Px(i3) - 10 - 26 + 12 + 0, ch_Teki1_1_Py(i3) - 15 + 66 - 2 + 41 - Rnd.Next(12), 26, 48)
                             Else
                                 g187jNo9.DrawImage(Me.PicSt1_Sfs1_4.Image, ch_Teki1_1_Px(i3) - 10 - 26 + 12 + 0, ch_Teki1_1_Py(i3) - 15 + 66 - 2 + 41, 26, 48)
@@ -344,7 +344,7 @@ Partial Public Class Form1
                             g187jNo10.Transform = myMatrix187jNo10
                             myMatrix187jNo10.Dispose()
                             g187jNo10.DrawImage(Me.PicSt1_Hou0_0.Image, ch_Teki1_1_Px(i3) - 10 + 26 - 0, ch_Teki1_1_Py(i3) - 15 + 66 - 2 - 0, 50, 60)
-                            If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B480 - 100) Then
+                            If (ch_Teki1_1_Py(i3) >= 80) And (ch_Teki1_1_Py(i3) <= B720 - 100) Then
                                 g187jNo10.DrawImage(Me.PicSt1_Sfs1_4.Image, ch_Teki1_1_Px(i3) - 10 + 26 + 12 + 0, ch_Teki1_1_Py(i3) - 15 + 66 - 2 + 41 - Rnd.Next(12), 26, 48)
                             Else
                                 g187jNo10.DrawImage(Me.PicSt1_Sfs1_4.Image, ch_Teki1_1_Px(i3) - 10 + 26 + 12 + 0, ch_Teki1_1_Py(i3) - 15 + 66 - 2 + 41, 26, 48)

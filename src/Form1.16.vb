@@ -55,8 +55,8 @@ Partial Public Class Form1
                         g0_1.DrawImage(PicSt2_Hou0_0.Image, ch_Teki1_1_Px(Teki_No) - 10, ch_Teki1_1_Py(Teki_No) - 15, 50, 60) 'ポイント角度
 
                         '画像をキャンバスに描画 「一部一部解読必要、下にとび出すため誤動作する可能性有り」
-                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B480 - 100 Then
-                            ' Only while Py is between 80 and B480 - 100 inclusive does this image
+                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B720 - 100 Then
+                            ' Only while Py is between 80 and B720 - 100 inclusive does this image
                             ' shift up by Rnd.Next(12) pixels each frame, which makes it flicker.
                             ' Outside that band the steady copy below is used. With Py = 200 the
                             ' steady top is 200 - 15 + 49 = 234.
@@ -128,7 +128,7 @@ Partial Public Class Form1
                         g1_1.Transform = gm1_1 '回転・移動情報をセット
 
                         '画像をキャンバスに描画 「一部一部解読必要、下にとび出すため誤動作する可能性有り」
-                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B480 - 100 Then
+                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B720 - 100 Then
                             ' Source x 0 to 15 is the left half of the Hou0_1 image; the right
                             ' half takes source x 15 to 30. Together they make the 30-wide image
                             ' that other layouts draw whole.
@@ -156,7 +156,7 @@ Partial Public Class Form1
                         g2_1.Transform = gm2_1 '回転・移動情報をセット
 
                         '画像をキャンバスに描画 「一部一部解読必要、下にとび出すため誤動作する可能性有り」
-                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B480 - 100 Then
+                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B720 - 100 Then
                             g2_1.DrawImage(PicSt2_Hou0_1.Image, _
                                            New Rectangle(New Point(ch_Teki1_1_Px(Teki_No) + 15, ch_Teki1_1_Py(Teki_No) - 15 + 49 - Rnd.Next(12)), New Size(15, 72)), _
                                            New Rectangle(New Point(15, 0), New Size(15, 72)), GraphicsUnit.Pixel)
@@ -208,7 +208,7 @@ Partial Public Class Form1
                         g0_1.DrawImage(PicSt2_Hou0_0.Image, ch_Teki1_1_Px(Teki_No) - 10, ch_Teki1_1_Py(Teki_No) - 15, 50, 60)
 
                         '画像をキャンバスに描画 「一部一部解読必要、下にとび出すため誤動作する可能性有り」
-                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B480 - 100 Then
+                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B720 - 100 Then
                             ' The 32-wide HouDai0_1 at Px - 1 is centred on Px + 15.
                             g0_1.DrawImage(PicSt2_HouDai0_1.Image, ch_Teki1_1_Px(Teki_No) - 1, ch_Teki1_1_Py(Teki_No) - 15 + 48 - Rnd.Next(12), 32, 56)
                         Else
@@ -304,7 +304,7 @@ Partial Public Class Form1
                         g0_1.DrawImage(PicSt2_Hou0_0.Image, ch_Teki1_1_Px(Teki_No) - 10, ch_Teki1_1_Py(Teki_No) - 15, 50, 60)
 
                         '画像をキャンバスに描画 「一部一部解読必要、下にとび出すため誤動作する可能性有り」
-                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B480 - 100 Then
+                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B720 - 100 Then
                             g0_1.DrawImage(PicSt2_HouDai0_1.Image, ch_Teki1_1_Px(Teki_No) - 1, ch_Teki1_1_Py(Teki_No) - 15 + 48 - Rnd.Next(12), 32, 56)
                         Else
                             g0_1.DrawImage(PicSt2_HouDai0_1.Image, ch_Teki1_1_Px(Teki_No) - 1, ch_Teki1_1_Py(Teki_No) - 15 + 48, 32, 56)
@@ -318,7 +318,7 @@ Partial Public Class Form1
 
                         '画像をキャンバスに描画 五番目背面
                         '画像をキャンバスに描画 「一部一部解読必要、下にとび出すため誤動作する可能性有り」
-                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B480 - 100 Then
+                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B720 - 100 Then
                             ' The flame is 18 wide at the pod's x plus 31, which centres it on the
                             ' 80-wide pod (31 + 9 = 40). The pods' centres, Px - 25 - 1.1 * Rt1_3
                             ' and Px + 55 + 1.1 * Rt1_3, are mirrored about Px + 15.
@@ -341,7 +341,7 @@ Partial Public Class Form1
 
                         '画像をキャンバスに描画 七番目背面
                         '画像をキャンバスに描画 「一部一部解読必要、下にとび出すため誤動作する可能性有り」
-                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B480 - 100 Then
+                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B720 - 100 Then
                             g0_1.DrawImage(PicSt2_HouDai1_5.Image, _
                                            CInt(ch_Teki1_1_Px(Teki_No) - 25 + 40 + 1.1 * ch_Teki1_1_Rt1_3(Teki_No) + 31), _
                                            ch_Teki1_1_Py(Teki_No) - 15 - 10 + 28 - Rnd.Next(12), _
@@ -379,7 +379,7 @@ Partial Public Class Form1
                         g0_1.DrawImage(PicSt2_Hou0_0.Image, ch_Teki1_1_Px(Teki_No) - 10, ch_Teki1_1_Py(Teki_No) - 15, 50, 60)
 
                         '画像をキャンバスに描画 「一部一部解読必要、下にとび出すため誤動作する可能性有り」
-                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B480 - 100 Then
+                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B720 - 100 Then
                             g0_1.DrawImage(PicSt2_HouDai0_1.Image, ch_Teki1_1_Px(Teki_No) - 1, ch_Teki1_1_Py(Teki_No) - 15 + 48 - Rnd.Next(12), 32, 56)
                         Else
                             g0_1.DrawImage(PicSt2_HouDai0_1.Image, ch_Teki1_1_Px(Teki_No) - 1, ch_Teki1_1_Py(Teki_No) - 15 + 48, 32, 56)
@@ -450,7 +450,7 @@ Partial Public Class Form1
 
                         '画像をキャンバスに描画
                         '画像をキャンバスに描画 「一部一部解読必要、下にとび出すため誤動作する可能性有り」
-                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B480 - 100 Then
+                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B720 - 100 Then
                             ' Sfs0_7 is 46 wide at the Sfs0_6 x plus 17, centred on it (17 + 23 =
                             ' 40), and flickers under the same Py band.
                             g7_1.DrawImage(PicSt2_Sfs0_7.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 - 80 - 0.4 * ch_Teki1_1_Rt1_2(Teki_No) - 3.3 * ch_Teki1_1_Rt1_3(Teki_No) - 4.6 * ch_Teki1_1_Rt1_4(Teki_No) - 38 + 40 + 17), ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47 + 29 + 39 + 32 + 35 - Rnd.Next(12), 46, 78)
@@ -482,7 +482,7 @@ Partial Public Class Form1
 
                         '画像をキャンバスに描画
                         '画像をキャンバスに描画 「一部一部解読必要、下にとび出すため誤動作する可能性有り」
-                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B480 - 100 Then
+                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B720 - 100 Then
                             g8_1.DrawImage(PicSt2_Sfs0_7.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 + 80 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 3.3 * ch_Teki1_1_Rt1_3(Teki_No) + 4.6 * ch_Teki1_1_Rt1_4(Teki_No) + 38 + 40 + 17), ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47 + 29 + 39 + 32 + 35 - Rnd.Next(12), 46, 78)
                         Else
                             g8_1.DrawImage(PicSt2_Sfs0_7.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 + 80 + 0.4 * ch_Teki1_1_Rt1_2(Teki_No) + 3.3 * ch_Teki1_1_Rt1_3(Teki_No) + 4.6 * ch_Teki1_1_Rt1_4(Teki_No) + 38 + 40 + 17), ch_Teki1_1_Py(Teki_No) - 15 - 31 - 47 + 29 + 39 + 32 + 35, 46, 78)
@@ -523,7 +523,7 @@ Partial Public Class Form1
                         g0_1.DrawImage(PicSt2_Huch_0_3.Image, ch_Teki1_1_Px(Teki_No) - 10, ch_Teki1_1_Py(Teki_No) - 15, 50, 60) 'ポイント角度
 
                         '画像をキャンバスに描画 「一部一部解読必要、下にとび出すため誤動作する可能性有り」
-                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B480 - 100 Then
+                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B720 - 100 Then
                             g0_1.DrawImage(PicSt2_Huch_0_4.Image, ch_Teki1_1_Px(Teki_No) - 2, ch_Teki1_1_Py(Teki_No) - 15 + 42 - Rnd.Next(12), 34, 56) 'ポイント角度
                         Else
                             g0_1.DrawImage(PicSt2_Huch_0_4.Image, ch_Teki1_1_Px(Teki_No) - 2, ch_Teki1_1_Py(Teki_No) - 15 + 42, 34, 56) 'ポイント角度
@@ -614,7 +614,7 @@ Partial Public Class Form1
                         g0_1.DrawImage(PicSt2_Hou0_0.Image, ch_Teki1_1_Px(Teki_No) - 10, ch_Teki1_1_Py(Teki_No) - 15, 50, 60)
 
                         '画像をキャンバスに描画 「一部一部解読必要、下にとび出すため誤動作する可能性有り」
-                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B480 - 100 Then
+                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B720 - 100 Then
                             g0_1.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 + 49 - Rnd.Next(12), 30, 72)
                         Else
                             g0_1.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 + 49, 30, 72)
@@ -658,7 +658,7 @@ Partial Public Class Form1
                         g0_1.DrawImage(PicSt2_Hou0_0.Image, ch_Teki1_1_Px(Teki_No) - 10, ch_Teki1_1_Py(Teki_No) - 15, 50, 60)
 
                         '画像をキャンバスに描画 「一部一部解読必要、下にとび出すため誤動作する可能性有り」
-                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B480 - 100 Then
+                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B720 - 100 Then
                             g0_1.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 + 49 - Rnd.Next(12), 30, 72)
                         Else
                             g0_1.DrawImage(PicSt2_Hou0_1.Image, ch_Teki1_1_Px(Teki_No), ch_Teki1_1_Py(Teki_No) - 15 + 49, 30, 72)
@@ -765,7 +765,7 @@ Partial Public Class Form1
                                        50, 60)
 
                         '画像をキャンバスに描画 「一部一部解読必要、下にとび出すため誤動作する可能性有り」
-                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B480 - 100 Then
+                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B720 - 100 Then
                             gb_2.DrawImage(PicSt2_Sfs1_7.Image, _
                                            CInt(ch_Teki1_1_Px(Teki_No) - 25 - 40 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No) - 5.7 * ch_Teki1_1_Rt1_3(Teki_No) + 15 + 10), _
                                            ch_Teki1_1_Py(Teki_No) - 15 - 55 - 83 + 63 + 71 + 38 - Rnd.Next(12), _
@@ -804,7 +804,7 @@ Partial Public Class Form1
                                        50, 60)
 
                         '画像をキャンバスに描画 「一部一部解読必要、下にとび出すため誤動作する可能性有り」
-                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B480 - 100 Then
+                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B720 - 100 Then
                             gb_4.DrawImage(PicSt2_Sfs1_7.Image, _
                                            CInt(ch_Teki1_1_Px(Teki_No) - 25 + 40 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 5.7 * ch_Teki1_1_Rt1_3(Teki_No) + 15 + 10), _
                                            ch_Teki1_1_Py(Teki_No) - 15 - 55 - 83 + 63 + 71 + 38 - Rnd.Next(12), _
@@ -1060,7 +1060,7 @@ Partial Public Class Form1
                         g7_9.DrawImage(PicSt2_Sfs2_12.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 - 80 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 55), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121 + 137, 50, 60)
 
                         '画像をキャンバスに描画 「一部一部解読必要、下にとび出すため誤動作する可能性有り」
-                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B480 - 100 Then
+                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B720 - 100 Then
                             g7_9.DrawImage(PicSt2_Sfs2_13.Image, _
                                            CInt(ch_Teki1_1_Px(Teki_No) - 65 - 80 - 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 55 + 10), _
                                            ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121 + 137 + 27 - Rnd.Next(12), _
@@ -1110,7 +1110,7 @@ Partial Public Class Form1
                         g7_11.DrawImage(PicSt2_Sfs2_12.Image, CInt(ch_Teki1_1_Px(Teki_No) - 65 + 80 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 55), ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121 + 137, 50, 60)
 
                         '画像をキャンバスに描画 「一部一部解読必要、下にとび出すため誤動作する可能性有り」
-                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B480 - 100 Then
+                        If ch_Teki1_1_Py(Teki_No) >= 80 And ch_Teki1_1_Py(Teki_No) <= B720 - 100 Then
                             g7_11.DrawImage(PicSt2_Sfs2_13.Image, _
                                             CInt(ch_Teki1_1_Px(Teki_No) - 65 + 80 + 1.5 * ch_Teki1_1_Rt1_2(Teki_No) + 55 + 10), _
                                             ch_Teki1_1_Py(Teki_No) - 15 - 32 - 34 - 27 - 121 + 137 + 27 - Rnd.Next(12), _

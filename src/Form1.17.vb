@@ -63,11 +63,11 @@ Partial Public Class Form1
                 g_L.DrawImage(PicSt3_Huch_0_3.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15 - 0, 50, 60)
 
                 'ファイヤーパック
-                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                     'ミサイル同調ON
                     g_L.DrawImage(PicSt2_Huch_0_4.Image, ch_Teki1_1_Px(I) - 3, ch_Teki1_1_Py(I) - 15 + 34 - Rnd.Next(12), 36, 44)
                 Else
-                    ' Between Py 80 and B480-100 the flame is lifted by Rnd.Next(12) pixels each
+                    ' Between Py 80 and B720-100 the flame is lifted by Rnd.Next(12) pixels each
                     ' frame to make it shake; outside that band it stays still. Every flame in
                     ' this method uses the same band and the same shake.
                     g_L.DrawImage(PicSt2_Huch_0_4.Image, ch_Teki1_1_Px(I) - 3, ch_Teki1_1_Py(I) - 15 + 34, 36, 44)
@@ -107,7 +107,7 @@ Partial Public Class Form1
                 g_L.DrawImage(PicSt3_Huch_0_3.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15 - 0, 50, 60)
 
                 'ファイヤーパック
-                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                     'ミサイル同調ON
                     g_L.DrawImage(PicSt2_Huch_0_4.Image, ch_Teki1_1_Px(I) - 3, ch_Teki1_1_Py(I) - 15 + 34 - Rnd.Next(12), 36, 44)
                 Else
@@ -164,7 +164,7 @@ Partial Public Class Form1
                 ' The left barrel draws the 20x76 strip at x 0 of PicSt3_Hou0_1, and the right
                 ' barrel the strip at x 20. That image holds both halves side by side, and each
                 ' half turns on its own transform.
-                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                     'ミサイル同調ON
                     gChL.DrawImage(PicSt3_Hou0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) - 5, ch_Teki1_1_Py(I) - 15 + 46 - Rnd.Next(12)), New Size(20, 76)), New Rectangle(New Point(0, 0), New Size(20, 76)), GraphicsUnit.Pixel)
                 Else
@@ -180,7 +180,7 @@ Partial Public Class Form1
                 Dim gChR As Graphics = Graphics.FromImage(CanvasWork)
                 gChR.Transform = imageAttributesChR 'Matrix
                 imageAttributesChR.Dispose()
-                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                     'ミサイル同調ON
                     gChR.DrawImage(PicSt3_Hou0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) - 5 + 20, ch_Teki1_1_Py(I) - 15 + 46 - Rnd.Next(12)), New Size(20, 76)), New Rectangle(New Point(20, 0), New Size(20, 76)), GraphicsUnit.Pixel)
                 Else
@@ -232,7 +232,7 @@ Partial Public Class Form1
                 g_PicHou1_0.Transform = imageAttributes_PicHou1_0 'Matrix
                 imageAttributes_PicHou1_0.Dispose()
                 'ミサイル同調ON
-                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                     g_PicHou1_0.DrawImage(PicSt3_Hou2_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) - 5, ch_Teki1_1_Py(I) - 15 + 36 - Rnd.Next(12)), New Size(20, 100)), New Rectangle(New Point(0, 0), New Size(20, 100)), GraphicsUnit.Pixel)
                 Else
                     g_PicHou1_0.DrawImage(PicSt3_Hou2_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) - 5, ch_Teki1_1_Py(I) - 15 + 36), New Size(20, 100)), New Rectangle(New Point(0, 0), New Size(20, 100)), GraphicsUnit.Pixel)
@@ -247,7 +247,7 @@ Partial Public Class Form1
                 g_PicHou1_0_R.Transform = imageAttributes_PicHou1_0_R 'Matrix
                 imageAttributes_PicHou1_0_R.Dispose()
                 'ミサイル同調ON
-                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
 
                     g_PicHou1_0_R.DrawImage(PicSt3_Hou2_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) - 5 + 20, ch_Teki1_1_Py(I) - 15 + 36 - Rnd.Next(12)), New Size(20, 100)), New Rectangle(New Point(20, 0), New Size(20, 100)), GraphicsUnit.Pixel)
                 Else
@@ -305,13 +305,13 @@ Partial Public Class Form1
                 '****************★★★★★★★★★★★★★★★★
                 'ノーマルのとき
                 'ミサイル同調ON
-                If ch_Teki1_1_Py(I) >= 120 And ch_Teki1_1_Py(I) <= B480 + 100 Then
-                    ' Inside the outer band (Py 120 to B480+100) the flame is drawn whole on the
+                If ch_Teki1_1_Py(I) >= 120 And ch_Teki1_1_Py(I) <= B720 + 100 Then
+                    ' Inside the outer band (Py 120 to B720+100) the flame is drawn whole on the
                     ' crawler's rotation. Outside it, the two 12-px halves fan out on their own
                     ' rotations instead. The shake band is checked separately. A Py below 120
-                    ' takes the split branch and can still shake, while a Py above B480+100 never
+                    ' takes the split branch and can still shake, while a Py above B720+100 never
                     ' shakes.
-                    If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                    If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                         g_HouDai0_1.DrawImage(PicSt3_HouDai0_2.Image, ch_Teki1_1_Px(I) + 3, ch_Teki1_1_Py(I) - 15 + 41 - Rnd.Next(12), 24, 70)
                     Else
                         g_HouDai0_1.DrawImage(PicSt3_HouDai0_2.Image, ch_Teki1_1_Px(I) + 3, ch_Teki1_1_Py(I) - 15 + 41, 24, 70)
@@ -327,7 +327,7 @@ Partial Public Class Form1
                     Dim gChL As Graphics = Graphics.FromImage(CanvasWork)
                     gChL.Transform = imageAttributesChL 'Matrix
                     imageAttributesChL.Dispose()
-                    If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                    If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                         'ミサイル同調ON
                         gChL.DrawImage(PicSt3_HouDai0_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) + 3, ch_Teki1_1_Py(I) - 15 + 41 - Rnd.Next(12)), New Size(12, 70)), New Rectangle(New Point(0, 0), New Size(12, 70)), GraphicsUnit.Pixel)
                     Else
@@ -340,7 +340,7 @@ Partial Public Class Form1
                     Dim gChR As Graphics = Graphics.FromImage(CanvasWork)
                     gChR.Transform = imageAttributesChR 'Matrix
                     imageAttributesChR.Dispose()
-                    If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                    If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                         'ミサイル同調ON
                         gChR.DrawImage(PicSt3_HouDai0_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) + 3 + 12, ch_Teki1_1_Py(I) - 15 + 41 - Rnd.Next(12)), New Size(12, 70)), New Rectangle(New Point(12, 0), New Size(12, 70)), GraphicsUnit.Pixel)
                     Else
@@ -385,7 +385,7 @@ Partial Public Class Form1
                 '大砲　オート展開
                 'Xア右
                 'ミサイル同調ON
-                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                     gEha.DrawImage(PicSt3_HouDai0_7.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(I) + 30 + 0 - 5 + 7), ch_Teki1_1_Py(I) - 5 + 26 - Rnd.Next(12), 16, 40)
                 Else
                     gEha.DrawImage(PicSt3_HouDai0_7.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(I) + 30 + 0 - 5 + 7), ch_Teki1_1_Py(I) - 5 + 26, 16, 40)
@@ -406,7 +406,7 @@ Partial Public Class Form1
                 imageAttributesE_R.Dispose()
                 gEha_R.DrawImage(PicSt3_HouDai0_6.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(I) + 30 + 0 - 5), ch_Teki1_1_Py(I) - 5, 30, 40)
                 'Xア右
-                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                     gEha_R.DrawImage(PicSt3_HouDai0_7.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(I) + 30 + 0 - 5 + 7), ch_Teki1_1_Py(I) - 5 + 26 - Rnd.Next(12), 16, 40)
                 Else
                     gEha_R.DrawImage(PicSt3_HouDai0_7.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(I) + 30 + 0 - 5 + 7), ch_Teki1_1_Py(I) - 5 + 26, 16, 40)
@@ -428,7 +428,7 @@ Partial Public Class Form1
                 g_HouDai0_1.DrawImage(PicSt3_HouDai0_1.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15, 50, 60)
                 'モリモリキャラの追加
                 '****************★★★★★★★★★★★★★★★★
-                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                     g_HouDai0_1.DrawImage(PicSt3_HouDai0_2.Image, ch_Teki1_1_Px(I) + 3, ch_Teki1_1_Py(I) - 15 + 41 - Rnd.Next(12), 24, 70)
                 Else
                     g_HouDai0_1.DrawImage(PicSt3_HouDai0_2.Image, ch_Teki1_1_Px(I) + 3, ch_Teki1_1_Py(I) - 15 + 41, 24, 70)
@@ -468,7 +468,7 @@ Partial Public Class Form1
                 gEha.DrawImage(PicSt3_HouDai0_6.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 2.2 * ch_Teki1_1_Rt1_2(I) + 25), ch_Teki1_1_Py(I) - 65 - 50 + 60, 30, 40)
                 '大砲　オート展開
                 'ミサイル同調ON
-                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                     gEha.DrawImage(PicSt3_HouDai0_7.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 2.2 * ch_Teki1_1_Rt1_2(I) + 25 + 7), ch_Teki1_1_Py(I) - 65 - 50 + 60 + 26 - Rnd.Next(12), 16, 40)
                 Else
                     gEha.DrawImage(PicSt3_HouDai0_7.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 2.2 * ch_Teki1_1_Rt1_2(I) + 25 + 7), ch_Teki1_1_Py(I) - 65 - 50 + 60 + 26, 16, 40)
@@ -485,7 +485,7 @@ Partial Public Class Form1
                 gEha_R.Transform = imageAttributesE_R 'Matrix
                 imageAttributesE_R.Dispose()
                 gEha_R.DrawImage(PicSt3_HouDai0_6.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(I) + 25), ch_Teki1_1_Py(I) - 65 - 50 + 60, 30, 40)
-                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                     gEha_R.DrawImage(PicSt3_HouDai0_7.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(I) + 25 + 7), ch_Teki1_1_Py(I) - 65 - 50 + 60 + 26 - Rnd.Next(12), 16, 40)
                 Else
                     gEha_R.DrawImage(PicSt3_HouDai0_7.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(I) + 25 + 7), ch_Teki1_1_Py(I) - 65 - 50 + 60 + 26, 16, 40)
@@ -502,7 +502,7 @@ Partial Public Class Form1
                 '自走式発射台後部キャタピラup 0_1
                 g_HouDai0_1.DrawImage(PicSt3_HouDai0_1_Bkf00.Image, ch_Teki1_1_Px(I) - 4, ch_Teki1_1_Py(I) - 15 + 9 - 8 * ch_Teki1_1_BkfCnt1_1(I), 38, 8 * ch_Teki1_1_BkfCnt1_1(I))
                 g_HouDai0_1.DrawImage(PicSt3_HouDai0_1.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15, 50, 60)
-                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                     g_HouDai0_1.DrawImage(PicSt3_HouDai0_2.Image, ch_Teki1_1_Px(I) + 3, ch_Teki1_1_Py(I) - 15 + 41 - Rnd.Next(12), 24, 70)
                 Else
                     g_HouDai0_1.DrawImage(PicSt3_HouDai0_2.Image, ch_Teki1_1_Px(I) + 3, ch_Teki1_1_Py(I) - 15 + 41, 24, 70)
@@ -664,7 +664,7 @@ Partial Public Class Form1
 
                 'センサー３D
                 'ミサイル同調ON
-                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                     g_L.DrawImage(PicSt3_Robo0_13.Image, CInt(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 20 + 13), ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 72 + 25 - Rnd.Next(12), 12 + 12, 35 + 35)
                 Else
                     g_L.DrawImage(PicSt3_Robo0_13.Image, CInt(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 20 + 13), ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 72 + 25, 12 + 12, 35 + 35)
@@ -697,7 +697,7 @@ Partial Public Class Form1
 
                 'センサー３D
                 'ミサイル同調ON
-                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                     gR.DrawImage(PicSt3_Robo0_13.Image, CInt(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 20 + 13), ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 72 + 25 - Rnd.Next(12), 12 + 12, 35 + 35)
                 Else
                     gR.DrawImage(PicSt3_Robo0_13.Image, CInt(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 20 + 13), ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 72 + 25, 12 + 12, 35 + 35)
@@ -867,7 +867,7 @@ Partial Public Class Form1
                 imageAttributesUTris.Dispose()
                 gUTris.DrawImage(PicSt3_Sfs0_3.Image, CInt(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) + 15), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48, 15 + 15, 18 + 18)
                 'Xh回転
-                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                     gUTris.DrawImage(PicSt3_Sfs0_4.Image, CInt(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) + 15 + 1), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48 + 22 - Rnd.Next(12), 14 + 14, 19 + 19)
                 Else
                     gUTris.DrawImage(PicSt3_Sfs0_4.Image, CInt(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) + 15 + 1), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48 + 22, 14 + 14, 19 + 19)
@@ -890,7 +890,7 @@ Partial Public Class Form1
                 gDTris.Transform = imageAttributesDTris 'Matrix
                 imageAttributesDTris.Dispose()
                 gDTris.DrawImage(PicSt3_Sfs0_3.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 15), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48, 15 + 15, 18 + 18)
-                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                     gDTris.DrawImage(PicSt3_Sfs0_4.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 15 + 1), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48 + 22 - Rnd.Next(12), 14 + 14, 19 + 19)
                 Else
                     gDTris.DrawImage(PicSt3_Sfs0_4.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 15 + 1), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48 + 22, 14 + 14, 19 + 19)
@@ -929,7 +929,7 @@ Partial Public Class Form1
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
                     'フットパック外サイドの正三角形左黒
                     'ミサイル同調ON
-                    If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                    If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                         gUDSL.DrawImage(PicSt3_Sfs1_10.Image, CInt(ch_Teki1_1_Px(I) - 75 - 90 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) - 4.9 * ch_Teki1_1_Rt1_5(I) + 65 + 4), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50 + 39 - Rnd.Next(12), 21 + 21, 29 + 29)
                     Else
                         gUDSL.DrawImage(PicSt3_Sfs1_10.Image, CInt(ch_Teki1_1_Px(I) - 75 - 90 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) - 4.9 * ch_Teki1_1_Rt1_5(I) + 65 + 4), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50 + 39, 21 + 21, 29 + 29)
@@ -954,7 +954,7 @@ Partial Public Class Form1
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
                     'フットパック外サイドの正三角形右黒
                     'ミサイル同調ON
-                    If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                    If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                         gUDSR.DrawImage(PicSt3_Sfs1_10.Image, CInt(ch_Teki1_1_Px(I) - 75 + 90 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 4.9 * ch_Teki1_1_Rt1_5(I) + 65 + 4), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50 + 39 - Rnd.Next(12), 21 + 21, 29 + 29)
                     Else
                         gUDSR.DrawImage(PicSt3_Sfs1_10.Image, CInt(ch_Teki1_1_Px(I) - 75 + 90 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 4.9 * ch_Teki1_1_Rt1_5(I) + 65 + 4), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50 + 39, 21 + 21, 29 + 29)

@@ -148,13 +148,13 @@ Partial Public Class Form1
                         ch_Teki1_1_Bakuhatuen1_1_0_dy(i0, i1) = -20
                     End If
 
-                    ' A particle is dropped 130 px beyond 0 to B270 + 2 * WG horizontally or 100
-                    ' px beyond 0 to B480 vertically. It is then parked at the init coordinates
+                    ' A particle is dropped 130 px beyond 0 to B640 + 2 * WG horizontally or 100
+                    ' px beyond 0 to B720 vertically. It is then parked at the init coordinates
                     ' and freed for reuse.
                     If ch_Teki1_1_Bakuhatuen1_1_0_x(i0, i1) <= -130 Or
-                        ch_Teki1_1_Bakuhatuen1_1_0_x(i0, i1) >= B270 + WG * 2 + 130 Or
+                        ch_Teki1_1_Bakuhatuen1_1_0_x(i0, i1) >= B640 + WG * 2 + 130 Or
                         ch_Teki1_1_Bakuhatuen1_1_0_y(i0, i1) <= -100 Or
-                        ch_Teki1_1_Bakuhatuen1_1_0_y(i0, i1) >= B480 + 100 Then
+                        ch_Teki1_1_Bakuhatuen1_1_0_y(i0, i1) >= B720 + 100 Then
                         ch_Teki1_1_Bakuhatuen1_1_0_x(i0, i1) = -2550
                         ch_Teki1_1_Bakuhatuen1_1_0_y(i0, i1) = -3550
                         ch_Teki1_1_Bakuhatuen1_1_0_active(i0, i1) = 0
@@ -364,60 +364,60 @@ Partial Public Class Form1
         If m_Back_No = 1 Then
 
             If m_GameTime = 600 Then
-                ' Base x is (B270 - 30) / 2 + WG. For example, B270 = 270 and WG = 0 give 120, and
+                ' Base x is (B640 - 30) / 2 + WG. For example, WG = 0 gives 305, and
                 ' signed offsets such as -90 and +90 place waves symmetrically around it. / is
                 ' floating-point division in VB.
-                PutTeki1_1p(0, (B270 - 30) / 2 + WG, -300, 4, 4)
+                PutTeki1_1p(0, (B640 - 30) / 2 + WG, -300, 4, 4)
             End If
             If m_GameTime = 640 Then
-                PutTeki1_1p(1, (B270 - 30) / 2 + WG - 90, -300, 4, 4)
+                PutTeki1_1p(1, (B640 - 30) / 2 + WG - 90, -300, 4, 4)
             End If
             If m_GameTime = 680 Then
-                PutTeki1_1p(2, (B270 - 30) / 2 + WG + 90, -300, 4, 4)
+                PutTeki1_1p(2, (B640 - 30) / 2 + WG + 90, -300, 4, 4)
             End If
             If m_GameTime = 750 Then
-                PutTeki1_1p(3, (B270 - 30) / 2 + WG, -300, 4, 4)
+                PutTeki1_1p(3, (B640 - 30) / 2 + WG, -300, 4, 4)
             End If
             If m_GameTime = 800 Then
-                PutTeki1_1p(4, (B270 - 30) / 2 + WG - 120, -300, 4, 4)
+                PutTeki1_1p(4, (B640 - 30) / 2 + WG - 120, -300, 4, 4)
             End If
             If m_GameTime = 810 Then
-                PutTeki1_1p(5, (B270 - 30) / 2 + WG + 120, -300, 4, 4)
+                PutTeki1_1p(5, (B640 - 30) / 2 + WG + 120, -300, 4, 4)
             End If
 
             If m_GameTime = 850 Then
-                PutTeki1_1p(6, (B270 - 30) / 2 + WG - 240, -300, 4, 4)
+                PutTeki1_1p(6, (B640 - 30) / 2 + WG - 240, -300, 4, 4)
             End If
             If m_GameTime = 860 Then
-                PutTeki1_1p(7, (B270 - 30) / 2 + WG + 240, -300, 4, 4)
+                PutTeki1_1p(7, (B640 - 30) / 2 + WG + 240, -300, 4, 4)
             End If
             If m_GameTime = 910 Then
-                PutTeki1_1p(8, (B270 - 30) / 2 + WG, -300, 4, 4)
+                PutTeki1_1p(8, (B640 - 30) / 2 + WG, -300, 4, 4)
             End If
             If m_GameTime = 950 Then
-                PutTeki1_1p(9, (B270 - 30) / 2 + WG - 240, -300, 4, 4)
+                PutTeki1_1p(9, (B640 - 30) / 2 + WG - 240, -300, 4, 4)
             End If
             If m_GameTime = 960 Then
-                PutTeki1_1p(10, (B270 - 30) / 2 + WG + 240, -300, 4, 4)
+                PutTeki1_1p(10, (B640 - 30) / 2 + WG + 240, -300, 4, 4)
             End If
             If m_GameTime = 1010 Then
-                PutTeki1_1p(11, (B270 - 30) / 2 + WG, -300, 4, 4)
+                PutTeki1_1p(11, (B640 - 30) / 2 + WG, -300, 4, 4)
             End If
 
             ' Both checks fire on tick 1110 and place slots 12 and 13 as a mirrored pair at -240
             ' and +240.
             If m_GameTime = 1110 Then
-                PutTeki1_1p(12, (B270 - 30) / 2 + WG - 240, -300, 4, 4)
+                PutTeki1_1p(12, (B640 - 30) / 2 + WG - 240, -300, 4, 4)
             End If
             If m_GameTime = 1110 Then
-                PutTeki1_1p(13, (B270 - 30) / 2 + WG + 240, -300, 4, 4)
+                PutTeki1_1p(13, (B640 - 30) / 2 + WG + 240, -300, 4, 4)
             End If
             If m_GameTime = 1210 Then
-                PutTeki1_1p(14, (B270 - 30) / 2 + WG, -300, 4, 4)
+                PutTeki1_1p(14, (B640 - 30) / 2 + WG, -300, 4, 4)
             End If
 
             If m_GameTime = 1320 Then
-                PutTeki1_1p(15, (B270 - 30) / 2 + WG, -300, 3, 3)
+                PutTeki1_1p(15, (B640 - 30) / 2 + WG, -300, 3, 3)
             End If
 
             ' m_Screen_No changes only the side waves in slots 16-27. They enter at y 300 from
@@ -425,138 +425,138 @@ Partial Public Class Form1
             ' left/right pairs at 1300, 1350, 1400, 1500, 1600 and 1700.
             If m_Screen_No = 0 Then
                 If m_GameTime = 1300 Then
-                    PutTeki1_1p(16, (B270 - 30) / 2 - 380 + WG, 300, 4, 4)
+                    PutTeki1_1p(16, (B640 - 30) / 2 - 380 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1350 Then
-                    PutTeki1_1p(17, (B270 - 30) / 2 - 380 + WG, 300, 4, 4)
+                    PutTeki1_1p(17, (B640 - 30) / 2 - 380 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1400 Then
-                    PutTeki1_1p(18, (B270 - 30) / 2 - 380 + WG, 300, 4, 4)
+                    PutTeki1_1p(18, (B640 - 30) / 2 - 380 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1300 Then
                     PutTeki1_1p(19,
-                               (B270 - 30) / 2 + 380 + WG, 300, 4, 4)
+                               (B640 - 30) / 2 + 380 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1350 Then
-                    PutTeki1_1p(20, (B270 - 30) / 2 + 380 + WG, 300, 4, 4)
+                    PutTeki1_1p(20, (B640 - 30) / 2 + 380 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1400 Then
-                    PutTeki1_1p(21, (B270 - 30) / 2 + 380 + WG, 300, 4, 4)
+                    PutTeki1_1p(21, (B640 - 30) / 2 + 380 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1500 Then
-                    PutTeki1_1p(22, (B270 - 30) / 2 - 380 + WG, 300, 4, 4)
+                    PutTeki1_1p(22, (B640 - 30) / 2 - 380 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1600 Then
-                    PutTeki1_1p(23, (B270 - 30) / 2 - 380 + WG, 300, 4, 4)
+                    PutTeki1_1p(23, (B640 - 30) / 2 - 380 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1700 Then
-                    PutTeki1_1p(24, (B270 - 30) / 2 - 380 + WG, 300, 4, 4)
+                    PutTeki1_1p(24, (B640 - 30) / 2 - 380 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1500 Then
-                    PutTeki1_1p(25, (B270 - 30) / 2 + 380 + WG, 300, 4, 4)
+                    PutTeki1_1p(25, (B640 - 30) / 2 + 380 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1600 Then
-                    PutTeki1_1p(26, (B270 - 30) / 2 + 380 + WG, 300, 4, 4)
+                    PutTeki1_1p(26, (B640 - 30) / 2 + 380 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1700 Then
-                    PutTeki1_1p(27, (B270 - 30) / 2 + 380 + WG, 300, 4, 4)
+                    PutTeki1_1p(27, (B640 - 30) / 2 + 380 + WG, 300, 4, 4)
                 End If
             End If
             If m_Screen_No = 1 Then
                 If m_GameTime = 1300 Then
-                    PutTeki1_1p(16, (B270 - 30) / 2 - 700 + WG, 300, 4, 4)
+                    PutTeki1_1p(16, (B640 - 30) / 2 - 700 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1350 Then
-                    PutTeki1_1p(17, (B270 - 30) / 2 - 700 + WG, 300, 4, 4)
+                    PutTeki1_1p(17, (B640 - 30) / 2 - 700 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1400 Then
-                    PutTeki1_1p(18, (B270 - 30) / 2 - 700 + WG, 300, 4, 4)
+                    PutTeki1_1p(18, (B640 - 30) / 2 - 700 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1300 Then
                     PutTeki1_1p(19,
-                               (B270 - 30) / 2 + 700 + WG, 300, 4, 4)
+                               (B640 - 30) / 2 + 700 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1350 Then
-                    PutTeki1_1p(20, (B270 - 30) / 2 + 700 + WG, 300, 4, 4)
+                    PutTeki1_1p(20, (B640 - 30) / 2 + 700 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1400 Then
-                    PutTeki1_1p(21, (B270 - 30) / 2 + 700 + WG, 300, 4, 4)
+                    PutTeki1_1p(21, (B640 - 30) / 2 + 700 + WG, 300, 4, 4)
                 End If
 
 
                 If m_GameTime = 1500 Then
-                    PutTeki1_1p(22, (B270 - 30) / 2 - 700 + WG, 300, 4, 4)
+                    PutTeki1_1p(22, (B640 - 30) / 2 - 700 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1600 Then
-                    PutTeki1_1p(23, (B270 - 30) / 2 - 700 + WG, 300, 4, 4)
+                    PutTeki1_1p(23, (B640 - 30) / 2 - 700 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1700 Then
-                    PutTeki1_1p(24, (B270 - 30) / 2 - 700 + WG, 300, 4, 4)
+                    PutTeki1_1p(24, (B640 - 30) / 2 - 700 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1500 Then
-                    PutTeki1_1p(25, (B270 - 30) / 2 + 700 + WG, 300, 4, 4)
+                    PutTeki1_1p(25, (B640 - 30) / 2 + 700 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1600 Then
-                    PutTeki1_1p(26, (B270 - 30) / 2 + 700 + WG, 300, 4, 4)
+                    PutTeki1_1p(26, (B640 - 30) / 2 + 700 + WG, 300, 4, 4)
                 End If
                 If m_GameTime = 1700 Then
-                    PutTeki1_1p(27, (B270 - 30) / 2 + 700 + WG, 300, 4, 4)
+                    PutTeki1_1p(27, (B640 - 30) / 2 + 700 + WG, 300, 4, 4)
                 End If
             End If
 
             If m_GameTime = 1600 Then
-                PutTeki1_1p(28, (B270 - 30) / 2 + 100 + WG, -300, 4, 4)
+                PutTeki1_1p(28, (B640 - 30) / 2 + 100 + WG, -300, 4, 4)
             End If
             If m_GameTime = 1750 Then
-                PutTeki1_1p(29, (B270 - 30) / 2 + 100 + WG - 220, -300, 4, 4)
+                PutTeki1_1p(29, (B640 - 30) / 2 + 100 + WG - 220, -300, 4, 4)
             End If
             If m_GameTime = 1750 Then
-                PutTeki1_1p(30, (B270 - 30) / 2 + 100 + WG + 220, -300, 4, 4)
+                PutTeki1_1p(30, (B640 - 30) / 2 + 100 + WG + 220, -300, 4, 4)
             End If
             If m_GameTime = 1950 Then
-                PutTeki1_1p(31, (B270 - 30) / 2 + 100 + WG, -400, 4, 4)
+                PutTeki1_1p(31, (B640 - 30) / 2 + 100 + WG, -400, 4, 4)
             End If
             If m_GameTime = 2150 Then
-                PutTeki1_1p(32, (B270 - 30) / 2 + 100 + WG - 160, -400, 4, 4)
+                PutTeki1_1p(32, (B640 - 30) / 2 + 100 + WG - 160, -400, 4, 4)
             End If
             If m_GameTime = 2150 Then
-                PutTeki1_1p(33, (B270 - 30) / 2 + 100 + WG + 160, -400, 4, 4)
+                PutTeki1_1p(33, (B640 - 30) / 2 + 100 + WG + 160, -400, 4, 4)
             End If
             If m_GameTime = 2350 Then
-                PutTeki1_1p(34, (B270 - 30) / 2 + 100 + WG, -400, 4, 4)
+                PutTeki1_1p(34, (B640 - 30) / 2 + 100 + WG, -400, 4, 4)
             End If
             If m_GameTime = 2550 Then
-                PutTeki1_1p(35, (B270 - 30) / 2 + 100 + WG - 200, -400, 4, 4)
+                PutTeki1_1p(35, (B640 - 30) / 2 + 100 + WG - 200, -400, 4, 4)
             End If
             If m_GameTime = 2750 Then
-                PutTeki1_1p(36, (B270 - 30) / 2 + 100 + WG + 200, -400, 4, 4)
+                PutTeki1_1p(36, (B640 - 30) / 2 + 100 + WG + 200, -400, 4, 4)
             End If
             If m_GameTime = 2950 Then
-                PutTeki1_1p(37, (B270 - 30) / 2 + 100 + WG, -400, 4, 4)
+                PutTeki1_1p(37, (B640 - 30) / 2 + 100 + WG, -400, 4, 4)
             End If
 
             ' PutTeki1_1_Damy runs first. Then slots 38-40 are placed at the same point with both
             ' trailing arguments 0.
             If m_GameTime = 3200 Then
                 PutTeki1_1_Damy()
-                PutTeki1_1p(38, (B270 - 30) / 2 + WG, -400, 0, 0)
-                PutTeki1_1p(39, (B270 - 30) / 2 + WG, -400, 0, 0)
-                PutTeki1_1p(40, (B270 - 30) / 2 + WG, -400, 0, 0)
+                PutTeki1_1p(38, (B640 - 30) / 2 + WG, -400, 0, 0)
+                PutTeki1_1p(39, (B640 - 30) / 2 + WG, -400, 0, 0)
+                PutTeki1_1p(40, (B640 - 30) / 2 + WG, -400, 0, 0)
             End If
 
             If m_GameTime = 3700 Then
-                PutTeki1_1p(41, (B270 - 30) / 2 + WG, -400, 4, 4)
+                PutTeki1_1p(41, (B640 - 30) / 2 + WG, -400, 4, 4)
             End If
 
             If m_GameTime = 3800 Then
-                PutTeki1_1p(42, (B270 - 30) / 2 + WG - 220, -400, 4, 4)
-                PutTeki1_1p(43, (B270 - 30) / 2 + WG + 220, -400, 4, 4)
+                PutTeki1_1p(42, (B640 - 30) / 2 + WG - 220, -400, 4, 4)
+                PutTeki1_1p(43, (B640 - 30) / 2 + WG + 220, -400, 4, 4)
             End If
 
             ' This check is out of time order. Each check is independent, so its position in the
             ' list does not affect when it fires.
             If m_GameTime = 3460 Then
-                PutTeki1_1p(56, (B270 - 30) / 2 + WG + 30, -400, 2, 2)
+                PutTeki1_1p(56, (B640 - 30) / 2 + WG + 30, -400, 2, 2)
             End If
             ' With m_Boss_Game_On = 1, reaching exactly 203 jumps the clock to 3400. Every wave
             ' from 600 to 3200 is skipped, and only those at 3460, 3700 and 3800 still follow.

@@ -12,9 +12,9 @@ Partial Public Class Form1
     ''' <summary>
     ''' CanvasWork takes its height from this 720.
     ''' </summary>
-    Dim B480 As Integer = 720     '伸ばしたキャンバス
+    Dim B720 As Integer = 720     '伸ばしたキャンバス
 
-    Dim B270 As Integer = 640
+    Dim B640 As Integer = 640
 
 
     Dim WG As Integer = 320
@@ -22,12 +22,12 @@ Partial Public Class Form1
     Dim WG1366 As Integer = 1366
     Dim HG768 As Integer = 768
     ''' <summary>
-    ''' Field initializers run top to bottom when Form1 is constructed, so B1280 and B480 already
+    ''' Field initializers run top to bottom when Form1 is constructed, so B1280 and B720 already
     ''' hold 1280 and 720 here. If this line moved above them, both would still be 0 and the Bitmap
     ''' constructor would throw ArgumentException. The canvas stays 1280 by 720 even if either field
     ''' changes later. At the default 32bpp ARGB format it takes 1280 × 720 × 4 = 3,686,400 bytes.
     ''' </summary>
-    Dim CanvasWork As New Bitmap(B1280, B480)
+    Dim CanvasWork As New Bitmap(B1280, B720)
 
     ''' <summary>
     ''' Initializers run once per Form1 instance, so every value from here down is a starting value

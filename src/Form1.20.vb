@@ -230,10 +230,10 @@ Partial Public Class Form1
 
 
                     '画面外に出たら消す
-                    If ch_Teki1_1_C_V1_Val0_0_0_x(ie0, ie1) <= -130 Or ch_Teki1_1_C_V1_Val0_0_0_x(ie0, ie1) >= B270 + WG * 2 + 130 Or ch_Teki1_1_C_V1_Val0_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_C_V1_Val0_0_0_y(ie0, ie1) >= B480 + 60 Then
+                    If ch_Teki1_1_C_V1_Val0_0_0_x(ie0, ie1) <= -130 Or ch_Teki1_1_C_V1_Val0_0_0_x(ie0, ie1) >= B640 + WG * 2 + 130 Or ch_Teki1_1_C_V1_Val0_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_C_V1_Val0_0_0_y(ie0, ie1) >= B720 + 60 Then
                         '画面外消す
-                        ch_Teki1_1_C_V1_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_C_V1_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                        ch_Teki1_1_C_V1_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                        ch_Teki1_1_C_V1_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
                         ch_Teki1_1_C_V1_Val0_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_C_V1_Val0_0_0_dy(ie0, ie1) = 0
                         '状態をアクティブではないに
@@ -364,8 +364,8 @@ Partial Public Class Form1
         For ie0 As Integer = 0 To 64
             For ie1 As Integer = 0 To 39
                 'Values Val0 0 方向のみ
-                ch_Teki1_1_C_V2_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_C_V2_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_C_V2_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_C_V2_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
 
                 ch_Teki1_1_C_V2_Val0_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_C_V2_Val0_0_0_dy(ie0, ie1) = 0

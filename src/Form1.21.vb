@@ -318,12 +318,12 @@ Partial Public Class Form1
 					ch_Teki1_1_C_V2_Val0_0_0_x(i0, i1) = ch_Teki1_1_C_V2_Val0_0_0_x(i0, i1) + ch_Teki1_1_C_V2_Val0_0_0_dx(i0, i1) * Math.Cos(ch_Teki1_1_C_V2_Val0_0_0_dr(i0, i1))
 					ch_Teki1_1_C_V2_Val0_0_0_y(i0, i1) = ch_Teki1_1_C_V2_Val0_0_0_y(i0, i1) + ch_Teki1_1_C_V2_Val0_0_0_dy(i0, i1) * Math.Sin(ch_Teki1_1_C_V2_Val0_0_0_dr(i0, i1))
 					'----------------------------|
-					If ch_Teki1_1_C_V2_Val0_0_0_x(i0, i1) <= -130 Or ch_Teki1_1_C_V2_Val0_0_0_x(i0, i1) >= B270 + WG * 2 + 130 Or ch_Teki1_1_C_V2_Val0_0_0_y(i0, i1) <= -60 Or ch_Teki1_1_C_V2_Val0_0_0_y(i0, i1) >= B480 + 60 Then
+					If ch_Teki1_1_C_V2_Val0_0_0_x(i0, i1) <= -130 Or ch_Teki1_1_C_V2_Val0_0_0_x(i0, i1) >= B640 + WG * 2 + 130 Or ch_Teki1_1_C_V2_Val0_0_0_y(i0, i1) <= -60 Or ch_Teki1_1_C_V2_Val0_0_0_y(i0, i1) >= B720 + 60 Then
 						' A retired bullet is parked to the right with zero speed and marked
 						' inactive. PutTeki1_1_C_V2_Val0_0_0 reuses the slot only once active is
 						' 0.
-						ch_Teki1_1_C_V2_Val0_0_0_x(i0, i1) = B270 + 2550
-						ch_Teki1_1_C_V2_Val0_0_0_y(i0, i1) = (B480 - 10) / 2
+						ch_Teki1_1_C_V2_Val0_0_0_x(i0, i1) = B640 + 2550
+						ch_Teki1_1_C_V2_Val0_0_0_y(i0, i1) = (B720 - 10) / 2
 						ch_Teki1_1_C_V2_Val0_0_0_dx(i0, i1) = 0
 						ch_Teki1_1_C_V2_Val0_0_0_dy(i0, i1) = 0
 						ch_Teki1_1_C_V2_Val0_0_0_active(i0, i1) = 0

@@ -151,8 +151,8 @@ Partial Public Class Form1
 
         For ie0 = 0 To 64
             For ie1 = 0 To 39
-                ch_Teki1_1_C_V2_Val1_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_C_V2_Val1_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_C_V2_Val1_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_C_V2_Val1_0_0_y(ie0, ie1) = (B720 - 10) / 2
                 ch_Teki1_1_C_V2_Val1_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_C_V2_Val1_0_0_dy(ie0, ie1) = 0
                 ch_Teki1_1_C_V2_Val1_0_0_dr(ie0, ie1) = 0
@@ -374,10 +374,10 @@ Partial Public Class Form1
                     ch_Teki1_1_C_V2_Val1_0_0_y(ie0, ie1) += ch_Teki1_1_C_V2_Val1_0_0_dy(ie0, ie1) * Sin(ch_Teki1_1_C_V2_Val1_0_0_dr(ie0, ie1))
                     ' The play field plus a margin of 130 px horizontally and 60 px vertically.
                     ' Past it, the slot is parked and freed for PutTeki1_1_C_V2_Val1_0_0.
-                    If ch_Teki1_1_C_V2_Val1_0_0_x(ie0, ie1) <= -130 Or ch_Teki1_1_C_V2_Val1_0_0_x(ie0, ie1) >= B270 + WG * 2 + 130 Or ch_Teki1_1_C_V2_Val1_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_C_V2_Val1_0_0_y(ie0, ie1) >= B480 + 60 Then
+                    If ch_Teki1_1_C_V2_Val1_0_0_x(ie0, ie1) <= -130 Or ch_Teki1_1_C_V2_Val1_0_0_x(ie0, ie1) >= B640 + WG * 2 + 130 Or ch_Teki1_1_C_V2_Val1_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_C_V2_Val1_0_0_y(ie0, ie1) >= B720 + 60 Then
 
-                        ch_Teki1_1_C_V2_Val1_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_C_V2_Val1_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                        ch_Teki1_1_C_V2_Val1_0_0_x(ie0, ie1) = B640 + 2550
+                        ch_Teki1_1_C_V2_Val1_0_0_y(ie0, ie1) = (B720 - 10) / 2
                         ch_Teki1_1_C_V2_Val1_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_C_V2_Val1_0_0_dy(ie0, ie1) = 0
                         ch_Teki1_1_C_V2_Val1_0_0_active(ie0, ie1) = 0
@@ -472,8 +472,8 @@ Partial Public Class Form1
 
         For ie0 = 0 To 64
             For ie1 = 0 To 59
-                ch_Teki1_1_C_V3_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_C_V3_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_C_V3_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_C_V3_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
                 ch_Teki1_1_C_V3_Val0_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_C_V3_Val0_0_0_dy(ie0, ie1) = 0
                 ch_Teki1_1_C_V3_Val0_0_0_dr(ie0, ie1) = 0

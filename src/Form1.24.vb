@@ -38,14 +38,14 @@ Partial Public Class Form1
                     ' past either side or 60 px past the top or bottom, so it never vanishes while
                     ' still partly visible.
                     If ch_Teki1_1_C_V3_Val0_0_0_x(i1, i2) <= 0.0R - 130 _
-                    Or ch_Teki1_1_C_V3_Val0_0_0_x(i1, i2) >= B270 + (WG) * 2 + 130 _
+                    Or ch_Teki1_1_C_V3_Val0_0_0_x(i1, i2) >= B640 + (WG) * 2 + 130 _
                     Or ch_Teki1_1_C_V3_Val0_0_0_y(i1, i2) <= 0.0R - 60 _
-                    Or ch_Teki1_1_C_V3_Val0_0_0_y(i1, i2) >= B480 + 60 Then '範囲外
+                    Or ch_Teki1_1_C_V3_Val0_0_0_y(i1, i2) >= B720 + 60 Then '範囲外
                         ' The parked spot matches the one set at init, far to the right of the
                         ' field. The hit test below still runs this frame against this parked
                         ' position.
-                        ch_Teki1_1_C_V3_Val0_0_0_x(i1, i2) = B270 + 2550
-                        ch_Teki1_1_C_V3_Val0_0_0_y(i1, i2) = (B480 - 10) / 2
+                        ch_Teki1_1_C_V3_Val0_0_0_x(i1, i2) = B640 + 2550
+                        ch_Teki1_1_C_V3_Val0_0_0_y(i1, i2) = (B720 - 10) / 2
                         ch_Teki1_1_C_V3_Val0_0_0_dx(i1, i2) = 0
                         ch_Teki1_1_C_V3_Val0_0_0_dy(i1, i2) = 0
                         ch_Teki1_1_C_V3_Val0_0_0_active(i1, i2) = 0
@@ -247,9 +247,9 @@ Partial Public Class Form1
             Dim i2 As Integer
             For i2 = 0 To 59 '例；『60』　移動変数の数　『10』(0～9)
                 '4.1. 初期化
-                ch_Teki1_1_C_L_V3_Val0_0_0_x(i1, i2) = B270 + 2550
-                ' With B480=480 this gives 235.
-                ch_Teki1_1_C_L_V3_Val0_0_0_y(i1, i2) = (B480 - 10) / 2
+                ch_Teki1_1_C_L_V3_Val0_0_0_x(i1, i2) = B640 + 2550
+                ' With B720=720 this gives 355.
+                ch_Teki1_1_C_L_V3_Val0_0_0_y(i1, i2) = (B720 - 10) / 2
                 ch_Teki1_1_C_L_V3_Val0_0_0_dx(i1, i2) = 0
                 ch_Teki1_1_C_L_V3_Val0_0_0_dy(i1, i2) = 0
                 ch_Teki1_1_C_L_V3_Val0_0_0_dr(i1, i2) = 0

@@ -380,17 +380,17 @@ Partial Public Class Form1
 					ch_Teki1_1_C_L_V3_Val0_0_0_x(Kazu0, Kazu1) += ch_Teki1_1_C_L_V3_Val0_0_0_dx(Kazu0, Kazu1) * Math.Cos(ch_Teki1_1_C_L_V3_Val0_0_0_dr(Kazu0, Kazu1))
 					ch_Teki1_1_C_L_V3_Val0_0_0_y(Kazu0, Kazu1) += ch_Teki1_1_C_L_V3_Val0_0_0_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_C_L_V3_Val0_0_0_dr(Kazu0, Kazu1))
 
-					' A bullet is removed only once x leaves -130..B270+2*WG+130 or y leaves
-					' -60..B480+60.
+					' A bullet is removed only once x leaves -130..B640+2*WG+130 or y leaves
+					' -60..B720+60.
 					If ch_Teki1_1_C_L_V3_Val0_0_0_x(Kazu0, Kazu1) <= -130 Or _
-					   ch_Teki1_1_C_L_V3_Val0_0_0_x(Kazu0, Kazu1) >= B270 + WG * 2 + 130 Or _
+					   ch_Teki1_1_C_L_V3_Val0_0_0_x(Kazu0, Kazu1) >= B640 + WG * 2 + 130 Or _
 					   ch_Teki1_1_C_L_V3_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or _
-					   ch_Teki1_1_C_L_V3_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
+					   ch_Teki1_1_C_L_V3_Val0_0_0_y(Kazu0, Kazu1) >= B720 + 60 Then
 
 						' A removed bullet is parked far right with zero speed. The hit test below
 						' still runs on it in this same pass, using these parked coordinates.
-						ch_Teki1_1_C_L_V3_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-						ch_Teki1_1_C_L_V3_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+						ch_Teki1_1_C_L_V3_Val0_0_0_x(Kazu0, Kazu1) = B640 + 2550
+						ch_Teki1_1_C_L_V3_Val0_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
 						ch_Teki1_1_C_L_V3_Val0_0_0_dx(Kazu0, Kazu1) = 0
 						ch_Teki1_1_C_L_V3_Val0_0_0_dy(Kazu0, Kazu1) = 0
 						ch_Teki1_1_C_L_V3_Val0_0_0_active(Kazu0, Kazu1) = 0

@@ -244,8 +244,8 @@ Partial Public Class Form1
 				' Every slot is returned to the same parked position with zero motion and
 				' inactive. The per-row launch counter is cleared too, so the wave patterns start
 				' again from count 0.
-				ch_Teki1_1_C_L_V3_Val1_0_0_x(j, k) = B270 + 2550
-				ch_Teki1_1_C_L_V3_Val1_0_0_y(j, k) = (B480 - 10) / 2
+				ch_Teki1_1_C_L_V3_Val1_0_0_x(j, k) = B640 + 2550
+				ch_Teki1_1_C_L_V3_Val1_0_0_y(j, k) = (B720 - 10) / 2
 				ch_Teki1_1_C_L_V3_Val1_0_0_dx(j, k) = 0
 				ch_Teki1_1_C_L_V3_Val1_0_0_dy(j, k) = 0
 				ch_Teki1_1_C_L_V3_Val1_0_0_dr(j, k) = 0

@@ -81,9 +81,9 @@ Partial Public Class Form1
                     ' A bullet past the margin band (130 beyond the sides, 60 beyond top and
                     ' bottom) is parked to the right at mid-height, stopped and freed for reuse.
                     ' The hit test below still runs for it on this call.
-                    If (ch_Teki1_1_C_L_V3_Val1_0_0_x(pp0, pp1) <= -130 Or ch_Teki1_1_C_L_V3_Val1_0_0_x(pp0, pp1) >= B270 + WG * 2 + 130 Or ch_Teki1_1_C_L_V3_Val1_0_0_y(pp0, pp1) <= -60 Or ch_Teki1_1_C_L_V3_Val1_0_0_y(pp0, pp1) >= B480 + 60) Then
-                        ch_Teki1_1_C_L_V3_Val1_0_0_x(pp0, pp1) = B270 + 2550
-                        ch_Teki1_1_C_L_V3_Val1_0_0_y(pp0, pp1) = (B480 - 10) / 2
+                    If (ch_Teki1_1_C_L_V3_Val1_0_0_x(pp0, pp1) <= -130 Or ch_Teki1_1_C_L_V3_Val1_0_0_x(pp0, pp1) >= B640 + WG * 2 + 130 Or ch_Teki1_1_C_L_V3_Val1_0_0_y(pp0, pp1) <= -60 Or ch_Teki1_1_C_L_V3_Val1_0_0_y(pp0, pp1) >= B720 + 60) Then
+                        ch_Teki1_1_C_L_V3_Val1_0_0_x(pp0, pp1) = B640 + 2550
+                        ch_Teki1_1_C_L_V3_Val1_0_0_y(pp0, pp1) = (B720 - 10) / 2
                         ch_Teki1_1_C_L_V3_Val1_0_0_dx(pp0, pp1) = 0
                         ch_Teki1_1_C_L_V3_Val1_0_0_dy(pp0, pp1) = 0
                         ch_Teki1_1_C_L_V3_Val1_0_0_active(pp0, pp1) = 0
@@ -204,8 +204,8 @@ Partial Public Class Form1
         For pp0 As Integer = 0 To 64
             For pp1 As Integer = 0 To 59
                 ' This is the same parking spot the move loop uses when a bullet leaves the field.
-                ch_Teki1_1_C_L_V3_Val2_0_0_x(pp0, pp1) = B270 + 2550
-                ch_Teki1_1_C_L_V3_Val2_0_0_y(pp0, pp1) = (B480 - 10) / 2
+                ch_Teki1_1_C_L_V3_Val2_0_0_x(pp0, pp1) = B640 + 2550
+                ch_Teki1_1_C_L_V3_Val2_0_0_y(pp0, pp1) = (B720 - 10) / 2
                 ch_Teki1_1_C_L_V3_Val2_0_0_dx(pp0, pp1) = 0
                 ch_Teki1_1_C_L_V3_Val2_0_0_dy(pp0, pp1) = 0
                 ch_Teki1_1_C_L_V3_Val2_0_0_dr(pp0, pp1) = 0
@@ -332,9 +332,9 @@ Partial Public Class Form1
                     ch_Teki1_1_C_L_V3_Val2_0_0_x(pp0, pp1) += ch_Teki1_1_C_L_V3_Val2_0_0_dx(pp0, pp1) * Cos(ch_Teki1_1_C_L_V3_Val2_0_0_dr(pp0, pp1))
                     ch_Teki1_1_C_L_V3_Val2_0_0_y(pp0, pp1) += ch_Teki1_1_C_L_V3_Val2_0_0_dy(pp0, pp1) * Sin(ch_Teki1_1_C_L_V3_Val2_0_0_dr(pp0, pp1))
 
-                    If (ch_Teki1_1_C_L_V3_Val2_0_0_x(pp0, pp1) <= -130 Or ch_Teki1_1_C_L_V3_Val2_0_0_x(pp0, pp1) >= B270 + WG * 2 + 130 Or ch_Teki1_1_C_L_V3_Val2_0_0_y(pp0, pp1) <= -60 Or ch_Teki1_1_C_L_V3_Val2_0_0_y(pp0, pp1) >= B480 + 60) Then
-                        ch_Teki1_1_C_L_V3_Val2_0_0_x(pp0, pp1) = B270 + 2550
-                        ch_Teki1_1_C_L_V3_Val2_0_0_y(pp0, pp1) = (B480 - 10) / 2
+                    If (ch_Teki1_1_C_L_V3_Val2_0_0_x(pp0, pp1) <= -130 Or ch_Teki1_1_C_L_V3_Val2_0_0_x(pp0, pp1) >= B640 + WG * 2 + 130 Or ch_Teki1_1_C_L_V3_Val2_0_0_y(pp0, pp1) <= -60 Or ch_Teki1_1_C_L_V3_Val2_0_0_y(pp0, pp1) >= B720 + 60) Then
+                        ch_Teki1_1_C_L_V3_Val2_0_0_x(pp0, pp1) = B640 + 2550
+                        ch_Teki1_1_C_L_V3_Val2_0_0_y(pp0, pp1) = (B720 - 10) / 2
                         ch_Teki1_1_C_L_V3_Val2_0_0_dx(pp0, pp1) = 0
                         ch_Teki1_1_C_L_V3_Val2_0_0_dy(pp0, pp1) = 0
                         ch_Teki1_1_C_L_V3_Val2_0_0_active(pp0, pp1) = 0
@@ -378,8 +378,8 @@ Partial Public Class Form1
     Private Sub InitTeki1_1_C_R_V3_Val0_0_0()
         For pp0 As Integer = 0 To 64
             For pp1 As Integer = 0 To 59
-                ch_Teki1_1_C_R_V3_Val0_0_0_x(pp0, pp1) = B270 + 2550
-                ch_Teki1_1_C_R_V3_Val0_0_0_y(pp0, pp1) = (B480 - 10) / 2
+                ch_Teki1_1_C_R_V3_Val0_0_0_x(pp0, pp1) = B640 + 2550
+                ch_Teki1_1_C_R_V3_Val0_0_0_y(pp0, pp1) = (B720 - 10) / 2
                 ch_Teki1_1_C_R_V3_Val0_0_0_dx(pp0, pp1) = 0
                 ch_Teki1_1_C_R_V3_Val0_0_0_dy(pp0, pp1) = 0
                 ch_Teki1_1_C_R_V3_Val0_0_0_dr(pp0, pp1) = 0

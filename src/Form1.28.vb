@@ -250,13 +250,13 @@ Partial Public Class Form1
                     ' 13 along +y only.
                     ch_Teki1_1_C_R_V3_Val0_0_0_x(i0, i1) += ch_Teki1_1_C_R_V3_Val0_0_0_dx(i0, i1) * Math.Cos(ch_Teki1_1_C_R_V3_Val0_0_0_dr(i0, i1))
                     ch_Teki1_1_C_R_V3_Val0_0_0_y(i0, i1) += ch_Teki1_1_C_R_V3_Val0_0_0_dy(i0, i1) * Math.Sin(ch_Teki1_1_C_R_V3_Val0_0_0_dr(i0, i1))
-                    ' A bullet is cleared once it is 130 beyond either side of the B270 + 2 * WG
-                    ' width, or 60 beyond the top or bottom of B480.
-                    If ch_Teki1_1_C_R_V3_Val0_0_0_x(i0, i1) <= -130 Or ch_Teki1_1_C_R_V3_Val0_0_0_x(i0, i1) >= B270 + WG * 2 + 130 Or ch_Teki1_1_C_R_V3_Val0_0_0_y(i0, i1) <= -60 Or ch_Teki1_1_C_R_V3_Val0_0_0_y(i0, i1) >= B480 + 60 Then
+                    ' A bullet is cleared once it is 130 beyond either side of the B640 + 2 * WG
+                    ' width, or 60 beyond the top or bottom of B720.
+                    If ch_Teki1_1_C_R_V3_Val0_0_0_x(i0, i1) <= -130 Or ch_Teki1_1_C_R_V3_Val0_0_0_x(i0, i1) >= B640 + WG * 2 + 130 Or ch_Teki1_1_C_R_V3_Val0_0_0_y(i0, i1) <= -60 Or ch_Teki1_1_C_R_V3_Val0_0_0_y(i0, i1) >= B720 + 60 Then
                         ' The cleared bullet is parked far to the right with zero speed. It stays
                         ' there until PutTeki1_1_C_R_V3_Val0_0_0 re-arms the slot.
-                        ch_Teki1_1_C_R_V3_Val0_0_0_x(i0, i1) = B270 + 2550
-                        ch_Teki1_1_C_R_V3_Val0_0_0_y(i0, i1) = (B480 - 10) / 2
+                        ch_Teki1_1_C_R_V3_Val0_0_0_x(i0, i1) = B640 + 2550
+                        ch_Teki1_1_C_R_V3_Val0_0_0_y(i0, i1) = (B720 - 10) / 2
                         ch_Teki1_1_C_R_V3_Val0_0_0_dx(i0, i1) = 0 : ch_Teki1_1_C_R_V3_Val0_0_0_dy(i0, i1) = 0
                         ch_Teki1_1_C_R_V3_Val0_0_0_active(i0, i1) = 0
                     End If

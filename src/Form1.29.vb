@@ -179,8 +179,8 @@ Partial Public Class Form1
 
 	End Sub
 	''' <summary>
-	''' Resets all 65 rows of 60 slots in the Val1_0_0 set. x becomes B270 + 2550 and y becomes
-	''' (B480 - 10) / 2. Motion, heading and counters are cleared and the active flag is set to 0,
+	''' Resets all 65 rows of 60 slots in the Val1_0_0 set. x becomes B640 + 2550 and y becomes
+	''' (B720 - 10) / 2. Motion, heading and counters are cleared and the active flag is set to 0,
 	''' so Put accepts every slot afterwards.
 	''' </summary>
 	Private Sub InitTeki1_1_C_R_V3_Val1_0_0()
@@ -189,8 +189,8 @@ Partial Public Class Form1
 
 		For Kazu0 = 0 To 64
 			For Kazu1 = 0 To 59
-				ch_Teki1_1_C_R_V3_Val1_0_0_x(Kazu0, Kazu1) = B270 + 255 * 10
-				ch_Teki1_1_C_R_V3_Val1_0_0_y(Kazu0, Kazu1) = (B480 - 1 * 10) / 2.0#
+				ch_Teki1_1_C_R_V3_Val1_0_0_x(Kazu0, Kazu1) = B640 + 255 * 10
+				ch_Teki1_1_C_R_V3_Val1_0_0_y(Kazu0, Kazu1) = (B720 - 1 * 10) / 2.0#
 				ch_Teki1_1_C_R_V3_Val1_0_0_dx(Kazu0, Kazu1) = 0
 				ch_Teki1_1_C_R_V3_Val1_0_0_dy(Kazu0, Kazu1) = 0
 				ch_Teki1_1_C_R_V3_Val1_0_0_dr(Kazu0, Kazu1) = 0

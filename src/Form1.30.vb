@@ -116,11 +116,11 @@ Partial Public Class Form1
                     ch_Teki1_1_C_R_V3_Val1_0_0_y(I, J) += ch_Teki1_1_C_R_V3_Val1_0_0_dy(I, J) * System.Math.Sin(ch_Teki1_1_C_R_V3_Val1_0_0_dr(I, J))
                     ' The margins of 130 in x and 60 in y let a rotated sprite leave the canvas
                     ' fully before the slot is parked and freed for reuse.
-                    If ch_Teki1_1_C_R_V3_Val1_0_0_x(I, J) <= -130 Or ch_Teki1_1_C_R_V3_Val1_0_0_x(I, J) >= B270 + WG * 2 + 130 Or ch_Teki1_1_C_R_V3_Val1_0_0_y(I, J) <= -60 Or ch_Teki1_1_C_R_V3_Val1_0_0_y(I, J) >= B480 + 60 Then
+                    If ch_Teki1_1_C_R_V3_Val1_0_0_x(I, J) <= -130 Or ch_Teki1_1_C_R_V3_Val1_0_0_x(I, J) >= B640 + WG * 2 + 130 Or ch_Teki1_1_C_R_V3_Val1_0_0_y(I, J) <= -60 Or ch_Teki1_1_C_R_V3_Val1_0_0_y(I, J) >= B720 + 60 Then
                         ' A freed slot is parked at a fixed off-canvas point with zero speed, the
                         ' same state the init routine gives.
-                        ch_Teki1_1_C_R_V3_Val1_0_0_x(I, J) = (B270 + 2550)
-                        ch_Teki1_1_C_R_V3_Val1_0_0_y(I, J) = (B480 - 10) / 2
+                        ch_Teki1_1_C_R_V3_Val1_0_0_x(I, J) = (B640 + 2550)
+                        ch_Teki1_1_C_R_V3_Val1_0_0_y(I, J) = (B720 - 10) / 2
                         ch_Teki1_1_C_R_V3_Val1_0_0_dx(I, J) = 0
                         ch_Teki1_1_C_R_V3_Val1_0_0_dy(I, J) = 0
                         ch_Teki1_1_C_R_V3_Val1_0_0_active(I, J) = 0
@@ -254,8 +254,8 @@ Partial Public Class Form1
         ' ends up parked and inactive, and every row's spawn counter is reset to 0.
         For I = 0 To 64
             For J = 0 To 59
-                ch_Teki1_1_C_R_V3_Val2_0_0_x(I, J) = (B270 + 2550)
-                ch_Teki1_1_C_R_V3_Val2_0_0_y(I, J) = (B480 - 10) / 2
+                ch_Teki1_1_C_R_V3_Val2_0_0_x(I, J) = (B640 + 2550)
+                ch_Teki1_1_C_R_V3_Val2_0_0_y(I, J) = (B720 - 10) / 2
                 ch_Teki1_1_C_R_V3_Val2_0_0_dx(I, J) = 0
                 ch_Teki1_1_C_R_V3_Val2_0_0_dy(I, J) = 0
                 ch_Teki1_1_C_R_V3_Val2_0_0_dr(I, J) = 0
@@ -415,9 +415,9 @@ Partial Public Class Form1
                 If ch_Teki1_1_C_R_V3_Val2_0_0_active(I, J) = 1 Then
                     ch_Teki1_1_C_R_V3_Val2_0_0_x(I, J) += ch_Teki1_1_C_R_V3_Val2_0_0_dx(I, J) * System.Math.Cos(ch_Teki1_1_C_R_V3_Val2_0_0_dr(I, J))
                     ch_Teki1_1_C_R_V3_Val2_0_0_y(I, J) += ch_Teki1_1_C_R_V3_Val2_0_0_dy(I, J) * System.Math.Sin(ch_Teki1_1_C_R_V3_Val2_0_0_dr(I, J))
-                    If ch_Teki1_1_C_R_V3_Val2_0_0_x(I, J) <= -130 Or ch_Teki1_1_C_R_V3_Val2_0_0_x(I, J) >= B270 + WG * 2 + 130 Or ch_Teki1_1_C_R_V3_Val2_0_0_y(I, J) <= -60 Or ch_Teki1_1_C_R_V3_Val2_0_0_y(I, J) >= B480 + 60 Then
-                        ch_Teki1_1_C_R_V3_Val2_0_0_x(I, J) = (B270 + 2550)
-                        ch_Teki1_1_C_R_V3_Val2_0_0_y(I, J) = (B480 - 10) / 2
+                    If ch_Teki1_1_C_R_V3_Val2_0_0_x(I, J) <= -130 Or ch_Teki1_1_C_R_V3_Val2_0_0_x(I, J) >= B640 + WG * 2 + 130 Or ch_Teki1_1_C_R_V3_Val2_0_0_y(I, J) <= -60 Or ch_Teki1_1_C_R_V3_Val2_0_0_y(I, J) >= B720 + 60 Then
+                        ch_Teki1_1_C_R_V3_Val2_0_0_x(I, J) = (B640 + 2550)
+                        ch_Teki1_1_C_R_V3_Val2_0_0_y(I, J) = (B720 - 10) / 2
                         ch_Teki1_1_C_R_V3_Val2_0_0_dx(I, J) = 0
                         ch_Teki1_1_C_R_V3_Val2_0_0_dy(I, J) = 0
                         ch_Teki1_1_C_R_V3_Val2_0_0_active(I, J) = 0
@@ -478,8 +478,8 @@ Partial Public Class Form1
         For I = 0 To 64
             ' The V4 arrays have 80 slots per row, unlike the 60 of the other shot groups.
             For J = 0 To 79
-                ch_Teki1_1_C_V4_Val0_0_0_x(I, J) = (B270 + 2550)
-                ch_Teki1_1_C_V4_Val0_0_0_y(I, J) = (B480 - 10) / 2
+                ch_Teki1_1_C_V4_Val0_0_0_x(I, J) = (B640 + 2550)
+                ch_Teki1_1_C_V4_Val0_0_0_y(I, J) = (B720 - 10) / 2
                 ch_Teki1_1_C_V4_Val0_0_0_dx(I, J) = 0
                 ch_Teki1_1_C_V4_Val0_0_0_dy(I, J) = 0
                 ch_Teki1_1_C_V4_Val0_0_0_dr(I, J) = 0

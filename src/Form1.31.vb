@@ -131,12 +131,12 @@ Partial Public Class Form1
 				If ch_Teki1_1_C_V4_Val0_0_0_active(KZ0, KZ1) = 1 Then
                     ch_Teki1_1_C_V4_Val0_0_0_x(KZ0, KZ1) = ch_Teki1_1_C_V4_Val0_0_0_x(KZ0, KZ1) + ch_Teki1_1_C_V4_Val0_0_0_dx(KZ0, KZ1) * Math.Cos(ch_Teki1_1_C_V4_Val0_0_0_dr(KZ0, KZ1))
                     ch_Teki1_1_C_V4_Val0_0_0_y(KZ0, KZ1) = ch_Teki1_1_C_V4_Val0_0_0_y(KZ0, KZ1) + ch_Teki1_1_C_V4_Val0_0_0_dy(KZ0, KZ1) * Math.Sin(ch_Teki1_1_C_V4_Val0_0_0_dr(KZ0, KZ1))
-                    ' A bullet is dropped once it is 130 pixels beyond either side of the B270 + 2
-                    ' * WG field, or 60 pixels above or below the B480 height. It is parked at x =
-                    ' B270 + 2550, the same place Init uses, with zero speed.
-                    If (ch_Teki1_1_C_V4_Val0_0_0_x(KZ0, KZ1) <= -130) Or (ch_Teki1_1_C_V4_Val0_0_0_x(KZ0, KZ1) >= B270 + (WG * 2) + 130) Or (ch_Teki1_1_C_V4_Val0_0_0_y(KZ0, KZ1) <= -60) Or (ch_Teki1_1_C_V4_Val0_0_0_y(KZ0, KZ1) >= B480 + 60) Then
-                        ch_Teki1_1_C_V4_Val0_0_0_x(KZ0, KZ1) = B270 + 2550
-                        ch_Teki1_1_C_V4_Val0_0_0_y(KZ0, KZ1) = (B480 - 10) / 2
+                    ' A bullet is dropped once it is 130 pixels beyond either side of the B640 + 2
+                    ' * WG field, or 60 pixels above or below the B720 height. It is parked at x =
+                    ' B640 + 2550, the same place Init uses, with zero speed.
+                    If (ch_Teki1_1_C_V4_Val0_0_0_x(KZ0, KZ1) <= -130) Or (ch_Teki1_1_C_V4_Val0_0_0_x(KZ0, KZ1) >= B640 + (WG * 2) + 130) Or (ch_Teki1_1_C_V4_Val0_0_0_y(KZ0, KZ1) <= -60) Or (ch_Teki1_1_C_V4_Val0_0_0_y(KZ0, KZ1) >= B720 + 60) Then
+                        ch_Teki1_1_C_V4_Val0_0_0_x(KZ0, KZ1) = B640 + 2550
+                        ch_Teki1_1_C_V4_Val0_0_0_y(KZ0, KZ1) = (B720 - 10) / 2
                         ch_Teki1_1_C_V4_Val0_0_0_dx(KZ0, KZ1) = 0
                         ch_Teki1_1_C_V4_Val0_0_0_dy(KZ0, KZ1) = 0
                         ch_Teki1_1_C_V4_Val0_0_0_active(KZ0, KZ1) = 0
@@ -191,10 +191,10 @@ Partial Public Class Form1
 		Dim KZ0, KZ1 As Integer
         For KZ0 = 0 To 64
             For KZ1 = 0 To 79
-                ' Unused slots are parked far to the right at B270 + 2550, the same spot the move
+                ' Unused slots are parked far to the right at B640 + 2550, the same spot the move
                 ' routine uses, with all speeds and flags cleared.
-                ch_Teki1_1_C_L_V4_Val0_0_0_x(KZ0, KZ1) = B270 + 2550
-                ch_Teki1_1_C_L_V4_Val0_0_0_y(KZ0, KZ1) = (B480 - 10) / 2
+                ch_Teki1_1_C_L_V4_Val0_0_0_x(KZ0, KZ1) = B640 + 2550
+                ch_Teki1_1_C_L_V4_Val0_0_0_y(KZ0, KZ1) = (B720 - 10) / 2
                 ch_Teki1_1_C_L_V4_Val0_0_0_dx(KZ0, KZ1) = 0
                 ch_Teki1_1_C_L_V4_Val0_0_0_dy(KZ0, KZ1) = 0
                 ch_Teki1_1_C_L_V4_Val0_0_0_dr(KZ0, KZ1) = 0
@@ -350,9 +350,9 @@ Partial Public Class Form1
                     ch_Teki1_1_C_L_V4_Val0_0_0_x(KZ0, KZ1) = ch_Teki1_1_C_L_V4_Val0_0_0_x(KZ0, KZ1) + ch_Teki1_1_C_L_V4_Val0_0_0_dx(KZ0, KZ1) * Math.Cos(ch_Teki1_1_C_L_V4_Val0_0_0_dr(KZ0, KZ1))
                     ch_Teki1_1_C_L_V4_Val0_0_0_y(KZ0, KZ1) = ch_Teki1_1_C_L_V4_Val0_0_0_y(KZ0, KZ1) + ch_Teki1_1_C_L_V4_Val0_0_0_dy(KZ0, KZ1) * Math.Sin(ch_Teki1_1_C_L_V4_Val0_0_0_dr(KZ0, KZ1))
                     ' This uses the same bounds and parking spot as the V4 move routine.
-                    If (ch_Teki1_1_C_L_V4_Val0_0_0_x(KZ0, KZ1) <= -130) Or (ch_Teki1_1_C_L_V4_Val0_0_0_x(KZ0, KZ1) >= B270 + (WG * 2) + 130) Or (ch_Teki1_1_C_L_V4_Val0_0_0_y(KZ0, KZ1) <= -60) Or (ch_Teki1_1_C_L_V4_Val0_0_0_y(KZ0, KZ1) >= B480 + 60) Then
-                        ch_Teki1_1_C_L_V4_Val0_0_0_x(KZ0, KZ1) = B270 + 2550
-                        ch_Teki1_1_C_L_V4_Val0_0_0_y(KZ0, KZ1) = (B480 - 10) / 2
+                    If (ch_Teki1_1_C_L_V4_Val0_0_0_x(KZ0, KZ1) <= -130) Or (ch_Teki1_1_C_L_V4_Val0_0_0_x(KZ0, KZ1) >= B640 + (WG * 2) + 130) Or (ch_Teki1_1_C_L_V4_Val0_0_0_y(KZ0, KZ1) <= -60) Or (ch_Teki1_1_C_L_V4_Val0_0_0_y(KZ0, KZ1) >= B720 + 60) Then
+                        ch_Teki1_1_C_L_V4_Val0_0_0_x(KZ0, KZ1) = B640 + 2550
+                        ch_Teki1_1_C_L_V4_Val0_0_0_y(KZ0, KZ1) = (B720 - 10) / 2
                         ch_Teki1_1_C_L_V4_Val0_0_0_dx(KZ0, KZ1) = 0
                         ch_Teki1_1_C_L_V4_Val0_0_0_dy(KZ0, KZ1) = 0
                         ch_Teki1_1_C_L_V4_Val0_0_0_active(KZ0, KZ1) = 0
@@ -413,8 +413,8 @@ Partial Public Class Form1
 		Dim KZ0, KZ1 As Integer
         For KZ0 = 0 To 64
             For KZ1 = 0 To 79
-                ch_Teki1_1_C_L_V4_Val1_0_0_x(KZ0, KZ1) = B270 + 2550
-                ch_Teki1_1_C_L_V4_Val1_0_0_y(KZ0, KZ1) = (B480 - 10) / 2
+                ch_Teki1_1_C_L_V4_Val1_0_0_x(KZ0, KZ1) = B640 + 2550
+                ch_Teki1_1_C_L_V4_Val1_0_0_y(KZ0, KZ1) = (B720 - 10) / 2
                 ch_Teki1_1_C_L_V4_Val1_0_0_dx(KZ0, KZ1) = 0
                 ch_Teki1_1_C_L_V4_Val1_0_0_dy(KZ0, KZ1) = 0
                 ch_Teki1_1_C_L_V4_Val1_0_0_dr(KZ0, KZ1) = 0

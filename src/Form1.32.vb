@@ -142,14 +142,14 @@ Partial Public Class Form1
                     ' The margins are 130 px at the sides and 60 px above and below, wider than
                     ' the largest sprite (16 x 46).
                     If ch_Teki1_1_C_L_V4_Val1_0_0_x(ie0, ie1) <= 0 - 130 Or _
-                        ch_Teki1_1_C_L_V4_Val1_0_0_x(ie0, ie1) >= B270 + WG * 2 + 130 Or _
+                        ch_Teki1_1_C_L_V4_Val1_0_0_x(ie0, ie1) >= B640 + WG * 2 + 130 Or _
                         ch_Teki1_1_C_L_V4_Val1_0_0_y(ie0, ie1) <= 0 - 60 Or _
-                        ch_Teki1_1_C_L_V4_Val1_0_0_y(ie0, ie1) >= B480 + 60 Then
+                        ch_Teki1_1_C_L_V4_Val1_0_0_y(ie0, ie1) >= B720 + 60 Then
 
                         ' Parks the slot right of the area at mid-height with zero speed, the same
                         ' state the init routines give.
-                        ch_Teki1_1_C_L_V4_Val1_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_C_L_V4_Val1_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                        ch_Teki1_1_C_L_V4_Val1_0_0_x(ie0, ie1) = B640 + 2550
+                        ch_Teki1_1_C_L_V4_Val1_0_0_y(ie0, ie1) = (B720 - 10) / 2
                         ch_Teki1_1_C_L_V4_Val1_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_C_L_V4_Val1_0_0_dy(ie0, ie1) = 0
                         ch_Teki1_1_C_L_V4_Val1_0_0_active(ie0, ie1) = 0
@@ -215,8 +215,8 @@ Partial Public Class Form1
         '■初期処理
         For ie0 As Integer = 0 To 64 Step 1
             For ie1 As Integer = 0 To 79 Step 1
-                ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_C_R_V4_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_C_R_V4_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
                 ch_Teki1_1_C_R_V4_Val0_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_C_R_V4_Val0_0_0_dy(ie0, ie1) = 0
                 ch_Teki1_1_C_R_V4_Val0_0_0_dr(ie0, ie1) = 0
@@ -396,12 +396,12 @@ Partial Public Class Form1
                     ch_Teki1_1_C_R_V4_Val0_0_0_y(ie0, ie1) += ch_Teki1_1_C_R_V4_Val0_0_0_dy(ie0, ie1) * Math.Sin(ch_Teki1_1_C_R_V4_Val0_0_0_dr(ie0, ie1))
 
                     If ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) <= 0 - 130 Or _
-                        ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) >= B270 + WG * 2 + 130 Or _
+                        ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) >= B640 + WG * 2 + 130 Or _
                         ch_Teki1_1_C_R_V4_Val0_0_0_y(ie0, ie1) <= 0 - 60 Or _
-                        ch_Teki1_1_C_R_V4_Val0_0_0_y(ie0, ie1) >= B480 + 60 Then
+                        ch_Teki1_1_C_R_V4_Val0_0_0_y(ie0, ie1) >= B720 + 60 Then
 
-                        ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_C_R_V4_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                        ch_Teki1_1_C_R_V4_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                        ch_Teki1_1_C_R_V4_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
                         ch_Teki1_1_C_R_V4_Val0_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_C_R_V4_Val0_0_0_dy(ie0, ie1) = 0
                         ch_Teki1_1_C_R_V4_Val0_0_0_active(ie0, ie1) = 0
@@ -490,8 +490,8 @@ Partial Public Class Form1
         '■初期処理
         For ie0 As Integer = 0 To 64 Step 1
             For ie1 As Integer = 0 To 79 Step 1
-                ch_Teki1_1_C_R_V4_Val1_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_C_R_V4_Val1_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_C_R_V4_Val1_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_C_R_V4_Val1_0_0_y(ie0, ie1) = (B720 - 10) / 2
                 ch_Teki1_1_C_R_V4_Val1_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_C_R_V4_Val1_0_0_dy(ie0, ie1) = 0
                 ch_Teki1_1_C_R_V4_Val1_0_0_dr(ie0, ie1) = 0

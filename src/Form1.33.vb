@@ -147,12 +147,12 @@ Partial Public Class Form1
                     ch_Teki1_1_C_R_V4_Val1_0_0_x(a, i1) += ch_Teki1_1_C_R_V4_Val1_0_0_dx(a, i1) * System.Math.Cos(ch_Teki1_1_C_R_V4_Val1_0_0_dr(a, i1))
                     ch_Teki1_1_C_R_V4_Val1_0_0_y(a, i1) += ch_Teki1_1_C_R_V4_Val1_0_0_dy(a, i1) * System.Math.Sin(ch_Teki1_1_C_R_V4_Val1_0_0_dr(a, i1))
 
-                    ' A bullet is removed once it is 130 px past either side of the 0 to B270 + WG
-                    ' * 2 range, or 60 px past the 0 to B480 range.
-                    If ch_Teki1_1_C_R_V4_Val1_0_0_x(a, i1) <= 0 - 130 Or ch_Teki1_1_C_R_V4_Val1_0_0_x(a, i1) >= (B270 + WG * 2) + 130 Or ch_Teki1_1_C_R_V4_Val1_0_0_y(a, i1) <= 0 - 60 Or ch_Teki1_1_C_R_V4_Val1_0_0_y(a, i1) >= B480 + 60 Then
+                    ' A bullet is removed once it is 130 px past either side of the 0 to B640 + WG
+                    ' * 2 range, or 60 px past the 0 to B720 range.
+                    If ch_Teki1_1_C_R_V4_Val1_0_0_x(a, i1) <= 0 - 130 Or ch_Teki1_1_C_R_V4_Val1_0_0_x(a, i1) >= (B640 + WG * 2) + 130 Or ch_Teki1_1_C_R_V4_Val1_0_0_y(a, i1) <= 0 - 60 Or ch_Teki1_1_C_R_V4_Val1_0_0_y(a, i1) >= B720 + 60 Then
                         ' Parks the slot at the same spot and zero speed that Init uses.
-                        ch_Teki1_1_C_R_V4_Val1_0_0_x(a, i1) = B270 + 2550
-                        ch_Teki1_1_C_R_V4_Val1_0_0_y(a, i1) = (B480 - 10) / 2
+                        ch_Teki1_1_C_R_V4_Val1_0_0_x(a, i1) = B640 + 2550
+                        ch_Teki1_1_C_R_V4_Val1_0_0_y(a, i1) = (B720 - 10) / 2
                         ch_Teki1_1_C_R_V4_Val1_0_0_dx(a, i1) = 0
                         ch_Teki1_1_C_R_V4_Val1_0_0_dy(a, i1) = 0
                         ch_Teki1_1_C_R_V4_Val1_0_0_active(a, i1) = 0
@@ -230,8 +230,8 @@ Partial Public Class Form1
 
         For ie0 As Integer = 0 To 64
             For ie1 As Integer = 0 To 99
-                ch_Teki1_1_C_V5_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_C_V5_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_C_V5_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_C_V5_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
                 ch_Teki1_1_C_V5_Val0_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_C_V5_Val0_0_0_dy(ie0, ie1) = 0
                 ch_Teki1_1_C_V5_Val0_0_0_dr(ie0, ie1) = 0
@@ -401,9 +401,9 @@ Partial Public Class Form1
                     ch_Teki1_1_C_V5_Val0_0_0_x(a, i1) += ch_Teki1_1_C_V5_Val0_0_0_dx(a, i1) * System.Math.Cos(ch_Teki1_1_C_V5_Val0_0_0_dr(a, i1))
                     ch_Teki1_1_C_V5_Val0_0_0_y(a, i1) += ch_Teki1_1_C_V5_Val0_0_0_dy(a, i1) * System.Math.Sin(ch_Teki1_1_C_V5_Val0_0_0_dr(a, i1))
 
-                    If ch_Teki1_1_C_V5_Val0_0_0_x(a, i1) <= 0 - 130 Or ch_Teki1_1_C_V5_Val0_0_0_x(a, i1) >= (B270 + WG * 2) + 130 Or ch_Teki1_1_C_V5_Val0_0_0_y(a, i1) <= 0 - 60 Or ch_Teki1_1_C_V5_Val0_0_0_y(a, i1) >= B480 + 60 Then
-                        ch_Teki1_1_C_V5_Val0_0_0_x(a, i1) = B270 + 2550
-                        ch_Teki1_1_C_V5_Val0_0_0_y(a, i1) = (B480 - 10) / 2
+                    If ch_Teki1_1_C_V5_Val0_0_0_x(a, i1) <= 0 - 130 Or ch_Teki1_1_C_V5_Val0_0_0_x(a, i1) >= (B640 + WG * 2) + 130 Or ch_Teki1_1_C_V5_Val0_0_0_y(a, i1) <= 0 - 60 Or ch_Teki1_1_C_V5_Val0_0_0_y(a, i1) >= B720 + 60 Then
+                        ch_Teki1_1_C_V5_Val0_0_0_x(a, i1) = B640 + 2550
+                        ch_Teki1_1_C_V5_Val0_0_0_y(a, i1) = (B720 - 10) / 2
                         ch_Teki1_1_C_V5_Val0_0_0_dx(a, i1) = 0
                         ch_Teki1_1_C_V5_Val0_0_0_dy(a, i1) = 0
                         ch_Teki1_1_C_V5_Val0_0_0_active(a, i1) = 0
@@ -500,8 +500,8 @@ Partial Public Class Form1
 
         For ie0 As Integer = 0 To 64
             For ie1 As Integer = 0 To 99
-                ch_Teki1_1_C_L_V5_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_C_L_V5_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_C_L_V5_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_C_L_V5_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
                 ch_Teki1_1_C_L_V5_Val0_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_C_L_V5_Val0_0_0_dy(ie0, ie1) = 0
                 ch_Teki1_1_C_L_V5_Val0_0_0_dr(ie0, ie1) = 0

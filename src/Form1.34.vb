@@ -183,11 +183,11 @@ Partial Public Class Form1
 					ch_Teki1_1_C_L_V5_Val0_0_0_y(i, j) = ch_Teki1_1_C_L_V5_Val0_0_0_y(i, j) + ch_Teki1_1_C_L_V5_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_C_L_V5_Val0_0_0_dr(i, j))
 					' Margins let a sprite leave the view completely before it is removed: 130 px
 					' at the sides and 60 px top and bottom.
-					If ch_Teki1_1_C_L_V5_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_C_L_V5_Val0_0_0_x(i, j) >= B270 + WG * 2 + 130 Or ch_Teki1_1_C_L_V5_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_C_L_V5_Val0_0_0_y(i, j) >= B480 + 60 Then
+					If ch_Teki1_1_C_L_V5_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_C_L_V5_Val0_0_0_x(i, j) >= B640 + WG * 2 + 130 Or ch_Teki1_1_C_L_V5_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_C_L_V5_Val0_0_0_y(i, j) >= B720 + 60 Then
 						' The slot is parked far to the right with zero speed and marked idle so
 						' PutTeki1_1_C_L_V5_Val0_0_0 can reuse it.
-						ch_Teki1_1_C_L_V5_Val0_0_0_x(i, j) = B270 + 2550
-						ch_Teki1_1_C_L_V5_Val0_0_0_y(i, j) = (B480 - 10) / 2
+						ch_Teki1_1_C_L_V5_Val0_0_0_x(i, j) = B640 + 2550
+						ch_Teki1_1_C_L_V5_Val0_0_0_y(i, j) = (B720 - 10) / 2
 						ch_Teki1_1_C_L_V5_Val0_0_0_dx(i, j) = 0
 						ch_Teki1_1_C_L_V5_Val0_0_0_dy(i, j) = 0
 						ch_Teki1_1_C_L_V5_Val0_0_0_active(i, j) = 0
@@ -287,8 +287,8 @@ Partial Public Class Form1
 		' uses.
 		For i = 0 To 64
 			For j = 0 To 99
-				ch_Teki1_1_C_R_V5_Val0_0_0_x(i, j) = B270 + 2550
-				ch_Teki1_1_C_R_V5_Val0_0_0_y(i, j) = (B480 - 10) / 2
+				ch_Teki1_1_C_R_V5_Val0_0_0_x(i, j) = B640 + 2550
+				ch_Teki1_1_C_R_V5_Val0_0_0_y(i, j) = (B720 - 10) / 2
 				ch_Teki1_1_C_R_V5_Val0_0_0_dx(i, j) = 0
 				ch_Teki1_1_C_R_V5_Val0_0_0_dy(i, j) = 0
 				ch_Teki1_1_C_R_V5_Val0_0_0_dr(i, j) = 0

@@ -217,12 +217,12 @@ Partial Public Class Form1
                     ch_Teki1_1_C_R_V5_Val0_0_0_x(i, j) += ch_Teki1_1_C_R_V5_Val0_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_C_R_V5_Val0_0_0_dr(i, j))
                     ch_Teki1_1_C_R_V5_Val0_0_0_y(i, j) += ch_Teki1_1_C_R_V5_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_C_R_V5_Val0_0_0_dr(i, j))
                     ' A shell expires once it is 130 px past either side of the playfield width
-                    ' (B270 + 2 * WG) or 60 px above the top or below B480.
-                    If ch_Teki1_1_C_R_V5_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_C_R_V5_Val0_0_0_x(i, j) >= B270 + (WG * 2) + 130 Or ch_Teki1_1_C_R_V5_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_C_R_V5_Val0_0_0_y(i, j) >= B480 + 60 Then
+                    ' (B640 + 2 * WG) or 60 px above the top or below B720.
+                    If ch_Teki1_1_C_R_V5_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_C_R_V5_Val0_0_0_x(i, j) >= B640 + (WG * 2) + 130 Or ch_Teki1_1_C_R_V5_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_C_R_V5_Val0_0_0_y(i, j) >= B720 + 60 Then
                         ' An expired shell is parked far to the right with zero speed, the same
                         ' resting state InitTeki1_1_Arm_L_V5_Val0_0_0 gives every arm slot.
-                        ch_Teki1_1_C_R_V5_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_C_R_V5_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_C_R_V5_Val0_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_C_R_V5_Val0_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_C_R_V5_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_C_R_V5_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_C_R_V5_Val0_0_0_active(i, j) = 0
@@ -322,8 +322,8 @@ Partial Public Class Form1
 
         For i = 0 To 64
             For j = 0 To 99
-                ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_Arm_L_V5_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) = B640 + 2550
+                ch_Teki1_1_Arm_L_V5_Val0_0_0_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_Arm_L_V5_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_Arm_L_V5_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_Arm_L_V5_Val0_0_0_dr(i, j) = 0

@@ -207,11 +207,11 @@ Partial Public Class Form1
                     ' Shots may travel 130 px past either side and 60 px past the top or bottom
                     ' before they are retired. This leaves room for sprites that are partly
                     ' visible.
-                    If ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) >= B270 + WG * 2 + 130 Or ch_Teki1_1_Arm_L_V5_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_Arm_L_V5_Val0_0_0_y(i, j) >= B480 + 60 Then
+                    If ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) >= B640 + WG * 2 + 130 Or ch_Teki1_1_Arm_L_V5_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_Arm_L_V5_Val0_0_0_y(i, j) >= B720 + 60 Then
                         ' A retired shot is parked far to the right with zero speed and marked
                         ' inactive. Its slot can then be reused by PutTeki1_1_Arm_L_V5_Val0_0_0.
-                        ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_Arm_L_V5_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_Arm_L_V5_Val0_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_Arm_L_V5_Val0_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_Arm_L_V5_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_Arm_L_V5_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_Arm_L_V5_Val0_0_0_active(i, j) = 0

@@ -182,9 +182,9 @@ Partial Public Class Form1
 			
 			For Kazu1 = 0 To 99
 				
-				' Inactive pieces are parked 2550 pixels past B270, at mid-height, with no speed.
-				ch_Teki1_1_Arm_L_V5_Val1_0_0_x(Kazu0, Kazu1) = B270 + 2550
-				ch_Teki1_1_Arm_L_V5_Val1_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+				' Inactive pieces are parked 2550 pixels past B640, at mid-height, with no speed.
+				ch_Teki1_1_Arm_L_V5_Val1_0_0_x(Kazu0, Kazu1) = B640 + 2550
+				ch_Teki1_1_Arm_L_V5_Val1_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
 				ch_Teki1_1_Arm_L_V5_Val1_0_0_dx(Kazu0, Kazu1) = 0
 				ch_Teki1_1_Arm_L_V5_Val1_0_0_dy(Kazu0, Kazu1) = 0
 				ch_Teki1_1_Arm_L_V5_Val1_0_0_dr(Kazu0, Kazu1) = 0
@@ -339,9 +339,9 @@ Partial Public Class Form1
 					' A shot is removed once its point passes a margin of 130 pixels left or right
 					' of the field, or 60 pixels above or below it. It is then parked and made
 					' inactive.
-					If ch_Teki1_1_Arm_L_V5_Val1_0_0_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_Arm_L_V5_Val1_0_0_x(Kazu0, Kazu1) >= B270 + WG * 2 + 130 Or ch_Teki1_1_Arm_L_V5_Val1_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_Arm_L_V5_Val1_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
-						ch_Teki1_1_Arm_L_V5_Val1_0_0_x(Kazu0, Kazu1) = B270 + 2550
-						ch_Teki1_1_Arm_L_V5_Val1_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+					If ch_Teki1_1_Arm_L_V5_Val1_0_0_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_Arm_L_V5_Val1_0_0_x(Kazu0, Kazu1) >= B640 + WG * 2 + 130 Or ch_Teki1_1_Arm_L_V5_Val1_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_Arm_L_V5_Val1_0_0_y(Kazu0, Kazu1) >= B720 + 60 Then
+						ch_Teki1_1_Arm_L_V5_Val1_0_0_x(Kazu0, Kazu1) = B640 + 2550
+						ch_Teki1_1_Arm_L_V5_Val1_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
 						ch_Teki1_1_Arm_L_V5_Val1_0_0_dx(Kazu0, Kazu1) = 0
 						ch_Teki1_1_Arm_L_V5_Val1_0_0_dy(Kazu0, Kazu1) = 0
 						ch_Teki1_1_Arm_L_V5_Val1_0_0_active(Kazu0, Kazu1) = 0
@@ -427,8 +427,8 @@ Partial Public Class Form1
 			For Kazu1 = 0 To 99
 				
 				' Pieces are parked the same way as in the L-Arm Val1 setup.
-				ch_Teki1_1_Arm_R_V5_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-				ch_Teki1_1_Arm_R_V5_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+				ch_Teki1_1_Arm_R_V5_Val0_0_0_x(Kazu0, Kazu1) = B640 + 2550
+				ch_Teki1_1_Arm_R_V5_Val0_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
 				ch_Teki1_1_Arm_R_V5_Val0_0_0_dx(Kazu0, Kazu1) = 0
 				ch_Teki1_1_Arm_R_V5_Val0_0_0_dy(Kazu0, Kazu1) = 0
 				ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(Kazu0, Kazu1) = 0

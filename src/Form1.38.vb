@@ -187,11 +187,11 @@ Partial Public Class Form1
 					ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) = ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) + ch_Teki1_1_Arm_R_V5_Val0_0_0_dy(i, j) * System.Math.Sin(ch_Teki1_1_Arm_R_V5_Val0_0_0_dr(i, j))
 					' The margins are 130 beyond the left and right edges and 60 beyond the top
 					' and bottom.
-					If ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) >= B270 + WG * 2 + 130 Or ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) >= B480 + 60 Then
+					If ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) >= B640 + WG * 2 + 130 Or ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) >= B720 + 60 Then
 						' A retired shot is parked at a fixed far-right point with zero speed, and
 						' its slot becomes free for Put.
-						ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) = B270 + 2550
-						ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) = (B480 - 10) / 2
+						ch_Teki1_1_Arm_R_V5_Val0_0_0_x(i, j) = B640 + 2550
+						ch_Teki1_1_Arm_R_V5_Val0_0_0_y(i, j) = (B720 - 10) / 2
 						ch_Teki1_1_Arm_R_V5_Val0_0_0_dx(i, j) = 0
 						ch_Teki1_1_Arm_R_V5_Val0_0_0_dy(i, j) = 0
 						ch_Teki1_1_Arm_R_V5_Val0_0_0_active(i, j) = 0

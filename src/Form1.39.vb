@@ -131,9 +131,9 @@ Partial Public Class Form1
         ' to 64, before this runs, or the loop throws.
         For i = 0 To 64
             For j = 0 To 99
-                ch_Teki1_1_Arm_R_V5_Val1_0_0_x(i, j) = B270 + 850 * 3
-                ' / is floating-point division, so an odd B480 gives a half-pixel y.
-                ch_Teki1_1_Arm_R_V5_Val1_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_Arm_R_V5_Val1_0_0_x(i, j) = B640 + 850 * 3
+                ' / is floating-point division, so an odd B720 gives a half-pixel y.
+                ch_Teki1_1_Arm_R_V5_Val1_0_0_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_Arm_R_V5_Val1_0_0_dx(i, j) = 0
                 ch_Teki1_1_Arm_R_V5_Val1_0_0_dy(i, j) = 0
                 ch_Teki1_1_Arm_R_V5_Val1_0_0_dr(i, j) = 0    '方向
@@ -253,11 +253,11 @@ Partial Public Class Form1
                     ' Shots are cleared only after they pass 130 px beyond the left or right limit
                     ' or 60 px above or below. This lets the sprite leave the view fully before it
                     ' vanishes.
-                    If ch_Teki1_1_Arm_R_V5_Val1_0_0_x(i, j) <= -130 Or ch_Teki1_1_Arm_R_V5_Val1_0_0_x(i, j) >= B270 + WG * 2 + 130 Or
-                       ch_Teki1_1_Arm_R_V5_Val1_0_0_y(i, j) <= -60 Or ch_Teki1_1_Arm_R_V5_Val1_0_0_y(i, j) >= B480 + 60 Then
+                    If ch_Teki1_1_Arm_R_V5_Val1_0_0_x(i, j) <= -130 Or ch_Teki1_1_Arm_R_V5_Val1_0_0_x(i, j) >= B640 + WG * 2 + 130 Or
+                       ch_Teki1_1_Arm_R_V5_Val1_0_0_y(i, j) <= -60 Or ch_Teki1_1_Arm_R_V5_Val1_0_0_y(i, j) >= B720 + 60 Then
                         ' Parks the shot at the same position and zero speed as init.
-                        ch_Teki1_1_Arm_R_V5_Val1_0_0_x(i, j) = B270 + 850 * 3
-                        ch_Teki1_1_Arm_R_V5_Val1_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_Arm_R_V5_Val1_0_0_x(i, j) = B640 + 850 * 3
+                        ch_Teki1_1_Arm_R_V5_Val1_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_Arm_R_V5_Val1_0_0_dx(i, j) = 0
                         ch_Teki1_1_Arm_R_V5_Val1_0_0_dy(i, j) = 0
                         ch_Teki1_1_Arm_R_V5_Val1_0_0_active(i, j) = 0
@@ -314,8 +314,8 @@ Partial Public Class Form1
             ' Only 60 slots per row are reset here, so these arrays need bounds of at least (64,
             ' 59).
             For j = 0 To 59
-                ch_Teki1_1_Hou_L_V3_Val0_0_0_x(i, j) = B270 + 850 * 3
-                ch_Teki1_1_Hou_L_V3_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_Hou_L_V3_Val0_0_0_x(i, j) = B640 + 850 * 3
+                ch_Teki1_1_Hou_L_V3_Val0_0_0_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_Hou_L_V3_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_Hou_L_V3_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_Hou_L_V3_Val0_0_0_dr(i, j) = 0    '方向

@@ -166,8 +166,8 @@ Partial Public Class Form1
 					ch_Back0_0_0_Px = ch_Back0_0_0_Dx
 					ch_Back0_0_0_Py += ch_Back0_0_0_Dy
 				End If
-				' The wrap restarts Py at 0 rather than carrying the remainder past B480.
-				If ch_Back0_0_0_Py >= B480 Then ch_Back0_0_0_Py = 0
+				' The wrap restarts Py at 0 rather than carrying the remainder past B720.
+				If ch_Back0_0_0_Py >= B720 Then ch_Back0_0_0_Py = 0
 			Else
 				If m_Back_No = 5 Then
 					'ポーズ
@@ -179,7 +179,7 @@ Partial Public Class Form1
 					ch_Back0_0_0_Px = ch_Back0_0_0_Dx
 					ch_Back0_0_0_Py += ch_Back0_0_0_Dy
 				End If
-				If ch_Back0_0_0_Py >= B480 Then ch_Back0_0_0_Py = 0
+				If ch_Back0_0_0_Py >= B720 Then ch_Back0_0_0_Py = 0
 			End If
 		End If
 	End Sub
@@ -226,9 +226,9 @@ Partial Public Class Form1
 			New Rectangle(New Point(320, 360), New Size(320, 360)), GraphicsUnit.Pixel)
 #Enable Warning BC42016 ' 暗黙的な型変換です。'Integer' から 'Single' への変換です。
 		Else
-			' When off, only the rectangle at x = WG, B270 wide and B480 tall, is blacked. The
+			' When off, only the rectangle at x = WG, B640 wide and B720 tall, is blacked. The
 			' side areas are handled in DisplayBack_Wide_0_0.
-			g_Base.FillRectangle(Brushes.Black, WG, 0, B270, B480)
+			g_Base.FillRectangle(Brushes.Black, WG, 0, B640, B720)
 		End If
 		g_Base.Dispose()
 	End Sub
@@ -371,29 +371,29 @@ Partial Public Class Form1
 
 	Private Sub Display_Ptn_Back_Wide_0_0(CanvasWork As Bitmap, Img00 As Image)
 #Disable Warning BC42016 ' 暗黙的な型変換です。'Integer' から 'Single' への変換です。
-		' Left strip (x 0..WG) and right strip (from WG + B270) are each drawn at Py - B480 and at
-		' Py. This repeats them every B480, which matches the wrap in MoveBack0_0_0. Only Py is
+		' Left strip (x 0..WG) and right strip (from WG + B640) are each drawn at Py - B720 and at
+		' Py. This repeats them every B720, which matches the wrap in MoveBack0_0_0. Only Py is
 		' used, and the source x ranges equal the target ones.
 		Using g As Graphics = Graphics.FromImage(CanvasWork)
 		g.DrawImage(
 		Img00,
-		New Rectangle(New Point(0, ch_Back0_0_0_Py - B480), New Size(WG, B480)),
-		New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+		New Rectangle(New Point(0, ch_Back0_0_0_Py - B720), New Size(WG, B720)),
+		New Rectangle(New Point(0, 0), New Size(WG, B720)), GraphicsUnit.Pixel)
 
 		g.DrawImage(
 		Img00,
-		New Rectangle(New Point(WG + B270, ch_Back0_0_0_Py - B480), New Size(WG, B480)),
-		New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+		New Rectangle(New Point(WG + B640, ch_Back0_0_0_Py - B720), New Size(WG, B720)),
+		New Rectangle(New Point(WG + B640, 0), New Size(WG, B720)), GraphicsUnit.Pixel)
 
 		g.DrawImage(
 		Img00,
-		New Rectangle(New Point(0, ch_Back0_0_0_Py), New Size(WG, B480)),
-		New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+		New Rectangle(New Point(0, ch_Back0_0_0_Py), New Size(WG, B720)),
+		New Rectangle(New Point(0, 0), New Size(WG, B720)), GraphicsUnit.Pixel)
 
 		g.DrawImage(
 		Img00,
-		New Rectangle(New Point(WG + B270, ch_Back0_0_0_Py), New Size(WG, B480)),
-		New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+		New Rectangle(New Point(WG + B640, ch_Back0_0_0_Py), New Size(WG, B720)),
+		New Rectangle(New Point(WG + B640, 0), New Size(WG, B720)), GraphicsUnit.Pixel)
 		End Using
 #Enable Warning BC42016 ' 暗黙的な型変換です。'Integer' から 'Single' への変換です。
 	End Sub
@@ -428,9 +428,9 @@ Partial Public Class Form1
 					Display_Ptn_Back_Wide_0_0(CanvasWork, PicBack_Wide_6_0_0.Image)
 				End If
 			Else
-				' Fixed columns x 0..320 and 960..1280 are blacked, not WG or B270.
-				g_Base.FillRectangle(Brushes.Black, 0, 0, 320, B480)
-				g_Base.FillRectangle(Brushes.Black, 960, 0, 320, B480)
+				' Fixed columns x 0..320 and 960..1280 are blacked, not WG or B640.
+				g_Base.FillRectangle(Brushes.Black, 0, 0, 320, B720)
+				g_Base.FillRectangle(Brushes.Black, 960, 0, 320, B720)
 			End If
 		End If
 

@@ -207,13 +207,13 @@ Partial Public Class Form1
 
                     ' A bullet is removed only once it is 130 pixels past either side or 60 pixels
                     ' past the top or bottom, so sprites leave the view fully before they vanish.
-                    If ch_Teki1_1_Hou_L_V3_Val0_0_0_x(iz0, iz1) <= -130 Or ch_Teki1_1_Hou_L_V3_Val0_0_0_x(iz0, iz1) >= B270 + WG * 2 + 130 Or _
-                       ch_Teki1_1_Hou_L_V3_Val0_0_0_y(iz0, iz1) <= -60 Or ch_Teki1_1_Hou_L_V3_Val0_0_0_y(iz0, iz1) >= B480 + 60 Then
+                    If ch_Teki1_1_Hou_L_V3_Val0_0_0_x(iz0, iz1) <= -130 Or ch_Teki1_1_Hou_L_V3_Val0_0_0_x(iz0, iz1) >= B640 + WG * 2 + 130 Or _
+                       ch_Teki1_1_Hou_L_V3_Val0_0_0_y(iz0, iz1) <= -60 Or ch_Teki1_1_Hou_L_V3_Val0_0_0_y(iz0, iz1) >= B720 + 60 Then
 
                         ' Parks the slot far to the right at mid-height with zero speed, the same
                         ' state Init gives it.
-                        ch_Teki1_1_Hou_L_V3_Val0_0_0_x(iz0, iz1) = B270 + 2550
-                        ch_Teki1_1_Hou_L_V3_Val0_0_0_y(iz0, iz1) = (B480 - 10) / 2
+                        ch_Teki1_1_Hou_L_V3_Val0_0_0_x(iz0, iz1) = B640 + 2550
+                        ch_Teki1_1_Hou_L_V3_Val0_0_0_y(iz0, iz1) = (B720 - 10) / 2
                         ch_Teki1_1_Hou_L_V3_Val0_0_0_dx(iz0, iz1) = 0
                         ch_Teki1_1_Hou_L_V3_Val0_0_0_dy(iz0, iz1) = 0
                         ch_Teki1_1_Hou_L_V3_Val0_0_0_active(iz0, iz1) = 0
@@ -321,8 +321,8 @@ Partial Public Class Form1
         For iz0 = 0 To 64
 
             For iz1 = 0 To 59
-                ch_Teki1_1_Hou_L_V3_Val1_0_0_x(iz0, iz1) = B270 + 2550
-                ch_Teki1_1_Hou_L_V3_Val1_0_0_y(iz0, iz1) = (B480 - 10) / 2
+                ch_Teki1_1_Hou_L_V3_Val1_0_0_x(iz0, iz1) = B640 + 2550
+                ch_Teki1_1_Hou_L_V3_Val1_0_0_y(iz0, iz1) = (B720 - 10) / 2
                 ch_Teki1_1_Hou_L_V3_Val1_0_0_dx(iz0, iz1) = 0
                 ch_Teki1_1_Hou_L_V3_Val1_0_0_dy(iz0, iz1) = 0
                 ch_Teki1_1_Hou_L_V3_Val1_0_0_dr(iz0, iz1) = 0
@@ -447,11 +447,11 @@ Partial Public Class Form1
                     ch_Teki1_1_Hou_L_V3_Val1_0_0_x(iz0, iz1) += ch_Teki1_1_Hou_L_V3_Val1_0_0_dx(iz0, iz1) * Math.Cos(ch_Teki1_1_Hou_L_V3_Val1_0_0_dr(iz0, iz1))
                     ch_Teki1_1_Hou_L_V3_Val1_0_0_y(iz0, iz1) += ch_Teki1_1_Hou_L_V3_Val1_0_0_dy(iz0, iz1) * Math.Sin(ch_Teki1_1_Hou_L_V3_Val1_0_0_dr(iz0, iz1))
 
-                    If ch_Teki1_1_Hou_L_V3_Val1_0_0_x(iz0, iz1) <= -130 Or ch_Teki1_1_Hou_L_V3_Val1_0_0_x(iz0, iz1) >= B270 + WG * 2 + 130 Or _
-                       ch_Teki1_1_Hou_L_V3_Val1_0_0_y(iz0, iz1) <= -60 Or ch_Teki1_1_Hou_L_V3_Val1_0_0_y(iz0, iz1) >= B480 + 60 Then
+                    If ch_Teki1_1_Hou_L_V3_Val1_0_0_x(iz0, iz1) <= -130 Or ch_Teki1_1_Hou_L_V3_Val1_0_0_x(iz0, iz1) >= B640 + WG * 2 + 130 Or _
+                       ch_Teki1_1_Hou_L_V3_Val1_0_0_y(iz0, iz1) <= -60 Or ch_Teki1_1_Hou_L_V3_Val1_0_0_y(iz0, iz1) >= B720 + 60 Then
 
-                        ch_Teki1_1_Hou_L_V3_Val1_0_0_x(iz0, iz1) = B270 + 2550
-                        ch_Teki1_1_Hou_L_V3_Val1_0_0_y(iz0, iz1) = (B480 - 10) / 2
+                        ch_Teki1_1_Hou_L_V3_Val1_0_0_x(iz0, iz1) = B640 + 2550
+                        ch_Teki1_1_Hou_L_V3_Val1_0_0_y(iz0, iz1) = (B720 - 10) / 2
                         ch_Teki1_1_Hou_L_V3_Val1_0_0_dx(iz0, iz1) = 0
                         ch_Teki1_1_Hou_L_V3_Val1_0_0_dy(iz0, iz1) = 0
                         ch_Teki1_1_Hou_L_V3_Val1_0_0_active(iz0, iz1) = 0

@@ -47,8 +47,8 @@ Partial Public Class Form1
         For ie0 As Integer = 0 To 64
             For ie1 As Integer = 0 To 59
 
-                ch_Teki1_1_Hou_R_V3_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_Hou_R_V3_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_Hou_R_V3_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_Hou_R_V3_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
 
                 ch_Teki1_1_Hou_R_V3_Val0_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_Hou_R_V3_Val0_0_0_dy(ie0, ie1) = 0
@@ -286,14 +286,14 @@ Partial Public Class Form1
                     ' Margins are 130 units left and right and 60 above and below, letting sprites
                     ' leave the view fully before removal.
                     If ch_Teki1_1_Hou_R_V3_Val0_0_0_x(ie0, ie1) <= -130 Or
-                    ch_Teki1_1_Hou_R_V3_Val0_0_0_x(ie0, ie1) >= B270 + WG * 2 + 130 Or
+                    ch_Teki1_1_Hou_R_V3_Val0_0_0_x(ie0, ie1) >= B640 + WG * 2 + 130 Or
                        ch_Teki1_1_Hou_R_V3_Val0_0_0_y(ie0, ie1) <= -60 Or
-                       ch_Teki1_1_Hou_R_V3_Val0_0_0_y(ie0, ie1) >= B480 + 60 Then
+                       ch_Teki1_1_Hou_R_V3_Val0_0_0_y(ie0, ie1) >= B720 + 60 Then
 
                         ' Parks the bullet at the same spot Init uses and clears its speed, so it
                         ' stays put until relaunched.
-                        ch_Teki1_1_Hou_R_V3_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_Hou_R_V3_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                        ch_Teki1_1_Hou_R_V3_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                        ch_Teki1_1_Hou_R_V3_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
 
                         ch_Teki1_1_Hou_R_V3_Val0_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_Hou_R_V3_Val0_0_0_dy(ie0, ie1) = 0
@@ -408,8 +408,8 @@ Partial Public Class Form1
         For ie0 As Integer = 0 To 64
             For ie1 As Integer = 0 To 59
 
-                ch_Teki1_1_Hou_R_V3_Val1_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_Hou_R_V3_Val1_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_Hou_R_V3_Val1_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_Hou_R_V3_Val1_0_0_y(ie0, ie1) = (B720 - 10) / 2
 
                 ch_Teki1_1_Hou_R_V3_Val1_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_Hou_R_V3_Val1_0_0_dy(ie0, ie1) = 0

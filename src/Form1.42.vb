@@ -52,9 +52,9 @@ Partial Public Class Form1
 					' A shot that goes more than 130 pixels past either side, or 60 above or
 					' below, is parked with the same values InitTeki1_1_YW_V2_Val0_0_0 uses, and
 					' its slot is freed.
-					If ch_Teki1_1_Hou_R_V3_Val1_0_0_x(ie0, ie1) <= -130 Or ch_Teki1_1_Hou_R_V3_Val1_0_0_x(ie0, ie1) >= B270 + WG * 2 + 130 Or ch_Teki1_1_Hou_R_V3_Val1_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_Hou_R_V3_Val1_0_0_y(ie0, ie1) >= B480 + 60 Then
-						ch_Teki1_1_Hou_R_V3_Val1_0_0_x(ie0, ie1) = B270 + 1275 * 2
-						ch_Teki1_1_Hou_R_V3_Val1_0_0_y(ie0, ie1) = (B480 - 10) / 2
+					If ch_Teki1_1_Hou_R_V3_Val1_0_0_x(ie0, ie1) <= -130 Or ch_Teki1_1_Hou_R_V3_Val1_0_0_x(ie0, ie1) >= B640 + WG * 2 + 130 Or ch_Teki1_1_Hou_R_V3_Val1_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_Hou_R_V3_Val1_0_0_y(ie0, ie1) >= B720 + 60 Then
+						ch_Teki1_1_Hou_R_V3_Val1_0_0_x(ie0, ie1) = B640 + 1275 * 2
+						ch_Teki1_1_Hou_R_V3_Val1_0_0_y(ie0, ie1) = (B720 - 10) / 2
 						ch_Teki1_1_Hou_R_V3_Val1_0_0_dx(ie0, ie1) = 0
 						ch_Teki1_1_Hou_R_V3_Val1_0_0_dy(ie0, ie1) = 0
 						ch_Teki1_1_Hou_R_V3_Val1_0_0_active(ie0, ie1) = 0
@@ -141,9 +141,9 @@ Partial Public Class Form1
 		Dim ie1 As Integer
 		For ie0 = 0 To 64
 			For ie1 = 0 To 39
-				ch_Teki1_1_YW_V2_Val0_0_0_x(ie0, ie1) = B270 + 1275 * 2
-				' / is floating division, so B480 = 481 gives 235.5.
-				ch_Teki1_1_YW_V2_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+				ch_Teki1_1_YW_V2_Val0_0_0_x(ie0, ie1) = B640 + 1275 * 2
+				' With B720 = 720 this is 355.
+				ch_Teki1_1_YW_V2_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
 				ch_Teki1_1_YW_V2_Val0_0_0_dx(ie0, ie1) = 0
 				ch_Teki1_1_YW_V2_Val0_0_0_dy(ie0, ie1) = 0
 				ch_Teki1_1_YW_V2_Val0_0_0_dr(ie0, ie1) = 0

@@ -75,11 +75,11 @@ Partial Public Class Form1
                     ' The allowed window reaches 330 beyond each side edge and 60 beyond the top
                     ' and bottom. This margin lets a craft spawned or turning just off screen live
                     ' on until it leaves the wider area.
-                    If ch_Teki1_1_YW_V2_Val0_0_0_x(i, ir) <= (-330) Or ch_Teki1_1_YW_V2_Val0_0_0_x(i, ir) >= B270 + WG * 2 + (+330) Or ch_Teki1_1_YW_V2_Val0_0_0_y(i, ir) <= (-60) Or ch_Teki1_1_YW_V2_Val0_0_0_y(i, ir) >= B480 + (+60) Then
+                    If ch_Teki1_1_YW_V2_Val0_0_0_x(i, ir) <= (-330) Or ch_Teki1_1_YW_V2_Val0_0_0_x(i, ir) >= B640 + WG * 2 + (+330) Or ch_Teki1_1_YW_V2_Val0_0_0_y(i, ir) <= (-60) Or ch_Teki1_1_YW_V2_Val0_0_0_y(i, ir) >= B720 + (+60) Then
                         ' The parked spot is far to the right at half height. Speed is zeroed so
                         ' the slot stays put until it is put again.
-                        ch_Teki1_1_YW_V2_Val0_0_0_x(i, ir) = B270 + 2550
-                        ch_Teki1_1_YW_V2_Val0_0_0_y(i, ir) = (B480 - 10) / 2
+                        ch_Teki1_1_YW_V2_Val0_0_0_x(i, ir) = B640 + 2550
+                        ch_Teki1_1_YW_V2_Val0_0_0_y(i, ir) = (B720 - 10) / 2
                         ch_Teki1_1_YW_V2_Val0_0_0_dx(i, ir) = 0
                         ch_Teki1_1_YW_V2_Val0_0_0_dy(i, ir) = 0
                         ch_Teki1_1_YW_V2_Val0_0_0_active(i, ir) = 0
@@ -202,8 +202,8 @@ Partial Public Class Form1
 		
 		For ie0 = 0 To 64
 			For ie1 = 0 To 39
-				ch_Teki1_1_YW_BW_V2_Val0_0_0_x(ie0, ie1) = B270 + 2550
-				ch_Teki1_1_YW_BW_V2_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+				ch_Teki1_1_YW_BW_V2_Val0_0_0_x(ie0, ie1) = B640 + 2550
+				ch_Teki1_1_YW_BW_V2_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
 				ch_Teki1_1_YW_BW_V2_Val0_0_0_dx(ie0, ie1) = 0
 				ch_Teki1_1_YW_BW_V2_Val0_0_0_dy(ie0, ie1) = 0
 				ch_Teki1_1_YW_BW_V2_Val0_0_0_dr(ie0, ie1) = 0

@@ -59,15 +59,15 @@ Partial Public Class Form1
                     ' speeds. With dr = PI and dx = 12, x drops by 12 each move.
                     ch_Teki1_1_YW_BW_V2_Val0_0_0_x(i, j) += ch_Teki1_1_YW_BW_V2_Val0_0_0_dx(i, j) * Cos(ch_Teki1_1_YW_BW_V2_Val0_0_0_dr(i, j))
                     ch_Teki1_1_YW_BW_V2_Val0_0_0_y(i, j) += ch_Teki1_1_YW_BW_V2_Val0_0_0_dy(i, j) * Sin(ch_Teki1_1_YW_BW_V2_Val0_0_0_dr(i, j))
-                    ' The ships get a 330-pixel margin left and right of the play width B270 +
+                    ' The ships get a 330-pixel margin left and right of the play width B640 +
                     ' 2*WG, and bullets get only 130. This lets a wide formation swing off screen
                     ' and come back without being reset.
-                    If ch_Teki1_1_YW_BW_V2_Val0_0_0_x(i, j) <= -330.0 Or ch_Teki1_1_YW_BW_V2_Val0_0_0_x(i, j) >= B270 + (WG * 2) + 330 Or _
-                    ch_Teki1_1_YW_BW_V2_Val0_0_0_y(i, j) <= -60.0 Or ch_Teki1_1_YW_BW_V2_Val0_0_0_y(i, j) >= B480 + 60 Then
+                    If ch_Teki1_1_YW_BW_V2_Val0_0_0_x(i, j) <= -330.0 Or ch_Teki1_1_YW_BW_V2_Val0_0_0_x(i, j) >= B640 + (WG * 2) + 330 Or _
+                    ch_Teki1_1_YW_BW_V2_Val0_0_0_y(i, j) <= -60.0 Or ch_Teki1_1_YW_BW_V2_Val0_0_0_y(i, j) >= B720 + 60 Then
                         ' A reset slot is parked at a fixed point and cleared to zero speed. Both
                         ' Init and the bullet reset use the same values.
-                        ch_Teki1_1_YW_BW_V2_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_YW_BW_V2_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_YW_BW_V2_Val0_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_YW_BW_V2_Val0_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_YW_BW_V2_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_YW_BW_V2_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_YW_BW_V2_Val0_0_0_active(i, j) = 0
@@ -101,8 +101,8 @@ Partial Public Class Form1
         Dim i, j As Integer
         For i = 0 To 64
             For j = 0 To 107
-                ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) = B640 + 2550
+                ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_V18_108_En_C_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_V18_108_En_C_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_V18_108_En_C_Val0_0_0_dr(i, j) = 0
@@ -264,10 +264,10 @@ Partial Public Class Form1
                 If ch_Teki1_1_V18_108_En_C_Val0_0_0_active(i, j) = 1 Then
                     ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) += ch_Teki1_1_V18_108_En_C_Val0_0_0_dx(i, j) * Cos(ch_Teki1_1_V18_108_En_C_Val0_0_0_dr(i, j))
                     ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i, j) += ch_Teki1_1_V18_108_En_C_Val0_0_0_dy(i, j) * Sin(ch_Teki1_1_V18_108_En_C_Val0_0_0_dr(i, j))
-                    If ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) <= -130.0 Or ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) >= B270 + (WG * 2) + 130 Or _
-                    ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i, j) <= -60.0 Or ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i, j) >= B480 + 60 Then
-                        ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                    If ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) <= -130.0 Or ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) >= B640 + (WG * 2) + 130 Or _
+                    ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i, j) <= -60.0 Or ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i, j) >= B720 + 60 Then
+                        ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_V18_108_En_C_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_V18_108_En_C_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_V18_108_En_C_Val0_0_0_active(i, j) = 0

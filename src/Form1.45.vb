@@ -184,11 +184,10 @@ Partial Public Class Form1
     Private Sub InitTeki1_1_V18_108_En_L_Val0_0_0()
         For i1 = 0 To 64
             For i2 = 0 To 107
-                ' Every slot starts at the same spot, 2550 beyond B270 on x.
-                ch_Teki1_1_V18_108_En_L_Val0_0_0_x(i1, i2) = B270 + 2550
-                ' B480 is an Integer, but / gives a Double, so no fraction is lost. For example,
-                ' B480 = 481 gives 235.5.
-                ch_Teki1_1_V18_108_En_L_Val0_0_0_y(i1, i2) = (B480 - 10) / 2
+                ' Every slot starts at the same spot, 2550 beyond B640 on x.
+                ch_Teki1_1_V18_108_En_L_Val0_0_0_x(i1, i2) = B640 + 2550
+                ' With B720 = 720 this is 355.
+                ch_Teki1_1_V18_108_En_L_Val0_0_0_y(i1, i2) = (B720 - 10) / 2
                 ch_Teki1_1_V18_108_En_L_Val0_0_0_dx(i1, i2) = 0
                 ch_Teki1_1_V18_108_En_L_Val0_0_0_dy(i1, i2) = 0
                 ch_Teki1_1_V18_108_En_L_Val0_0_0_dr(i1, i2) = 0

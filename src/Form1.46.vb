@@ -152,13 +152,13 @@ Partial Public Class Form1
 				If ch_Teki1_1_V18_108_En_L_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
 					ch_Teki1_1_V18_108_En_L_Val0_0_0_x(Kazu0, Kazu1) += ch_Teki1_1_V18_108_En_L_Val0_0_0_dx(Kazu0, Kazu1) * Math.Cos(ch_Teki1_1_V18_108_En_L_Val0_0_0_dr(Kazu0, Kazu1))
 					ch_Teki1_1_V18_108_En_L_Val0_0_0_y(Kazu0, Kazu1) += ch_Teki1_1_V18_108_En_L_Val0_0_0_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_V18_108_En_L_Val0_0_0_dr(Kazu0, Kazu1))
-					' A bullet is dropped once it is 130 pixels past the x range 0 to B270 + 2*WG,
-					' or 60 pixels past the y range 0 to B480.
-					If ch_Teki1_1_V18_108_En_L_Val0_0_0_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_V18_108_En_L_Val0_0_0_x(Kazu0, Kazu1) >= B270 + (WG * 2) + 130 Or (ch_Teki1_1_V18_108_En_L_Val0_0_0_y(Kazu0, Kazu1) <= -60) Or (ch_Teki1_1_V18_108_En_L_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60) Then
+					' A bullet is dropped once it is 130 pixels past the x range 0 to B640 + 2*WG,
+					' or 60 pixels past the y range 0 to B720.
+					If ch_Teki1_1_V18_108_En_L_Val0_0_0_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_V18_108_En_L_Val0_0_0_x(Kazu0, Kazu1) >= B640 + (WG * 2) + 130 Or (ch_Teki1_1_V18_108_En_L_Val0_0_0_y(Kazu0, Kazu1) <= -60) Or (ch_Teki1_1_V18_108_En_L_Val0_0_0_y(Kazu0, Kazu1) >= B720 + 60) Then
 						' A freed bullet is parked far to the right of the field with zero speed,
 						' so its stale coordinates sit away from the ship.
-						ch_Teki1_1_V18_108_En_L_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-						ch_Teki1_1_V18_108_En_L_Val0_0_0_y(Kazu0, Kazu1) = CDbl(B480 - 10) / 2
+						ch_Teki1_1_V18_108_En_L_Val0_0_0_x(Kazu0, Kazu1) = B640 + 2550
+						ch_Teki1_1_V18_108_En_L_Val0_0_0_y(Kazu0, Kazu1) = CDbl(B720 - 10) / 2
 						ch_Teki1_1_V18_108_En_L_Val0_0_0_dx(Kazu0, Kazu1) = 0
 						ch_Teki1_1_V18_108_En_L_Val0_0_0_dy(Kazu0, Kazu1) = 0
 						ch_Teki1_1_V18_108_En_L_Val0_0_0_active(Kazu0, Kazu1) = 0

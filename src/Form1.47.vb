@@ -194,8 +194,8 @@ Partial Public Class Form1
 			For Kazu1 As Integer = 0 To 107
 				' Parks every slot far to the right at mid-height. Move uses the same values when
 				' a bullet leaves the area.
-				ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) = B270 + 2550
-				ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+				ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) = B640 + 2550
+				ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
 				ch_Teki1_1_V18_108_En_L_Val1_0_0_dx(Kazu0, Kazu1) = 0
 				ch_Teki1_1_V18_108_En_L_Val1_0_0_dy(Kazu0, Kazu1) = 0
 				ch_Teki1_1_V18_108_En_L_Val1_0_0_dr(Kazu0, Kazu1) = 0
@@ -333,9 +333,9 @@ Partial Public Class Form1
 					ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) += ch_Teki1_1_V18_108_En_L_Val1_0_0_dy(Kazu0, Kazu1) * Sin(ch_Teki1_1_V18_108_En_L_Val1_0_0_dr(Kazu0, Kazu1))
 					' A bullet that leaves the play area is parked and its slot freed. The margins
 					' of 130 horizontally and 60 vertically let it travel past the edge first.
-					If ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) >= B270 + WG * 2 + 130 Or ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
-						ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) = B270 + 2550
-						ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+					If ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) >= B640 + WG * 2 + 130 Or ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) >= B720 + 60 Then
+						ch_Teki1_1_V18_108_En_L_Val1_0_0_x(Kazu0, Kazu1) = B640 + 2550
+						ch_Teki1_1_V18_108_En_L_Val1_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
 						ch_Teki1_1_V18_108_En_L_Val1_0_0_dx(Kazu0, Kazu1) = 0
 						ch_Teki1_1_V18_108_En_L_Val1_0_0_dy(Kazu0, Kazu1) = 0
 						ch_Teki1_1_V18_108_En_L_Val1_0_0_active(Kazu0, Kazu1) = 0 'Off
@@ -397,8 +397,8 @@ Partial Public Class Form1
 	Private Sub InitTeki1_1_V18_108_En_L_Val2_0_0()
 		For Kazu0 As Integer = 0 To 64 'ユニット配置分
 			For Kazu1 As Integer = 0 To 107
-				ch_Teki1_1_V18_108_En_L_Val2_0_0_x(Kazu0, Kazu1) = B270 + 2550
-				ch_Teki1_1_V18_108_En_L_Val2_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+				ch_Teki1_1_V18_108_En_L_Val2_0_0_x(Kazu0, Kazu1) = B640 + 2550
+				ch_Teki1_1_V18_108_En_L_Val2_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
 				ch_Teki1_1_V18_108_En_L_Val2_0_0_dx(Kazu0, Kazu1) = 0
 				ch_Teki1_1_V18_108_En_L_Val2_0_0_dy(Kazu0, Kazu1) = 0
 				ch_Teki1_1_V18_108_En_L_Val2_0_0_dr(Kazu0, Kazu1) = 0

@@ -125,11 +125,11 @@ Partial Public Class Form1
 
 
                     ' A bullet is removed once it is more than 130 past either side edge (width
-                    ' B270 + WG * 2) or more than 60 above the top or below B480. It is then
-                    ' parked far right at B270 + 2550 with zero speed.
-                    If ch_Teki1_1_V18_108_En_L_Val2_0_0_x(i, j) <= -130 Or ch_Teki1_1_V18_108_En_L_Val2_0_0_x(i, j) >= B270 + WG * 2 + 130 Or ch_Teki1_1_V18_108_En_L_Val2_0_0_y(i, j) <= -60 Or ch_Teki1_1_V18_108_En_L_Val2_0_0_y(i, j) >= B480 + 60 Then
-                        ch_Teki1_1_V18_108_En_L_Val2_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_V18_108_En_L_Val2_0_0_y(i, j) = ((B480 - 10) / 2)
+                    ' B640 + WG * 2) or more than 60 above the top or below B720. It is then
+                    ' parked far right at B640 + 2550 with zero speed.
+                    If ch_Teki1_1_V18_108_En_L_Val2_0_0_x(i, j) <= -130 Or ch_Teki1_1_V18_108_En_L_Val2_0_0_x(i, j) >= B640 + WG * 2 + 130 Or ch_Teki1_1_V18_108_En_L_Val2_0_0_y(i, j) <= -60 Or ch_Teki1_1_V18_108_En_L_Val2_0_0_y(i, j) >= B720 + 60 Then
+                        ch_Teki1_1_V18_108_En_L_Val2_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_V18_108_En_L_Val2_0_0_y(i, j) = ((B720 - 10) / 2)
                         ch_Teki1_1_V18_108_En_L_Val2_0_0_dx(i, j) = 0
                         ch_Teki1_1_V18_108_En_L_Val2_0_0_dy(i, j) = 0
                         ch_Teki1_1_V18_108_En_L_Val2_0_0_active(i, j) = 0
@@ -200,8 +200,8 @@ Partial Public Class Form1
         Dim j As Integer
         For i = 0 To 64
             For j = 0 To 107
-                ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) = ((B480 - 10) / 2)
+                ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) = B640 + 2550
+                ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) = ((B720 - 10) / 2)
                 ch_Teki1_1_V18_108_En_R_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_V18_108_En_R_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_V18_108_En_R_Val0_0_0_dr(i, j) = 0

@@ -18,11 +18,11 @@ Partial Public Class Form1
                     ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) += ch_Teki1_1_V18_108_En_R_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_V18_108_En_R_Val0_0_0_dr(i, j))
                     ' The margins of 130 px at the sides and 60 px at the top and bottom let a
                     ' rotated sprite pass fully off screen before the slot is freed.
-                    If ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) <= -130.0 Or ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) >= B270 + WG * 2 + 130 Or ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) <= -60.0 Or ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) >= B480 + 60 Then
-                        ' A freed slot is parked 2550 px to the right of B270 with zero speed.
+                    If ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) <= -130.0 Or ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) >= B640 + WG * 2 + 130 Or ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) <= -60.0 Or ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) >= B720 + 60 Then
+                        ' A freed slot is parked 2550 px to the right of B640 with zero speed.
                         ' Init uses the same position, so every inactive slot looks the same.
-                        ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_V18_108_En_R_Val0_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_V18_108_En_R_Val0_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_V18_108_En_R_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_V18_108_En_R_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_V18_108_En_R_Val0_0_0_active(i, j) = 0
@@ -225,8 +225,8 @@ Partial Public Class Form1
         Dim i, j As Integer
         For i = 0 To 64
             For j = 0 To 107
-                ch_Teki1_1_V18_108_En_R_Val1_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_V18_108_En_R_Val1_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_V18_108_En_R_Val1_0_0_x(i, j) = B640 + 2550
+                ch_Teki1_1_V18_108_En_R_Val1_0_0_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_V18_108_En_R_Val1_0_0_dx(i, j) = 0
                 ch_Teki1_1_V18_108_En_R_Val1_0_0_dy(i, j) = 0
                 ch_Teki1_1_V18_108_En_R_Val1_0_0_dr(i, j) = 0
@@ -361,9 +361,9 @@ Partial Public Class Form1
                 If ch_Teki1_1_V18_108_En_R_Val1_0_0_active(i, j) = 1 Then
                     ch_Teki1_1_V18_108_En_R_Val1_0_0_x(i, j) += ch_Teki1_1_V18_108_En_R_Val1_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_V18_108_En_R_Val1_0_0_dr(i, j))
                     ch_Teki1_1_V18_108_En_R_Val1_0_0_y(i, j) += ch_Teki1_1_V18_108_En_R_Val1_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_V18_108_En_R_Val1_0_0_dr(i, j))
-                    If ch_Teki1_1_V18_108_En_R_Val1_0_0_x(i, j) <= -130.0 Or ch_Teki1_1_V18_108_En_R_Val1_0_0_x(i, j) >= B270 + WG * 2 + 130 Or ch_Teki1_1_V18_108_En_R_Val1_0_0_y(i, j) <= -60.0 Or ch_Teki1_1_V18_108_En_R_Val1_0_0_y(i, j) >= B480 + 60 Then
-                        ch_Teki1_1_V18_108_En_R_Val1_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_V18_108_En_R_Val1_0_0_y(i, j) = (B480 - 10) / 2
+                    If ch_Teki1_1_V18_108_En_R_Val1_0_0_x(i, j) <= -130.0 Or ch_Teki1_1_V18_108_En_R_Val1_0_0_x(i, j) >= B640 + WG * 2 + 130 Or ch_Teki1_1_V18_108_En_R_Val1_0_0_y(i, j) <= -60.0 Or ch_Teki1_1_V18_108_En_R_Val1_0_0_y(i, j) >= B720 + 60 Then
+                        ch_Teki1_1_V18_108_En_R_Val1_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_V18_108_En_R_Val1_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_V18_108_En_R_Val1_0_0_dx(i, j) = 0
                         ch_Teki1_1_V18_108_En_R_Val1_0_0_dy(i, j) = 0
                         ch_Teki1_1_V18_108_En_R_Val1_0_0_active(i, j) = 0

@@ -19,23 +19,22 @@ Partial Public Class Form1
         If m_Back_No < 0 Then Exit Sub
         If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_Active = 2 Then
             If m_GameTime >= -201 And m_GameTime <= 180 Then
-                ' Integer / gives a Double, and assigning it to Integer under Option Strict Off
-                ' rounds half to even. For example, B270 = 271 and WG = 0 give 110.5, which
-                ' becomes 110.
-                ch_Jiki1_1_Px = ((B270 - 50) / 2) + WG
-                ch_Jiki1_1_Py = B480 - 540
+                ' Integer / gives a Double, which is assigned to Integer under Option Strict Off.
+                ' With B640 = 640 this is 295 + WG.
+                ch_Jiki1_1_Px = ((B640 - 50) / 2) + WG
+                ch_Jiki1_1_Py = B720 - 540
             End If
             If m_GameTime >= 181 And m_GameTime <= 200 Then
-                ch_Jiki1_1_Px = ((B270 - 50) / 2) + WG
+                ch_Jiki1_1_Px = ((B640 - 50) / 2) + WG
                 ' The step grows each frame, so over 181 to 200 the ship rises 5 * (0 + 1 + ... +
                 ' 19) = 950 pixels in total before 201 resets it.
                 ch_Jiki1_1_Py -= 5 * (m_GameTime - 181)
             End If
             If m_GameTime >= 201 And m_GameTime <= 220 Then
-                ch_Jiki1_1_Px = ((B270 - 50) / 2) + WG
+                ch_Jiki1_1_Px = ((B640 - 50) / 2) + WG
                 ' The ship is held below the field until 220. The 70 frames of Dy = -6 from 221 to
-                ' 290 then raise it 420 pixels, ending at B480 - 140.
-                ch_Jiki1_1_Py = B480 + 280
+                ' 290 then raise it 420 pixels, ending at B720 - 140.
+                ch_Jiki1_1_Py = B720 + 280
             End If
             If m_GameTime >= 221 And m_GameTime <= 290 Then
                 ch_Jiki1_1_Dx = 0
@@ -98,20 +97,20 @@ Partial Public Class Form1
 
 
         ' The four m_Jiki_No branches are identical, so keep them in step. An m_Jiki_No outside 1
-        ' to 4 gets no clamping. Screen 0 bounds x to WG through WG + B270 - 50, where 50 is the
+        ' to 4 gets no clamping. Screen 0 bounds x to WG through WG + B640 - 50, where 50 is the
         ' width of the two 25-pixel halves.
         If m_Screen_No = 0 Then
 
             If m_Jiki_No = 1 Then
                 ' Nothing is clamped before 221, so the entry positions below the field, such as
-                ' B480 + 280, stand.
+                ' B720 + 280, stand.
                 If m_GameTime < 221 Then
                 Else
                     If ch_Jiki1_1_Px <= WG Then
                         ch_Jiki1_1_Px = WG
                     End If
-                    If ch_Jiki1_1_Px >= WG + B270 - 50 Then
-                        ch_Jiki1_1_Px = WG + B270 - 50
+                    If ch_Jiki1_1_Px >= WG + B640 - 50 Then
+                        ch_Jiki1_1_Px = WG + B640 - 50
                     End If
                     If m_GameTime >= 221 And m_GameTime <= 3900 Then
                         If ch_Jiki1_1_Py <= 260 Then
@@ -119,15 +118,15 @@ Partial Public Class Form1
                         End If
                     End If
                     ' Inside this branch this means 221 to 290. During the climb the ship may sit
-                    ' as low as B480 + 320; after it, no lower than B480 - 60.
+                    ' as low as B720 + 320; after it, no lower than B720 - 60.
                     If m_GameTime >= 0 And m_GameTime <= 290 Then
-                        If ch_Jiki1_1_Py >= B480 + 320 Then
-                            ch_Jiki1_1_Py = B480 + 320
+                        If ch_Jiki1_1_Py >= B720 + 320 Then
+                            ch_Jiki1_1_Py = B720 + 320
                         End If
                     End If
                     If m_GameTime >= 291 Then
-                        If ch_Jiki1_1_Py >= B480 - 60 Then
-                            ch_Jiki1_1_Py = B480 - 60
+                        If ch_Jiki1_1_Py >= B720 - 60 Then
+                            ch_Jiki1_1_Py = B720 - 60
                         End If
                     End If
                 End If
@@ -138,8 +137,8 @@ Partial Public Class Form1
                     If ch_Jiki1_1_Px <= WG Then
                         ch_Jiki1_1_Px = WG
                     End If
-                    If ch_Jiki1_1_Px >= WG + B270 - 50 Then
-                        ch_Jiki1_1_Px = WG + B270 - 50
+                    If ch_Jiki1_1_Px >= WG + B640 - 50 Then
+                        ch_Jiki1_1_Px = WG + B640 - 50
                     End If
                     If m_GameTime >= 221 And m_GameTime <= 3900 Then
                         If ch_Jiki1_1_Py <= 260 Then
@@ -147,13 +146,13 @@ Partial Public Class Form1
                         End If
                     End If
                     If m_GameTime >= 0 And m_GameTime <= 290 Then
-                        If ch_Jiki1_1_Py >= B480 + 320 Then
-                            ch_Jiki1_1_Py = B480 + 320
+                        If ch_Jiki1_1_Py >= B720 + 320 Then
+                            ch_Jiki1_1_Py = B720 + 320
                         End If
                     End If
                     If m_GameTime >= 291 Then
-                        If ch_Jiki1_1_Py >= B480 - 60 Then
-                            ch_Jiki1_1_Py = B480 - 60
+                        If ch_Jiki1_1_Py >= B720 - 60 Then
+                            ch_Jiki1_1_Py = B720 - 60
                         End If
                     End If
                 End If
@@ -164,8 +163,8 @@ Partial Public Class Form1
                     If ch_Jiki1_1_Px <= WG Then
                         ch_Jiki1_1_Px = WG
                     End If
-                    If ch_Jiki1_1_Px >= WG + B270 - 50 Then
-                        ch_Jiki1_1_Px = WG + B270 - 50
+                    If ch_Jiki1_1_Px >= WG + B640 - 50 Then
+                        ch_Jiki1_1_Px = WG + B640 - 50
                     End If
                     If m_GameTime >= 221 And m_GameTime <= 3900 Then
                         If ch_Jiki1_1_Py <= 260 Then
@@ -173,13 +172,13 @@ Partial Public Class Form1
                         End If
                     End If
                     If m_GameTime >= 0 And m_GameTime <= 290 Then
-                        If ch_Jiki1_1_Py >= B480 + 320 Then
-                            ch_Jiki1_1_Py = B480 + 320
+                        If ch_Jiki1_1_Py >= B720 + 320 Then
+                            ch_Jiki1_1_Py = B720 + 320
                         End If
                     End If
                     If m_GameTime >= 291 Then
-                        If ch_Jiki1_1_Py >= B480 - 60 Then
-                            ch_Jiki1_1_Py = B480 - 60
+                        If ch_Jiki1_1_Py >= B720 - 60 Then
+                            ch_Jiki1_1_Py = B720 - 60
                         End If
                     End If
                 End If
@@ -190,8 +189,8 @@ Partial Public Class Form1
                     If ch_Jiki1_1_Px <= WG Then
                         ch_Jiki1_1_Px = WG
                     End If
-                    If ch_Jiki1_1_Px >= WG + B270 - 50 Then
-                        ch_Jiki1_1_Px = WG + B270 - 50
+                    If ch_Jiki1_1_Px >= WG + B640 - 50 Then
+                        ch_Jiki1_1_Px = WG + B640 - 50
                     End If
                     If m_GameTime >= 221 And m_GameTime <= 3900 Then
                         If ch_Jiki1_1_Py <= 260 Then
@@ -199,13 +198,13 @@ Partial Public Class Form1
                         End If
                     End If
                     If m_GameTime >= 0 And m_GameTime <= 290 Then
-                        If ch_Jiki1_1_Py >= B480 + 320 Then
-                            ch_Jiki1_1_Py = B480 + 320
+                        If ch_Jiki1_1_Py >= B720 + 320 Then
+                            ch_Jiki1_1_Py = B720 + 320
                         End If
                     End If
                     If m_GameTime >= 291 Then
-                        If ch_Jiki1_1_Py >= B480 - 60 Then
-                            ch_Jiki1_1_Py = B480 - 60
+                        If ch_Jiki1_1_Py >= B720 - 60 Then
+                            ch_Jiki1_1_Py = B720 - 60
                         End If
                     End If
                 End If
@@ -234,14 +233,14 @@ Partial Public Class Form1
                     End If
 
                     If m_GameTime >= 0 And m_GameTime <= 290 Then
-                        If ch_Jiki1_1_Py >= B480 + 320 Then
-                            ch_Jiki1_1_Py = B480 + 320
+                        If ch_Jiki1_1_Py >= B720 + 320 Then
+                            ch_Jiki1_1_Py = B720 + 320
                         End If
                     End If
 
                     If m_GameTime >= 291 Then
-                        If ch_Jiki1_1_Py >= B480 - 60 Then
-                            ch_Jiki1_1_Py = B480 - 60
+                        If ch_Jiki1_1_Py >= B720 - 60 Then
+                            ch_Jiki1_1_Py = B720 - 60
                         End If
                     End If
 
@@ -268,14 +267,14 @@ Partial Public Class Form1
                     End If
 
                     If m_GameTime >= 0 And m_GameTime <= 290 Then
-                        If ch_Jiki1_1_Py >= B480 + 320 Then
-                            ch_Jiki1_1_Py = B480 + 320
+                        If ch_Jiki1_1_Py >= B720 + 320 Then
+                            ch_Jiki1_1_Py = B720 + 320
                         End If
                     End If
 
                     If m_GameTime >= 291 Then
-                        If ch_Jiki1_1_Py >= B480 - 60 Then
-                            ch_Jiki1_1_Py = B480 - 60
+                        If ch_Jiki1_1_Py >= B720 - 60 Then
+                            ch_Jiki1_1_Py = B720 - 60
                         End If
                     End If
 
@@ -302,14 +301,14 @@ Partial Public Class Form1
                     End If
 
                     If m_GameTime >= 0 And m_GameTime <= 290 Then
-                        If ch_Jiki1_1_Py >= B480 + 320 Then
-                            ch_Jiki1_1_Py = B480 + 320
+                        If ch_Jiki1_1_Py >= B720 + 320 Then
+                            ch_Jiki1_1_Py = B720 + 320
                         End If
                     End If
 
                     If m_GameTime >= 291 Then
-                        If ch_Jiki1_1_Py >= B480 - 60 Then
-                            ch_Jiki1_1_Py = B480 - 60
+                        If ch_Jiki1_1_Py >= B720 - 60 Then
+                            ch_Jiki1_1_Py = B720 - 60
                         End If
                     End If
 
@@ -336,14 +335,14 @@ Partial Public Class Form1
                     End If
 
                     If m_GameTime >= 0 And m_GameTime <= 290 Then
-                        If ch_Jiki1_1_Py >= B480 + 320 Then
-                            ch_Jiki1_1_Py = B480 + 320
+                        If ch_Jiki1_1_Py >= B720 + 320 Then
+                            ch_Jiki1_1_Py = B720 + 320
                         End If
                     End If
 
                     If m_GameTime >= 291 Then
-                        If ch_Jiki1_1_Py >= B480 - 60 Then
-                            ch_Jiki1_1_Py = B480 - 60
+                        If ch_Jiki1_1_Py >= B720 - 60 Then
+                            ch_Jiki1_1_Py = B720 - 60
                         End If
                     End If
 

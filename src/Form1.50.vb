@@ -37,9 +37,9 @@ Partial Public Class Form1
         ' cleared too, so firing restarts from count 0.
         For Kazu0 As Integer = 0 To 64
             For Kazu1 As Integer = 0 To 107
-                ch_Teki1_1_V18_108_En_R_Val2_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ' This is floating-point division. For example, if B480 is 480, y is 235.
-                ch_Teki1_1_V18_108_En_R_Val2_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_V18_108_En_R_Val2_0_0_x(Kazu0, Kazu1) = B640 + 2550
+                ' This is floating-point division. With B720 = 720, y is 355.
+                ch_Teki1_1_V18_108_En_R_Val2_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
                 ch_Teki1_1_V18_108_En_R_Val2_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V18_108_En_R_Val2_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V18_108_En_R_Val2_0_0_dr(Kazu0, Kazu1) = 0#
@@ -168,9 +168,9 @@ Partial Public Class Form1
                     ' The margins of 130 horizontally and 60 vertically let a 40-pixel sprite
                     ' leave the screen completely before the slot is freed. A freed slot is parked
                     ' at the same spot Init uses.
-                    If ch_Teki1_1_V18_108_En_R_Val2_0_0_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_V18_108_En_R_Val2_0_0_x(Kazu0, Kazu1) >= B270 + WG * 2 + 130 Or ch_Teki1_1_V18_108_En_R_Val2_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V18_108_En_R_Val2_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
-                        ch_Teki1_1_V18_108_En_R_Val2_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_V18_108_En_R_Val2_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                    If ch_Teki1_1_V18_108_En_R_Val2_0_0_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_V18_108_En_R_Val2_0_0_x(Kazu0, Kazu1) >= B640 + WG * 2 + 130 Or ch_Teki1_1_V18_108_En_R_Val2_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V18_108_En_R_Val2_0_0_y(Kazu0, Kazu1) >= B720 + 60 Then
+                        ch_Teki1_1_V18_108_En_R_Val2_0_0_x(Kazu0, Kazu1) = B640 + 2550
+                        ch_Teki1_1_V18_108_En_R_Val2_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
                         ch_Teki1_1_V18_108_En_R_Val2_0_0_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V18_108_En_R_Val2_0_0_dy(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V18_108_En_R_Val2_0_0_active(Kazu0, Kazu1) = 0
@@ -225,8 +225,8 @@ Partial Public Class Form1
         For Kazu0 As Integer = 0 To 64
             ' This pattern holds 36 slots per row, against 108 for the ring pattern.
             For Kazu1 As Integer = 0 To 35
-                ch_Teki1_1_V36_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_V36_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_V36_Val0_0_0_x(Kazu0, Kazu1) = B640 + 2550
+                ch_Teki1_1_V36_Val0_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
                 ch_Teki1_1_V36_Val0_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V36_Val0_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V36_Val0_0_0_dr(Kazu0, Kazu1) = 0

@@ -253,13 +253,13 @@ Partial Public Class Form1
 						.ch_Teki1_1_V36_Val0_0_0_y([iN], Kazu1) += .ch_Teki1_1_V36_Val0_0_0_dy([iN], Kazu1) * Math.Sin(.ch_Teki1_1_V36_Val0_0_0_dr([iN], Kazu1))
 						'
 						If .ch_Teki1_1_V36_Val0_0_0_x([iN], Kazu1) <= 0 - 130 _
-						Or .ch_Teki1_1_V36_Val0_0_0_x([iN], Kazu1) >= B270 + WG * 2 + 130 _
+						Or .ch_Teki1_1_V36_Val0_0_0_x([iN], Kazu1) >= B640 + WG * 2 + 130 _
 						Or .ch_Teki1_1_V36_Val0_0_0_y([iN], Kazu1) <= 0 - 60 _
-						Or .ch_Teki1_1_V36_Val0_0_0_y([iN], Kazu1) >= B480 + 60 Then
+						Or .ch_Teki1_1_V36_Val0_0_0_y([iN], Kazu1) >= B720 + 60 Then
 							' A dropped slot is parked far to the right at mid-height with zero
 							' speed, the same state that InitTeki1_1_V36_Val0_0_1 gives.
-							.ch_Teki1_1_V36_Val0_0_0_x([iN], Kazu1) = B270 + 2550
-							.ch_Teki1_1_V36_Val0_0_0_y([iN], Kazu1) = (B480 - 10) / 2.0
+							.ch_Teki1_1_V36_Val0_0_0_x([iN], Kazu1) = B640 + 2550
+							.ch_Teki1_1_V36_Val0_0_0_y([iN], Kazu1) = (B720 - 10) / 2.0
 							.ch_Teki1_1_V36_Val0_0_0_dx([iN], Kazu1) = 0
 							.ch_Teki1_1_V36_Val0_0_0_dy([iN], Kazu1) = 0
 							.ch_Teki1_1_V36_Val0_0_0_active([iN], Kazu1) = 0
@@ -291,8 +291,8 @@ Partial Public Class Form1
 			For [iN] As Integer = 0 To 64 'ソース制約(1<=Val<=999)
 				For Kazu1 As Integer = 0 To 35 'ソース制約(1<=Val<=999)
 					'
-					.ch_Teki1_1_V36_Val0_0_1_x([iN], Kazu1) = B270 + 2550
-					.ch_Teki1_1_V36_Val0_0_1_y([iN], Kazu1) = (B480 - 10) / 2.0
+					.ch_Teki1_1_V36_Val0_0_1_x([iN], Kazu1) = B640 + 2550
+					.ch_Teki1_1_V36_Val0_0_1_y([iN], Kazu1) = (B720 - 10) / 2.0
 					.ch_Teki1_1_V36_Val0_0_1_dx([iN], Kazu1) = 0
 					.ch_Teki1_1_V36_Val0_0_1_dy([iN], Kazu1) = 0
 					.ch_Teki1_1_V36_Val0_0_1_dr([iN], Kazu1) = 0.0

@@ -274,13 +274,13 @@ Partial Public Class Form1
                     ' pixels down.
                     ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) += ch_Teki1_1_V36_Val0_0_1_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_V36_Val0_0_1_dr(Kazu0, Kazu1))
                     '画面外に出たときの処理
-                    If (ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) <= -130) Or ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) >= B270 + WG * 2 + 130 Or ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) >= B480 + 60 Then
+                    If (ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) <= -130) Or ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) >= B640 + WG * 2 + 130 Or ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) >= B720 + 60 Then
                         ' The removal bounds allow 130 pixels past each side, with the right edge
-                        ' at B270 plus the margin WG on both sides, and 60 pixels above and below.
+                        ' at B640 plus the margin WG on both sides, and 60 pixels above and below.
                         ' A removed bullet is parked far right of the right bound with no speed,
-                        ' so it cannot drift back into view. With B480 = 480, the parked y is 235.
-                        ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ' so it cannot drift back into view. With B720 = 720, the parked y is 355.
+                        ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) = B640 + 2550
+                        ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) = (B720 - 10) / 2
                         ch_Teki1_1_V36_Val0_0_1_dx(Kazu0, Kazu1) = 0 '移動削除
                         ch_Teki1_1_V36_Val0_0_1_dy(Kazu0, Kazu1) = 0 '移動削除
                         ' Clearing active frees the slot for PutTeki1_1_V36_Val0_0_1 to reuse.

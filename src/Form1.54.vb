@@ -207,16 +207,16 @@ Partial Public Class Form1
 	End Sub
 	
 	''' <summary>
-	''' Clears every beam slot, 65 rows of 60, and leaves it inactive at x = B270 + 2550 and y =
-	''' (B480 - 10) / 2. It also zeroes each row's count, which restarts the firing schedule.
+	''' Clears every beam slot, 65 rows of 60, and leaves it inactive at x = B640 + 2550 and y =
+	''' (B720 - 10) / 2. It also zeroes each row's count, which restarts the firing schedule.
 	''' </summary>
 	Private Sub InitTeki1_1_Setuno_L_V3_Val0_0_0()
 		Dim Kazu0, Kazu1 As Integer
 		
 		For Kazu0 = 0 To 64
 			For Kazu1 = 0 To 59
-				ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-				ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+				ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(Kazu0, Kazu1) = B640 + 2550
+				ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
 				ch_Teki1_1_Setuno_L_V3_Val0_0_0_dx(Kazu0, Kazu1) = 0
 				ch_Teki1_1_Setuno_L_V3_Val0_0_0_dy(Kazu0, Kazu1) = 0
 				ch_Teki1_1_Setuno_L_V3_Val0_0_0_dr(Kazu0, Kazu1) = 0

@@ -57,11 +57,11 @@ Partial Public Class Form1
                     ' A shot more than 130 px past either side, or 60 px above or below the play
                     ' area, is parked far to the right and freed for reuse.
                     If (ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(i, j) <= -130) Or _
-                       (ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(i, j) >= B270 + WG * 2 + 130) Or _
+                       (ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(i, j) >= B640 + WG * 2 + 130) Or _
                        (ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(i, j) <= -60) Or _
-                       (ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(i, j) >= B480 + 60) Then
-                        ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(i, j) = (B480 - 10) / 2.0
+                       (ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(i, j) >= B720 + 60) Then
+                        ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(i, j) = (B720 - 10) / 2.0
                         ch_Teki1_1_Setuno_L_V3_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_Setuno_L_V3_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_Setuno_L_V3_Val0_0_0_active(i, j) = 0
@@ -149,8 +149,8 @@ Partial Public Class Form1
     Private Sub InitTeki1_1_Setuno_R_V3_Val0_0_0()
         For i As Integer = 0 To 64
             For j As Integer = 0 To 59
-                ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(i, j) = (B480 - 10) / 2.0
+                ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(i, j) = B640 + 2550
+                ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(i, j) = (B720 - 10) / 2.0
                 ch_Teki1_1_Setuno_R_V3_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_Setuno_R_V3_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_Setuno_R_V3_Val0_0_0_dr(i, j) = 0
@@ -299,11 +299,11 @@ Partial Public Class Form1
                     ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(i, j) += ch_Teki1_1_Setuno_R_V3_Val0_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_Setuno_R_V3_Val0_0_0_dr(i, j))
                     ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(i, j) += ch_Teki1_1_Setuno_R_V3_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_Setuno_R_V3_Val0_0_0_dr(i, j))
                     If (ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(i, j) <= -130) Or _
-                       (ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(i, j) >= B270 + WG * 2 + 130) Or _
+                       (ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(i, j) >= B640 + WG * 2 + 130) Or _
                        (ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(i, j) <= -60) Or _
-                       (ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(i, j) >= B480 + 60) Then
-                        ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(i, j) = (B480 - 10) / 2.0
+                       (ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(i, j) >= B720 + 60) Then
+                        ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(i, j) = (B720 - 10) / 2.0
                         ch_Teki1_1_Setuno_R_V3_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_Setuno_R_V3_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_Setuno_R_V3_Val0_0_0_active(i, j) = 0
@@ -382,8 +382,8 @@ Partial Public Class Form1
     Private Sub InitTeki1_1_Setuno_Hou_L_V3_Val0_0_0()
         For i As Integer = 0 To 64
             For j As Integer = 0 To 59
-                ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_y(i, j) = (B480 - 10) / 2.0
+                ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_x(i, j) = B640 + 2550
+                ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_y(i, j) = (B720 - 10) / 2.0
                 ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_dr(i, j) = 0

@@ -140,11 +140,11 @@ Partial Public Class Form1
 					ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_y(Kazu0, Kazu1) + ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_dy(Kazu0, Kazu1) * System.Math.Sin(ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_dr(Kazu0, Kazu1))
 					' The margins of 130 and 60 let a bullet leave the screen fully before it is
 					' removed.
-					If (ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_x(Kazu0, Kazu1) <= (-130) Or ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_x(Kazu0, Kazu1) >= B270 + WG * 2 + 130 Or ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_y(Kazu0, Kazu1) <= (-60) Or ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60) Then
+					If (ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_x(Kazu0, Kazu1) <= (-130) Or ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_x(Kazu0, Kazu1) >= B640 + WG * 2 + 130 Or ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_y(Kazu0, Kazu1) <= (-60) Or ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_y(Kazu0, Kazu1) >= B720 + 60) Then
                         ' Parked far right with zero speed and marked inactive, the same state the
                         ' init routine gives, so Put can reuse the slot.
-                        ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_x(Kazu0, Kazu1) = B640 + 2550
+                        ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
 						ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_dx(Kazu0, Kazu1) = 0
 						ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_dy(Kazu0, Kazu1) = 0
 						ch_Teki1_1_Setuno_Hou_L_V3_Val0_0_0_active(Kazu0, Kazu1) = 0
@@ -217,8 +217,8 @@ Partial Public Class Form1
 		
 		For Kazu0 As Integer = 0 To 64
 			For Kazu1 As Integer = 0 To 60 - 1
-				ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+				ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_x(Kazu0, Kazu1) = B640 + 2550
+                ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
 				ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_dx(Kazu0, Kazu1) = 0
 				ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_dy(Kazu0, Kazu1) = 0
 				ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = 0
@@ -350,9 +350,9 @@ Partial Public Class Form1
 				If (ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_active(Kazu0, Kazu1) = 1) Then
 					ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_x(Kazu0, Kazu1) + ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_dx(Kazu0, Kazu1) * System.Math.Cos(ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_dr(Kazu0, Kazu1))
 					ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_y(Kazu0, Kazu1) + ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_dy(Kazu0, Kazu1) * System.Math.Sin(ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_dr(Kazu0, Kazu1))
-					If (ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_x(Kazu0, Kazu1) <= (-130) Or ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_x(Kazu0, Kazu1) >= B270 + WG * 2 + 130 Or ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_y(Kazu0, Kazu1) <= (-60) Or ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60) Then
-                        ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+					If (ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_x(Kazu0, Kazu1) <= (-130) Or ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_x(Kazu0, Kazu1) >= B640 + WG * 2 + 130 Or ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_y(Kazu0, Kazu1) <= (-60) Or ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_y(Kazu0, Kazu1) >= B720 + 60) Then
+                        ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_x(Kazu0, Kazu1) = B640 + 2550
+                        ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_y(Kazu0, Kazu1) = (B720 - 10) / 2
                         ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_dx(Kazu0, Kazu1) = 0
 						ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_dy(Kazu0, Kazu1) = 0
 						ch_Teki1_1_Setuno_Hou_R_V3_Val0_0_0_active(Kazu0, Kazu1) = 0

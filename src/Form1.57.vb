@@ -14,8 +14,8 @@ Partial Public Class Form1
         ' active afterwards, so Move and Draw skip all of them until Put runs.
         For i = 0 To 64
             For j = 0 To 39
-                ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(i, j) = B270 + 2550 'OFF screnn x
-                ch_Teki1_1_BW_Setuno_V2_Val0_0_0_y(i, j) = (B480 - 10) / 2 'OFF screnn y
+                ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(i, j) = B640 + 2550 'OFF screnn x
+                ch_Teki1_1_BW_Setuno_V2_Val0_0_0_y(i, j) = (B720 - 10) / 2 'OFF screnn y
                 ch_Teki1_1_BW_Setuno_V2_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_BW_Setuno_V2_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_BW_Setuno_V2_Val0_0_0_dr(i, j) = 0
@@ -268,11 +268,11 @@ Partial Public Class Form1
 
                     ' A bullet is removed only once it is 330 px past either side or 60 px past
                     ' the top or bottom.
-                    If ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(i, j) <= -330 Or ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(i, j) >= B270 + WG * 2 + 330 Or ch_Teki1_1_BW_Setuno_V2_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_BW_Setuno_V2_Val0_0_0_y(i, j) >= B480 + 60 Then
+                    If ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(i, j) <= -330 Or ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(i, j) >= B640 + WG * 2 + 330 Or ch_Teki1_1_BW_Setuno_V2_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_BW_Setuno_V2_Val0_0_0_y(i, j) >= B720 + 60 Then
                         ' Reparks the bullet as Init does. Culling runs before the hit test, so a
                         ' bullet removed this tick is tested at the parked position.
-                        ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_BW_Setuno_V2_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_BW_Setuno_V2_Val0_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_BW_Setuno_V2_Val0_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_BW_Setuno_V2_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_BW_Setuno_V2_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_BW_Setuno_V2_Val0_0_0_active(i, j) = 0
@@ -389,8 +389,8 @@ Partial Public Class Form1
         ' Same reset as Init does for the Val0_0_0 set.
         For i = 0 To 64
             For j = 0 To 39
-                ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(i, j) = B270 + 2550 'OFF screnn x
-                ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(i, j) = (B480 - 10) / 2 'OFF screnn y
+                ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(i, j) = B640 + 2550 'OFF screnn x
+                ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(i, j) = (B720 - 10) / 2 'OFF screnn y
                 ch_Teki1_1_BW_Setuno_V2_Val1_0_0_dx(i, j) = 0
                 ch_Teki1_1_BW_Setuno_V2_Val1_0_0_dy(i, j) = 0
                 ch_Teki1_1_BW_Setuno_V2_Val1_0_0_dr(i, j) = 0

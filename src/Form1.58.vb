@@ -303,12 +303,12 @@ Partial Public Class Form1
                     ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(ie0, ie1) += ch_Teki1_1_BW_Setuno_V2_Val1_0_0_dy(ie0, ie1) * Math.Sin(ch_Teki1_1_BW_Setuno_V2_Val1_0_0_dr(ie0, ie1))
                     ' Bounds reach 330 px past each side and 60 px past the top and bottom, so
                     ' bullets spawned near the edges are not removed as soon as they appear.
-                    If ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1) <= -330 Or ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1) >= (B270 + WG * 2 + 330) Or ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(ie0, ie1) <= -60 _
-                         Or ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(ie0, ie1) >= B480 + 60 Then
+                    If ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1) <= -330 Or ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1) >= (B640 + WG * 2 + 330) Or ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(ie0, ie1) <= -60 _
+                         Or ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(ie0, ie1) >= B720 + 60 Then
                         ' Parked at the same off-screen position with zero speed that the Init
                         ' routine uses.
-                        ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                        ch_Teki1_1_BW_Setuno_V2_Val1_0_0_x(ie0, ie1) = B640 + 2550
+                        ch_Teki1_1_BW_Setuno_V2_Val1_0_0_y(ie0, ie1) = (B720 - 10) / 2
                         ch_Teki1_1_BW_Setuno_V2_Val1_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_BW_Setuno_V2_Val1_0_0_dy(ie0, ie1) = 0
                         ch_Teki1_1_BW_Setuno_V2_Val1_0_0_active(ie0, ie1) = 0
@@ -455,8 +455,8 @@ Partial Public Class Form1
         For ie0 = 0 To 64
             For ie1 = 0 To 39
 
-                ch_Teki1_1_BW_Setuno_V2_Val2_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_BW_Setuno_V2_Val2_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_BW_Setuno_V2_Val2_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_BW_Setuno_V2_Val2_0_0_y(ie0, ie1) = (B720 - 10) / 2
                 ch_Teki1_1_BW_Setuno_V2_Val2_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_BW_Setuno_V2_Val2_0_0_dy(ie0, ie1) = 0
                 ch_Teki1_1_BW_Setuno_V2_Val2_0_0_dr(ie0, ie1) = 0

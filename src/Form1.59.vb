@@ -217,12 +217,12 @@ Partial Public Class Form1
 
                     ' A bullet is kept until it is 330 px past either side or 60 px past the top
                     ' or bottom.
-                    If ch_Teki1_1_BW_Setuno_V2_Val2_0_0_x(i, j) <= -330.0R Or ch_Teki1_1_BW_Setuno_V2_Val2_0_0_x(i, j) >= B270 + WG * 2 + 330 Or ch_Teki1_1_BW_Setuno_V2_Val2_0_0_y(i, j) <= -60.0R Or ch_Teki1_1_BW_Setuno_V2_Val2_0_0_y(i, j) >= B480 + 60 Then
+                    If ch_Teki1_1_BW_Setuno_V2_Val2_0_0_x(i, j) <= -330.0R Or ch_Teki1_1_BW_Setuno_V2_Val2_0_0_x(i, j) >= B640 + WG * 2 + 330 Or ch_Teki1_1_BW_Setuno_V2_Val2_0_0_y(i, j) <= -60.0R Or ch_Teki1_1_BW_Setuno_V2_Val2_0_0_y(i, j) >= B720 + 60 Then
 
                         ' These are the same parking values that Init uses. The speeds are zeroed
                         ' as well as the active flag.
-                        ch_Teki1_1_BW_Setuno_V2_Val2_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_BW_Setuno_V2_Val2_0_0_y(i, j) = (B480 - 10) / 2.0R
+                        ch_Teki1_1_BW_Setuno_V2_Val2_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_BW_Setuno_V2_Val2_0_0_y(i, j) = (B720 - 10) / 2.0R
                         ch_Teki1_1_BW_Setuno_V2_Val2_0_0_dx(i, j) = 0
                         ch_Teki1_1_BW_Setuno_V2_Val2_0_0_dy(i, j) = 0
                         ch_Teki1_1_BW_Setuno_V2_Val2_0_0_active(i, j) = 0
@@ -339,7 +339,7 @@ Partial Public Class Form1
 
     End Sub
     ''' <summary>
-    ''' Parks every slot off screen at x = B270 + 2550 with zero speed and marks it inactive. Every
+    ''' Parks every slot off screen at x = B640 + 2550 with zero speed and marks it inactive. Every
     ''' enemy's counter is reset, so the first Set call brings it to 1.
     ''' </summary>
     Private Sub InitTeki1_1_BW_Setuno_V2_Val3_0_0()
@@ -348,8 +348,8 @@ Partial Public Class Form1
 
         For i = 0 To 64
             For j = 0 To 39
-                ch_Teki1_1_BW_Setuno_V2_Val3_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_BW_Setuno_V2_Val3_0_0_y(i, j) = (B480 - 10) / 2.0R
+                ch_Teki1_1_BW_Setuno_V2_Val3_0_0_x(i, j) = B640 + 2550
+                ch_Teki1_1_BW_Setuno_V2_Val3_0_0_y(i, j) = (B720 - 10) / 2.0R
                 ch_Teki1_1_BW_Setuno_V2_Val3_0_0_dx(i, j) = 0
                 ch_Teki1_1_BW_Setuno_V2_Val3_0_0_dy(i, j) = 0
                 ch_Teki1_1_BW_Setuno_V2_Val3_0_0_dr(i, j) = 0.0R

@@ -34,13 +34,13 @@ Partial Public Class Form1
                     ' horizontally and 60 px vertically. A bullet partly off screen keeps flying
                     ' and can still hit.
                     If ch_Teki1_1_BW_Setuno_V2_Val3_0_0_x(i, j) <= -330 Or _
-                       ch_Teki1_1_BW_Setuno_V2_Val3_0_0_x(i, j) >= B270 + WG * 2 + 330 Or _
+                       ch_Teki1_1_BW_Setuno_V2_Val3_0_0_x(i, j) >= B640 + WG * 2 + 330 Or _
                        ch_Teki1_1_BW_Setuno_V2_Val3_0_0_y(i, j) <= -60 Or _
-                       ch_Teki1_1_BW_Setuno_V2_Val3_0_0_y(i, j) >= B480 + 60 Then
+                       ch_Teki1_1_BW_Setuno_V2_Val3_0_0_y(i, j) >= B720 + 60 Then
                         ' A cleared bullet is parked at a fixed spot with zero speed and active =
                         ' 0. It is skipped from the next frame on.
-                        ch_Teki1_1_BW_Setuno_V2_Val3_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_BW_Setuno_V2_Val3_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_BW_Setuno_V2_Val3_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_BW_Setuno_V2_Val3_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_BW_Setuno_V2_Val3_0_0_dx(i, j) = 0
                         ch_Teki1_1_BW_Setuno_V2_Val3_0_0_dy(i, j) = 0
                         ch_Teki1_1_BW_Setuno_V2_Val3_0_0_active(i, j) = 0
@@ -101,8 +101,8 @@ Partial Public Class Form1
 
         For i = 0 To 64
             For j = 0 To 39
-                ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) = B640 + 2550
+                ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_BW_V2_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_BW_V2_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) = 0

@@ -220,15 +220,15 @@ Partial Public Class Form1
                     ' or below. Inside those margins it keeps moving and stays active even while
                     ' outside the visible area.
                     If ch_Teki1_1_BW_V2_Val0_0_0_x(ie0, ie1) <= -330 Or
-                       ch_Teki1_1_BW_V2_Val0_0_0_x(ie0, ie1) >= B270 + WG * 2 + 330 Or
+                       ch_Teki1_1_BW_V2_Val0_0_0_x(ie0, ie1) >= B640 + WG * 2 + 330 Or
                        ch_Teki1_1_BW_V2_Val0_0_0_y(ie0, ie1) <= -60 Or
-                       ch_Teki1_1_BW_V2_Val0_0_0_y(ie0, ie1) >= B480 + 60 Then
+                       ch_Teki1_1_BW_V2_Val0_0_0_y(ie0, ie1) >= B720 + 60 Then
 
                         ' A retired shot is parked right of the play area at mid height with zero
                         ' speed, besides being marked inactive. The hit test below still runs in
                         ' this same pass, against the parked position.
-                        ch_Teki1_1_BW_V2_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_BW_V2_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                        ch_Teki1_1_BW_V2_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                        ch_Teki1_1_BW_V2_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
                         ch_Teki1_1_BW_V2_Val0_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_BW_V2_Val0_0_0_dy(ie0, ie1) = 0
                         ch_Teki1_1_BW_V2_Val0_0_0_active(ie0, ie1) = 0

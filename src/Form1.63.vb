@@ -9,7 +9,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 #Region "Teki1_1_BW_V2_Val1_0_0"
     ''' <summary>
-    ''' Parks every slot of all 65 emitters at x = B270 + 2550, half the height of B480 less 10,
+    ''' Parks every slot of all 65 emitters at x = B640 + 2550, half the height of B720 less 10,
     ''' inactive and with zero speed, and clears each emitter's wave counter. The arrays must be at
     ''' least 65 by 40.
     ''' </summary>
@@ -21,8 +21,8 @@ Partial Public Class Form1
             Dim j1 As Integer
 
             For j1 = 0 To 39
-                ch_Teki1_1_BW_V2_Val1_0_0_x(i1, j1) = B270 + 2550
-                ch_Teki1_1_BW_V2_Val1_0_0_y(i1, j1) = (B480 - 10) / 2
+                ch_Teki1_1_BW_V2_Val1_0_0_x(i1, j1) = B640 + 2550
+                ch_Teki1_1_BW_V2_Val1_0_0_y(i1, j1) = (B720 - 10) / 2
                 ch_Teki1_1_BW_V2_Val1_0_0_dx(i1, j1) = 0
                 ch_Teki1_1_BW_V2_Val1_0_0_dy(i1, j1) = 0
                 ch_Teki1_1_BW_V2_Val1_0_0_dr(i1, j1) = 0
@@ -312,13 +312,13 @@ Partial Public Class Form1
                     ' Shots are retired only after passing 330 pixels beyond the horizontal bounds
                     ' or 60 pixels beyond the vertical ones.
                     If ch_Teki1_1_BW_V2_Val1_0_0_x(i1, j1) <= -330 Or
-                            ch_Teki1_1_BW_V2_Val1_0_0_x(i1, j1) >= B270 + WG * 2 + 330 Or
+                            ch_Teki1_1_BW_V2_Val1_0_0_x(i1, j1) >= B640 + WG * 2 + 330 Or
                             ch_Teki1_1_BW_V2_Val1_0_0_y(i1, j1) <= -60 Or
-                            ch_Teki1_1_BW_V2_Val1_0_0_y(i1, j1) >= B480 + 60 Then
+                            ch_Teki1_1_BW_V2_Val1_0_0_y(i1, j1) >= B720 + 60 Then
                         ' Sends the shot back to Init's parking spot and stops it. Put resets dr
                         ' and drt when the slot fires again.
-                        ch_Teki1_1_BW_V2_Val1_0_0_x(i1, j1) = B270 + 2550
-                        ch_Teki1_1_BW_V2_Val1_0_0_y(i1, j1) = (B480 - 10) / 2
+                        ch_Teki1_1_BW_V2_Val1_0_0_x(i1, j1) = B640 + 2550
+                        ch_Teki1_1_BW_V2_Val1_0_0_y(i1, j1) = (B720 - 10) / 2
                         ch_Teki1_1_BW_V2_Val1_0_0_dx(i1, j1) = 0
                         ch_Teki1_1_BW_V2_Val1_0_0_dy(i1, j1) = 0
                         ch_Teki1_1_BW_V2_Val1_0_0_active(i1, j1) = 0
@@ -491,8 +491,8 @@ Partial Public Class Form1
             Dim j1 As Integer
 
             For j1 = 0 To 39
-                ch_Teki1_1_BW_V2_Val2_0_0_x(i1, j1) = B270 + 2550
-                ch_Teki1_1_BW_V2_Val2_0_0_y(i1, j1) = (B480 - 10) / 2
+                ch_Teki1_1_BW_V2_Val2_0_0_x(i1, j1) = B640 + 2550
+                ch_Teki1_1_BW_V2_Val2_0_0_y(i1, j1) = (B720 - 10) / 2
                 ch_Teki1_1_BW_V2_Val2_0_0_dx(i1, j1) = 0
                 ch_Teki1_1_BW_V2_Val2_0_0_dy(i1, j1) = 0
                 ch_Teki1_1_BW_V2_Val2_0_0_dr(i1, j1) = 0

@@ -420,12 +420,12 @@ Partial Public Class Form1
 					' A shot is dropped only well outside the visible area: 330 pixels past either
 					' side, or 60 above or below. Wide curves can leave and re-enter the screen
 					' without being removed.
-					If ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) <= (-330) Or ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) >= (B270 + (WG * 2) + 330) Or ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1) <= (-60) Or ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1) >= (B480 + 60) Then
+					If ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) <= (-330) Or ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) >= (B640 + (WG * 2) + 330) Or ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1) <= (-60) Or ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1) >= (B720 + 60) Then
 						
 						' A removed shot is parked at the same far-off position Init uses, with
 						' zero speed, so Put can reuse the slot.
-						ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) = (B270 + 2550)
-						ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1) = (B480 - 10) / 2
+						ch_Teki1_1_BW_V2_Val2_0_0_x(ie0, ie1) = (B640 + 2550)
+						ch_Teki1_1_BW_V2_Val2_0_0_y(ie0, ie1) = (B720 - 10) / 2
 						'速度
 						ch_Teki1_1_BW_V2_Val2_0_0_dx(ie0, ie1) = 0
 						ch_Teki1_1_BW_V2_Val2_0_0_dy(ie0, ie1) = 0
@@ -643,8 +643,8 @@ Partial Public Class Form1
 			For ie1 = 0 To 59
 				
 				'座標
-				ch_Teki1_1_BW_L_V3_Val0_0_0_x(ie0, ie1) = (B270 + 2550)
-				ch_Teki1_1_BW_L_V3_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+				ch_Teki1_1_BW_L_V3_Val0_0_0_x(ie0, ie1) = (B640 + 2550)
+				ch_Teki1_1_BW_L_V3_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
 				'速度
 				ch_Teki1_1_BW_L_V3_Val0_0_0_dx(ie0, ie1) = 0
 				ch_Teki1_1_BW_L_V3_Val0_0_0_dy(ie0, ie1) = 0

@@ -56,18 +56,18 @@ Partial Public Class Form1
                     ch_Teki1_1_BW_L_V3_Val0_0_0_y(i, j) += ch_Teki1_1_BW_L_V3_Val0_0_0_dy(i, j) * Sin(ch_Teki1_1_BW_L_V3_Val0_0_0_dr(i, j))
 
                     ' A shot is retired once it is 130 px past the left edge, 60 px above the top,
-                    ' 130 px past B270 + WG * 2 on the right, or 60 px below B480.
-                    If ch_Teki1_1_BW_L_V3_Val0_0_0_x(i, j) <= 0 - 10 - 120 Or ch_Teki1_1_BW_L_V3_Val0_0_0_x(i, j) >= B270 + WG * 2 + 130 Or ch_Teki1_1_BW_L_V3_Val0_0_0_y(i, j) <= 0 - 10 - 50 Or ch_Teki1_1_BW_L_V3_Val0_0_0_y(i, j) >= B480 + 60 Then
+                    ' 130 px past B640 + WG * 2 on the right, or 60 px below B720.
+                    If ch_Teki1_1_BW_L_V3_Val0_0_0_x(i, j) <= 0 - 10 - 120 Or ch_Teki1_1_BW_L_V3_Val0_0_0_x(i, j) >= B640 + WG * 2 + 130 Or ch_Teki1_1_BW_L_V3_Val0_0_0_y(i, j) <= 0 - 10 - 50 Or ch_Teki1_1_BW_L_V3_Val0_0_0_y(i, j) >= B720 + 60 Then
                         ' A retired shot is parked far to the right with zero speed and active =
                         ' 0. PutTeki can then reuse the slot.
-                        ch_Teki1_1_BW_L_V3_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_BW_L_V3_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_BW_L_V3_Val0_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_BW_L_V3_Val0_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_BW_L_V3_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_BW_L_V3_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_BW_L_V3_Val0_0_0_active(i, j) = 0
                     End If
 
-                    ' This test still runs on a shot parked just above. Its x of B270 + 2550
+                    ' This test still runs on a shot parked just above. Its x of B640 + 2550
                     ' matches only a ship that far out.
                     If ch_Teki1_1_BW_L_V3_Val0_0_0_x(i, j) > 0 Then
                         If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
@@ -147,8 +147,8 @@ Partial Public Class Form1
         For i As Integer = 0 To 64
             For j As Integer = 0 To 59
 
-                ch_Teki1_1_BW_L_V3_Val1_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_BW_L_V3_Val1_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_BW_L_V3_Val1_0_0_x(i, j) = B640 + 2550
+                ch_Teki1_1_BW_L_V3_Val1_0_0_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_BW_L_V3_Val1_0_0_dx(i, j) = 0
                 ch_Teki1_1_BW_L_V3_Val1_0_0_dy(i, j) = 0
 
@@ -337,9 +337,9 @@ Partial Public Class Form1
                     ch_Teki1_1_BW_L_V3_Val1_0_0_x(i, j) += ch_Teki1_1_BW_L_V3_Val1_0_0_dx(i, j) * Cos(ch_Teki1_1_BW_L_V3_Val1_0_0_dr(i, j))
                     ch_Teki1_1_BW_L_V3_Val1_0_0_y(i, j) += ch_Teki1_1_BW_L_V3_Val1_0_0_dy(i, j) * Sin(ch_Teki1_1_BW_L_V3_Val1_0_0_dr(i, j))
 
-                    If ch_Teki1_1_BW_L_V3_Val1_0_0_x(i, j) <= 0 - 10 - 120 Or ch_Teki1_1_BW_L_V3_Val1_0_0_x(i, j) >= B270 + WG * 2 + 130 Or ch_Teki1_1_BW_L_V3_Val1_0_0_y(i, j) <= 0 - 10 - 50 Or ch_Teki1_1_BW_L_V3_Val1_0_0_y(i, j) >= B480 + 60 Then
-                        ch_Teki1_1_BW_L_V3_Val1_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_BW_L_V3_Val1_0_0_y(i, j) = (B480 - 10) / 2
+                    If ch_Teki1_1_BW_L_V3_Val1_0_0_x(i, j) <= 0 - 10 - 120 Or ch_Teki1_1_BW_L_V3_Val1_0_0_x(i, j) >= B640 + WG * 2 + 130 Or ch_Teki1_1_BW_L_V3_Val1_0_0_y(i, j) <= 0 - 10 - 50 Or ch_Teki1_1_BW_L_V3_Val1_0_0_y(i, j) >= B720 + 60 Then
+                        ch_Teki1_1_BW_L_V3_Val1_0_0_x(i, j) = B640 + 2550
+                        ch_Teki1_1_BW_L_V3_Val1_0_0_y(i, j) = (B720 - 10) / 2
                         ch_Teki1_1_BW_L_V3_Val1_0_0_dx(i, j) = 0
                         ch_Teki1_1_BW_L_V3_Val1_0_0_dy(i, j) = 0
                         ch_Teki1_1_BW_L_V3_Val1_0_0_active(i, j) = 0
@@ -418,8 +418,8 @@ Partial Public Class Form1
         For i As Integer = 0 To 64
             For j As Integer = 0 To 59
 
-                ch_Teki1_1_BW_R_V3_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_BW_R_V3_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_BW_R_V3_Val0_0_0_x(i, j) = B640 + 2550
+                ch_Teki1_1_BW_R_V3_Val0_0_0_y(i, j) = (B720 - 10) / 2
                 ch_Teki1_1_BW_R_V3_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_BW_R_V3_Val0_0_0_dy(i, j) = 0
 

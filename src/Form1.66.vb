@@ -45,11 +45,11 @@ Partial Public Class Form1
 					ch_Teki1_1_BW_R_V3_Val0_0_0_y(ie0, ie1) += ch_Teki1_1_BW_R_V3_Val0_0_0_dy(ie0, ie1) * Math.Sin(ch_Teki1_1_BW_R_V3_Val0_0_0_dr(ie0, ie1))
 					' The bounds leave 130 px at either side and 60 px above and below the play
 					' area before a bullet is freed.
-					If ch_Teki1_1_BW_R_V3_Val0_0_0_x(ie0, ie1) <= -130 Or ch_Teki1_1_BW_R_V3_Val0_0_0_x(ie0, ie1) >= B270 + WG * 2 + 130 Or ch_Teki1_1_BW_R_V3_Val0_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_BW_R_V3_Val0_0_0_y(ie0, ie1) >= B480 + 60 Then
+					If ch_Teki1_1_BW_R_V3_Val0_0_0_x(ie0, ie1) <= -130 Or ch_Teki1_1_BW_R_V3_Val0_0_0_x(ie0, ie1) >= B640 + WG * 2 + 130 Or ch_Teki1_1_BW_R_V3_Val0_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_BW_R_V3_Val0_0_0_y(ie0, ie1) >= B720 + 60 Then
 						' A freed bullet is parked far right of the play area at mid height with
 						' zero speed, the same state Init sets.
-						ch_Teki1_1_BW_R_V3_Val0_0_0_x(ie0, ie1) = B270 + 2550
-						ch_Teki1_1_BW_R_V3_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+						ch_Teki1_1_BW_R_V3_Val0_0_0_x(ie0, ie1) = B640 + 2550
+						ch_Teki1_1_BW_R_V3_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
 						ch_Teki1_1_BW_R_V3_Val0_0_0_dx(ie0, ie1) = 0
 						ch_Teki1_1_BW_R_V3_Val0_0_0_dy(ie0, ie1) = 0
 						ch_Teki1_1_BW_R_V3_Val0_0_0_active(ie0, ie1) = 0
@@ -123,8 +123,8 @@ Partial Public Class Form1
 		Dim ie0, ie1 As Integer
 		For ie0 = 0 To 64
 			For ie1 = 0 To 59
-				ch_Teki1_1_BW_R_V3_Val1_0_0_x(ie0, ie1) = B270 + 2550
-				ch_Teki1_1_BW_R_V3_Val1_0_0_y(ie0, ie1) = (B480 - 10) / 2
+				ch_Teki1_1_BW_R_V3_Val1_0_0_x(ie0, ie1) = B640 + 2550
+				ch_Teki1_1_BW_R_V3_Val1_0_0_y(ie0, ie1) = (B720 - 10) / 2
 				ch_Teki1_1_BW_R_V3_Val1_0_0_dx(ie0, ie1) = 0
 				ch_Teki1_1_BW_R_V3_Val1_0_0_dy(ie0, ie1) = 0
 				ch_Teki1_1_BW_R_V3_Val1_0_0_dr(ie0, ie1) = 0
@@ -284,9 +284,9 @@ Partial Public Class Form1
 					End If
 					ch_Teki1_1_BW_R_V3_Val1_0_0_x(ie0, ie1) += ch_Teki1_1_BW_R_V3_Val1_0_0_dx(ie0, ie1) * Math.Cos(ch_Teki1_1_BW_R_V3_Val1_0_0_dr(ie0, ie1))
 					ch_Teki1_1_BW_R_V3_Val1_0_0_y(ie0, ie1) += ch_Teki1_1_BW_R_V3_Val1_0_0_dy(ie0, ie1) * Math.Sin(ch_Teki1_1_BW_R_V3_Val1_0_0_dr(ie0, ie1))
-					If ch_Teki1_1_BW_R_V3_Val1_0_0_x(ie0, ie1) <= -130 Or ch_Teki1_1_BW_R_V3_Val1_0_0_x(ie0, ie1) >= B270 + WG * 2 + 130 Or ch_Teki1_1_BW_R_V3_Val1_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_BW_R_V3_Val1_0_0_y(ie0, ie1) >= B480 + 60 Then
-						ch_Teki1_1_BW_R_V3_Val1_0_0_x(ie0, ie1) = B270 + 2550
-						ch_Teki1_1_BW_R_V3_Val1_0_0_y(ie0, ie1) = (B480 - 10) / 2
+					If ch_Teki1_1_BW_R_V3_Val1_0_0_x(ie0, ie1) <= -130 Or ch_Teki1_1_BW_R_V3_Val1_0_0_x(ie0, ie1) >= B640 + WG * 2 + 130 Or ch_Teki1_1_BW_R_V3_Val1_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_BW_R_V3_Val1_0_0_y(ie0, ie1) >= B720 + 60 Then
+						ch_Teki1_1_BW_R_V3_Val1_0_0_x(ie0, ie1) = B640 + 2550
+						ch_Teki1_1_BW_R_V3_Val1_0_0_y(ie0, ie1) = (B720 - 10) / 2
 						ch_Teki1_1_BW_R_V3_Val1_0_0_dx(ie0, ie1) = 0
 						ch_Teki1_1_BW_R_V3_Val1_0_0_dy(ie0, ie1) = 0
 						ch_Teki1_1_BW_R_V3_Val1_0_0_active(ie0, ie1) = 0
@@ -351,8 +351,8 @@ Partial Public Class Form1
 		Dim ie0, ie1 As Integer
 		For ie0 = 0 To 64
 			For ie1 = 0 To 99
-				ch_Teki1_1_BW_L_V5_Val0_0_0_x(ie0, ie1) = B270 + 2550
-				ch_Teki1_1_BW_L_V5_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+				ch_Teki1_1_BW_L_V5_Val0_0_0_x(ie0, ie1) = B640 + 2550
+				ch_Teki1_1_BW_L_V5_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
 				ch_Teki1_1_BW_L_V5_Val0_0_0_dx(ie0, ie1) = 0
 				ch_Teki1_1_BW_L_V5_Val0_0_0_dy(ie0, ie1) = 0
 				ch_Teki1_1_BW_L_V5_Val0_0_0_dr(ie0, ie1) = 0

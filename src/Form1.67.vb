@@ -63,10 +63,10 @@ Partial Public Class Form1
                     ch_Teki1_1_BW_L_V5_Val0_0_0_y(ie0, ie1) += ch_Teki1_1_BW_L_V5_Val0_0_0_dy(ie0, ie1) * Math.Sin(ch_Teki1_1_BW_L_V5_Val0_0_0_dr(ie0, ie1))
 
 
-                    If ch_Teki1_1_BW_L_V5_Val0_0_0_x(ie0, ie1) <= -130 Or ch_Teki1_1_BW_L_V5_Val0_0_0_x(ie0, ie1) >= B270 + WG * 2 + 130 Or ch_Teki1_1_BW_L_V5_Val0_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_BW_L_V5_Val0_0_0_y(ie0, ie1) >= B480 + 60 Then
+                    If ch_Teki1_1_BW_L_V5_Val0_0_0_x(ie0, ie1) <= -130 Or ch_Teki1_1_BW_L_V5_Val0_0_0_x(ie0, ie1) >= B640 + WG * 2 + 130 Or ch_Teki1_1_BW_L_V5_Val0_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_BW_L_V5_Val0_0_0_y(ie0, ie1) >= B720 + 60 Then
 
-                        ch_Teki1_1_BW_L_V5_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_BW_L_V5_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                        ch_Teki1_1_BW_L_V5_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                        ch_Teki1_1_BW_L_V5_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
                         ch_Teki1_1_BW_L_V5_Val0_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_BW_L_V5_Val0_0_0_dy(ie0, ie1) = 0
                         ch_Teki1_1_BW_L_V5_Val0_0_0_active(ie0, ie1) = 0
@@ -159,8 +159,8 @@ Partial Public Class Form1
         For ie0 = 0 To 64
             For ie1 = 0 To 99
 
-                ch_Teki1_1_BW_R_V5_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_BW_R_V5_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_BW_R_V5_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_BW_R_V5_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
                 ch_Teki1_1_BW_R_V5_Val0_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_BW_R_V5_Val0_0_0_dy(ie0, ie1) = 0
                 ch_Teki1_1_BW_R_V5_Val0_0_0_dr(ie0, ie1) = (2 * Math.PI / 360) * 0
@@ -400,12 +400,12 @@ Partial Public Class Form1
 
                     ' The margins let the whole sprite (up to 44 pixels long) leave the screen
                     ' before the slot is freed.
-                    If ch_Teki1_1_BW_R_V5_Val0_0_0_x(ie0, ie1) <= -130 Or ch_Teki1_1_BW_R_V5_Val0_0_0_x(ie0, ie1) >= B270 + WG * 2 + 130 Or ch_Teki1_1_BW_R_V5_Val0_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_BW_R_V5_Val0_0_0_y(ie0, ie1) >= B480 + 60 Then
+                    If ch_Teki1_1_BW_R_V5_Val0_0_0_x(ie0, ie1) <= -130 Or ch_Teki1_1_BW_R_V5_Val0_0_0_x(ie0, ie1) >= B640 + WG * 2 + 130 Or ch_Teki1_1_BW_R_V5_Val0_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_BW_R_V5_Val0_0_0_y(ie0, ie1) >= B720 + 60 Then
 
                         ' These are the same parked values Init uses, so a freed slot looks the
                         ' same as a fresh one to Put.
-                        ch_Teki1_1_BW_R_V5_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_BW_R_V5_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                        ch_Teki1_1_BW_R_V5_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                        ch_Teki1_1_BW_R_V5_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
                         ch_Teki1_1_BW_R_V5_Val0_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_BW_R_V5_Val0_0_0_dy(ie0, ie1) = 0
                         ch_Teki1_1_BW_R_V5_Val0_0_0_active(ie0, ie1) = 0
@@ -496,8 +496,8 @@ Partial Public Class Form1
         For ie0 = 0 To 64
             For ie1 = 0 To 139
 
-                ch_Teki1_1_BW_L_V7_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_BW_L_V7_Val0_0_0_y(ie0, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_BW_L_V7_Val0_0_0_x(ie0, ie1) = B640 + 2550
+                ch_Teki1_1_BW_L_V7_Val0_0_0_y(ie0, ie1) = (B720 - 10) / 2
                 ch_Teki1_1_BW_L_V7_Val0_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_BW_L_V7_Val0_0_0_dy(ie0, ie1) = 0
                 ch_Teki1_1_BW_L_V7_Val0_0_0_dr(ie0, ie1) = (2 * Math.PI / 360) * 0

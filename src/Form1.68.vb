@@ -53,9 +53,9 @@ Partial Public Class Form1
 					ch_Teki1_1_BW_L_V7_Val0_0_0_y(ie0, ie1) = ch_Teki1_1_BW_L_V7_Val0_0_0_y(ie0, ie1) + ch_Teki1_1_BW_L_V7_Val0_0_0_dy(ie0, ie1) * Math.Sin(ch_Teki1_1_BW_L_V7_Val0_0_0_dr(ie0, ie1))
 					' Same removal bounds as the R wave: 130 px beyond the sides, 60 px beyond the
 					' top or bottom.
-					If ch_Teki1_1_BW_L_V7_Val0_0_0_x(ie0, ie1) <= -130 Or ch_Teki1_1_BW_L_V7_Val0_0_0_x(ie0, ie1) >= B270 + WG * 2 + 130 Or ch_Teki1_1_BW_L_V7_Val0_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_BW_L_V7_Val0_0_0_y(ie0, ie1) >= B480 + 60 Then
-						ch_Teki1_1_BW_L_V7_Val0_0_0_x(ie0, ie1) = B270 + 2550
-						ch_Teki1_1_BW_L_V7_Val0_0_0_y(ie0, ie1) = CDbl((B480 - 10)) / 2
+					If ch_Teki1_1_BW_L_V7_Val0_0_0_x(ie0, ie1) <= -130 Or ch_Teki1_1_BW_L_V7_Val0_0_0_x(ie0, ie1) >= B640 + WG * 2 + 130 Or ch_Teki1_1_BW_L_V7_Val0_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_BW_L_V7_Val0_0_0_y(ie0, ie1) >= B720 + 60 Then
+						ch_Teki1_1_BW_L_V7_Val0_0_0_x(ie0, ie1) = B640 + 2550
+						ch_Teki1_1_BW_L_V7_Val0_0_0_y(ie0, ie1) = CDbl((B720 - 10)) / 2
 						ch_Teki1_1_BW_L_V7_Val0_0_0_dx(ie0, ie1) = 0
 						ch_Teki1_1_BW_L_V7_Val0_0_0_dy(ie0, ie1) = 0
 						ch_Teki1_1_BW_L_V7_Val0_0_0_active(ie0, ie1) = 0
@@ -113,8 +113,8 @@ Partial Public Class Form1
         For Kazu0 As Integer = 0 To 64
             For Kazu1 As Integer = 0 To 139
                 ' Every slot starts parked and inactive, with all counters at 0.
-                ch_Teki1_1_BW_R_V7_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_BW_R_V7_Val0_0_0_y(Kazu0, Kazu1) = CDbl((B480 - 10)) / 2
+                ch_Teki1_1_BW_R_V7_Val0_0_0_x(Kazu0, Kazu1) = B640 + 2550
+                ch_Teki1_1_BW_R_V7_Val0_0_0_y(Kazu0, Kazu1) = CDbl((B720 - 10)) / 2
                 ch_Teki1_1_BW_R_V7_Val0_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_BW_R_V7_Val0_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_BW_R_V7_Val0_0_0_dr(Kazu0, Kazu1) = 0
@@ -264,11 +264,11 @@ Partial Public Class Form1
 					ch_Teki1_1_BW_R_V7_Val0_0_0_y(ie0, ie1) = ch_Teki1_1_BW_R_V7_Val0_0_0_y(ie0, ie1) + ch_Teki1_1_BW_R_V7_Val0_0_0_dy(ie0, ie1) * Math.Sin(ch_Teki1_1_BW_R_V7_Val0_0_0_dr(ie0, ie1))
 					' An enemy is removed once its centre is 130 px beyond either side of the
 					' playfield (both grey zones included), or 60 px above or below it.
-					If ch_Teki1_1_BW_R_V7_Val0_0_0_x(ie0, ie1) <= -130 Or ch_Teki1_1_BW_R_V7_Val0_0_0_x(ie0, ie1) >= B270 + WG * 2 + 130 Or ch_Teki1_1_BW_R_V7_Val0_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_BW_R_V7_Val0_0_0_y(ie0, ie1) >= B480 + 60 Then
+					If ch_Teki1_1_BW_R_V7_Val0_0_0_x(ie0, ie1) <= -130 Or ch_Teki1_1_BW_R_V7_Val0_0_0_x(ie0, ie1) >= B640 + WG * 2 + 130 Or ch_Teki1_1_BW_R_V7_Val0_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_BW_R_V7_Val0_0_0_y(ie0, ie1) >= B720 + 60 Then
 						' Removed enemies are parked far to the right with zero speed and marked
 						' inactive. The hit test below still runs once on this parked position.
-						ch_Teki1_1_BW_R_V7_Val0_0_0_x(ie0, ie1) = B270 + 2550
-						ch_Teki1_1_BW_R_V7_Val0_0_0_y(ie0, ie1) = CDbl((B480 - 10)) / 2
+						ch_Teki1_1_BW_R_V7_Val0_0_0_x(ie0, ie1) = B640 + 2550
+						ch_Teki1_1_BW_R_V7_Val0_0_0_y(ie0, ie1) = CDbl((B720 - 10)) / 2
 						ch_Teki1_1_BW_R_V7_Val0_0_0_dx(ie0, ie1) = 0
 						ch_Teki1_1_BW_R_V7_Val0_0_0_dy(ie0, ie1) = 0
 						ch_Teki1_1_BW_R_V7_Val0_0_0_active(ie0, ie1) = 0

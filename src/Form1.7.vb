@@ -974,10 +974,10 @@ Partial Public Class Form1
                 ch_Jiki1_1_Shot1_1_Px(i) += ch_Jiki1_1_Shot1_1_Dx(i) * Math.Cos(ch_Jiki1_1_Shot1_1_Dr(i))
                 ch_Jiki1_1_Shot1_1_Py(i) += ch_Jiki1_1_Shot1_1_Dy(i) * Math.Sin(ch_Jiki1_1_Shot1_1_Dr(i))
 
-                ' The limits let a shot go 300 past either side in x (from -300 + WG to B270 + 300
-                ' + WG). In y it may go up to 100 above 0, or 300 past B480, before being dropped.
+                ' The limits let a shot go 300 past either side in x (from -300 + WG to B640 + 300
+                ' + WG). In y it may go up to 100 above 0, or 300 past B720, before being dropped.
                 ' Leaving these limits frees the slot for reuse.
-                If ch_Jiki1_1_Shot1_1_Px(i) <= -300 + WG Or ch_Jiki1_1_Shot1_1_Px(i) >= B270 + 300 + WG Or ch_Jiki1_1_Shot1_1_Py(i) <= -100 Or ch_Jiki1_1_Shot1_1_Py(i) >= B480 + 300 Then
+                If ch_Jiki1_1_Shot1_1_Px(i) <= -300 + WG Or ch_Jiki1_1_Shot1_1_Px(i) >= B640 + 300 + WG Or ch_Jiki1_1_Shot1_1_Py(i) <= -100 Or ch_Jiki1_1_Shot1_1_Py(i) >= B720 + 300 Then
                     ' The freed shot is parked at -5550 because the hit tests below still run for
                     ' this slot in this same iteration. Every test needs the shot's Py + 30 to
                     ' reach an enemy Py of at least 190, and -5520 never does, so a parked shot

@@ -33,9 +33,9 @@ Private Sub Put_Teki1_1_Tama_No2()
 				' VB's And does not short-circuit, so ch_Teki1_1_Py(i) is read even when
 				' m_GameTime is outside 500..5200. The position arrays must therefore cover every
 				' index used below, up to 56, whether or not the time window is open. Both time
-				' limits are inclusive. The vertical band runs from 100 to B480 - 100, a range
-				' B480 - 200 units tall.
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				' limits are inclusive. The vertical band runs from 100 to B720 - 100, a range
+				' B720 - 200 units tall.
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_C_V1_Val0_0_0(i) '(ÉØ) "D2S3_000" ’e
 				End If
@@ -49,19 +49,19 @@ Private Sub Put_Teki1_1_Tama_No2()
 			For i As Integer = (15) To (15)
 				' Enemy 15 and enemies 37-40 also appear in other groups. One enemy can spawn
 				' several pattern types in the same call, one per group whose band it is inside.
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_C_V2_Val0_0_0(i) '(212) "D2S3_000" ’e
 				End If
 			Next 'i
 			For i As Integer = (37) To (40)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_C_V2_Val0_0_0(i) '(‰¹S) "D2S3_000" ’e
 				End If
 			Next 'i
 			For i As Integer = (56) To (56)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_C_V2_Val0_0_0(i) '(‰ˆ) "D2S3_000" ’e
 				End If
@@ -71,7 +71,7 @@ Private Sub Put_Teki1_1_Tama_No2()
 			Call MoveTeki1_1_C_V2_Val0_0_0() '‰ˆSS[G(52 53p) "D    2S   3_00     1µ ðßÆØ°"
 			'®þ°<C_V2_Val1_0_0()><D2S3_000d>(20)
 			For i As Integer = (37) To (40)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_C_V2_Val1_0_0(i) '(‰ˆb) "D2S3_000" ’e
 				End If
@@ -82,7 +82,7 @@ Private Sub Put_Teki1_1_Tama_No2()
 			For i As Integer = (0) To (2)
 				' The lower bound is -200, not 100. Enemies 0-2 can fire while still above the top
 				' edge, with a negative Y.
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= -200 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= -200 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_C_V3_Val0_0_0(i) 'iÊÞÆ°ÍÞ), V, U, 009B, 002B
 				End If
@@ -90,27 +90,27 @@ Private Sub Put_Teki1_1_Tama_No2()
 			For i As Integer = (3) To (7)
 				' Enemies 3-7 only fire once Y reaches 200, later than enemies 8-15 in the loop
 				' below.
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 200 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 200 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_C_V3_Val0_0_0(i) 'iÊÞÆ°ÍÞ), V, U, 009B, 002B
 				End If
 			Next 'i
 			For i As Integer = (8) To (15)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_C_V3_Val0_0_0(i) 'iÊÞÆ°ÍÞ), V, U, 009B, 002B
 				End If
 			Next 'i
 			For i As Integer = (16) To (27)
-				' Enemies 16-27 use a 160 margin at both ends, a band B480 - 320 tall, narrower
+				' Enemies 16-27 use a 160 margin at both ends, a band B720 - 320 tall, narrower
 				' than the 100-margin groups.
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 160 And ch_Teki1_1_Py(i) <= B480 - 160 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 160 And ch_Teki1_1_Py(i) <= B720 - 160 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_C_V3_Val0_0_0(i) 'iÊÞÆ°ÍÞ), V, U, 009B, 002B
 				End If
 			Next 'i
 			For i As Integer = (31) To (36)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 160 And ch_Teki1_1_Py(i) <= B480 - 160 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 160 And ch_Teki1_1_Py(i) <= B720 - 160 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_C_V3_Val0_0_0(i) 'iÊÞÆ°ÍÞ), V, U, 009B, 002B
 				End If
@@ -120,7 +120,7 @@ Private Sub Put_Teki1_1_Tama_No2()
 			'®þ°<V_R_V3_Val0_0_0()><D2S3_000b>(54)
 			'55,5a,6c,76,7b,'--------,0e,13,22,-------,2c,----,37,3c
 			For i As Integer = (15) To (15)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_C_L_V3_Val0_0_0(i) '(483) "D2S3_000" ’e
 					' Left is always spawned before right for the same enemy. The Move calls keep
@@ -129,14 +129,14 @@ Private Sub Put_Teki1_1_Tama_No2()
 				End If
 			Next 'i
 			For i As Integer = (37) To (40)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_C_L_V3_Val0_0_0(i) '(485) "D2S3_000" ’e
 					Call SetTeki1_1_C_R_V3_Val0_0_0(i) '(486) "D2S3_000" ’e
 				End If
 			Next 'i
 			For i As Integer = (56) To (56)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_C_L_V3_Val0_0_0(i) '(503) "D2S3_000" ’e
 					Call SetTeki1_1_C_R_V3_Val0_0_0(i) '(504) "D2S3_000" ’e
@@ -148,7 +148,7 @@ Private Sub Put_Teki1_1_Tama_No2()
 			'®þ°<V_R_V3_Val1_0_0()><D2S3_000b>(54)
 			'55,5a,6c,76,7b,'--------,0e,13,22,-------,2c,----,37,3c
 			For i As Integer = (56) To (56)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_C_L_V3_Val1_0_0(i) '(487) "D2S3_000" ’e
 					Call SetTeki1_1_C_R_V3_Val1_0_0(i) '(488) "D2S3_000" ’e
@@ -160,7 +160,7 @@ Private Sub Put_Teki1_1_Tama_No2()
 			'®þ°<V_R_V3_Val2_0_0()><D2S3_000b>(54)
 			'55,5a,6c,76,7b,'--------,0e,13,22,-------,2c,----,37,3c
 			For i As Integer = (56) To (56)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_C_L_V3_Val2_0_0(i) '(544) "D2S3_000"
 					Call SetTeki1_1_C_R_V3_Val2_0_0(i) '(545) "D2S3_000"
@@ -174,7 +174,7 @@ Private Sub Put_Teki1_1_Tama_No2()
 			'®þ°<V_R_V4_Val1_0_0()><D2S3_000d>(20)
 			'55,5a,6c,76,7b,'--------,0e,13,22,-------,2c,----,37,3c
 			For i As Integer = (56) To (56)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_C_L_V4_Val0_0_0(i) '(505D)
 					Call SetTeki1_1_C_L_V4_Val1_0_0(i) '(506D)
@@ -190,7 +190,7 @@ Private Sub Put_Teki1_1_Tama_No2()
 			Call MoveTeki1_1_C_R_V4_Val1_0_0() '‰ˆSES[G(50 51p)
 			'®þ°<V_V5_Val0_0_0()><D2S3_000b>(54)
 			For i As Integer = (28) To (30)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_C_V5_Val0_0_0(i) 'iÊÞÆ°ÍÞ), Vv (601), U, 009B, 002B
 				End If
@@ -199,14 +199,14 @@ Private Sub Put_Teki1_1_Tama_No2()
 			'®þ°<V_L_V5_Val0_0_0()><D2S3_0003>(684)
 			'®þ°<V_R_V5_Val0_0_0()><D2S3_0003>(684)
 			For i As Integer = (11) To (15)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_C_L_V5_Val0_0_0(i) '(714D) "D2S3_0003" ’e
 					Call SetTeki1_1_C_R_V5_Val0_0_0(i) '(715D) "D2S3_0003" ’e
 				End If
 			Next 'i
 			For i As Integer = (37) To (40)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_C_L_V5_Val0_0_0(i) '(714D) "D2S3_0003" ’e
 					Call SetTeki1_1_C_R_V5_Val0_0_0(i) '(715D) "D2S3_0003" ’e
@@ -217,14 +217,14 @@ Private Sub Put_Teki1_1_Tama_No2()
 			'®þ°<V_L_V5_Val1_0_0()><D2S3_0003>(684)
 			'®þ°<V_R_V5_Val1_0_0()><D2S3_0003>(684)
 			For i As Integer = (41) To (48)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_Arm_L_V5_Val0_0_0(i) '(715D) "D2S3_0003" ïÓ
 					Call SetTeki1_1_Arm_R_V5_Val0_0_0(i) '(714D) "D2S3_0003" ïÓ
 				End If
 			Next 'i
 			For i As Integer = (56) To (56)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_Arm_L_V5_Val0_0_0(i) '(760D) "D2S3_0003" ïÓ
 					Call SetTeki1_1_Arm_R_V5_Val0_0_0(i) '(759D) "D2S3_0003" ïÓ
@@ -235,7 +235,7 @@ Private Sub Put_Teki1_1_Tama_No2()
 			'®þ°<V_L_V5_Val1_0_0()><D2S3_0003>(684)
 			'®þ°<V_R_V5_Val1_0_0()><D2S3_0003>(684)
 			For i As Integer = (56) To (56)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_Arm_L_V5_Val1_0_0(i) '(761D) "D2S3_003b" ïÓ
 					Call SetTeki1_1_Arm_R_V5_Val1_0_0(i) '(762D) "D2S3_003b" ïÓ
@@ -246,16 +246,16 @@ Private Sub Put_Teki1_1_Tama_No2()
 			'®þ°<YW_V2_Val0_0_0()><D2S3_000c>(36)
 			'®þ°<YW_V2_Val0_1_0()><D2S3_0035>(60)
 			For i As Integer = (15) To (15)
-				' This group also checks X. The upper Y bound is B480 + 100, so enemies up to 100
-				' units past the bottom edge still fire, unlike the B480 - 100 bounds used
+				' This group also checks X. The upper Y bound is B720 + 100, so enemies up to 100
+				' units past the bottom edge still fire, unlike the B720 - 100 bounds used
 				' elsewhere.
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_YW_V2_Val0_0_0(i) '(496YW) "YW_D2S3_000c" ’e
 				End If
 			Next 'i
 			For i As Integer = (41) To (48)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_YW_V2_Val0_0_0(i) '(496YW) "YW_D2S3_000c" ’e
 				End If
@@ -266,39 +266,39 @@ Private Sub Put_Teki1_1_Tama_No2()
 			'®þ°<V_V5_Val2_0_0()><D2S3_000f>(48)
 			'0e,13,22,\\\\\\\\,2c,--------,37,3c
 			For i As Integer = (8) To (10)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					'#####Ð´þ°»¹ÂÆ####
 					Call SetTeki1_1_V36_Val0_0_0(i) 'iÊÞÆ°ÍÞ), Cv
 				End If
 			Next 'i
 			For i As Integer = (15) To (15)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_V36_Val0_0_0(i) 'iÊÞÆ°ÍÞ), Cv
 				End If
 			Next 'i
 			For i As Integer = (16) To (27)
-				' 180 margins at both ends give a band B480 - 360 tall for enemies 16-27.
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 180 And ch_Teki1_1_Py(i) <= B480 - 180 Then
+				' 180 margins at both ends give a band B720 - 360 tall for enemies 16-27.
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 180 And ch_Teki1_1_Py(i) <= B720 - 180 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_V36_Val0_0_0(i) 'iÊÞÆ°ÍÞ), Cv
 				End If
 			Next 'i
 			For i As Integer = (28) To (30)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_V36_Val0_0_0(i) 'iÊÞÆ°ÍÞ), Cv
 				End If
 			Next 'i
 			For i As Integer = (37) To (40)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_V36_Val0_0_0(i) 'iÊÞÆ°ÍÞ), Cv
 				End If
 			Next 'i
 			For i As Integer = (56) To (56)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					'#####Ð´þ°»¹ÂÆ####
 					Call SetTeki1_1_V36_Val0_0_0(i) 'iÊÞÆ°ÍÞ), Cv
@@ -310,7 +310,7 @@ Private Sub Put_Teki1_1_Tama_No2()
 			'®þ°<Hou_L_V3_Val0_0_0()><D2S3_000b>(54)
 			'®þ°<Hou_R_V3_Val0_0_0()><D2S3_000b>(54)
 			For i As Integer = (56) To (56)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_Hou_L_V3_Val0_0_0(i) '(773D) "D2S3_000" ’e
 					Call SetTeki1_1_Hou_R_V3_Val0_0_0(i) '(774D) "D2S3_000" ’e
@@ -321,20 +321,20 @@ Private Sub Put_Teki1_1_Tama_No2()
 			'®þ°<V18_108_En_C_Val0_0_0()><D2S3_00cbII>(660)
 			For i As Integer = (0) To (14)
 				' The lower Y bound is 80, the lowest of the positive bounds in this routine.
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 80 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_V18_108_En_C_Val0_0_0(i) 'iÊÞÆ°ÍÞ), Cv, U, Ñ°¸ÄÝ¼Ž Ž¯ÀÞ²¸ÞÒ 
 				End If
 			Next 'i
 			For i As Integer = (16) To (27)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 160 And ch_Teki1_1_Py(i) <= B480 - 160 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 160 And ch_Teki1_1_Py(i) <= B720 - 160 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_V18_108_En_C_Val0_0_0(i) 'iÊÞÆ°ÍÞ), Cv, U, Ñ°¸ÄÝ¼Ž Ž¯ÀÞ²¸ÞÒ 
 				End If
 			Next 'i
 			' Enemy 15 is absent from all three V18 centre loops; 0-14, 16-27 and 28-40 skip it.
 			For i As Integer = (28) To (40)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 160 And ch_Teki1_1_Py(i) <= B480 - 160 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 160 And ch_Teki1_1_Py(i) <= B720 - 160 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_V18_108_En_C_Val0_0_0(i) 'iÊÞÆ°ÍÞ), Cv, U, Ñ°¸ÄÝ¼Ž Ž¯ÀÞ²¸ÞÒ 
 				End If
@@ -345,7 +345,7 @@ Private Sub Put_Teki1_1_Tama_No2()
 			For i As Integer = (15) To (15)
 				' Y must be at least 120 here, stricter than 100 but looser than the 160 used for
 				' the centre pattern.
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_V18_108_En_L_Val0_0_0(i) '(778D) "D2S3_00cd" ’e
 					Call SetTeki1_1_V18_108_En_R_Val0_0_0(i) '(779D) "D2S3_00cd" ’e
@@ -354,14 +354,14 @@ Private Sub Put_Teki1_1_Tama_No2()
 			' This range 37-48 overlaps neither the loop for 15 nor the loop for 56. Each enemy
 			' spawns at most one L/R pair per call in this group.
 			For i As Integer = (37) To (48)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_V18_108_En_L_Val0_0_0(i) '(778D) "D2S3_00cd" ’e
 					Call SetTeki1_1_V18_108_En_R_Val0_0_0(i) '(779D) "D2S3_00cd" ’e
 				End If
 			Next 'i
 			For i As Integer = (56) To (56)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= B720 - 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_V18_108_En_L_Val0_0_0(i) '(780D) "D2S3_003f" ’e
 					Call SetTeki1_1_V18_108_En_R_Val0_0_0(i) '(781D) "D2S3_003f" ’e
@@ -371,7 +371,7 @@ Private Sub Put_Teki1_1_Tama_No2()
 			Call MoveTeki1_1_V18_108_En_R_Val0_0_0() '‰ˆSES[G(108 109p) "D    2S   3_00CD B8218"
 			'®þ°<YW_BW_V2_Val0_0_0()><D2S3_0067>(56)
 			For i As Integer = (41) To (48)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_YW_BW_V2_Val0_0_0(i) '(818BW) "YW_D2S3_0067" ’e
 				End If
@@ -380,7 +380,7 @@ Private Sub Put_Teki1_1_Tama_No2()
 			'®þ°<L_V3_Val0_0_0()><D2S3_000b>(54)
 			'®þ°<R_V3_Val0_0_0()><D2S3_000b>(54)
 			For i As Integer = (41) To (48)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_Setuno_L_V3_Val0_0_0(i) '(816) "D2S3_000" ’e 854D
 					Call SetTeki1_1_Setuno_R_V3_Val0_0_0(i) '(817) "D2S3_000" ’e 855D
@@ -391,7 +391,7 @@ Private Sub Put_Teki1_1_Tama_No2()
 			'®þ°<Hou_L_V3_Val0_0_0()><D2S3_000b>(54)
 			'®þ°<Hou_R_V3_Val0_0_0()><D2S3_000b>(54)
 			For i As Integer = (41) To (48)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_Setuno_Hou_L_V3_Val0_0_0(i) '(820) "D2S3_000" ’e 856D
 					Call SetTeki1_1_Setuno_Hou_R_V3_Val0_0_0(i) '(821) "D2S3_000" ’e 857D
@@ -402,7 +402,7 @@ Private Sub Put_Teki1_1_Tama_No2()
 			For i As Integer = (41) To (48)
 				' Enemies 41-48 spawn three BW_Setuno patterns. Enemy 56, below, spawns a fourth
 				' (Val3).
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_BW_Setuno_V2_Val0_0_0(i) 'iÊÞÆ°ÍÞ), BW_V2, U,9089D) "D2S3_0067" 879D
 					Call SetTeki1_1_BW_Setuno_V2_Val1_0_0(i) 'iÊÞÆ°ÍÞ), BW_V2, U,878D) "D2S3_0068" 878D
@@ -410,7 +410,7 @@ Private Sub Put_Teki1_1_Tama_No2()
 				End If
 			Next 'i
 			For i As Integer = (56) To (56)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_BW_Setuno_V2_Val0_0_0(i) 'iÊÞÆ°ÍÞ), BW_V2, U,9089D) "D2S3_0067" 879D
 					Call SetTeki1_1_BW_Setuno_V2_Val1_0_0(i) 'iÊÞÆ°ÍÞ), BW_V2, U,878D) "D2S3_0068" 878D
@@ -428,33 +428,33 @@ Private Sub Put_Teki1_1_Tama_No2()
 			'®þ°<BW_V2_Val2_0_0()><D2S3_0067>(56)
 			'0e,13,22,--------,2c,--------,37,3c,
 			For i As Integer = (3) To (10)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_BW_V2_Val0_0_0(i) 'iÊÞÆ°ÍÞ), BW_V2, U, "D2S3_0067" ’e
 				End If
 			Next 'i
 			For i As Integer = (15) To (15)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_BW_V2_Val0_0_0(i) 'iÊÞÆ°ÍÞ), BW_V2, U, "D2S3_0067" ’e
 				End If
 			Next 'i
 			For i As Integer = (16) To (27)
-				' This band is asymmetric: 180 from the top and 220 from B480, so its height is
-				' B480 - 400.
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 180 And ch_Teki1_1_Py(i) <= B480 - 220 Then
+				' This band is asymmetric: 180 from the top and 220 from B720, so its height is
+				' B720 - 400.
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 180 And ch_Teki1_1_Py(i) <= B720 - 220 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_BW_V2_Val0_0_0(i) 'iÊÞÆ°ÍÞ), BW_V2, U, "D2S3_0067" ’e
 				End If
 			Next 'i
 			For i As Integer = (28) To (30)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_BW_V2_Val0_0_0(i) 'iÊÞÆ°ÍÞ), BW_V2, U, "D2S3_0067" ’e
 				End If
 			Next 'i
 			For i As Integer = (37) To (40)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_BW_V2_Val0_0_0(i) 'iÊÞÆ°ÍÞ), BW_V2, U, "D2S3_0067" ’e
 				End If
@@ -462,19 +462,19 @@ Private Sub Put_Teki1_1_Tama_No2()
 			Call MoveTeki1_1_BW_V2_Val0_0_0() 'ŠÔSBW_V2 108(111p)#"@FF\@"C"@ FF\\@ FF\\" © ‰ˆS¶S[G(879D)-(B8306)
 			'®þ°<BW_V2_Val1_0_0()><D2S3_006c>(36)
 			For i As Integer = (15) To (15)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_BW_V2_Val1_0_0(i) 'iÊÞÆ°ÍÞ), BW_V2, U, "D2S3_006c" ’e
 				End If
 			Next 'i
 			For i As Integer = (28) To (30)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_BW_V2_Val1_0_0(i) 'iÊÞÆ°ÍÞ), BW_V2, U, "D2S3_006c" ’e
 				End If
 			Next 'i
 			For i As Integer = (37) To (40)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_BW_V2_Val1_0_0(i) 'iÊÞÆ°ÍÞ), BW_V2, U, "D2S3_006c" ’e
 				End If
@@ -484,13 +484,13 @@ Private Sub Put_Teki1_1_Tama_No2()
 			Call MoveTeki1_1_BW_V2_Val1_0_0() 'ŠÔSBW_V2 72(75p)
 			'®þ°<BW_V2_Val2_0_0()><D2S3_006d>(36)
 			For i As Integer = (15) To (15)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_BW_V2_Val2_0_0(i) 'iÊÞÆ°ÍÞ), BW_V2, U, "D2S3_006d" ’e
 				End If
 			Next 'i
 			For i As Integer = (37) To (40)
-				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B270 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B480 + 100 Then
+				If m_GameTime >= 500 And m_GameTime <= 5200 And ch_Teki1_1_Px(i) >= 10 + WG And ch_Teki1_1_Px(i) <= B640 - 10 + WG And ch_Teki1_1_Py(i) >= 150 And ch_Teki1_1_Py(i) <= B720 + 100 Then
 					'###Æ²°½ÃªÆ####
 					Call SetTeki1_1_BW_V2_Val2_0_0(i) 'iÊÞÆ°ÍÞ), BW_V2, U, "D2S3_006d" ’e
 				End If

@@ -300,12 +300,12 @@ Partial Public Class Form1
                     End If
 
 
-                    ' The right edge allows for the WG margin on both sides of the B270 width.
+                    ' The right edge allows for the WG margin on both sides of the B640 width.
                     ' Parked items also land here every frame and are reset again.
                     If ch_Item1_1_x(ch_CNT_1, ch_CNT_2) <= -130 Or _
-                        ch_Item1_1_x(ch_CNT_1, ch_CNT_2) >= B270 + WG * 2 + 130 Or _
+                        ch_Item1_1_x(ch_CNT_1, ch_CNT_2) >= B640 + WG * 2 + 130 Or _
                         ch_Item1_1_y(ch_CNT_1, ch_CNT_2) <= -100 Or _
-                        ch_Item1_1_y(ch_CNT_1, ch_CNT_2) >= B480 + 100 Then
+                        ch_Item1_1_y(ch_CNT_1, ch_CNT_2) >= B720 + 100 Then
                         ch_Item1_1_x(ch_CNT_1, ch_CNT_2) = -5550
                         ch_Item1_1_y(ch_CNT_1, ch_CNT_2) = 5550
                         ch_Item1_1_dx(ch_CNT_1, ch_CNT_2) = 0
@@ -424,7 +424,7 @@ Partial Public Class Form1
             ' CInt rounds .5 to even, so the half-pixel vertical offset can shift the picture by
             ' one pixel between frames.
             rdc.DrawImage(Img, _
-                          New Rectangle(New Point(CInt((B270 - 400) / 2 + WG + 200 - 5 * (ch_GameOver_Scnt - 41)), CInt((B480 - 200) / 2 + 100 - 2.5 * (ch_GameOver_Scnt - 41))), New Size(10 * (ch_GameOver_Scnt - 41), 5 * (ch_GameOver_Scnt - 41))), _
+                          New Rectangle(New Point(CInt((B640 - 400) / 2 + WG + 200 - 5 * (ch_GameOver_Scnt - 41)), CInt((B720 - 200) / 2 + 100 - 2.5 * (ch_GameOver_Scnt - 41))), New Size(10 * (ch_GameOver_Scnt - 41), 5 * (ch_GameOver_Scnt - 41))), _
                           New Rectangle(New Point(0, 0), New Size(400, 200)), _
                           GraphicsUnit.Pixel)
             rdc.Dispose()
@@ -435,10 +435,10 @@ Partial Public Class Form1
 
             rdc = Graphics.FromImage(CanvasWork)
 
-            ' Held at full 400x200 for counts 81..140. The picture is centred across the B270-wide
-            ' area that starts at WG, and down the B480 height.
+            ' Held at full 400x200 for counts 81..140. The picture is centred across the B640-wide
+            ' area that starts at WG, and down the B720 height.
             rdc.DrawImage(Img, _
-                          New Rectangle(New Point(CInt((B270 - 400) / 2 + WG), CInt((B480 - 200) / 2)), New Size(400, 200)), _
+                          New Rectangle(New Point(CInt((B640 - 400) / 2 + WG), CInt((B720 - 200) / 2)), New Size(400, 200)), _
                           New Rectangle(New Point(0, 0), New Size(400, 200)), _
                           GraphicsUnit.Pixel)
             rdc.Dispose()
@@ -452,7 +452,7 @@ Partial Public Class Form1
             ' Shrinks by 10x5 pixels per frame, from 400x200 at count 141 to 10x5 at 180. The
             ' top-left moves in by half the shrink to keep the same centre.
             rdc.DrawImage(Img, _
-                          New Rectangle(New Point(CInt((B270 - 400) / 2 + WG + 5 * (ch_GameOver_Scnt - 141)), CInt((B480 - 200) / 2 + 2.5 * (ch_GameOver_Scnt - 141))), New Size(400 - 10 * (ch_GameOver_Scnt - 141), 200 - 5 * (ch_GameOver_Scnt - 141))), _
+                          New Rectangle(New Point(CInt((B640 - 400) / 2 + WG + 5 * (ch_GameOver_Scnt - 141)), CInt((B720 - 200) / 2 + 2.5 * (ch_GameOver_Scnt - 141))), New Size(400 - 10 * (ch_GameOver_Scnt - 141), 200 - 5 * (ch_GameOver_Scnt - 141))), _
                           New Rectangle(New Point(0, 0), New Size(400, 200)), _
                           GraphicsUnit.Pixel)
             rdc.Dispose()

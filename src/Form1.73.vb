@@ -317,12 +317,11 @@ Partial Public Class Form1
 			' the start position. Entering the 2100..3100 range without passing 2099 draws from
 			' whatever Py was left at.
 			If m_GameTime = 2099 Then
-				' CInt rounds half to even when B270 is odd. For example, B270 = 271 gives 135.5,
-				' which rounds to 136.
-				ch_StaffRoll1_1_Px = CInt(B270 / 2 - 250 + WG)
-				' Py starts 100 px below B480. It rises 4 px per frame over 1001 frames, so the
-				' last frame draws at Py = B480 - 3900, with the final line at B480 - 1980.
-				ch_StaffRoll1_1_Py = B480 + 100
+				' With B640 = 640 this is 70 + WG.
+				ch_StaffRoll1_1_Px = CInt(B640 / 2 - 250 + WG)
+				' Py starts 100 px below B720. It rises 4 px per frame over 1001 frames, so the
+				' last frame draws at Py = B720 - 3900, with the final line at B720 - 1980.
+				ch_StaffRoll1_1_Py = B720 + 100
 				ch_StaffRoll1_1_Dx = 0
 				ch_StaffRoll1_1_Dy = 0
 			End If
@@ -349,10 +348,10 @@ Partial Public Class Form1
 			Dim R1 As Integer, R2 As Integer, R3 As Integer, R4 As Integer
 			' The layer slides in 3 px per frame from 600 px right of its resting place. At frame
 			' 400 it is still 3 px right, and frame 401 places it at rest.
-			R1 = CInt((B270 - 360) / 2 + WG + 200 + 600 - 3 * (m_GameTime - 201))
-			' The 800 px height is centred on B480, then shifted 200 px down. CInt rounds half to
-			' even when B480 is odd.
-			R2 = CInt((B480 - 800) / 2 + 200)
+			R1 = CInt((B640 - 360) / 2 + WG + 200 + 600 - 3 * (m_GameTime - 201))
+			' The 800 px height is centred on B720, then shifted 200 px down. CInt rounds half to
+			' even when B720 is odd.
+			R2 = CInt((B720 - 800) / 2 + 200)
 			R3 = 360 : R4 = 800
 			' The source rectangle takes the top-left 360x800 region of Img and draws it at 1:1
 			' scale.
@@ -360,8 +359,8 @@ Partial Public Class Form1
 		End If
 		If m_GameTime >= 401 And m_GameTime <= 1200 Then
 			Dim R1 As Integer, R2 As Integer, R3 As Integer, R4 As Integer
-			R1 = CInt((B270 - 360) / 2 + WG + 200)
-			R2 = CInt((B480 - 800) / 2 + 200)
+			R1 = CInt((B640 - 360) / 2 + WG + 200)
+			R2 = CInt((B720 - 800) / 2 + 200)
 			R3 = 360 : R4 = 800
 			g_Base.DrawImage(Img, New Rectangle(New Point(R1, R2), New System.Drawing.Size(R3, R4)), New Rectangle(0, 0, 360, 800), GraphicsUnit.Pixel)
 		End If
@@ -369,8 +368,8 @@ Partial Public Class Form1
 			Dim R1 As Integer, R2 As Integer, R3 As Integer, R4 As Integer
 			' From frame 1201 the layer slides left 3 px per frame, reaching 1197 px by frame
 			' 1600. After that it is not drawn.
-			R1 = CInt((B270 - 360) / 2 + WG + 200 - 3 * (m_GameTime - 1201))
-			R2 = CInt((B480 - 800) / 2 + 200)
+			R1 = CInt((B640 - 360) / 2 + WG + 200 - 3 * (m_GameTime - 1201))
+			R2 = CInt((B720 - 800) / 2 + 200)
 			R3 = 360 : R4 = 800
 			g_Base.DrawImage(Img, New Rectangle(New Point(R1, R2), New System.Drawing.Size(R3, R4)), New Rectangle(0, 0, 360, 800), GraphicsUnit.Pixel)
 		End If

@@ -210,13 +210,13 @@ Partial Public Class Form1
             g_Base.DrawImage(PicText_StageNo_1_1.Image, New Rectangle(New Point(320 + WG - 3 * (m_GameTime - 461), 360 - (m_GameTime - 461)), New Size(6 * (m_GameTime - 461), 2 * (m_GameTime - 461))), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
         End If
         If m_GameTime >= 501 And m_GameTime <= 570 Then
-            ' This hold is centred on (B270/2 + WG, B480/2). It lines up with the grow and shrink
-            ' phases only when B270 is 640 and B480 is 720.
-            g_Base.DrawImage(PicText_StageNo_1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + WG, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
+            ' This hold is centred on (B640/2 + WG, B720/2). It lines up with the grow and shrink
+            ' phases only when B640 is 640 and B720 is 720.
+            g_Base.DrawImage(PicText_StageNo_1_1.Image, New Rectangle(New Point((B640 - 240) / 2 + WG, (B720 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
         End If
         If m_GameTime >= 571 And m_GameTime <= 610 Then
             ' The image shrinks toward the same centre, from 240 by 80 down to 6 by 2 at tick 610.
-            g_Base.DrawImage(PicText_StageNo_1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + WG + 3 * (m_GameTime - 571), (B480 - 80) / 2 + (m_GameTime - 571)), New Size(240 - 6 * (m_GameTime - 571), 80 - 2 * (m_GameTime - 571))), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
+            g_Base.DrawImage(PicText_StageNo_1_1.Image, New Rectangle(New Point((B640 - 240) / 2 + WG + 3 * (m_GameTime - 571), (B720 - 80) / 2 + (m_GameTime - 571)), New Size(240 - 6 * (m_GameTime - 571), 80 - 2 * (m_GameTime - 571))), New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
         End If
         g_Base.Dispose()
     End Sub

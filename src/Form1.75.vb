@@ -97,7 +97,7 @@ Partial Public Class Form1
 
         Dim BFont4 As New Font("Geneva", 10, FontStyle.Bold)
         Dim BBrush4 As New SolidBrush(Cl1)
-        Dim BPoint4 As New Point(20 + S_WG, B480 - 70)
+        Dim BPoint4 As New Point(20 + S_WG, B720 - 70)
 
         ' Str puts a space before a non-negative number, so 5 reads as "SHOT :  5".
         g_Base.DrawString("SHOT : " + Str(ch_Jiki1_1_Shot1_1_Py_St), BFont4, BBrush4, BPoint4)
@@ -109,18 +109,18 @@ Partial Public Class Form1
         Dim GPen6 As New Pen(Cl1, 16)
         '直線
         If ch_Jiki1_1_Shot1_1_Py_St >= 0 And ch_Jiki1_1_Shot1_1_Py_St <= 30 Then
-            g_Base.DrawLine(GPen6, 20 + S_WG, B480 - 40, 20 + S_WG + 6 * ch_Jiki1_1_Shot1_1_Py_St, B480 - 40)
+            g_Base.DrawLine(GPen6, 20 + S_WG, B720 - 40, 20 + S_WG + 6 * ch_Jiki1_1_Shot1_1_Py_St, B720 - 40)
         End If
         '直線
         If ch_Jiki1_1_Shot1_1_Py_St >= 31 And ch_Jiki1_1_Shot1_1_Py_St <= 60 Then
-            g_Base.DrawLine(GPen6, 20 + S_WG, B480 - 40, 20 + S_WG + 180 - 6 * (ch_Jiki1_1_Shot1_1_Py_St - 31), B480 - 40)
+            g_Base.DrawLine(GPen6, 20 + S_WG, B720 - 40, 20 + S_WG + 180 - 6 * (ch_Jiki1_1_Shot1_1_Py_St - 31), B720 - 40)
         End If
         GPen6.Dispose()
 
 
         Dim BFont5 As New Font("Geneva", 12, FontStyle.Bold)
         Dim BBrush5 As New SolidBrush(Cl1)
-        Dim BPoint5 As New Point(420 + S_WG, B480 - 70)
+        Dim BPoint5 As New Point(420 + S_WG, B720 - 70)
 
         Dim GPen7 As New Pen(Cl1, 16)
 
@@ -132,11 +132,11 @@ Partial Public Class Form1
             g_Base.DrawString("BAKUHATU", BFont5, BBrush5, BPoint5)
             '直線
             If ch_Teki1_1_BonBon_Cnt(i) >= 0 And ch_Teki1_1_BonBon_Cnt(i) <= 10 Then
-                g_Base.DrawLine(GPen7, 420 + S_WG, B480 - 40, 420 + S_WG + 18 * ch_Teki1_1_BonBon_Cnt(i), B480 - 40)
+                g_Base.DrawLine(GPen7, 420 + S_WG, B720 - 40, 420 + S_WG + 18 * ch_Teki1_1_BonBon_Cnt(i), B720 - 40)
             End If
             '直線
             If ch_Teki1_1_BonBon_Cnt(i) >= 11 And ch_Teki1_1_BonBon_Cnt(i) <= 20 Then
-                g_Base.DrawLine(GPen7, 420 + S_WG, B480 - 40, 420 + S_WG + 180 - 18 * (ch_Teki1_1_BonBon_Cnt(i) - 11), B480 - 40)
+                g_Base.DrawLine(GPen7, 420 + S_WG, B720 - 40, 420 + S_WG + 180 - 18 * (ch_Teki1_1_BonBon_Cnt(i) - 11), B720 - 40)
             End If
         Next i
         GPen7.Dispose()
@@ -416,18 +416,18 @@ Partial Public Class Form1
                 g_Base.DrawImage(PicJikiSelect00.Image, WG + 320 - 16 * (m_GameTime - 1), 360 - 18 * (m_GameTime - 1), 32 * (m_GameTime - 1), 36 * (m_GameTime - 1))
 
             End If
-            ' From 21 to 180 the image is held at B270 x B480.
+            ' From 21 to 180 the image is held at B640 x B720.
             If (m_GameTime >= 21 And m_GameTime <= 180) Then
 
-                g_Base.DrawImage(PicJikiSelect00.Image, WG + 0 + 0, 0 + 0, B270 + 0, B480 + 0)
+                g_Base.DrawImage(PicJikiSelect00.Image, WG + 0 + 0, 0 + 0, B640 + 0, B720 + 0)
 
             End If
             ' Shrink phase. The left edge moves in 32 px and the top 18 px per tick, while the
-            ' width loses 64 px and the height 36 px, so the centre stays at (WG + B270 / 2, B480
+            ' width loses 64 px and the height 36 px, so the centre stays at (WG + B640 / 2, B720
             ' / 2).
             If (m_GameTime >= 181 And m_GameTime <= 200) Then
 
-                g_Base.DrawImage(PicJikiSelect00.Image, WG + 32 * (m_GameTime - 181), 18 * (m_GameTime - 181), B270 - 64 * (m_GameTime - 181), B480 - 36 * (m_GameTime - 181))
+                g_Base.DrawImage(PicJikiSelect00.Image, WG + 32 * (m_GameTime - 181), 18 * (m_GameTime - 181), B640 - 64 * (m_GameTime - 181), B720 - 36 * (m_GameTime - 181))
 
             End If
             ' The 84x30 cursor appears only while the image is fully shown, at a fixed spot for

@@ -10,10 +10,10 @@ Partial Public Class Form1
 
         If m_GameTime >= -599 And m_GameTime <= 0 Then
             If m_GameTime >= -599 And m_GameTime <= -300 Then
-                g_Base.DrawImage(PicGameSelect0_0.Image, WG, 0, B270, B480)
+                g_Base.DrawImage(PicGameSelect0_0.Image, WG, 0, B640, B720)
             End If
             If m_GameTime >= -299 And m_GameTime <= 0 Then
-                g_Base.DrawImage(PicGameSelect0_1.Image, WG, 0, B270, B480)
+                g_Base.DrawImage(PicGameSelect0_1.Image, WG, 0, B640, B720)
             End If
             If m_Boss_Game_On = 0 Then
                 g_Base.DrawImage(PicGameSelect0_2.Image, WG + 337, 573, 58, 46)
@@ -33,10 +33,10 @@ Partial Public Class Form1
         Dim g_Base As Graphics = Graphics.FromImage(CanvasWork)
 
         If m_GameTime >= -799 And m_GameTime <= -700 Then
-            g_Base.DrawImage(PicPlay_Text_0_0.Image, WG, 0, B270, B480)
+            g_Base.DrawImage(PicPlay_Text_0_0.Image, WG, 0, B640, B720)
         End If
         If m_GameTime >= -699 And m_GameTime <= -600 Then
-            g_Base.DrawImage(PicPlay_Text_0_1.Image, WG, 0, B270, B480)
+            g_Base.DrawImage(PicPlay_Text_0_1.Image, WG, 0, B640, B720)
         End If
 
         g_Base.Dispose()
@@ -49,10 +49,10 @@ Partial Public Class Form1
         Dim g_Base As Graphics = Graphics.FromImage(CanvasWork)
 
         If m_GameTime >= -999 And m_GameTime <= -900 Then
-            g_Base.DrawImage(PicStart_Text_0_0.Image, WG, 0, B270, B480)
+            g_Base.DrawImage(PicStart_Text_0_0.Image, WG, 0, B640, B720)
         End If
         If m_GameTime >= -899 And m_GameTime <= -800 Then
-            g_Base.DrawImage(PicStart_Text_0_1.Image, WG, 0, B270, B480)
+            g_Base.DrawImage(PicStart_Text_0_1.Image, WG, 0, B640, B720)
         End If
 
         g_Base.Dispose()
@@ -66,7 +66,7 @@ Partial Public Class Form1
         Dim g_Base As Graphics = Graphics.FromImage(CanvasWork)
 
         If m_GameTime >= -1200 And m_GameTime <= -1000 Then
-            g_Base.FillRectangle(Brushes.Black, 0, 0, B1280, B480)
+            g_Base.FillRectangle(Brushes.Black, 0, 0, B1280, B720)
         End If
         If m_GameTime >= -1200 And m_GameTime <= -1164 Then
             Dim matrix1 As New Drawing2D.Matrix
@@ -79,29 +79,29 @@ Partial Public Class Form1
                 ' image stays centred horizontally. y grows by 10 and the height shrinks by 20 for
                 ' the same reason. At k = 36, x = 318.6, y = 0, and the width and height have
                 ' shrunk by 637.2 and 720.
-                .DrawImage(Img00, CInt(0 + 8.85 * (m_GameTime + 1200)), CInt(-360 + 10 * (m_GameTime + 1200)), CInt(B1280 - 17.7 * (m_GameTime + 1200)), B480 * 2 - 20 * (m_GameTime + 1200))
+                .DrawImage(Img00, CInt(0 + 8.85 * (m_GameTime + 1200)), CInt(-360 + 10 * (m_GameTime + 1200)), CInt(B1280 - 17.7 * (m_GameTime + 1200)), B720 * 2 - 20 * (m_GameTime + 1200))
                 .Dispose()
             End With
             matrix1.Dispose()
         End If
         ' After the spin, the title is drawn still in the centre strip until -1000.
         If m_GameTime >= -1163 And m_GameTime <= -1000 Then
-            g_Base.DrawImage(Img00, WG, 0, B270, B480)
+            g_Base.DrawImage(Img00, WG, 0, B640, B720)
         End If
 
         g_Base.Dispose()
     End Sub
 
     ''' <summary>
-    ''' Copies only the left strip and the right strip (starting at WG + B270) from the wallpaper,
+    ''' Copies only the left strip and the right strip (starting at WG + B640) from the wallpaper,
     ''' leaving the centre play strip as drawn. The source and target rectangles are the same, so
     ''' nothing is scaled.
     ''' </summary>
     Private Sub DisplayTitle00_Kabegami00(ByVal CanvasWork As Bitmap, ByVal Img00 As Image)
         Dim g_Base As Graphics = Graphics.FromImage(CanvasWork)
 
-        g_Base.DrawImage(Img00, New Rectangle(New Point(0, 0), New Size(WG, B480)), New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
-        g_Base.DrawImage(Img00, New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+        g_Base.DrawImage(Img00, New Rectangle(New Point(0, 0), New Size(WG, B720)), New Rectangle(New Point(0, 0), New Size(WG, B720)), GraphicsUnit.Pixel)
+        g_Base.DrawImage(Img00, New Rectangle(New Point(WG + B640, 0), New Size(WG, B720)), New Rectangle(New Point(WG + B640, 0), New Size(WG, B720)), GraphicsUnit.Pixel)
 
         g_Base.Dispose()
     End Sub
@@ -115,8 +115,8 @@ Partial Public Class Form1
             If m_Kabegami00_On = 1 Then
                 DisplayTitle00_Kabegami00(CanvasWork, PicKabegami00.Image)
             Else
-                g_Base.FillRectangle(Brushes.Black, 0, 0, 320, B480)
-                g_Base.FillRectangle(Brushes.Black, 960, 0, 320, B480)
+                g_Base.FillRectangle(Brushes.Black, 0, 0, 320, B720)
+                g_Base.FillRectangle(Brushes.Black, 960, 0, 320, B720)
             End If
         End If
 

@@ -291,12 +291,12 @@ Partial Public Class Form1
                 If ch_Jiki1_1_Bakuhatuen1_1_0_dy(i) = 0 Then
                     ch_Jiki1_1_Bakuhatuen1_1_0_dy(i) = -20
                 End If
-                ' The x range is -130 to B270 + 2 × WG + 130. The y range is -100 to B480 + 100.
+                ' The x range is -130 to B640 + 2 × WG + 130. The y range is -100 to B720 + 100.
                 ' Outside these the particle is parked again.
                 If (ch_Jiki1_1_Bakuhatuen1_1_0_x(i) <= -130 Or
-                ch_Jiki1_1_Bakuhatuen1_1_0_x(i) >= B270 + WG * 2 + 130 Or
+                ch_Jiki1_1_Bakuhatuen1_1_0_x(i) >= B640 + WG * 2 + 130 Or
                 ch_Jiki1_1_Bakuhatuen1_1_0_y(i) <= -100 Or
-                ch_Jiki1_1_Bakuhatuen1_1_0_y(i) >= B480 + 100) Then
+                ch_Jiki1_1_Bakuhatuen1_1_0_y(i) >= B720 + 100) Then
                     ch_Jiki1_1_Bakuhatuen1_1_0_x(i) = -2550
                     ch_Jiki1_1_Bakuhatuen1_1_0_y(i) = -3550
                     ch_Jiki1_1_Bakuhatuen1_1_0_active(i) = 0
@@ -381,9 +381,8 @@ Partial Public Class Form1
     Sub PutTeki1_1_Damy()
         If m_Back_No = 1 Or m_Back_No = 2 Or m_Back_No = 4 Then
             If ch_Teki1_1_Damy_Active = 0 Then
-                ' B270 / 2 is a Double, and CInt rounds halves to even. For B270 = 271 and WG = 0
-                ' the result is 136.
-                ch_Teki1_1_Damy_Px = CInt(B270 / 2 + WG)
+                ' With B640 = 640 this is 320 + WG.
+                ch_Teki1_1_Damy_Px = CInt(B640 / 2 + WG)
                 ' It starts 600 px above the top and moves 2 px per frame on each axis.
                 ch_Teki1_1_Damy_Py = -600
                 ch_Teki1_1_Damy_Dx = 2

@@ -47,8 +47,8 @@ Partial Public Class Form1
                 ' Drops the anchor once it is 100 left of WG, 70 past the right edge, or 800 above
                 ' or below the field. The 800 margin is larger than the 310 radius, so the parts
                 ' can leave view before the anchor is freed.
-                If ch_Teki1_1_Damy_Px <= WG - 100 Or ch_Teki1_1_Damy_Px >= WG + B270 + 70 Or _
-                    ch_Teki1_1_Damy_Py <= -800 Or ch_Teki1_1_Damy_Py >= B480 + 800 Then
+                If ch_Teki1_1_Damy_Px <= WG - 100 Or ch_Teki1_1_Damy_Px >= WG + B640 + 70 Or _
+                    ch_Teki1_1_Damy_Py <= -800 Or ch_Teki1_1_Damy_Py >= B720 + 800 Then
                     ' (-5000, 5000) lies outside every bound. Parts keep their last positions and
                     ' are not switched off here.
                     ch_Teki1_1_Damy_Px = -5000
@@ -80,8 +80,8 @@ Partial Public Class Form1
                     ch_Teki1_1_Py(30) = ch_Teki1_1_Damy_Py + 310 * Math.Sin((240 + 2 * m_GameTime) * Math.PI / 180)
                 End If
 
-                If ch_Teki1_1_Damy_Px <= WG - 100 Or ch_Teki1_1_Damy_Px >= WG + B270 + 70 Or _
-                    ch_Teki1_1_Damy_Py <= -800 Or ch_Teki1_1_Damy_Py >= B480 + 800 Then
+                If ch_Teki1_1_Damy_Px <= WG - 100 Or ch_Teki1_1_Damy_Px >= WG + B640 + 70 Or _
+                    ch_Teki1_1_Damy_Py <= -800 Or ch_Teki1_1_Damy_Py >= B720 + 800 Then
                     ch_Teki1_1_Damy_Px = -5000
                     ch_Teki1_1_Damy_Py = 5000
                     ch_Teki1_1_Damy_Active = 0
@@ -110,8 +110,8 @@ Partial Public Class Form1
     Private Sub PutTeki1_1_Damy0_1()
         If m_Back_No = 2 Then
             If ch_Teki1_1_Damy0_1_Active = 0 Then
-                ch_Teki1_1_Damy0_1_Px = B270 / 2 + WG
-                ' Starting at -600 with Dy = 2, the anchor lasts (B480 + 1400) / 2 calls before
+                ch_Teki1_1_Damy0_1_Px = B640 / 2 + WG
+                ' Starting at -600 with Dy = 2, the anchor lasts (B720 + 1400) / 2 calls before
                 ' the lower bound frees it.
                 ch_Teki1_1_Damy0_1_Py = -600
                 ch_Teki1_1_Damy0_1_Dx = 2
@@ -147,8 +147,8 @@ Partial Public Class Form1
 
                 ' Same bounds as the other anchors, so every anchor has the same lifetime for the
                 ' same start point and speed.
-                If ch_Teki1_1_Damy0_1_Px <= WG - 100 Or ch_Teki1_1_Damy0_1_Px >= WG + B270 + 70 Or _
-                    ch_Teki1_1_Damy0_1_Py <= -800 Or ch_Teki1_1_Damy0_1_Py >= B480 + 800 Then
+                If ch_Teki1_1_Damy0_1_Px <= WG - 100 Or ch_Teki1_1_Damy0_1_Px >= WG + B640 + 70 Or _
+                    ch_Teki1_1_Damy0_1_Py <= -800 Or ch_Teki1_1_Damy0_1_Py >= B720 + 800 Then
                     ch_Teki1_1_Damy0_1_Px = -5000
                     ch_Teki1_1_Damy0_1_Py = 5000
                     ch_Teki1_1_Damy0_1_Active = 0
@@ -173,7 +173,7 @@ Partial Public Class Form1
     Private Sub PutTeki1_1_Robo_Damy0_0()
         If m_Back_No = 2 Then
             If ch_Teki1_1_Robo_Damy0_0_Active = 0 Then
-                ch_Teki1_1_Robo_Damy0_0_Px = B270 / 2 + WG
+                ch_Teki1_1_Robo_Damy0_0_Px = B640 / 2 + WG
                 ch_Teki1_1_Robo_Damy0_0_Py = -600
                 ch_Teki1_1_Robo_Damy0_0_Dx = 2
                 ch_Teki1_1_Robo_Damy0_0_Dy = 2
@@ -201,8 +201,8 @@ Partial Public Class Form1
                 End If
 
 
-                If ch_Teki1_1_Robo_Damy0_0_Px <= WG - 100 Or ch_Teki1_1_Robo_Damy0_0_Px >= WG + B270 + 70 Or _
-                    ch_Teki1_1_Robo_Damy0_0_Py <= -800 Or ch_Teki1_1_Robo_Damy0_0_Py >= B480 + 800 Then
+                If ch_Teki1_1_Robo_Damy0_0_Px <= WG - 100 Or ch_Teki1_1_Robo_Damy0_0_Px >= WG + B640 + 70 Or _
+                    ch_Teki1_1_Robo_Damy0_0_Py <= -800 Or ch_Teki1_1_Robo_Damy0_0_Py >= B720 + 800 Then
                     ch_Teki1_1_Robo_Damy0_0_Px = -5000
                     ch_Teki1_1_Robo_Damy0_0_Py = 5000
                     ch_Teki1_1_Robo_Damy0_0_Active = 0
@@ -223,7 +223,7 @@ Partial Public Class Form1
     Private Sub PutTeki1_1_Robo_Damy1_0()
         If m_Back_No = 2 Then
             If ch_Teki1_1_Robo_Damy1_0_Active = 0 Then
-                ch_Teki1_1_Robo_Damy1_0_Px = B270 / 2 + WG
+                ch_Teki1_1_Robo_Damy1_0_Px = B640 / 2 + WG
                 ch_Teki1_1_Robo_Damy1_0_Py = -600
                 ch_Teki1_1_Robo_Damy1_0_Dx = 2
                 ch_Teki1_1_Robo_Damy1_0_Dy = 2
@@ -250,8 +250,8 @@ Partial Public Class Form1
                     ch_Teki1_1_Py(45) = ch_Teki1_1_Robo_Damy1_0_Py + 310 * Math.Sin((180 - 2 * m_GameTime) * Math.PI / 180)
                 End If
 
-                If ch_Teki1_1_Robo_Damy1_0_Px <= WG - 100 Or ch_Teki1_1_Robo_Damy1_0_Px >= WG + B270 + 70 Or _
-                    ch_Teki1_1_Robo_Damy1_0_Py <= -800 Or ch_Teki1_1_Robo_Damy1_0_Py >= B480 + 800 Then
+                If ch_Teki1_1_Robo_Damy1_0_Px <= WG - 100 Or ch_Teki1_1_Robo_Damy1_0_Px >= WG + B640 + 70 Or _
+                    ch_Teki1_1_Robo_Damy1_0_Py <= -800 Or ch_Teki1_1_Robo_Damy1_0_Py >= B720 + 800 Then
                     ch_Teki1_1_Robo_Damy1_0_Px = -5000
                     ch_Teki1_1_Robo_Damy1_0_Py = 5000
                     ch_Teki1_1_Robo_Damy1_0_Active = 0
@@ -273,7 +273,7 @@ Partial Public Class Form1
         ' Only stage 3 arms this anchor.
         If m_Back_No = 3 Then
             If ch_Teki1_1_Robo_Damy2_0_Active = 0 Then
-                ch_Teki1_1_Robo_Damy2_0_Px = B270 / 2 + WG
+                ch_Teki1_1_Robo_Damy2_0_Px = B640 / 2 + WG
                 ch_Teki1_1_Robo_Damy2_0_Py = -600
                 ch_Teki1_1_Robo_Damy2_0_Dx = 2
                 ch_Teki1_1_Robo_Damy2_0_Dy = 2
@@ -310,8 +310,8 @@ Partial Public Class Form1
                     ch_Teki1_1_Py(40) = ch_Teki1_1_Robo_Damy2_0_Py + 330 * Math.Sin((270 - 2 * m_GameTime) * Math.PI / 180)
                 End If
 
-                If ch_Teki1_1_Robo_Damy2_0_Px <= WG - 100 Or ch_Teki1_1_Robo_Damy2_0_Px >= WG + B270 + 70 Or _
-                    ch_Teki1_1_Robo_Damy2_0_Py <= -800 Or ch_Teki1_1_Robo_Damy2_0_Py >= B480 + 800 Then
+                If ch_Teki1_1_Robo_Damy2_0_Px <= WG - 100 Or ch_Teki1_1_Robo_Damy2_0_Px >= WG + B640 + 70 Or _
+                    ch_Teki1_1_Robo_Damy2_0_Py <= -800 Or ch_Teki1_1_Robo_Damy2_0_Py >= B720 + 800 Then
                     ch_Teki1_1_Robo_Damy2_0_Px = -5000
                     ch_Teki1_1_Robo_Damy2_0_Py = 5000
                     ch_Teki1_1_Robo_Damy2_0_Active = 0
@@ -334,7 +334,7 @@ Partial Public Class Form1
         For i = 0 To 64
             ' The parked x matches InitTeki1_1p, so a slot looks the same whether reset here or
             ' one at a time.
-            ch_Teki1_1_Px(i) = (B270 - 30) / 2 + WG
+            ch_Teki1_1_Px(i) = (B640 - 30) / 2 + WG
             ' Parked far above the field so an idle slot is never seen.
             ch_Teki1_1_Py(i) = -8550
             ch_Teki1_1_Dx(i) = 0
@@ -400,7 +400,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub InitTeki1_1p(ByVal ti1_1 As Integer)
 
-        ch_Teki1_1_Px(ti1_1) = (B270 - 30) / 2 + WG
+        ch_Teki1_1_Px(ti1_1) = (B640 - 30) / 2 + WG
         ch_Teki1_1_Py(ti1_1) = -8550
         ch_Teki1_1_Dx(ti1_1) = 0
         ch_Teki1_1_Dy(ti1_1) = 0
