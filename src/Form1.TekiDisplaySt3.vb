@@ -50,16 +50,16 @@ Partial Public Class Form1
 
                 'タワー先端左右に稼働
                 '****************★★★★★★★★★★★★タワー稼働
-                Dim imageAttributes_L As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                Dim matrix_L As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' The angle is in degrees, 1.5 per step of Rt1_10. The pivot (Px+15, Py+15) is the
                 ' centre of the 50x60 body drawn at (Px-10, Py-15), so the tower tip turns in
                 ' place.
-                imageAttributes_L.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) + 15, ch_Teki1_1_Py(I) + 15))
+                matrix_L.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) + 15, ch_Teki1_1_Py(I) + 15))
                 Dim g_L As Graphics = Graphics.FromImage(CanvasWork)
                 ' Every later draw on g_L, including the flame below, uses this rotation, so the
                 ' flame turns with the tower tip.
-                g_L.Transform = imageAttributes_L 'Matrix
-                imageAttributes_L.Dispose()
+                g_L.Transform = matrix_L 'Matrix
+                matrix_L.Dispose()
                 g_L.DrawImage(PicSt3_Huch_0_3.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15 - 0, 50, 60)
 
                 'ファイヤーパック
@@ -97,13 +97,13 @@ Partial Public Class Form1
 
                 'タワー先端左右に稼働
                 '****************★★★★★★★★★★★★タワー稼働
-                Dim imageAttributes_L As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                Dim matrix_L As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' Same as slots 0 to 4 except for the negated angle, so the two groups swing in
                 ' mirror.
-                imageAttributes_L.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) + 15, ch_Teki1_1_Py(I) + 15))
+                matrix_L.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) + 15, ch_Teki1_1_Py(I) + 15))
                 Dim g_L As Graphics = Graphics.FromImage(CanvasWork)
-                g_L.Transform = imageAttributes_L 'Matrix
-                imageAttributes_L.Dispose()
+                g_L.Transform = matrix_L 'Matrix
+                matrix_L.Dispose()
                 g_L.DrawImage(PicSt3_Huch_0_3.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15 - 0, 50, 60)
 
                 'ファイヤーパック
@@ -153,14 +153,14 @@ Partial Public Class Form1
 
                 'チェーンキャノン　オプション
                 '************************
-                Dim imageAttributesChL As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                Dim matrixChL As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' The left barrel opens 50 degrees at Rt1_2 = 0 and is straight at Rt1_2 = 10. The
                 ' right barrel uses the negated angle, so the pair fan out symmetrically. The
                 ' pivot (Px+5, Py+31) is the top centre of the 20-px strip drawn at Px-5.
-                imageAttributesChL.RotateAt(50 - 5 * ch_Teki1_1_Rt1_2(I), New Point(ch_Teki1_1_Px(I) - 5 + 10, ch_Teki1_1_Py(I) - 15 + 46))
+                matrixChL.RotateAt(50 - 5 * ch_Teki1_1_Rt1_2(I), New Point(ch_Teki1_1_Px(I) - 5 + 10, ch_Teki1_1_Py(I) - 15 + 46))
                 Dim gChL As Graphics = Graphics.FromImage(CanvasWork)
-                gChL.Transform = imageAttributesChL 'Matrix
-                imageAttributesChL.Dispose()
+                gChL.Transform = matrixChL 'Matrix
+                matrixChL.Dispose()
                 ' The left barrel draws the 20x76 strip at x 0 of PicSt3_Hou0_1, and the right
                 ' barrel the strip at x 20. That image holds both halves side by side, and each
                 ' half turns on its own transform.
@@ -174,12 +174,12 @@ Partial Public Class Form1
 
                 'チェーンキャノン　オプション
                 '************************
-                Dim imageAttributesChR As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                Dim matrixChR As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' The pivot at Px+25 is the top centre of the right strip drawn at Px+15.
-                imageAttributesChR.RotateAt(-50 + 5 * ch_Teki1_1_Rt1_2(I), New Point(ch_Teki1_1_Px(I) - 5 + 20 + 10, ch_Teki1_1_Py(I) - 15 + 46))
+                matrixChR.RotateAt(-50 + 5 * ch_Teki1_1_Rt1_2(I), New Point(ch_Teki1_1_Px(I) - 5 + 20 + 10, ch_Teki1_1_Py(I) - 15 + 46))
                 Dim gChR As Graphics = Graphics.FromImage(CanvasWork)
-                gChR.Transform = imageAttributesChR 'Matrix
-                imageAttributesChR.Dispose()
+                gChR.Transform = matrixChR 'Matrix
+                matrixChR.Dispose()
                 If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                     'ミサイル同調ON
                     gChR.DrawImage(PicSt3_Hou0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) - 5 + 20, ch_Teki1_1_Py(I) - 15 + 46 - Rnd.Next(12)), New Size(20, 76)), New Rectangle(New Point(20, 0), New Size(20, 76)), GraphicsUnit.Pixel)
@@ -224,13 +224,13 @@ Partial Public Class Form1
 
                 'ミサイル左　本体　追加部分　10_0
                 '****************★★★★★★★★★★★★
-                Dim imageAttributes_PicHou1_0 As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                Dim matrix_PicHou1_0 As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' Same fan-out as the chain cannon at 125, but on 20x100 strips pivoting at their
                 ' top centre (Px+5, Py+21). The right strip at 195 pivots at Px+25.
-                imageAttributes_PicHou1_0.RotateAt(50 - 5 * ch_Teki1_1_Rt1_2(I), New Point(ch_Teki1_1_Px(I) - 5 + 10, ch_Teki1_1_Py(I) - 15 + 36))
+                matrix_PicHou1_0.RotateAt(50 - 5 * ch_Teki1_1_Rt1_2(I), New Point(ch_Teki1_1_Px(I) - 5 + 10, ch_Teki1_1_Py(I) - 15 + 36))
                 Dim g_PicHou1_0 As Graphics = Graphics.FromImage(CanvasWork)
-                g_PicHou1_0.Transform = imageAttributes_PicHou1_0 'Matrix
-                imageAttributes_PicHou1_0.Dispose()
+                g_PicHou1_0.Transform = matrix_PicHou1_0 'Matrix
+                matrix_PicHou1_0.Dispose()
                 'ミサイル同調ON
                 If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                     g_PicHou1_0.DrawImage(PicSt3_Hou2_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) - 5, ch_Teki1_1_Py(I) - 15 + 36 - Rnd.Next(12)), New Size(20, 100)), New Rectangle(New Point(0, 0), New Size(20, 100)), GraphicsUnit.Pixel)
@@ -241,11 +241,11 @@ Partial Public Class Form1
 
                 'ミサイル右本体　追加部分　10_0
                 '****************★★★★★★★★★★★★★★★★★★
-                Dim imageAttributes_PicHou1_0_R As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
-                imageAttributes_PicHou1_0_R.RotateAt(-50 + 5 * ch_Teki1_1_Rt1_2(I), New Point(ch_Teki1_1_Px(I) - 5 + 20 + 10, ch_Teki1_1_Py(I) - 15 + 36))
+                Dim matrix_PicHou1_0_R As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                matrix_PicHou1_0_R.RotateAt(-50 + 5 * ch_Teki1_1_Rt1_2(I), New Point(ch_Teki1_1_Px(I) - 5 + 20 + 10, ch_Teki1_1_Py(I) - 15 + 36))
                 Dim g_PicHou1_0_R As Graphics = Graphics.FromImage(CanvasWork)
-                g_PicHou1_0_R.Transform = imageAttributes_PicHou1_0_R 'Matrix
-                imageAttributes_PicHou1_0_R.Dispose()
+                g_PicHou1_0_R.Transform = matrix_PicHou1_0_R 'Matrix
+                matrix_PicHou1_0_R.Dispose()
                 'ミサイル同調ON
                 If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
 
@@ -289,13 +289,13 @@ Partial Public Class Form1
 
                 '自走式発射台　キャタピラ回転
                 '****************★★★★★★★★★★★★★★★★★★★★★★
-                Dim imageAttributes_HouDai0_1 As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                Dim matrix_HouDai0_1 As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' (Px+15, Py+15) is the middle of the 50x60 crawler image at (Px-10, Py-15). The
                 ' exhaust and flame drawn on this graphics turn with it.
-                imageAttributes_HouDai0_1.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) + 15, ch_Teki1_1_Py(I) + 15))
+                matrix_HouDai0_1.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) + 15, ch_Teki1_1_Py(I) + 15))
                 Dim g_HouDai0_1 As Graphics = Graphics.FromImage(CanvasWork)
-                g_HouDai0_1.Transform = imageAttributes_HouDai0_1 'Matrix
-                imageAttributes_HouDai0_1.Dispose()
+                g_HouDai0_1.Transform = matrix_HouDai0_1 'Matrix
+                matrix_HouDai0_1.Dispose()
                 '自走式発射台後部キャタピラup 0_1
                 g_HouDai0_1.DrawImage(PicSt3_HouDai0_1_Bkf00.Image, ch_Teki1_1_Px(I) - 4, ch_Teki1_1_Py(I) - 15 + 9 - 8 * ch_Teki1_1_BkfCnt1_1(I), 38, 8 * ch_Teki1_1_BkfCnt1_1(I))
                 g_HouDai0_1.DrawImage(PicSt3_HouDai0_1.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15, 50, 60)
@@ -322,11 +322,11 @@ Partial Public Class Form1
                     ' The halves pivot on their top centres, (Px+9, Py+26) on the left and (Px+21,
                     ' Py+26) on the right. They fan out by the same 50 - 5*Rt1_2 as the cannons
                     ' and do not take the crawler's rotation.
-                    Dim imageAttributesChL As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
-                    imageAttributesChL.RotateAt(50 - 5 * ch_Teki1_1_Rt1_2(I), New Point(ch_Teki1_1_Px(I) + 3 + 6, ch_Teki1_1_Py(I) - 15 + 41))
+                    Dim matrixChL As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                    matrixChL.RotateAt(50 - 5 * ch_Teki1_1_Rt1_2(I), New Point(ch_Teki1_1_Px(I) + 3 + 6, ch_Teki1_1_Py(I) - 15 + 41))
                     Dim gChL As Graphics = Graphics.FromImage(CanvasWork)
-                    gChL.Transform = imageAttributesChL 'Matrix
-                    imageAttributesChL.Dispose()
+                    gChL.Transform = matrixChL 'Matrix
+                    matrixChL.Dispose()
                     If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                         'ミサイル同調ON
                         gChL.DrawImage(PicSt3_HouDai0_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) + 3, ch_Teki1_1_Py(I) - 15 + 41 - Rnd.Next(12)), New Size(12, 70)), New Rectangle(New Point(0, 0), New Size(12, 70)), GraphicsUnit.Pixel)
@@ -335,11 +335,11 @@ Partial Public Class Form1
                     End If
                     gChL.Dispose()
 
-                    Dim imageAttributesChR As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
-                    imageAttributesChR.RotateAt(-50 + 5 * ch_Teki1_1_Rt1_2(I), New Point(ch_Teki1_1_Px(I) + 3 + 12 + 6, ch_Teki1_1_Py(I) - 15 + 41))
+                    Dim matrixChR As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                    matrixChR.RotateAt(-50 + 5 * ch_Teki1_1_Rt1_2(I), New Point(ch_Teki1_1_Px(I) + 3 + 12 + 6, ch_Teki1_1_Py(I) - 15 + 41))
                     Dim gChR As Graphics = Graphics.FromImage(CanvasWork)
-                    gChR.Transform = imageAttributesChR 'Matrix
-                    imageAttributesChR.Dispose()
+                    gChR.Transform = matrixChR 'Matrix
+                    matrixChR.Dispose()
                     If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                         'ミサイル同調ON
                         gChR.DrawImage(PicSt3_HouDai0_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(I) + 3 + 12, ch_Teki1_1_Py(I) - 15 + 41 - Rnd.Next(12)), New Size(12, 70)), New Rectangle(New Point(12, 0), New Size(12, 70)), GraphicsUnit.Pixel)
@@ -370,15 +370,15 @@ Partial Public Class Form1
                 g_Base.DrawImage(PicSt3_HouDai0_3.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 65, 80, 160)
                 'モリモリキャラの追加
                 '****************★★★★★★★★★★★★★★★★
-                Dim imageAttributesE As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                Dim matrixE As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' The pivot is the centre of the 30x40 piece drawn at (Px-40-1.4*Rt1_2, Py-5). The
                 ' piece spins in place while following the left half as it slides out 1.4 px per
                 ' Rt1_2 step.
-                imageAttributesE.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(I) + 25 + 15, ch_Teki1_1_Py(I) - 5 + 20))
+                matrixE.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(I) + 25 + 15, ch_Teki1_1_Py(I) - 5 + 20))
                 'Xア
                 Dim gEha As Graphics = Graphics.FromImage(CanvasWork)
-                gEha.Transform = imageAttributesE 'Matrix
-                imageAttributesE.Dispose()
+                gEha.Transform = matrixE 'Matrix
+                matrixE.Dispose()
                 ' The PicSt3_HouDai0_7 flame is drawn on this same rotated graphics, so it turns
                 ' with the piece.
                 gEha.DrawImage(PicSt3_HouDai0_6.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 1.4 * ch_Teki1_1_Rt1_2(I) + 30 + 0 - 5), ch_Teki1_1_Py(I) - 5, 30, 40)
@@ -396,14 +396,14 @@ Partial Public Class Form1
                 g_Base.DrawImage(PicSt3_HouDai0_4.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 65, 80, 160)
 
                 '****************★★★★★★★★★★★★★★★★
-                Dim imageAttributesE_R As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                Dim matrixE_R As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' Mirror of the left piece: it turns about its centre (Px+55+1.4*Rt1_2, Py+15) at
                 ' the opposite angle.
-                imageAttributesE_R.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(I) + 25 + 15, ch_Teki1_1_Py(I) - 5 + 20))
+                matrixE_R.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(I) + 25 + 15, ch_Teki1_1_Py(I) - 5 + 20))
                 'Xア
                 Dim gEha_R As Graphics = Graphics.FromImage(CanvasWork)
-                gEha_R.Transform = imageAttributesE_R 'Matrix
-                imageAttributesE_R.Dispose()
+                gEha_R.Transform = matrixE_R 'Matrix
+                matrixE_R.Dispose()
                 gEha_R.DrawImage(PicSt3_HouDai0_6.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 1.4 * ch_Teki1_1_Rt1_2(I) + 30 + 0 - 5), ch_Teki1_1_Py(I) - 5, 30, 40)
                 'Xア右
                 If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
@@ -415,13 +415,13 @@ Partial Public Class Form1
 
                 '自走式発射台　キャタピラ回転
                 '左右****************★★★★★★★★★★★★★★★★★★★★★★
-                Dim imageAttributes_HouDai0_1 As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                Dim matrix_HouDai0_1 As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' Unlike slots 25 to 27, there is no band switch here: the crawler flame is drawn
                 ' whole on the crawler rotation.
-                imageAttributes_HouDai0_1.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) + 15, ch_Teki1_1_Py(I) + 15))
+                matrix_HouDai0_1.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) + 15, ch_Teki1_1_Py(I) + 15))
                 Dim g_HouDai0_1 As Graphics = Graphics.FromImage(CanvasWork)
-                g_HouDai0_1.Transform = imageAttributes_HouDai0_1 'Matrix
-                imageAttributes_HouDai0_1.Dispose()
+                g_HouDai0_1.Transform = matrix_HouDai0_1 'Matrix
+                matrix_HouDai0_1.Dispose()
                 'ノーマルのとき
                 '自走式発射台後部キャタピラup 0_1
                 g_HouDai0_1.DrawImage(PicSt3_HouDai0_1_Bkf00.Image, ch_Teki1_1_Px(I) - 4, ch_Teki1_1_Py(I) - 15 + 9 - 8 * ch_Teki1_1_BkfCnt1_1(I), 38, 8 * ch_Teki1_1_BkfCnt1_1(I))
@@ -458,13 +458,13 @@ Partial Public Class Form1
                 '中央　縦になる
                 g_Base.DrawImage(PicSt3_HouDai0_3.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 2.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 65 - 50, 80, 160)
                 '****************★★★★★★★★★★★★★★★★
-                Dim imageAttributesE As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                Dim matrixE As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' The pivot is the centre of the 30x40 piece at (Px-40-2.2*Rt1_2, Py-55), that is
                 ' (Px-25-2.2*Rt1_2, Py-35).
-                imageAttributesE.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 25 - 40 - 2.2 * ch_Teki1_1_Rt1_2(I) + 25 + 15, ch_Teki1_1_Py(I) - 65 - 50 + 60 + 20))
+                matrixE.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 25 - 40 - 2.2 * ch_Teki1_1_Rt1_2(I) + 25 + 15, ch_Teki1_1_Py(I) - 65 - 50 + 60 + 20))
                 Dim gEha As Graphics = Graphics.FromImage(CanvasWork)
-                gEha.Transform = imageAttributesE 'Matrix
-                imageAttributesE.Dispose()
+                gEha.Transform = matrixE 'Matrix
+                matrixE.Dispose()
                 gEha.DrawImage(PicSt3_HouDai0_6.Image, CInt(ch_Teki1_1_Px(I) - 25 - 40 - 2.2 * ch_Teki1_1_Rt1_2(I) + 25), ch_Teki1_1_Py(I) - 65 - 50 + 60, 30, 40)
                 '大砲　オート展開
                 'ミサイル同調ON
@@ -479,11 +479,11 @@ Partial Public Class Form1
                 g_Base.DrawImage(PicSt3_HouDai0_4.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 65 - 50, 80, 160)
 
                 '****************★★★★★★★★★★★★★★★★
-                Dim imageAttributesE_R As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
-                imageAttributesE_R.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(I) + 25 + 15, ch_Teki1_1_Py(I) - 65 - 50 + 60 + 20))
+                Dim matrixE_R As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                matrixE_R.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(I) + 25 + 15, ch_Teki1_1_Py(I) - 65 - 50 + 60 + 20))
                 Dim gEha_R As Graphics = Graphics.FromImage(CanvasWork)
-                gEha_R.Transform = imageAttributesE_R 'Matrix
-                imageAttributesE_R.Dispose()
+                gEha_R.Transform = matrixE_R 'Matrix
+                matrixE_R.Dispose()
                 gEha_R.DrawImage(PicSt3_HouDai0_6.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(I) + 25), ch_Teki1_1_Py(I) - 65 - 50 + 60, 30, 40)
                 If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                     gEha_R.DrawImage(PicSt3_HouDai0_7.Image, CInt(ch_Teki1_1_Px(I) - 25 + 40 + 2.2 * ch_Teki1_1_Rt1_2(I) + 25 + 7), ch_Teki1_1_Py(I) - 65 - 50 + 60 + 26 - Rnd.Next(12), 16, 40)
@@ -494,11 +494,11 @@ Partial Public Class Form1
 
                 '自走式発射台　キャタピラ回転
                 '****************★★★★★★★★★★★★★★★★★★★★★★
-                Dim imageAttributes_HouDai0_1 As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
-                imageAttributes_HouDai0_1.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) + 15, ch_Teki1_1_Py(I) + 15))
+                Dim matrix_HouDai0_1 As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                matrix_HouDai0_1.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) + 15, ch_Teki1_1_Py(I) + 15))
                 Dim g_HouDai0_1 As Graphics = Graphics.FromImage(CanvasWork)
-                g_HouDai0_1.Transform = imageAttributes_HouDai0_1 'Matrix
-                imageAttributes_HouDai0_1.Dispose()
+                g_HouDai0_1.Transform = matrix_HouDai0_1 'Matrix
+                matrix_HouDai0_1.Dispose()
                 '自走式発射台後部キャタピラup 0_1
                 g_HouDai0_1.DrawImage(PicSt3_HouDai0_1_Bkf00.Image, ch_Teki1_1_Px(I) - 4, ch_Teki1_1_Py(I) - 15 + 9 - 8 * ch_Teki1_1_BkfCnt1_1(I), 38, 8 * ch_Teki1_1_BkfCnt1_1(I))
                 g_HouDai0_1.DrawImage(PicSt3_HouDai0_1.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15, 50, 60)
@@ -524,46 +524,46 @@ Partial Public Class Form1
                 ' shoulders, side pieces, rotating effects, arms, head, then the sensors on top.
                 Teki1_1_Kaihei9_10(I)
 
-                Dim imageAttributesLeg As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                Dim matrixLeg As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' Each leg hinges on its inner top corner, both at Py+46. The left leg pivots on
                 ' its right edge, Px+15-0.6*Rt1_2, and the right leg on its left edge,
                 ' Px+15+0.6*Rt1_2. Both use the same angle sign, so they swing the same way rather
                 ' than in mirror.
-                imageAttributesLeg.RotateAt(-0.8 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 11 - 26 - 0.6 * ch_Teki1_1_Rt1_2(I) + 26 + 26, ch_Teki1_1_Py(I) - 15 + 32 + 29))
+                matrixLeg.RotateAt(-0.8 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 11 - 26 - 0.6 * ch_Teki1_1_Rt1_2(I) + 26 + 26, ch_Teki1_1_Py(I) - 15 + 32 + 29))
                 Dim gLeg As Graphics = Graphics.FromImage(CanvasWork)
-                gLeg.Transform = imageAttributesLeg 'Matrix
-                imageAttributesLeg.Dispose()
+                gLeg.Transform = matrixLeg 'Matrix
+                matrixLeg.Dispose()
                 ''マシン本体　脚
                 gLeg.DrawImage(PicSt3_Robo0_2.Image, CInt(ch_Teki1_1_Px(I) - 11 - 26 - 0.6 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 32 + 29, 26 + 26, 37 + 37)
                 gLeg.Dispose()
 
-                Dim imageAttributesLegR As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
-                imageAttributesLegR.RotateAt(-0.8 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 11 + 26 + 0.6 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 15 + 32 + 29))
+                Dim matrixLegR As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                matrixLegR.RotateAt(-0.8 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 11 + 26 + 0.6 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 15 + 32 + 29))
                 Dim gLegR As Graphics = Graphics.FromImage(CanvasWork)
-                gLegR.Transform = imageAttributesLegR 'Matrix
-                imageAttributesLegR.Dispose()
+                gLegR.Transform = matrixLegR 'Matrix
+                matrixLegR.Dispose()
                 ''マシン本体　脚
                 gLegR.DrawImage(PicSt3_Robo0_3.Image, CInt(ch_Teki1_1_Px(I) - 11 + 26 + 0.6 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 32 + 29, 26 + 26, 37 + 37)
                 gLegR.Dispose()
 
 
                 'マシン　脚　上下
-                Dim imageAttributesUE As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                Dim matrixUE As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' Both upper-leg pieces hinge on their right edge at Py+17: Px-10-0.3*Rt1_2 for
                 ' the left and Px+30+0.3*Rt1_2 for the right, with the same angle.
-                imageAttributesUE.RotateAt(-0.6 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 10 - 20 - 0.3 * ch_Teki1_1_Rt1_2(I) + 20, ch_Teki1_1_Py(I) - 15 + 32))
+                matrixUE.RotateAt(-0.6 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 10 - 20 - 0.3 * ch_Teki1_1_Rt1_2(I) + 20, ch_Teki1_1_Py(I) - 15 + 32))
                 Dim gUE As Graphics = Graphics.FromImage(CanvasWork)
-                gUE.Transform = imageAttributesUE 'Matrix
-                imageAttributesUE.Dispose()
+                gUE.Transform = matrixUE 'Matrix
+                matrixUE.Dispose()
                 ''マシン本体　脚
                 gUE.DrawImage(PicSt3_Robo0_1.Image, CInt(ch_Teki1_1_Px(I) - 10 - 20 - 0.3 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 32, 20 + 20, 25 + 25)
                 gUE.Dispose()
 
-                Dim imageAttributesUE_R As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
-                imageAttributesUE_R.RotateAt(-0.6 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 10 + 20 + 0.3 * ch_Teki1_1_Rt1_2(I) + 20, ch_Teki1_1_Py(I) - 15 + 32))
+                Dim matrixUE_R As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                matrixUE_R.RotateAt(-0.6 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 10 + 20 + 0.3 * ch_Teki1_1_Rt1_2(I) + 20, ch_Teki1_1_Py(I) - 15 + 32))
                 Dim gUE_R As Graphics = Graphics.FromImage(CanvasWork)
-                gUE_R.Transform = imageAttributesUE_R 'Matrix
-                imageAttributesUE_R.Dispose()
+                gUE_R.Transform = matrixUE_R 'Matrix
+                matrixUE_R.Dispose()
                 ''マシン本体　脚
                 gUE_R.DrawImage(PicSt3_Robo0_1.Image, CInt(ch_Teki1_1_Px(I) - 10 + 20 + 0.3 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 32, 20 + 20, 25 + 25)
                 gUE_R.Dispose()
@@ -579,53 +579,53 @@ Partial Public Class Form1
 
 
                 '回転エフェクト
-                Dim imageAttributesGouLeft As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                Dim matrixGouLeft As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' The pivot is the top centre of the 64x180 effect image. The right one at 477
                 ' also pivots on its top centre and uses the same angle, so both turn the same
                 ' way.
-                imageAttributesGouLeft.RotateAt(-1.1 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 17 - 32 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 39 - 17 + 32, ch_Teki1_1_Py(I) - 15 - 19 - 45 + 20 + 95))
+                matrixGouLeft.RotateAt(-1.1 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 17 - 32 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 39 - 17 + 32, ch_Teki1_1_Py(I) - 15 - 19 - 45 + 20 + 95))
                 Dim gGouLeft As Graphics = Graphics.FromImage(CanvasWork)
-                gGouLeft.Transform = imageAttributesGouLeft 'Matrix
-                imageAttributesGouLeft.Dispose()
+                gGouLeft.Transform = matrixGouLeft 'Matrix
+                matrixGouLeft.Dispose()
                 gGouLeft.DrawImage(PicSt3_Robo0_11.Image, CInt(ch_Teki1_1_Px(I) - 17 - 32 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 39 - 17), ch_Teki1_1_Py(I) - 15 - 19 - 45 + 20 + 95, 64, 180)
                 gGouLeft.Dispose()
                 '回転エフェクト
-                Dim imageAttributesGouRight As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
-                imageAttributesGouRight.RotateAt(-1.1 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 17 + 32 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 39 + 17 + 32, ch_Teki1_1_Py(I) - 15 - 19 - 45 + 20 + 95))
+                Dim matrixGouRight As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                matrixGouRight.RotateAt(-1.1 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 17 + 32 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 39 + 17 + 32, ch_Teki1_1_Py(I) - 15 - 19 - 45 + 20 + 95))
                 Dim gGouRight As Graphics = Graphics.FromImage(CanvasWork)
-                gGouRight.Transform = imageAttributesGouRight 'Matrix
-                imageAttributesGouRight.Dispose()
+                gGouRight.Transform = matrixGouRight 'Matrix
+                matrixGouRight.Dispose()
                 gGouRight.DrawImage(PicSt3_Robo0_11.Image, CInt(ch_Teki1_1_Px(I) - 17 + 32 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 39 + 17), ch_Teki1_1_Py(I) - 15 - 19 - 45 + 20 + 95, 64, 180)
                 gGouRight.Dispose()
 
                 '腕左右  Robo0_5  Robo0_6
-                Dim imageAttributesUdeLeft As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                Dim matrixUdeLeft As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' Each arm hinges on its inner edge at mid height, Py-25 minus the bound value.
                 ' The left 200-px arm turns about its right end and the right arm about its left
                 ' end, both with the same angle.
-                imageAttributesUdeLeft.RotateAt(1.1 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 85 - 100 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) + 200, ch_Teki1_1_Py(I) - 15 - 19 - 45 + 35))
+                matrixUdeLeft.RotateAt(1.1 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 85 - 100 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) + 200, ch_Teki1_1_Py(I) - 15 - 19 - 45 + 35))
                 Dim gUdeLeft As Graphics = Graphics.FromImage(CanvasWork)
-                gUdeLeft.Transform = imageAttributesUdeLeft 'Matrix
-                imageAttributesUdeLeft.Dispose()
+                gUdeLeft.Transform = matrixUdeLeft 'Matrix
+                matrixUdeLeft.Dispose()
                 gUdeLeft.DrawImage(PicSt3_Robo0_5.Image, CInt(ch_Teki1_1_Px(I) - 85 - 100 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I)), ch_Teki1_1_Py(I) - 15 - 19 - 45, 50 + 50 + 50 + 50, 25 + 25 + 20)
                 gUdeLeft.Dispose()
 
                 '腕左右  Robo0_5  Robo0_6
-                Dim imageAttributesUdeRight As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
-                imageAttributesUdeRight.RotateAt(1.1 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 85 + 100 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I), ch_Teki1_1_Py(I) - 15 - 19 - 45 + 35))
+                Dim matrixUdeRight As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                matrixUdeRight.RotateAt(1.1 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 85 + 100 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I), ch_Teki1_1_Py(I) - 15 - 19 - 45 + 35))
                 Dim gUdeRight As Graphics = Graphics.FromImage(CanvasWork)
-                gUdeRight.Transform = imageAttributesUdeRight 'Matrix
-                imageAttributesUdeRight.Dispose()
+                gUdeRight.Transform = matrixUdeRight 'Matrix
+                matrixUdeRight.Dispose()
                 gUdeRight.DrawImage(PicSt3_Robo0_6.Image, CInt(ch_Teki1_1_Px(I) - 85 + 100 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I)), ch_Teki1_1_Py(I) - 15 - 19 - 45, 50 + 50 + 50 + 50, 25 + 25 + 20)
                 gUdeRight.Dispose()
 
                 '頭側面
-                Dim imageAttributesAzama As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                Dim matrixAzama As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' The pivot x, Px+15, is the horizontal centre of the 44-px head drawn at Px-7.
-                imageAttributesAzama.RotateAt(-0.6 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) + 15, ch_Teki1_1_Py(I) - 15 - 31 + 23))
+                matrixAzama.RotateAt(-0.6 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) + 15, ch_Teki1_1_Py(I) - 15 - 31 + 23))
                 Dim gAzama As Graphics = Graphics.FromImage(CanvasWork)
-                gAzama.Transform = imageAttributesAzama 'Matrix
-                imageAttributesAzama.Dispose()
+                gAzama.Transform = matrixAzama 'Matrix
+                matrixAzama.Dispose()
                 '自走式発射台　チェーンキャノン先端バレル部分　 0_0
                 '****************★★★★★★★★★★★★★
                 gAzama.DrawImage(PicSt3_Robo0_7_Bkf00.Image, ch_Teki1_1_Px(I), ch_Teki1_1_Py(I) - 15 - 31 + 10 - 8 * ch_Teki1_1_BkfCnt1_1(I), 30, 8 * ch_Teki1_1_BkfCnt1_1(I))
@@ -635,14 +635,14 @@ Partial Public Class Form1
                 gAzama.Dispose()
 
                 'センサー3D
-                Dim imageAttributesSens_Bullet As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                Dim matrixSens_Bullet As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' The pivot is the sensor's horizontal centre, 45 px in from its left edge, and 94
                 ' px below its top. The beam exhaust drawn next is 5.4*BkfCnt1_1 wide, centred on
                 ' that x. Its height is 19 times the count, growing upward from Py-84 minus 19.
-                imageAttributesSens_Bullet.RotateAt(1.2 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 45, ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 94))
+                matrixSens_Bullet.RotateAt(1.2 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 45, ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 94))
                 Dim g_Sens_Bullet As Graphics = Graphics.FromImage(CanvasWork)
-                g_Sens_Bullet.Transform = imageAttributesSens_Bullet 'Matrix
-                imageAttributesSens_Bullet.Dispose()
+                g_Sens_Bullet.Transform = matrixSens_Bullet 'Matrix
+                matrixSens_Bullet.Dispose()
                 'センサーピーム　0_0
                 '****************★★★★★★★★★★★★★
                 g_Sens_Bullet.DrawImage(PicSt3_Robo0_8_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 18 + 27 - ch_Teki1_1_BkfCnt1_1(I) * 2.7), ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 35 - 19 * (ch_Teki1_1_BkfCnt1_1(I)), CInt(2.7 * 2 * (ch_Teki1_1_BkfCnt1_1(I))), 19 * (ch_Teki1_1_BkfCnt1_1(I)))
@@ -651,14 +651,14 @@ Partial Public Class Form1
 
                 '脚　上下   タワー先端左右に稼働
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★★★
-                Dim imageAttributes_L As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                Dim matrix_L As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' Same pivot as the sensor but the opposite angle, so this part and the sensor
                 ' counter-rotate about one point. The 50-px part at +20 and the 24-px flame at +33
                 ' are both centred on that pivot.
-                imageAttributes_L.RotateAt(-1.2 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 45, ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 94))
+                matrix_L.RotateAt(-1.2 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 45, ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 94))
                 Dim g_L As Graphics = Graphics.FromImage(CanvasWork)
-                g_L.Transform = imageAttributes_L 'Matrix
-                imageAttributes_L.Dispose()
+                g_L.Transform = matrix_L 'Matrix
+                matrix_L.Dispose()
 
                 g_L.DrawImage(PicSt3_Robo0_12.Image, CInt(ch_Teki1_1_Px(I) - 30 - 45 - 0.5 * ch_Teki1_1_Rt1_2(I) - 2.2 * ch_Teki1_1_Rt1_3(I) - 0.7 * ch_Teki1_1_Rt1_4(I) + 20), ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 72, 25 + 25, 30 + 30)
 
@@ -672,13 +672,13 @@ Partial Public Class Form1
                 g_L.Dispose()
 
                 'センサー3D　右
-                Dim imageAttributesSens_BulletR As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                Dim matrixSens_BulletR As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' The right sensor uses the same layout from Px+15 plus the spread, with the same
                 ' angle sign as the left sensor.
-                imageAttributesSens_BulletR.RotateAt(1.2 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 45, ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 94))
+                matrixSens_BulletR.RotateAt(1.2 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 45, ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 94))
                 Dim g_Sens_BulletR As Graphics = Graphics.FromImage(CanvasWork)
-                g_Sens_BulletR.Transform = imageAttributesSens_BulletR 'Matrix
-                imageAttributesSens_BulletR.Dispose()
+                g_Sens_BulletR.Transform = matrixSens_BulletR 'Matrix
+                matrixSens_BulletR.Dispose()
                 'センサーピーム　0_0
                 g_Sens_BulletR.DrawImage(PicSt3_Robo0_8_Bkf00.Image, CInt(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 18 + 27 - ch_Teki1_1_BkfCnt1_1(I) * 2.7), ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 35 - 19 * (ch_Teki1_1_BkfCnt1_1(I)), CInt(2.7 * 2 * (ch_Teki1_1_BkfCnt1_1(I))), 19 * (ch_Teki1_1_BkfCnt1_1(I)))
                 g_Sens_BulletR.DrawImage(PicSt3_Robo0_8.Image, CInt(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I)), ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59, 30 + 30 + 30, 50 + 50 + 50 + 50)
@@ -686,12 +686,12 @@ Partial Public Class Form1
 
                 '脚　上下   タワー先端左右に稼働
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★★★
-                Dim imageAttributes_R As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                Dim matrix_R As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' Counter-rotates against the right sensor, as 519 does on the left.
-                imageAttributes_R.RotateAt(-1.2 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 45, ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 94))
+                matrix_R.RotateAt(-1.2 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 45, ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 94))
                 Dim gR As Graphics = Graphics.FromImage(CanvasWork)
-                gR.Transform = imageAttributes_R 'Matrix
-                imageAttributes_R.Dispose()
+                gR.Transform = matrix_R 'Matrix
+                matrix_R.Dispose()
 
                 gR.DrawImage(PicSt3_Robo0_12.Image, CInt(ch_Teki1_1_Px(I) - 30 + 45 + 0.5 * ch_Teki1_1_Rt1_2(I) + 2.2 * ch_Teki1_1_Rt1_3(I) + 0.7 * ch_Teki1_1_Rt1_4(I) + 20), ch_Teki1_1_Py(I) - 15 - 19 - 45 - 59 + 72, 25 + 25, 30 + 30)
 
@@ -724,45 +724,45 @@ Partial Public Class Form1
                 If I = 45 Then
                     '左 0_1
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★
-                    Dim imageAttributesLTris As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                    Dim matrixLTris As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                     ' Both triangles hinge on their inner top corners at Py+47. The left one
                     ' pivots on its right edge, Px+15-0.4*Rt1_2, and the right one on its left
                     ' edge, Px+15+0.4*Rt1_2.
-                    imageAttributesLTris.RotateAt(-0.9 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 8 - 23 - 0.4 * ch_Teki1_1_Rt1_2(I) + 26 + 20, ch_Teki1_1_Py(I) - 15 + 38 + 24))
+                    matrixLTris.RotateAt(-0.9 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 8 - 23 - 0.4 * ch_Teki1_1_Rt1_2(I) + 26 + 20, ch_Teki1_1_Py(I) - 15 + 38 + 24))
                     Dim gLTris As Graphics = Graphics.FromImage(CanvasWork)
-                    gLTris.Transform = imageAttributesLTris 'Matrix
-                    imageAttributesLTris.Dispose()
+                    gLTris.Transform = matrixLTris 'Matrix
+                    matrixLTris.Dispose()
                     'フットパック　カラダと同じ色のトライアングル　左右から　15なり組み合わせ
                     gLTris.DrawImage(PicSt3_Sfs2_15.Image, CInt(ch_Teki1_1_Px(I) - 8 - 23 - 0.4 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 38 + 24, 23 + 23, 36 + 36)
                     gLTris.Dispose()
 
                     '右
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★
-                    Dim imageAttributesTris As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
-                    imageAttributesTris.RotateAt(-0.9 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 8 + 23 + 0.4 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 15 + 38 + 24))
+                    Dim matrixTris As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                    matrixTris.RotateAt(-0.9 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 8 + 23 + 0.4 * ch_Teki1_1_Rt1_2(I), ch_Teki1_1_Py(I) - 15 + 38 + 24))
                     Dim gTris As Graphics = Graphics.FromImage(CanvasWork)
-                    gTris.Transform = imageAttributesTris 'Matrix
-                    imageAttributesTris.Dispose()
+                    gTris.Transform = matrixTris 'Matrix
+                    matrixTris.Dispose()
                     'フットパック　カラダと同じ色のトライアングル　左右から 16なり組み合わせ
                     gTris.DrawImage(PicSt3_Sfs2_16.Image, CInt(ch_Teki1_1_Px(I) - 8 + 23 + 0.4 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 38 + 24, 23 + 23, 36 + 36)
                     gTris.Dispose()
 
                     '****************★★★★★★★★★★★★★★★★★★★★
-                    Dim imageAttributesTL As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                    Dim matrixTL As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                     ' These two pivot on their top centres at Py+23.
-                    imageAttributesTL.RotateAt(-0.7 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 5 - 20 - 0.2 * ch_Teki1_1_Rt1_2(I) + 10 + 10, ch_Teki1_1_Py(I) - 15 + 38))
+                    matrixTL.RotateAt(-0.7 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 5 - 20 - 0.2 * ch_Teki1_1_Rt1_2(I) + 10 + 10, ch_Teki1_1_Py(I) - 15 + 38))
                     Dim gTL As Graphics = Graphics.FromImage(CanvasWork)
-                    gTL.Transform = imageAttributesTL 'Matrix
-                    imageAttributesTL.Dispose()
+                    gTL.Transform = matrixTL 'Matrix
+                    matrixTL.Dispose()
                     gTL.DrawImage(PicSt3_Sfs0_1.Image, CInt(ch_Teki1_1_Px(I) - 5 - 20 - 0.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 38, 20 + 20, 24 + 24)
                     gTL.Dispose()
 
                     '****************★★★★★★★★★★★★★★★★★★★★
-                    Dim imageAttributesTR As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
-                    imageAttributesTR.RotateAt(-0.7 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 5 + 20 + 0.2 * ch_Teki1_1_Rt1_2(I) + 10 + 10, ch_Teki1_1_Py(I) - 15 + 38))
+                    Dim matrixTR As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                    matrixTR.RotateAt(-0.7 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 5 + 20 + 0.2 * ch_Teki1_1_Rt1_2(I) + 10 + 10, ch_Teki1_1_Py(I) - 15 + 38))
                     Dim gTR As Graphics = Graphics.FromImage(CanvasWork)
-                    gTR.Transform = imageAttributesTR 'Matrix
-                    imageAttributesTR.Dispose()
+                    gTR.Transform = matrixTR 'Matrix
+                    matrixTR.Dispose()
                     gTR.DrawImage(PicSt3_Sfs0_1.Image, CInt(ch_Teki1_1_Px(I) - 5 + 20 + 0.2 * ch_Teki1_1_Rt1_2(I)), ch_Teki1_1_Py(I) - 15 + 38, 20 + 20, 24 + 24)
                     gTR.Dispose()
                 End If
@@ -805,22 +805,22 @@ Partial Public Class Form1
                     g_Base.DrawImage(PicSt3_Sfs2_13.Image, CInt(ch_Teki1_1_Px(I) - 12 + 27 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 12), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44, 27 + 27, 48 + 48)
                     'フットパック外サイドの正三角形左
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
-                    Dim imageAttributesReng As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                    Dim matrixReng As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                     ' The pivot is the top centre of the 60x180 side triangle. The right one at
                     ' 648 uses the same angle, so both turn the same way.
-                    imageAttributesReng.RotateAt(0.9 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 12 - 27 + 30, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44 + 66))
+                    matrixReng.RotateAt(0.9 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 12 - 27 + 30, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44 + 66))
                     Dim gReng As Graphics = Graphics.FromImage(CanvasWork)
-                    gReng.Transform = imageAttributesReng 'Matrix
-                    imageAttributesReng.Dispose()
+                    gReng.Transform = matrixReng 'Matrix
+                    matrixReng.Dispose()
                     gReng.DrawImage(PicSt3_Sfs2_14.Image, CInt(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 12 - 27), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44 + 66, 30 + 30, 90 + 90)
                     gReng.Dispose()
                     'フットパック外サイドの正三角形右
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
-                    Dim imageAttributesRRS As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
-                    imageAttributesRRS.RotateAt(0.9 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 12 + 27 + 30, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44 + 66))
+                    Dim matrixRRS As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                    matrixRRS.RotateAt(0.9 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 12 + 27 + 30, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44 + 66))
                     Dim gRRS As Graphics = Graphics.FromImage(CanvasWork)
-                    gRRS.Transform = imageAttributesRRS 'Matrix
-                    imageAttributesRRS.Dispose()
+                    gRRS.Transform = matrixRRS 'Matrix
+                    matrixRRS.Dispose()
                     gRRS.DrawImage(PicSt3_Sfs2_14.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 12 + 27), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 44 + 66, 30 + 30, 90 + 90)
                     gRRS.Dispose()
 
@@ -832,13 +832,13 @@ Partial Public Class Form1
                     'フットパック外部四角
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
                     '中央サイド
-                    Dim imageAttributesSMK As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                    Dim matrixSMK As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                     ' The pivot x, Px+15, is the centre of the 50-px vent drawn at Px-10. The
                     ' vent's exhaust is drawn first on the same rotation.
-                    imageAttributesSMK.RotateAt(-0.8 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) + 15, ch_Teki1_1_Py(I) - 15 - 28 + 23))
+                    matrixSMK.RotateAt(-0.8 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) + 15, ch_Teki1_1_Py(I) - 15 - 28 + 23))
                     Dim gSMK As Graphics = Graphics.FromImage(CanvasWork)
-                    gSMK.Transform = imageAttributesSMK 'Matrix
-                    imageAttributesSMK.Dispose()
+                    gSMK.Transform = matrixSMK 'Matrix
+                    matrixSMK.Dispose()
                     gSMK.DrawImage(PicSt3_Sfs0_0_Bkf00.Image, ch_Teki1_1_Px(I) + 5, ch_Teki1_1_Py(I) - 15 - 28 + 12 - 7 * ch_Teki1_1_BkfCnt1_1(I), 20, 7 * ch_Teki1_1_BkfCnt1_1(I))
                     gSMK.DrawImage(PicSt3_Sfs2_11.Image, ch_Teki1_1_Px(I) - 10, ch_Teki1_1_Py(I) - 15 - 28, 50, 70)
                     gSMK.Dispose()
@@ -857,14 +857,14 @@ Partial Public Class Form1
                 '三角内部黒　スモークガス吹き部分
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
                 'フットパック上の三角左右内部黒　大　スモークガス吹き部分 左右
-                Dim imageAttributesUTris As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                Dim matrixUTris As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                 ' The pivot is the centre of the 30x36 black insert: 30 px into the triangle, at
                 ' Py. Its 28x38 flame is centred on the same point and drawn with the same
                 ' rotation. The right side at 702 turns the opposite way.
-                imageAttributesUTris.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) + 15 + 15, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48 + 18))
+                matrixUTris.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) + 15 + 15, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48 + 18))
                 Dim gUTris As Graphics = Graphics.FromImage(CanvasWork)
-                gUTris.Transform = imageAttributesUTris 'Matrix
-                imageAttributesUTris.Dispose()
+                gUTris.Transform = matrixUTris 'Matrix
+                matrixUTris.Dispose()
                 gUTris.DrawImage(PicSt3_Sfs0_3.Image, CInt(ch_Teki1_1_Px(I) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) + 15), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48, 15 + 15, 18 + 18)
                 'Xh回転
                 If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
@@ -884,11 +884,11 @@ Partial Public Class Form1
                 '三角内部黒　スモークガス吹き部分
                 '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
                 'フットパック上の三角左右内部黒　大　スモークガス吹き部分 左右
-                Dim imageAttributesDTris As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
-                imageAttributesDTris.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 15 + 15, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48 + 18))
+                Dim matrixDTris As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                matrixDTris.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 15 + 15, ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48 + 18))
                 Dim gDTris As Graphics = Graphics.FromImage(CanvasWork)
-                gDTris.Transform = imageAttributesDTris 'Matrix
-                imageAttributesDTris.Dispose()
+                gDTris.Transform = matrixDTris 'Matrix
+                matrixDTris.Dispose()
                 gDTris.DrawImage(PicSt3_Sfs0_3.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 15), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48, 15 + 15, 18 + 18)
                 If ch_Teki1_1_Py(I) >= 80 And ch_Teki1_1_Py(I) <= B720 - 100 Then
                     gDTris.DrawImage(PicSt3_Sfs0_4.Image, CInt(ch_Teki1_1_Px(I) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 15 + 1), ch_Teki1_1_Py(I) - 15 - 14 - 37 + 48 + 22 - Rnd.Next(12), 14 + 14, 19 + 19)
@@ -916,14 +916,14 @@ Partial Public Class Form1
 
                     'フットパック外サイドの正三角形左
                     '主翼小前後
-                    Dim imageAttributesUDSL As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                    Dim matrixUDSL As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
                     ' The pivot is the centre of the 50x60 small wing piece. Its 42x58 flame is
                     ' centred on the same point and turns with it. The right side at 753 uses the
                     ' opposite angle.
-                    imageAttributesUDSL.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 75 - 90 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) - 4.9 * ch_Teki1_1_Rt1_5(I) + 65 + 25, ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50 + 30))
+                    matrixUDSL.RotateAt(-1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 75 - 90 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) - 4.9 * ch_Teki1_1_Rt1_5(I) + 65 + 25, ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50 + 30))
                     Dim gUDSL As Graphics = Graphics.FromImage(CanvasWork)
-                    gUDSL.Transform = imageAttributesUDSL 'Matrix
-                    imageAttributesUDSL.Dispose()
+                    gUDSL.Transform = matrixUDSL 'Matrix
+                    matrixUDSL.Dispose()
                     gUDSL.DrawImage(PicSt3_Sfs1_9.Image, CInt(ch_Teki1_1_Px(I) - 75 - 90 - 0.8 * ch_Teki1_1_Rt1_2(I) - 3.1 * ch_Teki1_1_Rt1_3(I) - 3.2 * ch_Teki1_1_Rt1_4(I) - 4.9 * ch_Teki1_1_Rt1_5(I) + 65), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50, 25 + 25, 30 + 30)
 
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
@@ -944,11 +944,11 @@ Partial Public Class Form1
 
                     'フットパック外サイドの正三角形右
                     '主翼小前後
-                    Dim imageAttributesUDSR As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
-                    imageAttributesUDSR.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 75 + 90 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 4.9 * ch_Teki1_1_Rt1_5(I) + 65 + 25, ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50 + 30))
+                    Dim matrixUDSR As Drawing2D.Matrix = New System.Drawing.Drawing2D.Matrix()
+                    matrixUDSR.RotateAt(1.5 * ch_Teki1_1_Rt1_10(I), New Point(ch_Teki1_1_Px(I) - 75 + 90 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 4.9 * ch_Teki1_1_Rt1_5(I) + 65 + 25, ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50 + 30))
                     Dim gUDSR As Graphics = Graphics.FromImage(CanvasWork)
-                    gUDSR.Transform = imageAttributesUDSR 'Matrix
-                    imageAttributesUDSR.Dispose()
+                    gUDSR.Transform = matrixUDSR 'Matrix
+                    matrixUDSR.Dispose()
                     gUDSR.DrawImage(PicSt3_Sfs1_9.Image, CInt(ch_Teki1_1_Px(I) - 75 + 90 + 0.8 * ch_Teki1_1_Rt1_2(I) + 3.1 * ch_Teki1_1_Rt1_3(I) + 3.2 * ch_Teki1_1_Rt1_4(I) + 4.9 * ch_Teki1_1_Rt1_5(I) + 65), ch_Teki1_1_Py(I) - 15 - 14 - 37 - 60 + 51 + 50, 25 + 25, 30 + 30)
 
                     '****************★★★★★★★★★★★★★★★★★★★★★★★★★★★★
