@@ -29,8 +29,6 @@ Partial Public Class Form1
                     ' per group of 20 slots. The centre is 270°, flanked by pairs at ±6°
                     ' (264°/276°), ±12° (258°/282°), ±20° (250°/290°) and ±30° (240°/300°).
                     If (ch_Jiki1_1_Shot1_1_No >= 1 And ch_Jiki1_1_Shot1_1_No <= 3) Then
-                        ' The later blocks are tested after this one, so a slot that
-                        ' falls in two ranges ends with the later block's angle.
                         If i >= 0 And i <= 19 Then
                             ch_Jiki1_1_Shot1_1_Dr(i) = 4.71238898038469
                         End If

@@ -46,9 +46,8 @@ Partial Public Class Form1
         ' A slot still in flight is left alone, so a wave only refills slots that have left the
         ' screen or were never fired.
         If ch_Teki1_1_BW_V2_Val1_0_0_active(Kazu0, Kazu1) = 0 Then
-            ' Slots 0 to 19 take the left muzzle and slots 20 to 39 take
-            ' the right. A slot in both ranges ends up on the right because that assignment comes
-            ' second. If no branch matches, x and y keep their parked values.
+            ' Slots 0 to 19 take the left muzzle and slots 20 to 39 take the right. If no branch
+            ' matches, x and y keep their parked values.
             If m_Back_No = 1 Then
                 If Kazu0 >= 28 And Kazu0 <= 30 Then
                     If Kazu1 >= 0 And Kazu1 <= 19 Then

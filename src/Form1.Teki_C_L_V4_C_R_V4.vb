@@ -19,10 +19,8 @@ Partial Public Class Form1
                         ch_Teki1_1_C_L_V4_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 23 - 44 + 14 - (8 * 17 + 5 * 10 + 7) + 240
                     End If
                     If Kazu1 >= 0 And Kazu1 <= 19 Then
-                        ' Order matters here. This band sets every slot up to the max, then the
-                        ' three bands below overwrite 20..79, so only 0..19 keep the 90 degree
-                        ' base. Each unit of Rt1_10 adds 1.5 degrees. With Rt1_10 = 4 the four
-                        ' streams leave at 96, 101, 106 and 111 degrees.
+                        ' Slots 0..19 keep the 90 degree base. Each unit of Rt1_10 adds 1.5 degrees.
+                        ' With Rt1_10 = 4 the four streams leave at 96, 101, 106 and 111 degrees.
                         ch_Teki1_1_C_L_V4_Val1_0_0_dr(Kazu0, Kazu1) = (90 + 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     End If
                     If Kazu1 >= 20 And Kazu1 <= 39 Then

@@ -226,8 +226,7 @@ Partial Public Class Form1
 						ch_Teki1_1_C_R_V3_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15 + 75 * Math.Sin((60 + ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
 					End If
 
-					' The next two blocks overwrite slots 20 to 59, so this block must stay before
-					' them. The three groups fly at the muzzle angle +10, 0 and -10 degrees.
+					' Slots 0-19, 20-39 and 40-59 fly at the muzzle angle +10, 0 and -10 degrees.
 					If (Kazu1 >= 0) And (Kazu1 <= 19) Then
 						ch_Teki1_1_C_R_V3_Val1_0_0_dr(Kazu0, Kazu1) = (70 + ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
 					End If

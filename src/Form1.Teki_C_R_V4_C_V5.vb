@@ -17,9 +17,7 @@ Partial Public Class Form1
                     If Kazu1 >= 0 And Kazu1 <= 79 Then _
                     ch_Teki1_1_C_R_V4_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 23 - 44 + 14 - 193 + 240
 
-                    ' The range checks below overwrite this value for slots 20–79, so their order
-                    ' matters. The last matching range wins. Example: with Rt1_10 = 10, slot 5
-                    ' gets 90 - 15 = 75 degrees, about 1.309 radians.
+                    ' Example: with Rt1_10 = 10, slot 5 gets 90 - 15 = 75 degrees, about 1.309 radians.
                     If Kazu1 >= 0 And Kazu1 <= 19 Then _
                     ch_Teki1_1_C_R_V4_Val1_0_0_dr(Kazu0, Kazu1) = (90 - 1.5 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
                     ' Each group of 20 slots starts 5 degrees lower than the group before: 90, 85,

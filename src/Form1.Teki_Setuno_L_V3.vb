@@ -248,8 +248,6 @@ Partial Public Class Form1
 					' 41.
 					ch_Teki1_1_Setuno_L_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 40 - 55 - 0.6 * ch_Teki1_1_Rt1_2(Kazu0) - 2.5 * ch_Teki1_1_Rt1_3(Kazu0) + 55 + 112 * Math.Cos((90 + 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180)
 					ch_Teki1_1_Setuno_L_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 29 - 43 - 35 - 97 + 148 + 112 * Math.Sin((90 + 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180)
-					' The two range checks below run after this one, so for slots 20 to 59 they
-					' overwrite this angle.
 					If (Kazu1 >= 0 And Kazu1 <= 19) Then
 						ch_Teki1_1_Setuno_L_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * System.Math.PI / 180
 					End If

@@ -177,9 +177,8 @@ Partial Public Class Form1
                     ch_Teki1_1_Setuno_R_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 40 + 55 + 0.6 * ch_Teki1_1_Rt1_2(Kazu0) + 2.5 * ch_Teki1_1_Rt1_3(Kazu0) + 55 + 112 * Math.Cos((90 + 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     ch_Teki1_1_Setuno_R_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 29 - 43 - 35 - 97 + 148 + 112 * Math.Sin((90 + 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180)
                     If (Kazu1 >= 0 And Kazu1 <= 19) Then
-                        ' The two checks below run after this one and overwrite the base angle.
-                        ' Slots 20-39 end 8° one side of it and slots 40-59 end 8° the other side,
-                        ' which gives the three-way spread.
+                        ' Slots 20-39 end 8° to one side of this base angle and slots 40-59 8° to the other
+                        ' side, which gives the three-way spread.
                         ch_Teki1_1_Setuno_R_V3_Val0_0_0_dr(Kazu0, Kazu1) = (90 + 1.1 * ch_Teki1_1_Rt1_10(Kazu0)) * Math.PI / 180
                     End If
                     If (Kazu1 >= 20 And Kazu1 <= 39) Then
